@@ -1,0 +1,348 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class DataSet_Hyoujyun
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class T114DataTable
+        Inherits Global.System.Data.TypedTableBase(Of T114Row)
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property I018_歩掛集計分類_0_9_分類Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnI018_歩掛集計分類_0_9_分類
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property I020_処分費_0_設定しない_1_設定するColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnI020_処分費_0_設定しない_1_設定する
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property I021_率掛処理_0_対象にする_1_対象にしないColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnI021_率掛処理_0_対象にする_1_対象にしない
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property I022_諸経費_0_設定する_1_しないColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnI022_諸経費_0_設定する_1_しない
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property I023_スクラップ費_0_設定しない_1_設定するColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnI023_スクラップ費_0_設定しない_1_設定する
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property C010_労務歩掛_集計区分eq市場単価のときのみColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnC010_労務歩掛_集計区分eq市場単価のときのみ
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public ReadOnly Property M900_M_予備1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnM900_M_予備1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0"),  _
+         Global.System.ComponentModel.Browsable(false)>  _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Default ReadOnly Property Item(ByVal index As Integer) As T114Row
+            Get
+                Return CType(Me.Rows(index),T114Row)
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Event T114RowChanging As T114RowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Event T114RowChanged As T114RowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Event T114RowDeleting As T114RowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Event T114RowDeleted As T114RowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Overloads Sub AddT114Row(ByVal row As T114Row)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Overloads Function AddT114Row( _
+                    ByVal B000_制御 As Byte,  _
+                    ByVal L000_設計書No As Integer,  _
+                    ByVal A000_基礎単価カウントID As String,  _
+                    ByVal D000_運用開始年月 As Date,  _
+                    ByVal D001_有効終了年月 As Date,  _
+                    ByVal A002_ワーク As String,  _
+                    ByVal A003_基礎単価CJ As String,  _
+                    ByVal A004_基礎単価標準ID As String,  _
+                    ByVal A005_参照基準ID As String,  _
+                    ByVal A006_参照基準区分 As String,  _
+                    ByVal A007_参照基準標準ユーザー As String,  _
+                    ByVal A008_参照基準Type As String,  _
+                    ByVal A010_カナ名 As String,  _
+                    ByVal A011_名称 As String,  _
+                    ByVal A012_規格 As String,  _
+                    ByVal A013_備考 As String,  _
+                    ByVal A014_単位 As String,  _
+                    ByVal A015_キーワード As String,  _
+                    ByVal A020_ユーザー集計区分 As String,  _
+                    ByVal D010_更新日 As Date,  _
+                    ByVal I010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価 As Short,  _
+                    ByVal I011_特殊製品_0_標準_1_特殊製品 As Short,  _
+                    ByVal I012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか As Short,  _
+                    ByVal I013_単価区分_0_標準_1200_1299_賃料 As Short,  _
+                    ByVal I014_共通仮設費_0_設定する_1_しない As Short,  _
+                    ByVal I015_現場管理費_0_設定する_1_しない As Short,  _
+                    ByVal I016_一般管理費_0_設定する_1_しない As Short,  _
+                    ByVal I017_燃料区分_T116の機械運転明細の燃料の中身 As Short,  _
+                    ByVal I018_歩掛集計分類_0_9_分類 As Short,  _
+                    ByVal I020_処分費_0_設定しない_1_設定する As Short,  _
+                    ByVal I021_率掛処理_0_対象にする_1_対象にしない As Short,  _
+                    ByVal I022_諸経費_0_設定する_1_しない As Short,  _
+                    ByVal I023_スクラップ費_0_設定しない_1_設定する As Short,  _
+                    ByVal C010_労務歩掛_集計区分eq市場単価のときのみ As Decimal,  _
+                    ByVal M900_M_予備1 As String) As T114Row
+            Dim rowT114Row As T114Row = CType(Me.NewRow,T114Row)
+            Dim columnValuesArray() As Object = New Object() {B000_制御, L000_設計書No, A000_基礎単価カウントID, D000_運用開始年月, D001_有効終了年月, A002_ワーク, A003_基礎単価CJ, A004_基礎単価標準ID, A005_参照基準ID, A006_参照基準区分, A007_参照基準標準ユーザー, A008_参照基準Type, A010_カナ名, A011_名称, A012_規格, A013_備考, A014_単位, A015_キーワード, A020_ユーザー集計区分, D010_更新日, I010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価, I011_特殊製品_0_標準_1_特殊製品, I012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか, I013_単価区分_0_標準_1200_1299_賃料, I014_共通仮設費_0_設定する_1_しない, I015_現場管理費_0_設定する_1_しない, I016_一般管理費_0_設定する_1_しない, I017_燃料区分_T116の機械運転明細の燃料の中身, I018_歩掛集計分類_0_9_分類, I020_処分費_0_設定しない_1_設定する, I021_率掛処理_0_対象にする_1_対象にしない, I022_諸経費_0_設定する_1_しない, I023_スクラップ費_0_設定しない_1_設定する, C010_労務歩掛_集計区分eq市場単価のときのみ, M900_M_予備1}
+            rowT114Row.ItemArray = columnValuesArray
+            Me.Rows.Add(rowT114Row)
+            Return rowT114Row
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Function FindByL000_設計書NoA000_基礎単価カウントID(ByVal L000_設計書No As Integer, ByVal A000_基礎単価カウントID As String) As T114Row
+            Return CType(Me.Rows.Find(New Object() {L000_設計書No, A000_基礎単価カウントID}),T114Row)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As T114DataTable = CType(MyBase.Clone,T114DataTable)
+            cln.InitVars
+            Return CType(cln,Global.System.Data.DataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New T114DataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnB000_制御 = MyBase.Columns("B000_制御")
+            Me.columnL000_設計書No = MyBase.Columns("L000_設計書No")
+            Me.columnA000_基礎単価カウントID = MyBase.Columns("A000_基礎単価カウントID")
+            Me.columnD000_運用開始年月 = MyBase.Columns("D000_運用開始年月")
+            Me.columnD001_有効終了年月 = MyBase.Columns("D001_有効終了年月")
+            Me.columnA002_ワーク = MyBase.Columns("A002_ワーク")
+            Me.columnA003_基礎単価CJ = MyBase.Columns("A003_基礎単価CJ")
+            Me.columnA004_基礎単価標準ID = MyBase.Columns("A004_基礎単価標準ID")
+            Me.columnA005_参照基準ID = MyBase.Columns("A005_参照基準ID")
+            Me.columnA006_参照基準区分 = MyBase.Columns("A006_参照基準区分")
+            Me.columnA007_参照基準標準ユーザー = MyBase.Columns("A007_参照基準標準ユーザー")
+            Me.columnA008_参照基準Type = MyBase.Columns("A008_参照基準Type")
+            Me.columnA010_カナ名 = MyBase.Columns("A010_カナ名")
+            Me.columnA011_名称 = MyBase.Columns("A011_名称")
+            Me.columnA012_規格 = MyBase.Columns("A012_規格")
+            Me.columnA013_備考 = MyBase.Columns("A013_備考")
+            Me.columnA014_単位 = MyBase.Columns("A014_単位")
+            Me.columnA015_キーワード = MyBase.Columns("A015_キーワード")
+            Me.columnA020_ユーザー集計区分 = MyBase.Columns("A020_ユーザー集計区分")
+            Me.columnD010_更新日 = MyBase.Columns("D010_更新日")
+            Me.columnI010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価 = MyBase.Columns("I010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価")
+            Me.columnI011_特殊製品_0_標準_1_特殊製品 = MyBase.Columns("I011_特殊製品_0_標準_1_特殊製品")
+            Me.columnI012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか = MyBase.Columns("I012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか")
+            Me.columnI013_単価区分_0_標準_1200_1299_賃料 = MyBase.Columns("I013_単価区分_0_標準_1200_1299_賃料")
+            Me.columnI014_共通仮設費_0_設定する_1_しない = MyBase.Columns("I014_共通仮設費_0_設定する_1_しない")
+            Me.columnI015_現場管理費_0_設定する_1_しない = MyBase.Columns("I015_現場管理費_0_設定する_1_しない")
+            Me.columnI016_一般管理費_0_設定する_1_しない = MyBase.Columns("I016_一般管理費_0_設定する_1_しない")
+            Me.columnI017_燃料区分_T116の機械運転明細の燃料の中身 = MyBase.Columns("I017_燃料区分_T116の機械運転明細の燃料の中身")
+            Me.columnI018_歩掛集計分類_0_9_分類 = MyBase.Columns("I018_歩掛集計分類_0_9_分類")
+            Me.columnI020_処分費_0_設定しない_1_設定する = MyBase.Columns("I020_処分費_0_設定しない_1_設定する")
+            Me.columnI021_率掛処理_0_対象にする_1_対象にしない = MyBase.Columns("I021_率掛処理_0_対象にする_1_対象にしない")
+            Me.columnI022_諸経費_0_設定する_1_しない = MyBase.Columns("I022_諸経費_0_設定する_1_しない")
+            Me.columnI023_スクラップ費_0_設定しない_1_設定する = MyBase.Columns("I023_スクラップ費_0_設定しない_1_設定する")
+            Me.columnC010_労務歩掛_集計区分eq市場単価のときのみ = MyBase.Columns("C010_労務歩掛_集計区分eq市場単価のときのみ")
+            Me.columnM900_M_予備1 = MyBase.Columns("M900_M_予備1")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnB000_制御 = New Global.System.Data.DataColumn("B000_制御", GetType(Byte), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnB000_制御)
+            Me.columnL000_設計書No = New Global.System.Data.DataColumn("L000_設計書No", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnL000_設計書No)
+            Me.columnA000_基礎単価カウントID = New Global.System.Data.DataColumn("A000_基礎単価カウントID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA000_基礎単価カウントID)
+            Me.columnD000_運用開始年月 = New Global.System.Data.DataColumn("D000_運用開始年月", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnD000_運用開始年月)
+            Me.columnD001_有効終了年月 = New Global.System.Data.DataColumn("D001_有効終了年月", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnD001_有効終了年月)
+            Me.columnA002_ワーク = New Global.System.Data.DataColumn("A002_ワーク", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA002_ワーク)
+            Me.columnA003_基礎単価CJ = New Global.System.Data.DataColumn("A003_基礎単価CJ", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA003_基礎単価CJ)
+            Me.columnA004_基礎単価標準ID = New Global.System.Data.DataColumn("A004_基礎単価標準ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA004_基礎単価標準ID)
+            Me.columnA005_参照基準ID = New Global.System.Data.DataColumn("A005_参照基準ID", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA005_参照基準ID)
+            Me.columnA006_参照基準区分 = New Global.System.Data.DataColumn("A006_参照基準区分", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA006_参照基準区分)
+            Me.columnA007_参照基準標準ユーザー = New Global.System.Data.DataColumn("A007_参照基準標準ユーザー", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA007_参照基準標準ユーザー)
+            Me.columnA008_参照基準Type = New Global.System.Data.DataColumn("A008_参照基準Type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA008_参照基準Type)
+            Me.columnA010_カナ名 = New Global.System.Data.DataColumn("A010_カナ名", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA010_カナ名)
+            Me.columnA011_名称 = New Global.System.Data.DataColumn("A011_名称", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA011_名称)
+            Me.columnA012_規格 = New Global.System.Data.DataColumn("A012_規格", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA012_規格)
+            Me.columnA013_備考 = New Global.System.Data.DataColumn("A013_備考", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA013_備考)
+            Me.columnA014_単位 = New Global.System.Data.DataColumn("A014_単位", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA014_単位)
+            Me.columnA015_キーワード = New Global.System.Data.DataColumn("A015_キーワード", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA015_キーワード)
+            Me.columnA020_ユーザー集計区分 = New Global.System.Data.DataColumn("A020_ユーザー集計区分", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnA020_ユーザー集計区分)
+            Me.columnD010_更新日 = New Global.System.Data.DataColumn("D010_更新日", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnD010_更新日)
+            Me.columnI010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価 = New Global.System.Data.DataColumn("I010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価)
+            Me.columnI011_特殊製品_0_標準_1_特殊製品 = New Global.System.Data.DataColumn("I011_特殊製品_0_標準_1_特殊製品", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI011_特殊製品_0_標準_1_特殊製品)
+            Me.columnI012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか = New Global.System.Data.DataColumn("I012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI012_一覧優先_0_設定しない_1_する_一覧で上にくるかどうか)
+            Me.columnI013_単価区分_0_標準_1200_1299_賃料 = New Global.System.Data.DataColumn("I013_単価区分_0_標準_1200_1299_賃料", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI013_単価区分_0_標準_1200_1299_賃料)
+            Me.columnI014_共通仮設費_0_設定する_1_しない = New Global.System.Data.DataColumn("I014_共通仮設費_0_設定する_1_しない", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI014_共通仮設費_0_設定する_1_しない)
+            Me.columnI015_現場管理費_0_設定する_1_しない = New Global.System.Data.DataColumn("I015_現場管理費_0_設定する_1_しない", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI015_現場管理費_0_設定する_1_しない)
+            Me.columnI016_一般管理費_0_設定する_1_しない = New Global.System.Data.DataColumn("I016_一般管理費_0_設定する_1_しない", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI016_一般管理費_0_設定する_1_しない)
+            Me.columnI017_燃料区分_T116の機械運転明細の燃料の中身 = New Global.System.Data.DataColumn("I017_燃料区分_T116の機械運転明細の燃料の中身", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI017_燃料区分_T116の機械運転明細の燃料の中身)
+            Me.columnI018_歩掛集計分類_0_9_分類 = New Global.System.Data.DataColumn("I018_歩掛集計分類_0_9_分類", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI018_歩掛集計分類_0_9_分類)
+            Me.columnI020_処分費_0_設定しない_1_設定する = New Global.System.Data.DataColumn("I020_処分費_0_設定しない_1_設定する", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI020_処分費_0_設定しない_1_設定する)
+            Me.columnI021_率掛処理_0_対象にする_1_対象にしない = New Global.System.Data.DataColumn("I021_率掛処理_0_対象にする_1_対象にしない", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI021_率掛処理_0_対象にする_1_対象にしない)
+            Me.columnI022_諸経費_0_設定する_1_しない = New Global.System.Data.DataColumn("I022_諸経費_0_設定する_1_しない", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI022_諸経費_0_設定する_1_しない)
+            Me.columnI023_スクラップ費_0_設定しない_1_設定する = New Global.System.Data.DataColumn("I023_スクラップ費_0_設定しない_1_設定する", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnI023_スクラップ費_0_設定しない_1_設定する)
+            Me.columnC010_労務歩掛_集計区分eq市場単価のときのみ = New Global.System.Data.DataColumn("C010_労務歩掛_集計区分eq市場単価のときのみ", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC010_労務歩掛_集計区分eq市場単価のときのみ)
+            Me.columnM900_M_予備1 = New Global.System.Data.DataColumn("M900_M_予備1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnM900_M_予備1)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnL000_設計書No, Me.columnA000_基礎単価カウントID}, true))
+            Me.columnL000_設計書No.AllowDBNull = false
+            Me.columnA000_基礎単価カウントID.AllowDBNull = false
+            Me.columnA000_基礎単価カウントID.MaxLength = 30
+            Me.columnA002_ワーク.MaxLength = 30
+            Me.columnA003_基礎単価CJ.MaxLength = 50
+            Me.columnA004_基礎単価標準ID.MaxLength = 30
+            Me.columnA005_参照基準ID.MaxLength = 30
+            Me.columnA006_参照基準区分.MaxLength = 1
+            Me.columnA007_参照基準標準ユーザー.MaxLength = 1
+            Me.columnA008_参照基準Type.MaxLength = 1
+            Me.columnA010_カナ名.MaxLength = 100
+            Me.columnA011_名称.MaxLength = 100
+            Me.columnA012_規格.DefaultValue = CType("",String)
+            Me.columnA012_規格.MaxLength = 100
+            Me.columnA013_備考.MaxLength = 100
+            Me.columnA014_単位.MaxLength = 10
+            Me.columnA015_キーワード.MaxLength = 100
+            Me.columnA020_ユーザー集計区分.MaxLength = 50
+            Me.columnM900_M_予備1.MaxLength = 536870910
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Function NewT114Row() As T114Row
+            Return CType(Me.NewRow,T114Row)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New T114Row(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(T114Row)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.T114RowChangedEvent) Is Nothing) Then
+                RaiseEvent T114RowChanged(Me, New T114RowChangeEvent(CType(e.Row,T114Row), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.T114RowChangingEvent) Is Nothing) Then
+                RaiseEvent T114RowChanging(Me, New T114RowChangeEvent(CType(e.Row,T114Row), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.T114RowDeletedEvent) Is Nothing) Then
+                RaiseEvent T114RowDeleted(Me, New T114RowChangeEvent(CType(e.Row,T114Row), e.Action))
+            End If
+        End Sub
+        
+    End Class
+    
+End Class

@@ -1,0 +1,568 @@
+Partial Public Class DataSet_Sagyo
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class U030Row
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property A032_路線名() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.A032_路線名Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'A032_路線名' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.A032_路線名Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property A033_代理人() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.A033_代理人Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'A033_代理人' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.A033_代理人Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property A034_A_予備1() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.A034_A_予備1Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'A034_A_予備1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.A034_A_予備1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property A035_積算表示() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.A035_積算表示Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'A035_積算表示' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.A035_積算表示Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C010_設計金額() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C010_設計金額Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C010_設計金額' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C010_設計金額Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C011_落札金額() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C011_落札金額Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C011_落札金額' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C011_落札金額Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C012_C_予備1() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C012_C_予備1Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C012_C_予備1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C012_C_予備1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C013_C_予備2() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C013_C_予備2Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C013_C_予備2' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C013_C_予備2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C014_C_予備3() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C014_C_予備3Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C014_C_予備3' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C014_C_予備3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property C015_C_予備4() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.C015_C_予備4Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'C015_C_予備4' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.C015_C_予備4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D010_事業年度() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D010_事業年度Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D010_事業年度' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D010_事業年度Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D011_起工年度() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D011_起工年度Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D011_起工年度' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D011_起工年度Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D012_工期開始() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D012_工期開始Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D012_工期開始' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D012_工期開始Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D013_工期終了() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D013_工期終了Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D013_工期終了' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D013_工期終了Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D014_設計日() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D014_設計日Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D014_設計日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D014_設計日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D015_工期終了_変更() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D015_工期終了_変更Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D015_工期終了_変更' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D015_工期終了_変更Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D016_更新日() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D016_更新日Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D016_更新日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D016_更新日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D017_体系年月() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D017_体系年月Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D017_体系年月' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D017_体系年月Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D018_入札日() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D018_入札日Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D018_入札日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D018_入札日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D019_D_予備1() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D019_D_予備1Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D019_D_予備1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D019_D_予備1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property D020_D_予備2() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.D020_D_予備2Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'D020_D_予備2' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.D020_D_予備2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property E010_特記仕様書() As Byte()
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.E010_特記仕様書Column),Byte())
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'E010_特記仕様書' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.E010_特記仕様書Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I010_区分_0_標準積算_1_新積算_10_分割_親__11_分割_子() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I010_区分_0_標準積算_1_新積算_10_分割_親__11_分割_子Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I010_区分_0_標準積算_1_新積算_10_分割_親__11_分割_子' の値は" &  _
+                            " DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I010_区分_0_標準積算_1_新積算_10_分割_親__11_分割_子Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I011_日付書式() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I011_日付書式Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I011_日付書式' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I011_日付書式Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I012_入力支援モード_0_その他_1_変更_2出来高() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I012_入力支援モード_0_その他_1_変更_2出来高Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I012_入力支援モード_0_その他_1_変更_2出来高' の値は DBN"& _ 
+                            "ull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I012_入力支援モード_0_その他_1_変更_2出来高Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I013_表示レベル() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I013_表示レベルColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I013_表示レベル' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I013_表示レベルColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I014_経費算定方法_0_一括算定_1_子工事に按分_2_子工事を合計() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I014_経費算定方法_0_一括算定_1_子工事に按分_2_子工事を合計Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I014_経費算定方法_0_一括算定_1_子工事に按分_2_子工事を合計'"& _ 
+                            " の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I014_経費算定方法_0_一括算定_1_子工事に按分_2_子工事を合計Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I015_異常終了() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I015_異常終了Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I015_異常終了' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I015_異常終了Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I016_I_予備1() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I016_I_予備1Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I016_I_予備1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I016_I_予備1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I017_I_予備2() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I017_I_予備2Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I017_I_予備2' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I017_I_予備2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I018_I_予備3() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I018_I_予備3Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I018_I_予備3' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I018_I_予備3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property I019_I_予備4() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.I019_I_予備4Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'I019_I_予備4' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.I019_I_予備4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property L010_積算タイプ() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.L010_積算タイプColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'L010_積算タイプ' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.L010_積算タイプColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property L011_事業分野() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.L011_事業分野Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'L011_事業分野' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.L011_事業分野Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property L012_事業区分() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.L012_事業区分Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'L012_事業区分' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.L012_事業区分Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property L013_リンク設計書ID() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.L013_リンク設計書IDColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'L013_リンク設計書ID' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.L013_リンク設計書IDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property L014_入力形式_0_内訳形式_2_階層形式() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableU030.L014_入力形式_0_内訳形式_2_階層形式Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'U030' にある列 'L014_入力形式_0_内訳形式_2_階層形式' の値は DBNull です"& _ 
+                            "。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableU030.L014_入力形式_0_内訳形式_2_階層形式Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,588 @@
+Partial Public Class DataSet_User
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class T274Row
+        Inherits Global.System.Data.DataRow
+        
+        Private tableT274 As T274DataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property M010_社内備考() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT274.M010_社内備考Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T274' にある列 'M010_社内備考' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT274.M010_社内備考Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property D010_更新日() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableT274.D010_更新日Column),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T274' にある列 'D010_更新日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT274.D010_更新日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I010_修正() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT274.I010_修正Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T274' にある列 'I010_修正' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT274.I010_修正Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property M900_M_予備1() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT274.M900_M_予備1Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T274' にある列 'M900_M_予備1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT274.M900_M_予備1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsB000_制御Null() As Boolean
+            Return Me.IsNull(Me.tableT274.B000_制御Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetB000_制御Null()
+            Me(Me.tableT274.B000_制御Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsD000_運用開始年月Null() As Boolean
+            Return Me.IsNull(Me.tableT274.D000_運用開始年月Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetD000_運用開始年月Null()
+            Me(Me.tableT274.D000_運用開始年月Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsD001_有効終了年月Null() As Boolean
+            Return Me.IsNull(Me.tableT274.D001_有効終了年月Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetD001_有効終了年月Null()
+            Me(Me.tableT274.D001_有効終了年月Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA004_新積算標準ID_R_Q_0_Plus_階層IDNull() As Boolean
+            Return Me.IsNull(Me.tableT274.A004_新積算標準ID_R_Q_0_Plus_階層IDColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA004_新積算標準ID_R_Q_0_Plus_階層IDNull()
+            Me(Me.tableT274.A004_新積算標準ID_R_Q_0_Plus_階層IDColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA010_カナ名Null() As Boolean
+            Return Me.IsNull(Me.tableT274.A010_カナ名Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA010_カナ名Null()
+            Me(Me.tableT274.A010_カナ名Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA011_名称Null() As Boolean
+            Return Me.IsNull(Me.tableT274.A011_名称Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA011_名称Null()
+            Me(Me.tableT274.A011_名称Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA012_規格Null() As Boolean
+            Return Me.IsNull(Me.tableT274.A012_規格Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA012_規格Null()
+            Me(Me.tableT274.A012_規格Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA013_備考Null() As Boolean
+            Return Me.IsNull(Me.tableT274.A013_備考Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA013_備考Null()
+            Me(Me.tableT274.A013_備考Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA014_単位Null() As Boolean
+            Return Me.IsNull(Me.tableT274.A014_単位Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA014_単位Null()
+            Me(Me.tableT274.A014_単位Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsA015_キーワードNull() As Boolean
+            Return Me.IsNull(Me.tableT274.A015_キーワードColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetA015_キーワードNull()
+            Me(Me.tableT274.A015_キーワードColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsM010_社内備考Null() As Boolean
+            Return Me.IsNull(Me.tableT274.M010_社内備考Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetM010_社内備考Null()
+            Me(Me.tableT274.M010_社内備考Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsD010_更新日Null() As Boolean
+            Return Me.IsNull(Me.tableT274.D010_更新日Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetD010_更新日Null()
+            Me(Me.tableT274.D010_更新日Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsI010_修正Null() As Boolean
+            Return Me.IsNull(Me.tableT274.I010_修正Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetI010_修正Null()
+            Me(Me.tableT274.I010_修正Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsM900_M_予備1Null() As Boolean
+            Return Me.IsNull(Me.tableT274.M900_M_予備1Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetM900_M_予備1Null()
+            Me(Me.tableT274.M900_M_予備1Column) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class T276Row
+        Inherits Global.System.Data.DataRow
+        
+        Private tableT276 As T276DataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableT276 = CType(Me.Table,T276DataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property B000_制御() As Byte
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.B000_制御Column),Byte)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'B000_制御' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.B000_制御Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L000_設計書No() As Integer
+            Get
+                Return CType(Me(Me.tableT276.L000_設計書NoColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableT276.L000_設計書NoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L001_カウントNo_標準_10000_999999999_ユーザ_1000000000_1999999999() As Integer
+            Get
+                Return CType(Me(Me.tableT276.L001_カウントNo_標準_10000_999999999_ユーザ_1000000000_1999999999Column),Integer)
+            End Get
+            Set
+                Me(Me.tableT276.L001_カウントNo_標準_10000_999999999_ユーザ_1000000000_1999999999Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property D000_運用開始年月() As Date
+            Get
+                Return CType(Me(Me.tableT276.D000_運用開始年月Column),Date)
+            End Get
+            Set
+                Me(Me.tableT276.D000_運用開始年月Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property D001_有効終了年月() As Date
+            Get
+                Return CType(Me(Me.tableT276.D001_有効終了年月Column),Date)
+            End Get
+            Set
+                Me(Me.tableT276.D001_有効終了年月Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L002_親No() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.L002_親NoColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'L002_親No' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.L002_親NoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L003_行() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.L003_行Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'L003_行' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.L003_行Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L004_0階層1明細() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.L004_0階層1明細Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'L004_0階層1明細' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.L004_0階層1明細Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A006_区分() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A006_区分Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A006_区分' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A006_区分Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A007_標準ユーザー() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A007_標準ユーザーColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A007_標準ユーザー' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A007_標準ユーザーColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A008_Type() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A008_TypeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A008_Type' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A008_TypeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A010_階層条件ID() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A010_階層条件IDColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A010_階層条件ID' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A010_階層条件IDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property M010_階層名() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.M010_階層名Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'M010_階層名' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.M010_階層名Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property L010_元の階層のカウントNo() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.L010_元の階層のカウントNoColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'L010_元の階層のカウントNo' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.L010_元の階層のカウントNoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I001_区分_0_選択可能_1_選択不可_2_必須() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I001_区分_0_選択可能_1_選択不可_2_必須Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I001_区分_0_選択可能_1_選択不可_2_必須' の値は DBNull " & _ 
+                            "です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I001_区分_0_選択可能_1_選択不可_2_必須Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A014_単位() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A014_単位Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A014_単位' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A014_単位Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A040_明細ユーザー集計区分() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A040_明細ユーザー集計区分Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A040_明細ユーザー集計区分' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A040_明細ユーザー集計区分Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I033_共通仮設費_0_設定しない_1_対象にする_2_対象にしない() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I033_共通仮設費_0_設定しない_1_対象にする_2_対象にしないColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I033_共通仮設費_0_設定しない_1_対象にする_2_対象にしない'"& _ 
+                            " の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I033_共通仮設費_0_設定しない_1_対象にする_2_対象にしないColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I034_現場管理費_設定する_しない() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I034_現場管理費_設定する_しないColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I034_現場管理費_設定する_しない' の値は DBNull です。"& _ 
+                            "", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I034_現場管理費_設定する_しないColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I035_一般管理費_設定する_しない() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I035_一般管理費_設定する_しないColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I035_一般管理費_設定する_しない' の値は DBNull です。"& _ 
+                            "", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I035_一般管理費_設定する_しないColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I042_主たる工種() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I042_主たる工種Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I042_主たる工種' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I042_主たる工種Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property I043_集計区分() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.I043_集計区分Column),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'I043_集計区分' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.I043_集計区分Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property A050_総括表用単位() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableT276.A050_総括表用単位Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T276' にある列 'A050_総括表用単位' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableT276.A050_総括表用単位Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,285 @@
+using System;
+using System.Data;
+using System.Runtime.CompilerServices;
+using System.Data.Common;
+
+namespace MigrationSupport.DataLib
+{
+    /// <summary>
+    /// Wraps a provider DbCommand behind a recordset-style API. This class never creates _command,
+    /// so a subclass constructor must assign it before any member that uses it is called.
+    /// </summary>
+    public abstract class Command<ConnectionType> where ConnectionType : IConnection
+    {
+        protected DbCommand _command;
+        protected ConnectionType _connection;
+        protected DbDataReader _reader;
+        protected ParameterCollection<DbParameter> _parameters;
+
+        public Command()
+        {
+            _parameters = new ParameterCollection<DbParameter>(_command);
+        }
+
+        public virtual void Cancel()
+        {
+            _command.Cancel();
+        }
+
+        protected virtual DbParameter CreateDbParameter()
+        {
+            var param = _command.CreateParameter();
+            return param;
+        }
+
+        public virtual DbParameter CreateParameter()
+        {
+            var param = _command.CreateParameter();
+            return param;
+        }
+
+        protected virtual DbDataReader ExecuteDbDataReader(CommandBehavior behavior)
+        {
+            // The reader is kept so DataReader returns the latest one. Opening another reader
+            // replaces the reference without closing the earlier one.
+            _reader = _command.ExecuteReader(behavior);
+            return _reader;
+        }
+
+        public virtual int ExecuteNonQuery()
+        {
+            int result = _command.ExecuteNonQuery();
+            return result;
+        }
+
+        /// <summary>
+        /// Delegates to the connection, so Connection must be set. The given cmd is what runs,
+        /// which need not be this command.
+        /// </summary>
+        public virtual IRecordset Execute(DbCommand cmd, ref int RecordsAffected, ExecuteOptionEnum Options)
+        {
+            var result = _connection.Execute(cmd, ref RecordsAffected, Options);
+            return result;
+        }
+
+        public virtual DbDataReader ExecuteReader()
+        {
+            _reader = _command.ExecuteReader();
+            return _reader;
+        }
+
+        public virtual DbDataReader ExecuteReader(CommandBehavior behavior)
+        {
+            _reader = _command.ExecuteReader(behavior);
+            return _reader;
+        }
+
+        public virtual object ExecuteScalar()
+        {
+            var result = _command.ExecuteScalar();
+            return result;
+        }
+
+        public virtual void Prepare()
+        {
+            _command.Prepare();
+        }
+
+        /// <summary>
+        /// Only the command text is handed to the connection here. Parameters, timeout and
+        /// transaction held on this command are not passed by this call.
+        /// </summary>
+        public IRecordset Execute()
+        {
+            IRecordset ret;
+            ConnectionType c = this.Connection;
+            string t = this.CommandText;
+            ret = c.Execute(t);
+            return ret;
+        }
+
+        protected DbDataReader DataReader
+        {
+            get
+            {
+                DbDataReader ret = _reader;
+                return ret;
+            }
+        }
+
+        protected DbCommand InternalCommand
+        {
+            get
+            {
+                DbCommand ret = _command;
+                return ret;
+            }
+            set
+            {
+                DbCommand value0 = value;
+                _command = value0;
+            }
+        }
+
+        public virtual string CommandText
+        {
+            get
+            {
+                var result = _command.CommandText;
+                return result;
+            }
+            set
+            {
+                _command.CommandText = value;
+            }
+        }
+
+        public virtual ConnectionType Connection
+        {
+            get
+            {
+                ConnectionType result = _connection;
+                return result;
+            }
+            // Keeps the wrapped command attached to the wrapper's DbConnection, and assigning null
+            // detaches it. object.Equals is used because ConnectionType is a generic parameter
+            // constrained only to an interface.
+            set
+            {
+                ConnectionType value0 = value;
+                _connection = value0;
+                bool b = !object.Equals(value, null);
+                if(b)
+                {
+                    _command.Connection = _connection.DbConnection;
+                }
+                else
+                {
+                    _command.Connection = null;
+                }
+            }
+        }
+
+        public virtual int CommandTimeout
+        {
+            get
+            {
+                var result = _command.CommandTimeout;
+                return result;
+            }
+            set
+            {
+                _command.CommandTimeout = value;
+            }
+        }
+
+        public virtual CommandType CommandType
+        {
+            get
+            {
+                var result = _command.CommandType;
+                return result;
+            }
+            set
+            {
+                _command.CommandType = value;
+            }
+        }
+
+        protected virtual DbConnection DbConnection
+        {
+            get
+            {
+                var result = _command.Connection;
+                return result;
+            }
+            set
+            {
+                _command.Connection = value;
+            }
+        }
+
+        protected virtual ParameterCollection<DbParameter> DbParameterCollection
+        {
+            get
+            {
+                var result = _parameters;
+                return result;
+            }
+        }
+
+        protected virtual DbTransaction DbTransaction
+        {
+            get
+            {
+                var result = _command.Transaction;
+                return result;
+            }
+            set
+            {
+                _command.Transaction = value;
+            }
+        }
+
+        /// <summary>
+        /// Always false, and assigned values are ignored.
+        /// </summary>
+        public virtual bool DesignTimeVisible
+        {
+            get
+            {
+                bool result = false;
+                return result;
+            }
+            set
+            {
+                
+            }
+        }
+
+        public virtual ParameterCollection<DbParameter> Parameters
+        {
+            get
+            {
+                var result = _parameters;
+                return result;
+            }
+        }
+
+        public virtual DbTransaction Transaction
+        {
+            get
+            {
+                var result = _command.Transaction;
+                return result;
+            }
+            set
+            {
+                _command.Transaction = value;
+            }
+        }
+
+        public virtual UpdateRowSource UpdatedRowSource
+        {
+            get
+            {
+                var result = _command.UpdatedRowSource;
+                return result;
+            }
+            set
+            {
+                _command.UpdatedRowSource = value;
+            }
+        }
+
+        /// <summary>
+        /// Returns the wrapped instance itself, so changes made through the result affect this
+        /// wrapper. A null operand throws NullReferenceException.
+        /// </summary>
+        public static implicit operator DbCommand(Command<ConnectionType> comm)
+        {
+            DbCommand ret = comm.InternalCommand;
+            return ret;
+        }
+    }
+}

@@ -1,0 +1,9 @@
+namespace DalteMex.DataLib.DAO
+{
+    public class Database
+   {
+        public Database()
+        {
+        }
+    }
+}

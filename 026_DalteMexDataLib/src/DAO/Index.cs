@@ -1,0 +1,9 @@
+namespace DalteMex.DataLib.DAO
+{
+    public class Index
+   {
+        public Index()
+        {
+        }
+    }
+}

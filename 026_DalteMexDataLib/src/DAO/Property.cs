@@ -1,0 +1,9 @@
+namespace DalteMex.DataLib.DAO
+{
+    public class Property
+   {
+        public Property()
+        {
+        }
+    }
+}

@@ -1,0 +1,14 @@
+''' <summary>
+''' Values run from 0 to 8 in declaration order, so reordering them changes the numbers.
+''' </summary>
+Public Enum AccessTableZokusei
+    TABLE_NAME
+    TABLE_TYPE
+    TABLE_GUID
+    DESCRIPTION
+    TABLE_PROPID
+    DATE_CREATED
+    DATE_MODIFIED
+    TABLE_SCHEMA
+    TABLE_CATALOG
+End Enum
