@@ -1,5 +1,6 @@
 ''' <summary>
 ''' Values run from 0 to 8 in declaration order, so reordering them changes the numbers.
+''' コメント is DESCRIPTION under its own name.
 ''' </summary>
 Public Enum AccessTableZokusei
     TABLE_NAME
@@ -11,4 +12,5 @@ Public Enum AccessTableZokusei
     DATE_MODIFIED
     TABLE_SCHEMA
     TABLE_CATALOG
+    コメント = DESCRIPTION
 End Enum
