@@ -121,7 +121,7 @@ Public Class sin_search
         Return lst_pDFFile_Model
     End Function
 
-    Public Function sin_search_HKWeb(searchWord As String, mode As String, haccyusya As String, 部局 As String, 工種 As String, tankatekiyoubi_start As DateTime, tankatekiyoubi_end As DateTime, bln社内 As Boolean) As List(Of Row_PDFFile)
+    Public Function sin_search_HKWeb(searchWord As String, mode As String, haccyusya As String, Optional 部局 As String = "", Optional 工種 As String = "", Optional tankatekiyoubi_start As DateTime = Nothing, Optional tankatekiyoubi_end As DateTime = Nothing, Optional bln社内 As Boolean = False) As List(Of Row_PDFFile)
         Dim retList As New List(Of Row_PDFFile)
 
         Try

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Base for data selection. Unless overridden, both DataSelect overloads return False.
 ''' </summary>
-Public Class dbDataSetting
+Public Class DataSelect_Base
 	Protected str_SystemID As String
 	Protected str_DataBasePath As String
 	Protected int_DataID As Integer

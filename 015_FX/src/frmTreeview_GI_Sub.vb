@@ -232,7 +232,7 @@ Public Class frmTreeview_GI_Sub
     Private Sub _ImNumber_0_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ImNumber_0.ValueChanged
         ' Setting Level writes the same value back to the control. ValueChanged does not fire
         ' again for an unchanged value, so there is no loop.
-        Me.Level = sender.Value
+        Me.Level = CInt(sender.Value)
     End Sub
 
     Private Sub _Check_0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _Check_0.CheckedChanged

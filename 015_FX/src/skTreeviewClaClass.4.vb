@@ -12,7 +12,7 @@ Partial Public Class skTreeviewClaClass
     ''' <create>2010/08/25</create>
     ''' <update>2010/08/25</update>
     ''' --------------------------------------------------
-    Protected Sub Zumen_FX_dtAnalysis(ByVal dtOrg As DataTable, ByRef strElement As String, ByVal dtProw As DataRow, ByRef intRecCnt As Integer, ByVal strNodePath As String)        '20100825
+    Protected Sub Zumen_FX_dtAnalysis(ByVal dtOrg As DataTable, ByRef strElement As String, ByVal dtProw As System.Data.DataRow, ByRef intRecCnt As Integer, ByVal strNodePath As String)        '20100825
 
         Dim ID1 As Integer = dtProw("ID1")
 
@@ -26,7 +26,7 @@ Partial Public Class skTreeviewClaClass
 
         ' Only rows that share this drawing's ID1 are used. kubun 2 rows add attribute pairs
         ' to strElement, and kubun 3 rows each add one raster entry.
-        For Each row As DataRow In (From r In dtOrg Where r("ID1") = ID1 Order By r("ID1"))
+        For Each row As System.Data.DataRow In (From r In dtOrg Where r("ID1") = ID1 Order By r("ID1"))
             Select Case row("kubun")
                 Case Is = 1
                     Stop
@@ -104,7 +104,7 @@ Partial Public Class skTreeviewClaClass
     ''' <create>2010/08/25</create>
     ''' <update>2013/10/04</update>
     ''' --------------------------------------------------
-    Private Sub Zumen_FX_dt(ByVal row As DataRow, ByRef strElement As String, ByRef intRecCnt As Integer)        '20100825
+    Private Sub Zumen_FX_dt(ByVal row As System.Data.DataRow, ByRef strElement As String, ByRef intRecCnt As Integer)        '20100825
         Dim strFuka(0) As String
         ' Names are matched after Trim and ToLower, so they must match the Case strings
         ' exactly apart from surrounding spaces and letter case. A name not listed reaches
@@ -177,7 +177,7 @@ Partial Public Class skTreeviewClaClass
     ''' <create>2010/08/25</create>
     ''' <update>2010/08/25</update>
     ''' --------------------------------------------------
-    Private Sub Zumen_FX_dtFuka(ByVal row As DataRow, ByRef strElement As String)        '20100825
+    Private Sub Zumen_FX_dtFuka(ByVal row As System.Data.DataRow, ByRef strElement As String)        '20100825
         Dim strFileDrive As String = "" '2012--0104
         Dim strFilePath As String = "" '2012--0104
         Dim strOrgFileName As String = "" '2012--0104
@@ -227,7 +227,7 @@ Partial Public Class skTreeviewClaClass
     ''' <history>
     ''' 11-12-05   新規作成
     ''' </history>
-    Private Sub FX_FilePathBunkatu(ByVal row As DataRow, ByRef strFileDrive As String, _
+    Private Sub FX_FilePathBunkatu(ByVal row As System.Data.DataRow, ByRef strFileDrive As String, _
                                  ByRef strFilePath As String, ByRef strOrgFileName As String)
         strFilePath = Replace(row("path"), "/", "\")
         ' path must not be empty, because Substring(Length - 1) throws on an empty string.
@@ -412,9 +412,9 @@ Partial Public Class skTreeviewClaClass
         End If
         ' Suti, Suti2 and Suti3 give the row count, column count and the index used as
         ' intSoeji. Name2 gives the division text.
-        SNW.intTate = Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti)
-        SNW.intYoko = Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti2)
-        SNW.intSoeji = Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti3)
+        SNW.intTate = System.Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti)
+        SNW.intYoko = System.Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti2)
+        SNW.intSoeji = System.Convert.ToInt32(T_HanyoDS.T_Hanyo(0).Suti3)
         SNW.strBunkatu = T_HanyoDS.T_Hanyo(0).Name2
         SNW.intKaishi = intKaishi
 

@@ -357,7 +357,7 @@ Public Class DataSelect_G2
                                           ByRef strFilePath As String, _
                                           ByRef strSelectedID As String) As Boolean
         Dim blnResult As Boolean
-        Dim g2_Operation As g2.Operation
+        Dim g2_Operation As Object
         Dim form As FX.frmTreeview_G2
         Dim lngCancel As Integer
         Dim lngSkip As Integer
@@ -421,7 +421,7 @@ Public Class DataSelect_G2
                 End If
 
                 g2_Operation = Nothing
-                g2_Operation = New g2.Operation
+                g2_Operation = CreateObject("g2.Operation")
                 g2_Operation.DataSouce = strDataBasePath
                 g2_Operation.lngUID = intDataID
                 g2_Operation.DataPath = strFilePath

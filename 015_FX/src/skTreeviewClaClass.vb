@@ -233,12 +233,12 @@ Partial Public Class skTreeviewClaClass
         Loop
         ' The key/value pairs stay inside strElement after it is rewritten below, so later PrmGet
         ' calls on it still find them.
-        strPhotoPath = strPhotoFolder & "/" & PrmGet(strElement, "FileName_Cal")
+        strPhotoPath = strPhotoFolder & "/" & dalviLin.PrmGet(strElement, "FileName_Cal")
 
         ' The three leading colon fields hold the display texts and the tree path, and the
         ' key/value part follows them. The last pair has no trailing ";".
         strElement = intRecCnt & "," & _
-                     PrmGet(strElement, "FileName_Cal") & "(" & PrmGet(strElement, "FileNameJ_Cal") & "):" & PrmGet(strElement, "FileName_Cal") & "(" & PrmGet(strElement, "PhotoTitle") & "):" & _
+                     dalviLin.PrmGet(strElement, "FileName_Cal") & "(" & dalviLin.PrmGet(strElement, "FileNameJ_Cal") & "):" & dalviLin.PrmGet(strElement, "FileName_Cal") & "(" & dalviLin.PrmGet(strElement, "PhotoTitle") & "):" & _
                      strKosyuPath & ":" & _
                      strElement & _
                      "filepath=" & strPhotoPath & ";" & _
@@ -248,13 +248,13 @@ Partial Public Class skTreeviewClaClass
                      "データ区分=Cals写真"             '取得時"0"
         intRecCnt += 1
         '参考図タイトル用変数
-        strFukaPhotoName = strKosyuPath & "/" & PrmGet(strElement, "FileName_Cal") & "(" & PrmGet(strElement, "PhotoTitle") & ")参考図"
+        strFukaPhotoName = strKosyuPath & "/" & dalviLin.PrmGet(strElement, "FileName_Cal") & "(" & dalviLin.PrmGet(strElement, "PhotoTitle") & ")参考図"
 
         For i As Integer = 0 To strFuka.Count - 2
-            strPhotoPath = strFukaFolder & "/" & PrmGet(strFuka(i), "FukaFname")
+            strPhotoPath = strFukaFolder & "/" & dalviLin.PrmGet(strFuka(i), "FukaFname")
             Dim strTemp As String = _
-                PrmGet(strFuka(i), "FukaFname") & "(" & PrmGet(strFuka(i), "FukaFnameJ") & "):" & _
-                PrmGet(strFuka(i), "FukaFname") & "(" & PrmGet(strFuka(i), "FukaTitle") & "):" & _
+                dalviLin.PrmGet(strFuka(i), "FukaFname") & "(" & dalviLin.PrmGet(strFuka(i), "FukaFnameJ") & "):" & _
+                dalviLin.PrmGet(strFuka(i), "FukaFname") & "(" & dalviLin.PrmGet(strFuka(i), "FukaTitle") & "):" & _
                 strFukaPhotoName & ":" & _
                 strFuka(i) & _
                 "filepath=" & strPhotoPath & ";" & _

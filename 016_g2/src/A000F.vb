@@ -31,7 +31,7 @@ Friend Class A000F
             ' When called from another thread, the close is marshalled to the UI thread. Invoke
             ' waits until it finishes and needs a created handle, hence the check above.
             If Me.InvokeRequired Then
-                Me.Invoke(New EventHandler(AddressOf ssClosePrivate), New Object() {New Object})
+                Me.Invoke(New MethodInvoker(AddressOf ssClosePrivate))
             Else
                 Call ssClosePrivate()
             End If

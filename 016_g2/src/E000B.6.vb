@@ -7,7 +7,7 @@ Imports FarPoint.Win.Spread.Model
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 
 Partial Module E000B
-    Public Sub E000Set(ByRef frm As Object, ByRef bytToID As Byte, ByRef intMode As Short, Optional ByRef strNew As String = Nothing)
+    Public Sub E000Set(ByRef frm As Object, ByRef bytToID As Byte, Optional ByRef intMode As Short = 0, Optional ByRef strNew As String = Nothing)
 
         'ListViewの項目をセットする。
         'intMode 0:清新再表示/-1:行新設/n 行sin002の時vchを更新する。

@@ -111,7 +111,7 @@ Partial Module E400B
                                   " AND int001 = " & CStr(E400F.lngMID)
 
                         '取得
-                        If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                        If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
 
                             Try
 
@@ -175,7 +175,7 @@ Partial Module E400B
                                       " AND int001 = " & CStr(E400F.lngMID)
 
                             '取得
-                            If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                            If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
 
                                 Try
                                     If Rs(0).BOF = False And Rs(0).EOF = False Then
@@ -253,7 +253,7 @@ Partial Module E400B
                               " AND int001 = " & CStr(E400F.lngMID)
 
                     '取得
-                    If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                    If Adodb.Open(My.Settings.ADODB_ConnectionClass, Rs(0), strSQL, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
 
                         Try
                             If Rs(0).BOF = False And Rs(0).EOF = False Then

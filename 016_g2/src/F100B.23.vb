@@ -117,7 +117,7 @@ Partial Module F100B
                 strTmp = String.Concat(strSQL)
                 ' The master is read at its last row and then again from the first, so it needs a
                 ' scrollable cursor rather than the forward-only ones used elsewhere.
-                If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, Global.ADODB.CursorTypeEnum.adOpenDynamic, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                     Try
                         'マスターの件数分
                         If adoDB.MoveLast(adoRs(0)) = True Then
@@ -133,7 +133,7 @@ Partial Module F100B
                                     'レコードセットの取得
                                     strSQL = New String() {SQL_SELECT_FROM("t_0101"), " WHERE tin000 = ", CStr(intTool + 20), " AND int000 = ", CStr(lngUID), " AND tin001 = ", CStr(intRes), " AND int001 = ", CStr(lngItem)}
                                     strTmp = String.Concat(strSQL)
-                                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(1), strTmp, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(1), strTmp, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                                         Try
                                             With adoRs(1)
                                                 ' Only the first detail row is used. A master item
@@ -268,7 +268,7 @@ Partial Module F100B
                     'レコードセットの取得
                     strSQL = New String() {SQL_SELECT_FROM("t_0102"), " WHERE tin000 = ", CStr(intTool + 20), " AND int000 = ", CStr(lngUID), " AND tin001 = ", CStr(intRes), " AND int002 = ", CStr(lngItem), " ORDER BY int001"}
                     strTmp = String.Concat(strSQL)
-                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                         Try
                             If adoDB.MoveFirst(adoRs(0)) = True Then
                                 With adoRs(0)
@@ -374,7 +374,7 @@ Partial Module F100B
                                         'レコードセットの取得
                                         strSQL = New String() {SQL_SELECT_FROM("t_0104"), " WHERE tin000 = ", CStr(intTool + 20), " AND int000 = ", CStr(lngUID), " AND tin001 = ", CStr(intRes), " AND int002 = ", CStr(lngPhase), " ORDER BY int001"}
                                         strTmp = String.Concat(strSQL)
-                                        If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(1), strTmp, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                                        If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(1), strTmp, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                                             Try
                                                 If adoDB.MoveFirst(adoRs(1)) = True Then
                                                     With adoRs(1)
@@ -385,7 +385,7 @@ Partial Module F100B
                                                             'レコードセットの取得
                                                             strSQL = New String() {SQL_SELECT_FROM("t_0102"), " WHERE tin000 = ", CStr(intTool + 20), " AND int000 = ", CStr(lngUID), " AND tin001 = ", CStr(intRes), " AND int001 = ", CStr(lngSummaryItem)}
                                                             strTmp = String.Concat(strSQL)
-                                                            If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(2), strTmp, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                                                            If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(2), strTmp, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                                                                 Try
                                                                     With adoRs(2)
                                                                         If .BOF = False And .EOF = False Then
@@ -626,7 +626,7 @@ Partial Module F100B
                     ' counts as a working day.
                     strSQL = New String() {SQL_SELECT_FROM("s_date"), " WHERE UserID = '' AND Nen = ", datTmp.Year.ToString, " AND Tuki = ", datTmp.Month.ToString, " AND Niti = ", datTmp.Day.ToString}
                     strTmp = String.Concat(strSQL)
-                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
+                    If adoDB.Open(My.Settings.ADODB_ConnectionClass, adoRs(0), strTmp, Global.ADODB.CursorTypeEnum.adOpenForwardOnly, Global.ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                         Try
                             With adoRs(0)
                                 If .BOF = False And .EOF = False Then

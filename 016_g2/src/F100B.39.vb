@@ -39,7 +39,7 @@ Partial Module F100B
         ' 採用工程にて、実行時
 
         intToolKey = frm.intTool
-        intUsrKey = frm.lngUID()
+        intUsrKey = frm.lngUID
         bytSorts = frm.frmE900.ComboBox1.SelectedIndex
         xPos = frm.sngCol
         yPos = frm.sngRow

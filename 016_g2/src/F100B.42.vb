@@ -5,7 +5,7 @@ Imports ADODB
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports System.Runtime.InteropServices
-Imports VB6 = Microsoft.VisualBasic.Compatibility
+Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Partial Module F100B
     ''' <summary>
     ''' Rebuilds SpreadDT3 for lngMID and the selected category: one row per t_0103 record in dat010

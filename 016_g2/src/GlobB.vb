@@ -25,7 +25,7 @@ Module GlobB
     '               (呼び出しもとが不明な場合、GetCaller関数を使用すること)
     '   　パラメータ説明 :  strLog イベントログへ書き込む内容
     '**************************************************
-    Public Function Log(ByRef intNo As Integer, ByRef strLog As String, ByRef intType As EventLogEntryType) As Boolean
+    Public Function Log(ByRef intNo As Integer, ByRef strLog As String, Optional ByRef intType As EventLogEntryType = EventLogEntryType.Error) As Boolean
         Try
             Dim evl As New EventLog("Application", System.Environment.MachineName, My.Settings.project_id)
             ' StackFrame(1) is the routine that called Log, so entries carry the caller's name.

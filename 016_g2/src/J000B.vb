@@ -344,7 +344,7 @@ Module J000B
             End If
         End If
     End Function
-    Public Sub J000Mnu(ByRef frm As J000F, ByRef mn0 As Short, ByRef mn1 As Short, ByRef mn2 As Short, ByRef mn3 As Short, ByRef mn4 As Short)
+    Public Sub J000Mnu(ByRef frm As J000F, ByRef mn0 As Short, ByRef mn1 As Short, Optional ByRef mn2 As Short = 0, Optional ByRef mn3 As Short = 0, Optional ByRef mn4 As Short = 0)
         Dim LVW_Mei As System.Windows.Forms.ListView
         Dim LVI_Mei As System.Windows.Forms.ListViewItem
         Select Case mn0

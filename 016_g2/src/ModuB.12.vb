@@ -7,7 +7,7 @@ Partial Module ModuB
     ''' no UID, the record cannot be opened or updated, or an exception occurs. It returns True
     ''' otherwise, even when no matching row is found.
     ''' </summary>
-    Function Change(ByRef frm As Object, ByRef intInd As Short, ByRef vntTxt As Object) As Boolean
+    Function Change(ByRef frm As Object, ByRef intInd As Short, Optional ByRef vntTxt As Object = Nothing) As Boolean
 
         Dim blnChecked As Boolean = True
         Dim objRecordset As New ADODB_Processing.Recordset

@@ -172,9 +172,9 @@ Partial Module ModuB
     '             strC      String  IN      コメント
     '       備考　MDIFORM1で使用すること
     '================================================================================
-    Public Sub PBar(ByRef intM As Short, _
-                    ByRef lngM As Integer, _
-                    ByRef strC As String)
+    Public Sub PBar(Optional ByRef intM As Short = -1, _
+                    Optional ByRef lngM As Integer = 0, _
+                    Optional ByRef strC As String = "")
         Const cModuleName As String = "PBar"
 
         With N100F.ToolStripProgressBar1 'MDIの変更 2016.1.8

@@ -91,7 +91,7 @@ Partial Module ModuB
 
 #Region "データーボックス"
 
-    Function Lenstr(ByVal strTxt As String, ByRef intLen As Short, ByRef lngErc As Integer, ByRef intDsp As Short, ByRef strMsg As String) As String
+    Function Lenstr(ByVal strTxt As String, ByRef intLen As Short, Optional ByRef lngErc As Integer = 0, Optional ByRef intDsp As Short = 0, Optional ByRef strMsg As String = "") As String
         Dim strBuf As String
 
         strBuf = strTxt

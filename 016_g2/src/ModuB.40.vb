@@ -125,11 +125,11 @@ Partial Module ModuB
         strMode = CStr(intMode)
         strProject = My.Settings.project_id
         ' Any other Protect_Type leaves strLicense as Nothing, which joins as an empty c= value.
-        Select Case Protect.Protect_Type
+        Select Case g2.Protect.Protect_Type
             Case 1
                 strLicense = "1"
             Case 2
-                Select Case Protect.sksuperpro.SP_ServerName
+                Select Case g2.Protect.sksuperpro.SP_ServerName
                     Case 3
                         strLicense = "3"
                     Case Else

@@ -63,7 +63,7 @@ Partial Module ModuB
                 ' Each protect code owns four consecutive words. For example, intPro = 13 reads
                 ' words 48 to 51.
                 intRec = (intPro - 1) * 4 + i
-                If Protect.skhasp4.ReadWord(strKey, intRec, strRet) Then
+                If g2.Protect.skhasp4.ReadWord(strKey, intRec, strRet) Then
                     ' Left-padding and keeping four characters gives each word exactly four hex
                     ' digits, so strRet2 ends up 16 characters long.
                     strRet = "0000" & strRet

@@ -7,7 +7,7 @@ Partial Module O000B
     ''' Rebuilds the list in frm.ListView(0); frm is late-bound and must expose Name, intTool,
     ''' lngUID and, for J000F, lngMID. The tool number used in every query is frm.intTool + bytToID.
     ''' </summary>
-    Public Sub O000Set(ByRef frm As Object, ByRef bytToID As Byte)
+    Public Sub O000Set(ByRef frm As Object, Optional ByRef bytToID As Byte = 30)
 
         Dim rsWork As New ADODB_Processing.Recordset
         Dim rsTmp(2) As ADODB.Recordset

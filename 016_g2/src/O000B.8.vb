@@ -12,7 +12,7 @@ Partial Module O000B
     ''' menu_Events. frm is late-bound, so every member used must exist on the form at run time.
     ''' </summary>
     Public Sub O000Mnu(ByRef frm As Object, _
-                ByRef mn0 As Short, ByRef mn1 As Short, ByRef mn2 As Short, ByRef mn3 As Short, ByRef mn4 As Short)
+                ByRef mn0 As Short, ByRef mn1 As Short, Optional ByRef mn2 As Short = 0, Optional ByRef mn3 As Short = 0, Optional ByRef mn4 As Short = 0)
         Dim h As New Common.Data
         Dim cmd As New ADODB_Processing.Command
         Dim rs As New ADODB_Processing.Recordset

@@ -103,24 +103,24 @@ Module R002B
         ' Each missing value is shown in a neutral state: Indeterminate, SelectedIndex -1, no
         ' border, or an unticked checkbox. R002Put reads those same states as "leave unchanged",
         ' so the two functions must agree.
-        If IsNothing(frm.frm.PropertyArray.Item(9).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(9).lngDat
+        If IsNothing(frm.frm.PropertyArray(9).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(9).lngDat
             ' Under Option Strict Off, 0 becomes False and any non-zero value becomes True.
             frm.Check.Item(9).Checked = intCol
         Else
             frm.Check.Item(9).CheckState = System.Windows.Forms.CheckState.Indeterminate
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(10).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(10).lngDat
+        If IsNothing(frm.frm.PropertyArray(10).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(10).lngDat
             frm.Combo.Item(10).SelectedIndex = intCol
         Else
             frm.Combo.Item(10).SelectedIndex = -1
         End If
 
 
-        If IsNothing(frm.frm.PropertyArray.Item(11).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(11).lngDat
+        If IsNothing(frm.frm.PropertyArray(11).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(11).lngDat
             frm._ImNumber_11.Value = intCol
         Else
             ' The number box keeps whatever value it already had. Only the checkbox marks that no
@@ -128,44 +128,44 @@ Module R002B
             frm.CheckBox11.Checked = 0
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(12).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(12).lngDat
+        If IsNothing(frm.frm.PropertyArray(12).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(12).lngDat
             ' OLE colours are stored in BGR order, so 255 gives red and 16711680 gives blue.
             frm.Label.Item(12).BackColor = System.Drawing.ColorTranslator.FromOle(intCol)
         Else
             frm.Label.Item(12).BorderStyle = System.Windows.Forms.BorderStyle.None
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(13).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(13).lngDat
+        If IsNothing(frm.frm.PropertyArray(13).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(13).lngDat
             frm.Check.Item(13).Checked = intCol
         Else
             frm.Check.Item(13).CheckState = System.Windows.Forms.CheckState.Indeterminate
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(14).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(14).lngDat
+        If IsNothing(frm.frm.PropertyArray(14).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(14).lngDat
             frm.Label.Item(14).BackColor = System.Drawing.ColorTranslator.FromOle(intCol)
         Else
             frm.Label.Item(14).BorderStyle = System.Windows.Forms.BorderStyle.None
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(15).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(15).lngDat
+        If IsNothing(frm.frm.PropertyArray(15).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(15).lngDat
             frm.Combo.Item(15).SelectedIndex = intCol
         Else
             frm.Combo.Item(15).SelectedIndex = -1
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(16).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(16).lngDat
+        If IsNothing(frm.frm.PropertyArray(16).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(16).lngDat
             frm.Combo.Item(16).SelectedIndex = intCol
         Else
             frm.Combo.Item(16).SelectedIndex = -1
         End If
 
-        If IsNothing(frm.frm.PropertyArray.Item(17).lngDat) = False Then
-            intCol = frm.frm.PropertyArray.Item(17).lngDat
+        If IsNothing(frm.frm.PropertyArray(17).lngDat) = False Then
+            intCol = frm.frm.PropertyArray(17).lngDat
             frm._ImNumber_17.Value = intCol
         Else
             frm.CheckBox17.Checked = 0
@@ -202,50 +202,50 @@ Module R002B
         If frm.Check.Item(9).CheckState <> System.Windows.Forms.CheckState.Indeterminate Then
             ' Under Option Strict Off, True is stored as -1 and False as 0.
             intCol = frm.Check.Item(9).Checked
-            frm.frm.PropertyArray.Item(9).lngDat = intCol
+            frm.frm.PropertyArray(9).lngDat = intCol
         End If
 
         If frm.Combo.Item(10).SelectedIndex <> -1 Then
             intCol = frm.Combo.Item(10).SelectedIndex
-            frm.frm.PropertyArray.Item(10).lngDat = intCol
+            frm.frm.PropertyArray(10).lngDat = intCol
         End If
 
 
         If frm.CheckBox11.Checked Then
             intCol = frm._ImNumber_11.Value
-            frm.frm.PropertyArray.Item(11).lngDat = intCol
+            frm.frm.PropertyArray(11).lngDat = intCol
         End If
 
         If frm.Label.Item(12).BorderStyle <> System.Windows.Forms.BorderStyle.None Then
             ' This is the reverse of FromOle, so a colour survives a load and save unchanged.
             intCol = System.Drawing.ColorTranslator.ToOle(frm.Label.Item(12).BackColor)
-            frm.frm.PropertyArray.Item(12).lngDat = intCol
+            frm.frm.PropertyArray(12).lngDat = intCol
         End If
 
         If frm.Check.Item(13).CheckState <> System.Windows.Forms.CheckState.Indeterminate Then
             intCol = frm.Check.Item(13).Checked
-            frm.frm.PropertyArray.Item(13).lngDat = intCol
+            frm.frm.PropertyArray(13).lngDat = intCol
         End If
 
         If frm.Label.Item(14).BorderStyle <> System.Windows.Forms.BorderStyle.None Then
             intCol = System.Drawing.ColorTranslator.ToOle(frm.Label.Item(14).BackColor)
-            frm.frm.PropertyArray.Item(14).lngDat = intCol
+            frm.frm.PropertyArray(14).lngDat = intCol
         End If
 
         If frm.Combo.Item(15).SelectedIndex <> -1 Then
             intCol = frm.Combo.Item(15).SelectedIndex
-            frm.frm.PropertyArray.Item(15).lngDat = intCol
+            frm.frm.PropertyArray(15).lngDat = intCol
         End If
 
         If frm.Combo.Item(16).SelectedIndex <> -1 Then
             intCol = frm.Combo.Item(16).SelectedIndex
-            frm.frm.PropertyArray.Item(16).lngDat = intCol
+            frm.frm.PropertyArray(16).lngDat = intCol
         End If
 
 
         If frm.CheckBox17.Checked Then
             intCol = frm._ImNumber_17.Value
-            frm.frm.PropertyArray.Item(17).lngDat = intCol
+            frm.frm.PropertyArray(17).lngDat = intCol
         End If
 
 

@@ -210,7 +210,7 @@ Partial Module T000B
                         keyNameView = "tex" & VB6.Format(i - 10, "000")
                 End Select
                 valValue = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\" & _
-                                          GlobB.Manufacturer() & "\" & My.Application.Info.ProductName & GlobB.System_Id & "\list", _
+                                          GlobB.Manufacturer & "\" & My.Application.Info.ProductName & GlobB.System_Id & "\list", _
                                           keyNameView, _
                                           Nothing)
                 ' Defaults are written only when the value is absent, so positions already stored
@@ -238,7 +238,7 @@ Partial Module T000B
                             valValue = "-"
                     End Select
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\" & _
-                                          GlobB.Manufacturer() & "\" & My.Application.Info.ProductName & GlobB.System_Id & "\list", _
+                                          GlobB.Manufacturer & "\" & My.Application.Info.ProductName & GlobB.System_Id & "\list", _
                                           keyNameView, _
                                           valValue)
                 End If
@@ -280,7 +280,7 @@ Partial Module T000B
     ''' </param>
     ''' <param name="lngM">I  :プログレスバーMaxの表示(intM=-1 or 3))</param>
     ''' <param name="strC">I  :プログレスバーに表示するメッセージ(intM=-1 or 2)</param>
-    Public Sub T000PBar(ByRef frm As T000F, ByRef intM As Short, ByRef lngM As Integer, ByRef strC As String)
+    Public Sub T000PBar(ByRef frm As T000F, ByRef intM As Short, Optional ByRef lngM As Integer = 0, Optional ByRef strC As String = "")
         With frm.ToolStripProgressBar1
             Select Case intM
                 Case -1

@@ -3,8 +3,6 @@ Imports System.Xml
 Partial Friend Class T000F
 	Inherits System.Windows.Forms.Form
 
-    Public Property intData As Object
-
     Private Sub T000F_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         If My.Settings.T000F_WindowState = FormWindowState.Normal Then
             ' An empty Point means no location was ever saved, so only the size is restored and

@@ -33,10 +33,10 @@ Partial Public Class DataManager_Hyoujyun
             End If
             Dim rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T182Row) = _
                             From row In ds_Hyoujyun.T182 _
-                            Where row.A000_工種体系 = A000 _
-                            AndAlso row.I000_部位体系 = I000 _
-                            AndAlso row.A001_条件体系 = A001 _
-                            AndAlso row.L001_条件No = L001
+                            Where row.A000_出力帳票カウントID = A000 _
+                            AndAlso row.I000_ID枝番_0_印刷_1_テキスト書出し = I000 _
+                            AndAlso row.A001_種類_Label_文字枠_Line_線_Shape_四角_Trans_データ項目_Buzai_部材集計_計算式関数区分_書出し = A001 _
+                            AndAlso row.L001_インデックス = L001
             ' False means no row matched, and True means at least one row was deleted. Delete
             ' marks stored rows as Deleted until the table is saved. Rows added since the last
             ' AcceptChanges are removed at once.

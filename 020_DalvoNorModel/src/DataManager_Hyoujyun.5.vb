@@ -26,7 +26,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T131 t WHERE t.L000>=L000
             '***************************************
-            Dim rows_T131 = ds_Hyoujyun.T131.Where(Function(temp) temp.L000 >= L000)
+            Dim rows_T131 = ds_Hyoujyun.T131.Where(Function(temp) temp.L000_設計書No >= L000)
             If rows_T131.Count > 0 Then
                 For Each dr In rows_T131
                     If dr IsNot Nothing Then
@@ -68,7 +68,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T114 t WHERE t.L000==L000 AND t.A000=A000
             '***************************************
-            Dim rows_T114 = ds_Hyoujyun.T114.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000)
+            Dim rows_T114 = ds_Hyoujyun.T114.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_基礎単価カウントID = A000)
             If rows_T114.Count > 0 Then
                 ' When several rows match, the first one in table order is returned and the
                 ' others are ignored. On False the ByRef row keeps whatever the caller passed
@@ -103,7 +103,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T114 t WHERE t.L000==L000 AND t.D000>=D000 AND t.D001<D001 AND t.A004=A004
             '***************************************
-            Dim rows_T114 = ds_Hyoujyun.T114.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 >= D000 AndAlso temp.D001 < D001 AndAlso temp.A004 = A004)
+            Dim rows_T114 = ds_Hyoujyun.T114.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 >= D000 AndAlso temp.D001_有効終了年月 < D001 AndAlso temp.A004_基礎単価標準ID = A004)
             If rows_T114.Count > 0 Then
                 dr_T114 = rows_T114.FirstOrDefault
                 Return True
@@ -135,7 +135,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T124 t WHERE t.L000==L000 AND t.A000=A000
             '***************************************
-            Dim rows_T124 = ds_Hyoujyun.T124.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000)
+            Dim rows_T124 = ds_Hyoujyun.T124.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_損料単価カウントID = A000)
             If rows_T124.Count > 0 Then
                 dr_T124 = rows_T124.FirstOrDefault
                 Return True
@@ -167,7 +167,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T124 t WHERE t.L000==L000 AND t.D000>=D000 AND t.D001<D001 AND t.A004=A004
             '***************************************
-            Dim rows_T124 = ds_Hyoujyun.T124.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 >= D000 AndAlso temp.D001 < D001 AndAlso temp.A004 = A004)
+            Dim rows_T124 = ds_Hyoujyun.T124.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 >= D000 AndAlso temp.D001_有効終了年月 < D001 AndAlso temp.A004_損料単価標準ID = A004)
             If rows_T124.Count > 0 Then
                 dr_T124 = rows_T124.FirstOrDefault
                 Return True
@@ -199,7 +199,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T128 t WHERE t.L000==L000 AND t.D000<D000 AND t.D001>=D001
             '***************************************
-            Dim rows_T128 = ds_Hyoujyun.T128.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 < D000 AndAlso temp.D001 >= D001)
+            Dim rows_T128 = ds_Hyoujyun.T128.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 < D000 AndAlso temp.D001_有効終了年月 >= D001)
             If rows_T128.Count > 0 Then
                 dr_T128 = rows_T128.FirstOrDefault
                 Return True
@@ -231,7 +231,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T128 t WHERE t.L000==L000 AND t.D000==D000 AND t.D001==D001 AND t.A000=A000 AND t.L003==L003 AND t.L004==L004
             '***************************************
-            Dim rows_T128 = ds_Hyoujyun.T128.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 = D000 AndAlso temp.D001 = D001 AndAlso temp.A000 = A000 AndAlso temp.L003 = L003 AndAlso temp.L004 = L004)
+            Dim rows_T128 = ds_Hyoujyun.T128.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 = D000 AndAlso temp.D001_有効終了年月 = D001 AndAlso temp.A000_ID_S0K_0_共通_1_数量_2_単価 = A000 AndAlso temp.L003_行No_分類コード = L003 AndAlso temp.L004_枝No = L004)
             If rows_T128.Count > 0 Then
                 dr_T128 = rows_T128.FirstOrDefault
                 Return True
@@ -264,7 +264,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T144 t WHERE t.L000==L000 AND t.A000=A000
             '***************************************
-            Dim rows_T144 = ds_Hyoujyun.T144.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000)
+            Dim rows_T144 = ds_Hyoujyun.T144.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_内訳表カウントID = A000)
             If rows_T144.Count > 0 Then
                 dr_T144 = rows_T144.FirstOrDefault
                 Return True
@@ -295,7 +295,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T144 t WHERE t.L000==L000 AND t.D000>=D000 AND t.D001<D001 AND t.A004=A004
             '***************************************
-            Dim rows_T144 = ds_Hyoujyun.T144.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 >= D000 AndAlso temp.D001 < D001 AndAlso temp.A004 = A004)
+            Dim rows_T144 = ds_Hyoujyun.T144.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 >= D000 AndAlso temp.D001_有効終了年月 < D001 AndAlso temp.A004_内訳表標準ID = A004)
             If rows_T144.Count > 0 Then
                 dr_T144 = rows_T144.FirstOrDefault
                 Return True
@@ -328,7 +328,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T151 t WHERE t.L000==L000 AND t.A000=A000 AND t.L003==L003 AND t.I000==I000 AND t.I001==I001 AND t.A001=A001
             '***************************************
-            Dim rows_T151 = ds_Hyoujyun.T151.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000 AndAlso temp.L003 = L003 AndAlso temp.I000 = I000 AndAlso temp.I001 = I001 AndAlso temp.A001 = A001)
+            Dim rows_T151 = ds_Hyoujyun.T151.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_単価表カウントID = A000 AndAlso temp.L003_単価表行 = L003 AndAlso temp.I000_区分_1_単価表_2_機械運転_3_基礎単価_4_損料単価_5_共通基礎単価_6_共通損料単価_7_基礎損料共通_10_規格順序_11_変数名_12_出現条件_90_社内情報 = I000 AndAlso temp.I001_インデックス = I001 AndAlso temp.A001_Key1 = A001)
             If rows_T151.Count > 0 Then
                 dr_T151 = rows_T151.FirstOrDefault
                 Return True
@@ -360,7 +360,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T152 t WHERE t.L000==L000 AND t.A000=A000 AND t.L003==L003
             '***************************************
-            Dim rows_T152 = ds_Hyoujyun.T152.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000 AndAlso temp.L003 = L003)
+            Dim rows_T152 = ds_Hyoujyun.T152.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_単価表カウントID = A000 AndAlso temp.L003_条件表カウントID = L003)
             If rows_T152.Count > 0 Then
                 dr_T152 = rows_T152.FirstOrDefault
                 Return True
@@ -388,7 +388,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T154 t WHERE t.L000==L000 AND t.A000=A000
             '***************************************
-            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000 = L000 AndAlso temp.A000 = A000)
+            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A000_単価表カウントID = A000)
             If rows_T154.Count > 0 Then
                 dr_T154 = rows_T154.FirstOrDefault
                 Return True
@@ -417,7 +417,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T154 t WHERE t.L000==L000 AND t.A004=A004 AND t.D000>=D000 AND t.D001<D001
             '***************************************
-            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000 = L000 AndAlso temp.A004 = A004 AndAlso temp.D000 >= D000 AndAlso temp.D001 < D001)
+            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.A004_単価表標準ID = A004 AndAlso temp.D000_運用開始年月 >= D000 AndAlso temp.D001_有効終了年月 < D001)
             If rows_T154.Count > 0 Then
                 dr_T154 = rows_T154.FirstOrDefault
                 Return True
@@ -445,7 +445,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T154 t WHERE t.L000==L000 AND t.D000>=D000 AND t.D001<D001 AND t.A004=A004
             '***************************************
-            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000 = L000 AndAlso temp.D000 >= D000 AndAlso temp.D001 < D001 AndAlso temp.A004 = A004)
+            Dim rows_T154 = ds_Hyoujyun.T154.Where(Function(temp) temp.L000_設計書No = L000 AndAlso temp.D000_運用開始年月 >= D000 AndAlso temp.D001_有効終了年月 < D001 AndAlso temp.A004_単価表標準ID = A004)
             If rows_T154.Count > 0 Then
                 dr_T154 = rows_T154.FirstOrDefault
                 Return True
@@ -473,7 +473,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T180 t WHERE LEFT(t.A000)=LEFT_A000 AND t.L003==L003
             '***************************************
-            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) Left(temp.A000, LEFT_A000.Length) = LEFT_A000 AndAlso temp.L003 = L003)
+            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) Left(temp.A000_帳票パターンカウントID, LEFT_A000.Length) = LEFT_A000 AndAlso temp.L003_行No = L003)
             If rows_T180.Count > 0 Then
                 For Each dr In rows_T180
                     If dr IsNot Nothing Then
@@ -507,7 +507,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T180 t WHERE t.L000>=L000_OVER AND t.L000<L000_UNDER
             '***************************************
-            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) temp.L000 >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
+            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
             ' The caller's list is replaced by a new list, not appended to, so rows already in
             ' it are dropped. On no match it becomes an empty list, not Nothing.
             lstT180 = rows_T180
@@ -537,7 +537,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T182 t WHERE t.L000>=L000_OVER AND t.L000<L000_UNDER
             '***************************************
-            Dim rows_T182 = ds_Hyoujyun.T182.Where(Function(temp) temp.L000 >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
+            Dim rows_T182 = ds_Hyoujyun.T182.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
             ' Same replacing rule as the T180 range lookup: whatever list the caller passed in
             ' is discarded.
             lstT182 = rows_T182
@@ -590,7 +590,7 @@ Partial Public Class DataManager_Hyoujyun
             ' ToList takes a snapshot before any row is deleted. Delete removes rows in the
             ' Added state from the table at once, and removing them while the live query was
             ' still enumerating would change the collection under it.
-            Dim rows = ds_Hyoujyun.T131.Where(Function(temp) temp.L000 = L000).ToList
+            Dim rows = ds_Hyoujyun.T131.Where(Function(temp) temp.L000_設計書No = L000).ToList
             For i = 0 To rows.Count - 1
                 Dim dr = rows(i)
                 If dr IsNot Nothing Then
@@ -629,7 +629,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T131 t WHERE t.L000==L000
             '***************************************
-            Dim rows_T131 = ds_Hyoujyun.T131.Where(Function(temp) temp.L000 = L000)
+            Dim rows_T131 = ds_Hyoujyun.T131.Where(Function(temp) temp.L000_設計書No = L000)
             If rows_T131.Count > 0 Then
                 For Each dr In rows_T131
                     Dim row_T131 = New Row_T131(dr)

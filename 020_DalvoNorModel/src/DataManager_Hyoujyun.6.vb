@@ -26,7 +26,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T131 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号、L1ランク
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T131Row) = ds_Hyoujyun.T131.Where(
-                    Function(a) a.L000_部署Ｍ番号 = L000 AndAlso a.L001_Ｌ１ランク = L001)
+                    Function(a) a.L000_設計書No = L000 AndAlso a.L001_積算No = L001)
 
             If dw_Rows.Count > 0 Then
                 ' Count runs the whole filter and FirstOrDefault runs it again. If several rows
@@ -59,7 +59,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T131 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号、L1ランク
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T131Row) = ds_Hyoujyun.T131.Where(
-                    Function(a) a.L000_部署Ｍ番号 = L000 AndAlso a.L001_Ｌ１ランク = L001)
+                    Function(a) a.L000_設計書No = L000 AndAlso a.L001_積算No = L001)
 
             If dw_Rows.Count > 0 Then
                 ' This is the row object held in the table itself, so changes made through dr_T131
@@ -90,8 +90,8 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             '指定された作業工程コード（前方一致）
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T114Row) = ds_Hyoujyun.T114.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.A000_作業工程コード Like A000)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.A000_基礎単価カウントID Like A000)
             ' VB Like is pattern matching, not a prefix test. A000 matches by prefix only if the
             ' caller appends "*", and a value without wildcards must match exactly.
             If dw_Rows.Count > 0 Then
@@ -122,7 +122,7 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             '指定された内訳コード
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T124Row) = ds_Hyoujyun.T124.Where(
-                      Function(a) a.L000_部署Ｍ番号 = L000 AndAlso a.A000_内訳コード Like A000)
+                      Function(a) a.L000_設計書No = L000 AndAlso a.A000_損料単価カウントID Like A000)
 
             ' A000 is used as a Like pattern, so an exact breakdown code needs no wildcard. A code
             ' containing "*", "?", "#" or "[" is read as a pattern.
@@ -204,7 +204,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T131 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T131Row) = ds_Hyoujyun.T131.Where(
-                    Function(a) a.L000_部署Ｍ番号 = L000)
+                    Function(a) a.L000_設計書No = L000)
 
             If dw_Rows.Count > 0 Then
                 ' Matches are appended to the caller's list without clearing it first. Passing
@@ -236,8 +236,8 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             '指定された作業区分（前方一致）
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T144Row) = ds_Hyoujyun.T144.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.A000_作業区分 Like A000)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.A000_内訳表カウントID Like A000)
 
             If dw_Rows.Count > 0 Then
                 For Each r In dw_Rows
@@ -265,10 +265,10 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T146 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号以下、開始日以上
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T146Row) = ds_Hyoujyun.T146.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.L004_部署Ｍ_年度比較用番号 = L004 AndAlso
-                                    a.D000_開始年月日 < D000 AndAlso
-                                    a.D001_終了年月日 >= D001)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.L004_0階層1明細 = L004 AndAlso
+                                    a.D000_運用開始年月 < D000 AndAlso
+                                    a.D001_有効終了年月 >= D001)
 
             ' The row period must start strictly before D000 and end on or after D001. A row whose
             ' start equals D000 is excluded.
@@ -302,10 +302,10 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             '指定された税抜き金額コード
             Dim dw_Rows As OrderedEnumerableRowCollection(Of DataSet_Hyoujyun.T153Row) = ds_Hyoujyun.T153.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.A000_明細項目コード = A000 AndAlso
-                                    a.I000_色コード = I000 AndAlso
-                                    a.L010_行番号 = L010).OrderBy(Function(a) a.L003_行)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.A000_単価表カウントID = A000 AndAlso
+                                    a.I000_区分_0_次の条件_1_次の絞込_2_値の確定_3_値の絞込_4_説明範囲_5_再選択_6_計算式順位_20_29_ユーザー歩掛り_50_一覧複数_51_一覧階層_52_一覧範囲_53_一覧単位 = I000 AndAlso
+                                    a.L010_親ID = L010).OrderBy(Function(a) a.L003_行)
 
             ' The sort runs again for Count and for the loop. OrderBy is stable, so rows with
             ' equal L003_行 keep their table order.
@@ -339,8 +339,8 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             '指定された作業工程コード（前方一致）
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T154Row) = ds_Hyoujyun.T154.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.A000_見積コード Like A000)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.A000_単価表カウントID Like A000)
             If dw_Rows.Count > 0 Then
                 For Each r In dw_Rows
                     If r IsNot Nothing Then lst_T154.Add(r)
@@ -366,7 +366,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T164 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T164Row) = ds_Hyoujyun.T164.Where(
-                    Function(a) a.L000_部署Ｍ番号 >= L000)
+                    Function(a) a.L000_設計書No >= L000)
 
             ' This takes every department numbered L000 or higher, not only L000. For example,
             ' L000 = 100 also returns the rows for 150 and 300.
@@ -399,9 +399,9 @@ Partial Public Class DataManager_Hyoujyun
             'L4で指定された部署Ｍ番号
             'で指定された開始日付以上
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T164Row) = ds_Hyoujyun.T164.Where(
-                    Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                a.D000_開始年月日 <= D000 AndAlso
-                                a.D001_終了年月日 > D001)
+                    Function(a) a.L000_設計書No = L000 AndAlso
+                                a.D000_運用開始年月 <= D000 AndAlso
+                                a.D001_有効終了年月 > D001)
 
             ' The boundaries here are the reverse of those in T146 and T166: the start may equal
             ' D000, but the end must be strictly after D001.
@@ -439,10 +439,10 @@ Partial Public Class DataManager_Hyoujyun
             '指定された_年度比較用番号
             '前年同月の歩掛年月日
             Dim dw_Rows As OrderedEnumerableRowCollection(Of DataSet_Hyoujyun.T166Row) = ds_Hyoujyun.T166.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.L004_部署Ｍ_年度比較用番号 = L004 AndAlso
-                                    a.D000_開始年月日 < D000 AndAlso
-                                    a.D001_終了年月日 >= D001).OrderBy(Function(a) a.L003_行)
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.L004_0階層1明細 = L004 AndAlso
+                                    a.D000_運用開始年月 < D000 AndAlso
+                                    a.D001_有効終了年月 >= D001).OrderBy(Function(a) a.L003_行)
 
             ' Rows come out in L003_行 order. Rows with the same L003_行 keep the order they have in
             ' the table.
@@ -494,8 +494,8 @@ Partial Public Class DataManager_Hyoujyun
 
             '指定された（部署Ｍ番号）未満
             Dim dw_Rows() As DataSet_Hyoujyun.T180Row = ds_Hyoujyun.T180.Where(
-                        Function(a) a.L000_部署Ｍ番号 < UNDER_L000 AndAlso
-                                    a.L000_部署Ｍ番号 >= ORVER_L000).ToArray
+                        Function(a) a.L000_設計書No < UNDER_L000 AndAlso
+                                    a.L000_設計書No >= ORVER_L000).ToArray
 
             ' Only rows with ORVER_L000 <= L000 < UNDER_L000 were collected. For example, 100 and
             ' 200 delete departments 100 through 199. When UNDER_L000 <= ORVER_L000, nothing
@@ -544,11 +544,11 @@ Partial Public Class DataManager_Hyoujyun
             '指定された作業工程区分
             '指定された行№
             Dim dw_Rows() As DataSet_Hyoujyun.T180Row = ds_Hyoujyun.T180.Where(
-                    Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                a.D000_開始年月日 = D000 AndAlso
-                                a.D001_終了年月日 = D001 AndAlso
-                                a.A000_作業工程区分 = A000 AndAlso
-                                a.L003_行番号 = L003).ToArray
+                    Function(a) a.L000_設計書No = L000 AndAlso
+                                a.D000_運用開始年月 = D000 AndAlso
+                                a.D001_有効終了年月 = D001 AndAlso
+                                a.A000_帳票パターンカウントID = A000 AndAlso
+                                a.L003_行No = L003).ToArray
 
             ' DateTime equality includes the time part, so D000 and D001 must match the stored
             ' values to the tick.
@@ -610,11 +610,11 @@ Partial Public Class DataManager_Hyoujyun
             '指定された明細書項目コード
             '指定された色コード
             Dim dw_Rows() As DataSet_Hyoujyun.T182Row = ds_Hyoujyun.T182.Where(
-                        Function(a) a.L000_部署Ｍ番号 = L000 AndAlso
-                                    a.A000_明細項目コード = A000 AndAlso
-                                    a.I000_色コード = I000 AndAlso
-                                    a.A001_部署Ｍ_L0売上集計コード = A001 AndAlso
-                                    a.L001_部署Ｍ_L0売上集計順番 = L001).ToArray
+                        Function(a) a.L000_設計書No = L000 AndAlso
+                                    a.A000_出力帳票カウントID = A000 AndAlso
+                                    a.I000_ID枝番_0_印刷_1_テキスト書出し = I000 AndAlso
+                                    a.A001_種類_Label_文字枠_Line_線_Shape_四角_Trans_データ項目_Buzai_部材集計_計算式関数区分_書出し = A001 AndAlso
+                                    a.L001_インデックス = L001).ToArray
 
             If dw_Rows.Count > 0 Then
                 For i As Integer = 0 To dw_Rows.Count - 1

@@ -212,7 +212,7 @@ Partial Public Class DataManager_Hyoujyun
             End If
 
             Dim lst As List(Of DataSet_Hyoujyun.T114Row) = ds_Hyoujyun.T114 _
-                .Where(Function(a) D000 >= a.D000 AndAlso D001 <= a.D001 AndAlso I010 = a.I010).ToList
+                .Where(Function(a) D000 >= a.D000_運用開始年月 AndAlso D001 <= a.D001_有効終了年月 AndAlso I010 = a.I010_集計区分_0_材料費_1_労務費_2_経費_3_損料_4_市場単価).ToList
             lstT114 = lst
 
             If lst.Count > 0 Then
@@ -239,7 +239,7 @@ Partial Public Class DataManager_Hyoujyun
             End If
 
             Dim lst As List(Of DataSet_Hyoujyun.T114Row) = ds_Hyoujyun.T114 _
-                .Where(Function(a) D000 >= a.D000 AndAlso D001 <= a.D001).ToList
+                .Where(Function(a) D000 >= a.D000_運用開始年月 AndAlso D001 <= a.D001_有効終了年月).ToList
             lstT114 = lst
 
             If lst.Count > 0 Then

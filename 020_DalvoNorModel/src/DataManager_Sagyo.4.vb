@@ -652,7 +652,7 @@ Partial Public Class DataManager_Sagyo
             ' ToList takes a snapshot, so deleting rows in the loop does not change the list being
             ' walked.
             Dim lst As List(Of DataSet_Sagyo.U000Row) = (From _row In ds_Sagyo.U000 Where
-                        _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
+                        _row.L000_設計書No = L000 AndAlso _row.L001_設計書階層積算No = L001).ToList
 
             '取得されたテーブル行をすべてdeleteする。
             If lst.Count > 0 Then '削除すべきデーターがある

@@ -19,7 +19,7 @@ Partial Public Class DataManager_Sagyo
             ' mid-loop.
             Dim lstU043 As List(Of DataSet_Sagyo.U043Row) = (From row In ds_Sagyo.U043
                                                              Where row.L000_設計書No = L000 AndAlso
-                                                                row.L001_章番号 = L001
+                                                                row.L001_積算No = L001
                                                              Select row).ToList
             If lstU043.Count > 0 Then
                 For i As Integer = 0 To lstU043.Count - 1
@@ -82,7 +82,7 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU031 = (From row In ds_Sagyo.U031
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001).ToList
+                              row.L001_積算No = L001).ToList
             If lstU031.Count > 0 Then
                 For i As Integer = 0 To lstU031.Count - 1
                     If Not lstU031(i) Is Nothing Then
@@ -132,7 +132,7 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU031 = From row In ds_Sagyo.U031
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001
+                              row.L001_積算No = L001
             ' Count and FirstOrDefault each run the query again. When several rows share the keys,
             ' the first one in table order is used.
             If lstU031.Count > 0 Then
@@ -158,7 +158,7 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU031 = From row In ds_Sagyo.U031
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001
+                              row.L001_積算No = L001
             If lstU031.Count > 0 Then
                 dr_U031 = lstU031.FirstOrDefault
                 Return True
@@ -205,7 +205,7 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU031_Temp = From row In ds_Sagyo.U031
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001
+                              row.L001_積算No = L001
             If lstU031_Temp.Count > 0 Then
                 For Each row In lstU031_Temp
                     If Not row Is Nothing Then
@@ -232,8 +232,8 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU000 = From row In ds_Sagyo.U000
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002
+                              row.L001_設計書階層積算No = L001 AndAlso
+                              row.L002_設計書階層カウントNo = L002
             If lstU000.Count > 0 Then
                 dr_U000 = lstU000.FirstOrDefault
                 Return True
@@ -253,8 +253,8 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU040 = From row In ds_Sagyo.U040
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002
+                              row.L001_積算No = L001 AndAlso
+                              row.L002_階層ID = L002
             If lstU040.Count > 0 Then
                 dr_U040 = lstU040.FirstOrDefault
                 Return True
@@ -279,10 +279,10 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU041 = From row In ds_Sagyo.U041
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002 AndAlso
-                              row.I000_工事区分 = I000 AndAlso
-                              row.L004_行番号 = L004
+                              row.L001_積算No = L001 AndAlso
+                              row.L002_階層ID = L002 AndAlso
+                              row.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = I000 AndAlso
+                              row.L004_区分行 = L004
             If lstU041.Count > 0 Then
                 dr_U041 = lstU041.FirstOrDefault
                 Return True
@@ -307,8 +307,8 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU042_temp = From row In ds_Sagyo.U042
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.I000_工事区分 = I000
+                              row.L001_積算No = L001 AndAlso
+                              row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000
             ' This replaces the caller's list reference instead of appending. The caller may pass
             ' Nothing here. On False, the old reference is left as it was.
             If lstU042_temp.Count > 0 Then
@@ -335,8 +335,8 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstT042_temp = From row In ds_Sekkeisyo.T042
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.I000_工事区分 = I000
+                              row.L001_積算No = L001 AndAlso
+                              row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000
             If lstT042_temp.Count > 0 Then
                 lstT042 = lstT042_temp.ToList
                 Return True
@@ -360,9 +360,9 @@ Partial Public Class DataManager_Sagyo
             ' Compare setting.
             Dim lstU042 = From row In ds_Sagyo.U042
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002 AndAlso
-                              row.I000_工事区分 = I000 AndAlso
+                              row.L001_積算No = L001 AndAlso
+                              row.L002_階層ID = L002 AndAlso
+                              row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000 AndAlso
                               row.A001_Key_変数名_一覧名_規格順序_選択順 = A001
             If lstU042.Count > 0 Then
                 dr_U042 = lstU042.FirstOrDefault
@@ -388,9 +388,9 @@ Partial Public Class DataManager_Sagyo
             ' No OrderBy is applied here, so rows are added in table enumeration order.
             Dim lstU041_temp = From row In ds_Sagyo.U041
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002 AndAlso
-                              row.I000_工事区分 = I000
+                              row.L001_積算No = L001 AndAlso
+                              row.L002_階層ID = L002 AndAlso
+                              row.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = I000
             If lstU041_temp.Count > 0 Then
                 For Each row In lstU041_temp
                     If Not row Is Nothing Then
@@ -414,9 +414,9 @@ Partial Public Class DataManager_Sagyo
 
             Dim lstU042_Temp = From row In ds_Sagyo.U042
                           Where row.L000_設計書No = L000 AndAlso
-                              row.L001_章番号 = L001 AndAlso
-                              row.L002_項番 = L002 AndAlso
-                              row.I000_工事区分 = I000
+                              row.L001_積算No = L001 AndAlso
+                              row.L002_階層ID = L002 AndAlso
+                              row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000
             ' The default string comparer sorts the key as text, not as a number. For example,
             ' "10" comes before "9". OrderBy is stable, so rows with equal keys keep their table
             ' order.

@@ -317,7 +317,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T010_L000_A000(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T010 As DataSet_Sekkeisyo.T010Row, L000 As Integer, A000 As String) As Boolean
         Try
             If ds_Sekkeisyo.T010 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T010.Where(Function(r) r.L000 = L000 AndAlso r.A000 = A000)
+            Dim drs = ds_Sekkeisyo.T010.Where(Function(r) r.L000_設計書No = L000 AndAlso r.A000_基礎単価カウントID = A000)
             If drs.Count > 0 Then
                 dr_T010 = drs.FirstOrDefault
                 Return True
@@ -339,7 +339,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T014_L000_A000(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T014 As DataSet_Sekkeisyo.T014Row, L000 As Integer, A000 As String) As Boolean
         Try
             If ds_Sekkeisyo.T014 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T014.Where(Function(r) r.L000 = L000 AndAlso r.A000 = A000)
+            Dim drs = ds_Sekkeisyo.T014.Where(Function(r) r.L000_設計書No = L000 AndAlso r.A000_基礎単価カウントID = A000)
             If drs.Count > 0 Then
                 dr_T014 = drs.FirstOrDefault
                 Return True
@@ -357,7 +357,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T020_L000_A000(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T020 As DataSet_Sekkeisyo.T020Row, L000 As Integer, A000 As String) As Boolean
         Try
             If ds_Sekkeisyo.T020 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T020.Where(Function(r) r.L000 = L000 AndAlso r.A000 = A000)
+            Dim drs = ds_Sekkeisyo.T020.Where(Function(r) r.L000_設計書No = L000 AndAlso r.A000_損料単価カウントID = A000)
             If drs.Count > 0 Then
                 dr_T020 = drs.FirstOrDefault
                 Return True
@@ -375,7 +375,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T024_L000_A000(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T024 As DataSet_Sekkeisyo.T024Row, L000 As Integer, A000 As String) As Boolean
         Try
             If ds_Sekkeisyo.T024 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T024.Where(Function(r) r.L000 = L000 AndAlso r.A000 = A000)
+            Dim drs = ds_Sekkeisyo.T024.Where(Function(r) r.L000_設計書No = L000 AndAlso r.A000_損料単価カウントID = A000)
             If drs.Count > 0 Then
                 dr_T024 = drs.FirstOrDefault
                 Return True
@@ -396,7 +396,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T030_L000(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T030 As DataSet_Sekkeisyo.T030Row, L000 As Integer) As Boolean
         Try
             If ds_Sekkeisyo.T030 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T030.Where(Function(r) r.L000 = L000)
+            Dim drs = ds_Sekkeisyo.T030.Where(Function(r) r.L000_設計書No = L000)
             If drs.Count > 0 Then
                 dr_T030 = drs.FirstOrDefault
                 Return True
@@ -417,7 +417,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function GetRow_T031_L000_L001(ds_Sekkeisyo As DataSet_Sekkeisyo, ByRef dr_T031 As DataSet_Sekkeisyo.T031Row, L000 As Integer, L001 As Integer) As Boolean
         Try
             If ds_Sekkeisyo.T031 Is Nothing Then Return False
-            Dim drs = ds_Sekkeisyo.T031.Where(Function(r) r.L000 = L000 AndAlso r.L001 = L001)
+            Dim drs = ds_Sekkeisyo.T031.Where(Function(r) r.L000_設計書No = L000 AndAlso r.L001_積算No = L001)
             If drs.Count > 0 Then
                 dr_T031 = drs.FirstOrDefault
                 Return True

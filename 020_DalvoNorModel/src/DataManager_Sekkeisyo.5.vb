@@ -69,8 +69,8 @@ Partial Public Class DataManager_Sekkeisyo
             If ds_Sekkeisyo.T000 Is Nothing Then Return False
             Dim selected_rows = From row In ds_Sekkeisyo.T000
                 Where row.L000_設計書No = L000 AndAlso
-                    row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002
+                    row.L001_設計書階層積算No = L001 AndAlso
+                    row.L002_設計書階層カウントNo = L002
             If selected_rows.Count > 0 Then
                 dr_T000 = selected_rows.FirstOrDefault
                 Return True
@@ -95,7 +95,7 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T040
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002
+                    row.L002_階層ID = L002
             If selected_rows.Count > 0 Then
                 dr_T040 = selected_rows.FirstOrDefault
                 Return True
@@ -120,9 +120,9 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T041
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002 AndAlso
-                    row.I000_内訳書NO = I000 AndAlso
-                    row.L004_行No = L004
+                    row.L002_階層ID = L002 AndAlso
+                    row.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = I000 AndAlso
+                    row.L004_区分行 = L004
             If selected_rows.Count > 0 Then
                 dr_T041 = selected_rows.FirstOrDefault
                 Return True
@@ -147,9 +147,9 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T041
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002 AndAlso
-                    row.I000_内訳書NO = I000 AndAlso
-                    row.A001_Key_変数名_一覧名_規格順序_選択順 = A001
+                    row.L002_階層ID = L002 AndAlso
+                    row.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = I000 AndAlso
+                    row.A001_Key1 = A001
             If selected_rows.Count > 0 Then
                 dr_T041 = selected_rows.FirstOrDefault
                 Return True
@@ -170,8 +170,8 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T042
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002 AndAlso
-                    row.I000_内訳書NO = I000 AndAlso
+                    row.L002_階層ID = L002 AndAlso
+                    row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000 AndAlso
                     row.A001_Key_変数名_一覧名_規格順序_選択順 = A001
             If selected_rows.Count > 0 Then
                 dr_T042 = selected_rows.FirstOrDefault
@@ -198,7 +198,7 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T042
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.I000_内訳書NO = I000
+                    row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000
             If selected_rows.Count > 0 Then
                 lstT042 = selected_rows.ToList
                 Return True
@@ -247,8 +247,8 @@ Partial Public Class DataManager_Sekkeisyo
             Dim selected_rows = From row In ds_Sekkeisyo.T042
                 Where row.L000_設計書No = L000 AndAlso
                     row.L001_積算No = L001 AndAlso
-                    row.L002_項目No = L002 AndAlso
-                    row.I000_内訳書NO = I000
+                    row.L002_階層ID = L002 AndAlso
+                    row.I000_区分_0_定数変数_1_一覧_2_規格_3_条件_10_引継変数_13_引継条件_20_単価表_30_集計区分_40_ユーザー集計_50_特殊_60_経費_70_歩掛集計分類_80_市場単価労務歩掛_90_外注_100_水替え_110_明細ユーザー集計区分_120_主たる工種_130_ユニットプライス経費 = I000
                 Order By row.A001_Key_変数名_一覧名_規格順序_選択順
             If selected_rows.Count > 0 Then
                 For Each row In selected_rows
@@ -292,7 +292,7 @@ Partial Public Class DataManager_Sekkeisyo
             If ds_設計書.T000 Is Nothing Then Return False
             ' The matches are copied to a list before deleting. Deleting a newly added row removes
             ' it from the table at once, which would break a live enumeration of that table.
-            Dim lstRows = (From row In ds_設計書.T000 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T000 Where row.L000_設計書No = L000 AndAlso row.L001_設計書階層積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -410,7 +410,7 @@ Partial Public Class DataManager_Sekkeisyo
         Try
             If ds_Sekkeisyo.T040 Is Nothing Then Return False
             Dim selected_rows = From row In ds_Sekkeisyo.T040
-                Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001 AndAlso row.L002_項目No = L002
+                Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001 AndAlso row.L002_階層ID = L002
             If selected_rows.Count > 0 Then
                 For Each str_ColumnName As String In ColumnNames
                     For Each col As System.Data.DataColumn In ds_Sekkeisyo.T040.Columns

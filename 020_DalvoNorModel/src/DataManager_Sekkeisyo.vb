@@ -5,7 +5,7 @@ Imports FenleTra
 Partial Public Class DataManager_Sekkeisyo
     Inherits DataManager_Base
 
-    Public Event Update_ProgressChanged As Update_ProgressChangedEventHandler
+    Public Event Update_ProgressChanged As DataManager_Sagyo.Update_ProgressChangedEventHandler
 
     ''' <summary>
     ''' Every method opens its own connection from this string, so nothing is shared or kept open

@@ -24,8 +24,8 @@ Partial Public Class DataManager_User
             ' equality test, and an A000 of Nothing makes it throw.
             Dim dt As EnumerableRowCollection(Of DataSet_User.T244Row) =
                 From a As DataSet_User.T244Row In ds_User.T244
-                   Where a.L000_user順 = L000 And
-                           a.A000_外部キー.Contains(A000)
+                   Where a.L000_設計書No = L000 And
+                           a.A000_内訳表カウントID.Contains(A000)
             ' The query is deferred, so Count runs the filter over the whole table and the loop
             ' runs it a second time.
             If dt.Count > 0 Then
@@ -71,10 +71,10 @@ Partial Public Class DataManager_User
             ' pass the earlier ones.
             Dim dt As EnumerableRowCollection(Of DataSet_User.T253Row) =
                     From a As DataSet_User.T253Row In ds_User.T253
-                    Where a.L000_user順 = L000 AndAlso
-                          a.A000_外部キー = A000 AndAlso
-                          a.I000_見積区分 = I000 AndAlso
-                          a.L010_発行名 = L010
+                    Where a.L000_設計書No = L000 AndAlso
+                          a.A000_単価表カウントID = A000 AndAlso
+                          a.I000_区分_0_次の条件_1_次の絞込_2_値の確定_3_値の絞込_4_説明範囲_5_再選択_6_計算式順位_20_29_ユーザー歩掛り_50_一覧複数_51_一覧階層_52_一覧範囲_53_一覧単位 = I000 AndAlso
+                          a.L010_親ID = L010
                     Order By a.L003_行
 
             If dt.Count > 0 Then
@@ -108,8 +108,8 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T254Row) =
                 From a As DataSet_User.T254Row In ds_User.T254
-                   Where a.L000_user順 = L000 And
-                           a.A000_外部キー.Contains(A000)
+                   Where a.L000_設計書No = L000 And
+                           a.A000_単価表カウントID.Contains(A000)
             If dt.Count > 0 Then
                 For Each row In dt
                     If row IsNot Nothing Then lst_T254.Add(row)
@@ -142,8 +142,8 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T254Row) =
                 From a As DataSet_User.T254Row In ds_User.T254
-                   Where a.L000_user順 = L000 AndAlso
-                           a.A000_外部キー.Contains(A000)
+                   Where a.L000_設計書No = L000 AndAlso
+                           a.A000_単価表カウントID.Contains(A000)
             If dt.Count > 0 Then
                 For Each row In dt
                     If row IsNot Nothing Then lstT254.Add(row)
@@ -171,7 +171,7 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T264Row) =
                 From a As DataSet_User.T264Row In ds_User.T264
-                Where a.L000_user順 >= L000
+                Where a.L000_設計書No >= L000
             If dt.Count > 0 Then
                 For Each row In dt
                     If row IsNot Nothing Then lstT264.Add(row)
@@ -208,9 +208,9 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T264Row) =
                               From a As DataSet_User.T264Row In ds_User.T264
-                                  Where a.L000_user順 = L000 _
-                                    And D000 <= a.D000_年月日 _
-                                    And D001 >= a.D001_年月日
+                                  Where a.L000_設計書No = L000 _
+                                    And D000 <= a.D000_運用開始年月 _
+                                    And D001 >= a.D001_有効終了年月
 
             If dt.Count > 0 Then
                 For Each row In dt
@@ -239,7 +239,7 @@ Partial Public Class DataManager_User
         ' Passing the same date as both bounds keeps only rows whose D001_年月日 is on or before
         ' 歩掛年月日 and whose D000_年月日 is on or after it. L000_user順 is fixed at 0 here.
         If GetList_T264_L000_AND_UNDER_D000_AND_ORVER_D001(ds_User, lst_経費, 0, 歩掛年月日, 歩掛年月日) Then
-            経費ID同じ = Function(a) a.A010_ID = 経費ID
+            経費ID同じ = Function(a) a.A010_カナ名 = 経費ID
             ' When several rows in the period share the ID, the first in table order is used.
             dr_T264 = lst_経費.Where(経費ID同じ).FirstOrDefault
             If dr_T264 IsNot Nothing Then
@@ -290,10 +290,10 @@ Partial Public Class DataManager_User
             ' same date rule as the T264 getter. Matches are added in L003_行 order.
             Dim dt As EnumerableRowCollection(Of DataSet_User.T266Row) =
                       From a As DataSet_User.T266Row In ds_User.T266
-                          Where a.L000_user順 = L000 AndAlso
-                                a.L004_上位区分 = L004 AndAlso
-                                D000 <= a.D000_年月日 AndAlso
-                                D001 >= a.D001_年月日 Order By a.L003_行
+                          Where a.L000_設計書No = L000 AndAlso
+                                a.L004_0階層1明細 = L004 AndAlso
+                                D000 <= a.D000_運用開始年月 AndAlso
+                                D001 >= a.D001_有効終了年月 Order By a.L003_行
 
             If dt.Count > 0 Then
                 For Each row In dt
@@ -331,8 +331,8 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T230Row) =
                 From a As DataSet_User.T230Row In ds_User.T230
-                   Where a.L000_user順 >= OVER_L000 AndAlso
-                           a.L000_user順 <= UNDER_L000
+                   Where a.L000_設計書No >= OVER_L000 AndAlso
+                           a.L000_設計書No <= UNDER_L000
             If dt.Count > 0 Then
                 For Each row In dt
                     If row IsNot Nothing Then lstT230.Add(row)
@@ -361,7 +361,7 @@ Partial Public Class DataManager_User
             ' stay as separate, adjacent entries.
             Dim dt As EnumerableRowCollection(Of DataSet_User.T230Row) =
                 From a As DataSet_User.T230Row In ds_User.T230
-                   Where a.L000_user順 >= L000 Order By a.A021_工事名1
+                   Where a.L000_設計書No >= L000 Order By a.A021_工事名1
             If dt.Count > 0 Then
                 For Each row In dt
                     If row IsNot Nothing Then lstT230.Add(row)
@@ -399,8 +399,8 @@ Partial Public Class DataManager_User
 
             Dim T214 As EnumerableRowCollection(Of DataSet_User.T214Row) =
                                From a As DataSet_User.T214Row In ds_User.T214
-                                   Where a.L000_user順 = L000 AndAlso
-                                         a.A000_外部キー = A000
+                                   Where a.L000_設計書No = L000 AndAlso
+                                         a.A000_基礎単価カウントID = A000
             If T214.Count > 0 Then
                 dr_T214 = T214.FirstOrDefault
                 Return True
@@ -436,10 +436,10 @@ Partial Public Class DataManager_User
             ' tests fail. The date rule is the same as in the T264 period getter.
             Dim T214 As EnumerableRowCollection(Of DataSet_User.T214Row) =
                 From a As DataSet_User.T214Row In ds_User.T214
-                   Where a.L000_user順 = L000 _
-                         And D000 <= a.D000_年月日 _
-                         And D001 >= a.D001_年月日 _
-                         And a.A004_見出し = A004
+                   Where a.L000_設計書No = L000 _
+                         And D000 <= a.D000_運用開始年月 _
+                         And D001 >= a.D001_有効終了年月 _
+                         And a.A004_基礎単価標準ID = A004
 
             If T214.Count > 0 Then
                 dr_T214 = T214.FirstOrDefault
@@ -475,8 +475,8 @@ Partial Public Class DataManager_User
 
             Dim T224 As EnumerableRowCollection(Of DataSet_User.T224Row) =
                                From a As DataSet_User.T224Row In ds_User.T224
-                                   Where a.L000_user順 = L000 AndAlso
-                                         a.A000_外部キー = A000
+                                   Where a.L000_設計書No = L000 AndAlso
+                                         a.A000_損料単価カウントID = A000
             If T224.Count > 0 Then
                 dr_T224 = T224.FirstOrDefault
                 Return True
@@ -512,10 +512,10 @@ Partial Public Class DataManager_User
             ' order wins.
             Dim T224 As EnumerableRowCollection(Of DataSet_User.T224Row) =
                 From a As DataSet_User.T224Row In ds_User.T224
-                   Where a.L000_user順 = L000 _
-                         And D000 <= a.D000_年月日 _
-                         And D001 >= a.D001_年月日 _
-                         And a.A004_見出し = A004
+                   Where a.L000_設計書No = L000 _
+                         And D000 <= a.D000_運用開始年月 _
+                         And D001 >= a.D001_有効終了年月 _
+                         And a.A004_損料単価標準ID = A004
 
             If T224.Count > 0 Then
                 dr_T224 = T224.FirstOrDefault
@@ -555,9 +555,9 @@ Partial Public Class DataManager_User
 
             Dim T228 As EnumerableRowCollection(Of DataSet_User.T228Row) =
                 From a As DataSet_User.T228Row In ds_User.T228
-                   Where a.L000_user順 = L000 _
-                         And D000 <= a.D000_年月日 _
-                         And D001 >= a.D001_年月日
+                   Where a.L000_設計書No = L000 _
+                         And D000 <= a.D000_運用開始年月 _
+                         And D001 >= a.D001_有効終了年月
 
             If T228.Count > 0 Then
                 dr_T228 = T228.FirstOrDefault
@@ -592,12 +592,12 @@ Partial Public Class DataManager_User
             ' is returned. dr_T228 is untouched on False.
             Dim T228 As EnumerableRowCollection(Of DataSet_User.T228Row) =
                  From a As DataSet_User.T228Row In ds_User.T228
-                     Where a.L000_user順 = L000 _
-                            AndAlso D000 <= a.D000_年月日 _
-                            AndAlso D001 >= a.D001_年月日 _
-                            AndAlso a.A000_外部キー = A000 _
-                            AndAlso a.L003_行 = L003 _
-                            AndAlso a.L004_上位区分 = L004
+                     Where a.L000_設計書No = L000 _
+                            AndAlso D000 <= a.D000_運用開始年月 _
+                            AndAlso D001 >= a.D001_有効終了年月 _
+                            AndAlso a.A000_ID_S0K_0_共通_1_数量_2_単価 = A000 _
+                            AndAlso a.L003_行No_分類コード = L003 _
+                            AndAlso a.L004_枝No = L004
 
             If T228.Count > 0 Then
                 dr_T228 = T228.FirstOrDefault
@@ -633,8 +633,8 @@ Partial Public Class DataManager_User
 
             Dim dt As EnumerableRowCollection(Of DataSet_User.T244Row) =
                                From a As DataSet_User.T244Row In ds_User.T244
-                                   Where a.L000_user順 = L000 AndAlso
-                                         a.A000_外部キー = A000
+                                   Where a.L000_設計書No = L000 AndAlso
+                                         a.A000_内訳表カウントID = A000
             If dt.Count > 0 Then
                 dr_T244 = dt.FirstOrDefault
                 Return True
@@ -671,10 +671,10 @@ Partial Public Class DataManager_User
             ' order is returned.
             Dim T244 As EnumerableRowCollection(Of DataSet_User.T244Row) =
                 From a As DataSet_User.T244Row In ds_User.T244
-                   Where a.L000_user順 = L000 _
-                         And D000 <= a.D000_年月日 _
-                         And D001 >= a.D001_年月日 _
-                         And a.A004_見出し = A004
+                   Where a.L000_設計書No = L000 _
+                         And D000 <= a.D000_運用開始年月 _
+                         And D001 >= a.D001_有効終了年月 _
+                         And a.A004_内訳表標準ID = A004
 
             If T244.Count > 0 Then
                 dr_T244 = T244.FirstOrDefault
@@ -719,12 +719,12 @@ Partial Public Class DataManager_User
 
             Dim T251 As EnumerableRowCollection(Of DataSet_User.T251Row) =
                 From a As DataSet_User.T251Row In ds_User.T251
-                   Where a.L000_user順 = L000 _
-                         And a.A000_外部キー = A000 _
-                         And a.L003_行 = L003 _
-                         And a.I000_項目区分 = I000 _
-                         And a.I001_区分１ = I001 _
-                         And a.A001_内訳区分 = A001
+                   Where a.L000_設計書No = L000 _
+                         And a.A000_単価表カウントID = A000 _
+                         And a.L003_単価表行 = L003 _
+                         And a.I000_区分_1_単価表_2_機械運転_3_基礎単価_4_損料単価_5_共通基礎単価_6_共通損料単価_7_基礎損料共通_10_規格順序_11_変数名_12_出現条件_90_社内情報 = I000 _
+                         And a.I001_インデックス = I001 _
+                         And a.A001_Key1 = A001
 
             If T251.Count > 0 Then
                 dr_T251 = T251.FirstOrDefault
@@ -762,9 +762,9 @@ Partial Public Class DataManager_User
 
             Dim T252 As EnumerableRowCollection(Of DataSet_User.T252Row) =
                 From a As DataSet_User.T252Row In ds_User.T252
-                   Where a.L000_user順 = L000 _
-                         And a.A000_外部キー = A000 _
-                         And a.L003_行 = L003
+                   Where a.L000_設計書No = L000 _
+                         And a.A000_単価表カウントID = A000 _
+                         And a.L003_条件表カウントID = L003
 
             If T252.Count > 0 Then
                 dr_T252 = T252.FirstOrDefault

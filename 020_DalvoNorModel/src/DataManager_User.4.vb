@@ -16,7 +16,7 @@ Partial Public Class DataManager_User
             ' therefore ignore case and follow the current culture's text order.
             Dim lst_T254 = (From row In ds_User.T254
                             Where row.L000_設計書No = L000 AndAlso
-                                row.A000_出力帳票カウントID = A000
+                                row.A000_単価表カウントID = A000
                             )
             ' Count and FirstOrDefault each run the query, so the table is scanned twice. When
             ' several rows match, the first in table order is returned. On False, dr_T254 keeps
@@ -44,9 +44,9 @@ Partial Public Class DataManager_User
             If ds_User.T254 Is Nothing Then Return False
             Dim lst_T254 = (From row In ds_User.T254
                             Where row.L000_設計書No = L000 AndAlso
-                                row.A004_住宅物件名_Label_旧_Buzai_文字枠_旧_Shape_四角_旧_Line_線_旧_Trans_データ項目_旧_部材集計_旧 = A004 AndAlso
-                                row.D000_印刷開始日時 < D000 AndAlso
-                                row.D001_印刷終了日時 >= D001
+                                row.A004_単価表標準ID = A004 AndAlso
+                                row.D000_運用開始年月 < D000 AndAlso
+                                row.D001_有効終了年月 >= D001
                             )
             If lst_T254.Count > 0 Then
                 dr_T254 = lst_T254.FirstOrDefault
@@ -72,9 +72,9 @@ Partial Public Class DataManager_User
 
             Dim lst_T254 = (From row In ds_User.T254
                             Where row.L000_設計書No = L000 AndAlso
-                                row.D000_印刷開始日時 >= D000 AndAlso
-                                row.D001_印刷終了日時 < D001 AndAlso
-                                row.A004_住宅物件名_Label_旧_Buzai_文字枠_旧_Shape_四角_旧_Line_線_旧_Trans_データ項目_旧_部材集計_旧 < A004
+                                row.D000_運用開始年月 >= D000 AndAlso
+                                row.D001_有効終了年月 < D001 AndAlso
+                                row.A004_単価表標準ID < A004
                             )
             If lst_T254.Count > 0 Then
                 dr_T254 = lst_T254.FirstOrDefault
@@ -134,10 +134,10 @@ Partial Public Class DataManager_User
             If ds_User.T280 Is Nothing Then Return False
             Dim rows As DataSet_User.T280Row() = (From row In ds_User.T280
                                          Where row.L000_設計書No = L000 AndAlso
-                                                row.A000_出力帳票カウントID = A000 AndAlso
-                                                row.D000_印刷開始日時 = D000 AndAlso
-                                                row.D001_印刷終了日時 = D001 AndAlso
-                                                row.L003_インデックス = L003
+                                                row.A000_帳票パターンカウントID = A000 AndAlso
+                                                row.D000_運用開始年月 = D000 AndAlso
+                                                row.D001_有効終了年月 = D001 AndAlso
+                                                row.L003_行No = L003
                                          ).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
@@ -199,8 +199,8 @@ Partial Public Class DataManager_User
             ' Matches are appended to lstT280, so the caller must create the list, and rows
             ' already in it stay. A Nothing list ends in an ApplicationException.
             Dim rows = (From row In ds_User.T280
-                        Where row.A000_出力帳票カウントID.Left(LEFT_A000.Length) = LEFT_A000 AndAlso
-                            row.L003_インデックス = L003
+                        Where row.A000_帳票パターンカウントID.Left(LEFT_A000.Length) = LEFT_A000 AndAlso
+                            row.L003_行No = L003
                         )
             If rows.Count > 0 Then
                 For Each row In rows
@@ -314,7 +314,7 @@ Partial Public Class DataManager_User
             If ds_User.T231 Is Nothing Then Return False
             Dim rows = (From row In ds_User.T231
                         Where row.L000_設計書No = L000 AndAlso
-                              row.L001_インデックス = L001)
+                              row.L001_積算No = L001)
             If rows.Count > 0 Then
                 ' Only the first match is wrapped. On False, dr_T231 is left as passed.
                 dr_T231 = New Row_T231(rows.FirstOrDefault)
@@ -334,7 +334,7 @@ Partial Public Class DataManager_User
             If ds_User.T231 Is Nothing Then Return False
             Dim rows = (From row In ds_User.T231
                         Where row.L000_設計書No = L000 AndAlso
-                              row.L001_インデックス = L001)
+                              row.L001_積算No = L001)
             If rows.Count > 0 Then
                 dr_T231 = rows.FirstOrDefault
                 Return True

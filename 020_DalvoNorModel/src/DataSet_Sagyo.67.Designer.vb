@@ -2,7 +2,7 @@ Partial Public Class DataSet_Sagyo
     Inherits DataSet
     
     Partial Public Class U042Row
-        Inherits DataRow
+        Inherits Global.System.Data.DataRow
         
         <System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
@@ -176,7 +176,7 @@ Partial Public Class DataSet_Sagyo
     '''Represents strongly named DataRow class.
     '''</summary>
     Public Class U043Row
-        Inherits DataRow
+        Inherits Global.System.Data.DataRow
         
         Private tableU043 As U043DataTable
         
@@ -350,7 +350,7 @@ Partial Public Class DataSet_Sagyo
     '''Represents strongly named DataRow class.
     '''</summary>
     Partial Public Class U090Row
-        Inherits DataRow
+        Inherits Global.System.Data.DataRow
         
         Private tableU090 As U090DataTable
         

@@ -516,7 +516,7 @@ Partial Public Class DataSet_User
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddT276Row(ByVal row As T276Row)
+        Public Overloads Sub AddT276Row(ByVal row As T276Row)
             Me.Rows.Add(row)
         End Sub
         

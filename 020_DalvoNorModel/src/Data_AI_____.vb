@@ -62,7 +62,7 @@ Public Class Data_AI用単価情報
   ''' Ｄａｔａ設定
   ''' </summary>
   ''' <param name="dataRow">Data_AI用単価情報レコード</param>
-  Public Sub SetData(dataRow As DataRow)
+  Public Sub SetData(dataRow As System.Data.DataRow)
     If IsNothing(dataRow) Then
       Return
     End If

@@ -13,7 +13,7 @@ Public Class SkConfigIOManager
     Public Const EventsId = "e4ee5f13-e729-4e5b-9b48-7c93f3abdefa"
 
     'コントロールログラスの変数を定義
-    Private lanleTorObj As New LanleTor
+    Private lanleTorObj As New DalroVex.lanleTor
 
     'アプリケーションセッティングクラスを格納するための変数
     Private appsettingObject As System.Configuration.ApplicationSettingsBase

@@ -1,5 +1,3 @@
-Imports FX
-Namespace Global.LORSANIA
 ''' <summary>
 ''' Fills one DataSet_G2 with the project hierarchy, card fields and template entries for document
 ''' output. Rows are added to the same member dataset on every call and are not cleared here.
@@ -970,4 +968,3 @@ Public Class DataManager_G2
     End Enum
 
 End Class
-End Namespace

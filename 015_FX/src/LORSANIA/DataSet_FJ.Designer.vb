@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_FJ
     Inherits Global.System.Data.DataSet
     
@@ -475,4 +473,3 @@ Partial Public Class DataSet_FJ
     End Class
     
 End Class
-End Namespace

@@ -1,22 +1,8 @@
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_G2
     Inherits Global.System.Data.DataSet
     
     Partial Public Class t_0105DataTable
         Inherits Global.System.Data.TypedTableBase(Of t_0105Row)
-        
-        Private columntin000 As Global.System.Data.DataColumn
-        
-        Private columnint000 As Global.System.Data.DataColumn
-        
-        Private columntin001 As Global.System.Data.DataColumn
-        
-        Private columndat000 As Global.System.Data.DataColumn
-        
-        Private columnrea010 As Global.System.Data.DataColumn
-        
-        Private columntex010 As Global.System.Data.DataColumn
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Event t_0105RowChanged As t_0105RowChangeEventHandler
@@ -232,20 +218,6 @@ Partial Public Class DataSet_G2
     Partial Public Class Table_KaisouKihonDataTable
         Inherits Global.System.Data.TypedTableBase(Of Table_KaisouKihonRow)
         
-        Private columnID1 As Global.System.Data.DataColumn
-        
-        Private columnID2 As Global.System.Data.DataColumn
-        
-        Private columnParentID As Global.System.Data.DataColumn
-        
-        Private columnLine As Global.System.Data.DataColumn
-        
-        Private columnKubun As Global.System.Data.DataColumn
-        
-        Private columnt_0000_vch010 As Global.System.Data.DataColumn
-        
-        Private columnt_0020_int000 As Global.System.Data.DataColumn
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -399,4 +371,3 @@ Partial Public Class DataSet_G2
     End Class
     
 End Class
-End Namespace

@@ -1,27 +1,11 @@
 Option Strict Off
 Option Explicit On
 
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_G2
     Inherits Global.System.Data.DataSet
     
     Partial Public Class Table_cardDataTable
         Inherits Global.System.Data.TypedTableBase(Of Table_cardRow)
-        
-        Private columnID1 As Global.System.Data.DataColumn
-        
-        Private columnID2 As Global.System.Data.DataColumn
-        
-        Private columnParentID As Global.System.Data.DataColumn
-        
-        Private columnLine As Global.System.Data.DataColumn
-        
-        Private columnKubun As Global.System.Data.DataColumn
-        
-        Private columnDataName As Global.System.Data.DataColumn
-        
-        Private columnDataValue As Global.System.Data.DataColumn
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Event Table_cardRowChanged As Table_cardRowChangeEventHandler
@@ -236,34 +220,6 @@ Partial Public Class DataSet_G2
     Partial Public Class Table_TemplateDataTable
         Inherits Global.System.Data.TypedTableBase(Of Table_TemplateRow)
         
-        Private columnID1 As Global.System.Data.DataColumn
-        
-        Private columnID2 As Global.System.Data.DataColumn
-        
-        Private columnParentID As Global.System.Data.DataColumn
-        
-        Private columnLine As Global.System.Data.DataColumn
-        
-        Private columnKubun As Global.System.Data.DataColumn
-        
-        Private columnt_0010_vch010 As Global.System.Data.DataColumn
-        
-        Private columnt_0010_Kubun As Global.System.Data.DataColumn
-        
-        Private columnt_0010_vch011 As Global.System.Data.DataColumn
-        
-        Private columnt_0010_vch012 As Global.System.Data.DataColumn
-        
-        Private columnt_0010_vch021 As Global.System.Data.DataColumn
-        
-        Private columnt_0010_sin021 As Global.System.Data.DataColumn
-        
-        Private columnt_0010_dat010 As Global.System.Data.DataColumn
-        
-        Private columnfile_path As Global.System.Data.DataColumn
-        
-        Private columnfile_name As Global.System.Data.DataColumn
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Sub New()
@@ -440,4 +396,3 @@ Partial Public Class DataSet_G2
     End Class
     
 End Class
-End Namespace

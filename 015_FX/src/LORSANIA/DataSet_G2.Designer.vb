@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_G2
     Inherits Global.System.Data.DataSet
     
@@ -543,4 +541,3 @@ Partial Public Class DataSet_G2
     End Class
     
 End Class
-End Namespace

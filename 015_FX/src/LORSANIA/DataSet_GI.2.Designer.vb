@@ -1,15 +1,11 @@
 Option Strict Off
 Option Explicit On
 
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_GI
     Inherits Global.System.Data.DataSet
     
     Partial Public Class Table_kaisoumeisaiRow
         Inherits Global.System.Data.DataRow
-        
-        Private tableTable_kaisoumeisai As Table_kaisoumeisaiDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -554,4 +550,3 @@ Partial Public Class DataSet_GI
     End Class
     
 End Class
-End Namespace

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_GI
     Inherits Global.System.Data.DataSet
     
@@ -567,4 +565,3 @@ Partial Public Class DataSet_GI
     End Class
     
 End Class
-End Namespace

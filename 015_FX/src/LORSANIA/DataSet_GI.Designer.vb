@@ -1,12 +1,8 @@
-Imports FX
-Namespace Global.LORSANIA
 Partial Public Class DataSet_GI
     Inherits Global.System.Data.DataSet
     
     Partial Public Class T031Row
         Inherits Global.System.Data.DataRow
-        
-        Private tableT031 As T031DataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
@@ -626,4 +622,3 @@ Partial Public Class DataSet_GI
     End Class
     
 End Class
-End Namespace

@@ -1,4 +1,3 @@
-Imports FX
 Imports System.IO
 Imports System.Reflection
 Imports System.Text
@@ -9,7 +8,6 @@ Imports LORSANIA.Definitions
 Imports FenleTra.Win.SkBindableDatas
 
 
-Namespace Global.LORSANIA
 Friend Class XmlConverter
     Public StrSystemID As String
     Public cls_DicSyori As New FenleTra.Common.Dictionary
@@ -21,7 +19,7 @@ Friend Class XmlConverter
     ''' </summary>
     Protected ds As DataSet
     Protected dt As DataTable
-    Protected dr As DataRow
+    Protected dr As System.Data.DataRow
 
     Protected RootElement As FXElement
     Protected ns As XNamespace
@@ -49,10 +47,10 @@ Friend Class XmlConverter
         Dim result As Boolean
         Try
             ds = dataset
-            StrDataType = Me.cls_DicSyori.ValueGet(dicPrm, "XMLタイプ", "LORSANIA")
+            StrDataType = Me.cls_DicSyori.ValueGet(dicPrm, "XMLタイプ", "FX")
 
-            ' Embedded resource name, for example "LORSANIA." & systemID & "to" & type & ".xml".
-            Dim definitions As XDocument = loadXMLDefinition("LORSANIA." & StrSystemID & "to" & StrDataType)
+            ' Embedded resource name, for example "FX." & systemID & "to" & type & ".xml".
+            Dim definitions As XDocument = loadXMLDefinition("FX." & StrSystemID & "to" & StrDataType)
             ' loadXMLDefinition returns an empty document when the resource is missing or
             ' unreadable, and that ends the conversion here.
             If definitions.Document.ToString = "" Then Return False
@@ -116,7 +114,7 @@ Friend Class XmlConverter
                 Dim recordDefinitions = tableDefinition.Descendants("レコード").Select(Function(record) record)
                 Dim objectDefinitions = tableDefinition.Descendants("オブジェクト").Select(Function(obj) obj)
 
-                For Each loopRecord As DataRow In dt.AsEnumerable
+                For Each loopRecord As System.Data.DataRow In dt.AsEnumerable
                     dr = loopRecord
 
                     '値のないグループも生成
@@ -461,4 +459,3 @@ Friend Class XmlConverter
 
 End Class
 
-End Namespace

@@ -1,7 +1,6 @@
 Imports g2
 Imports Microsoft.VisualBasic.Compatibility
 
-Namespace Global.allatro
 Partial Friend Class F100F
     Inherits System.Windows.Forms.Form
 
@@ -418,4 +417,3 @@ Partial Friend Class F100F
     End Sub
 #End Region
 End Class
-End Namespace

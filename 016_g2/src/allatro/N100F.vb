@@ -1,11 +1,6 @@
 Imports g2
-Namespace Global.allatro
 Partial Friend Class N100F
     Inherits System.Windows.Forms.Form
-    ''' <summary>
-    ''' Untyped, so Fmnu calls on it bind at run time.
-    ''' </summary>
-    Public actFrm
     Private Sub ToolStrip_Click(ByVal sender As Object, ByVal e As EventArgs) _
         Handles _
             t00m0000.Click, _
@@ -97,4 +92,3 @@ Partial Friend Class N100F
     End Sub
 
 End Class
-End Namespace

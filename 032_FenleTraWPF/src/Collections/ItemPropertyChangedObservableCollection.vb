@@ -35,7 +35,7 @@ Namespace Collections
 
         Private Sub OnItemPropertyChangedHandlerInitilize()
             If Me.Items IsNot Nothing Then
-                For Each item In Me.Items
+                For Each item As T In Me.Items
                     Dim notifyPropertyChangedItem = CType(item, INotifyPropertyChanged)
                     ' Removing before adding keeps an item from getting a second handler, so one
                     ' property change raises one event.
@@ -51,7 +51,7 @@ Namespace Collections
             ' Base handlers have already run at this point, so listeners on CollectionChanged see
             ' the new items before their handlers are attached.
             If e.NewItems IsNot Nothing Then
-                For Each item In CType(e.NewItems, IEnumerable)
+                For Each item As Object In CType(e.NewItems, IEnumerable)
                     Dim notifyPropertyChangedItem = CType(item, INotifyPropertyChanged)
                     RemoveHandler notifyPropertyChangedItem.PropertyChanged, AddressOf Me.OnItemPropertyChanged
                     AddHandler notifyPropertyChangedItem.PropertyChanged, AddressOf Me.OnItemPropertyChanged
@@ -59,7 +59,7 @@ Namespace Collections
             End If
 
             If e.OldItems IsNot Nothing Then
-                For Each item In CType(e.OldItems, IEnumerable)
+                For Each item As Object In CType(e.OldItems, IEnumerable)
                     Dim notifyPropertyChangedItem = CType(item, INotifyPropertyChanged)
                     RemoveHandler notifyPropertyChangedItem.PropertyChanged, AddressOf Me.OnItemPropertyChanged
                 Next
@@ -95,5 +95,7 @@ Namespace Collections
             End Get
         End Property
     End Class
+
+    Public Delegate Sub ItemPropertyChangedEventHandler(sender As Object, e As ItemPropertyChangedEventArgs)
 
 End Namespace
