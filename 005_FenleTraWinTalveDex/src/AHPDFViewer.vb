@@ -800,6 +800,7 @@ Partial Public Class AHPDFViewer
             PDFThumbnailCtrl1.Dispose()
         End If
 
+        RemoveHandler Me.Disposed, AddressOf AHPDFViewer_Disposed
         MyBase.Dispose()
 
     End Sub

@@ -19,6 +19,8 @@ Public Class AHPDFViewerManager
 
     Public Property IconImage As Icon Implements IAHPDFViewerManager.IconImage
 
+    Public Property TempFolderPath As String Implements IAHPDFViewerManager.TempFolderPath
+
     Public Event PDFViewerWindowClosed(sender As Object, e As AHPDFViewerClosedEventArgs) Implements IAHPDFViewerManager.PDFViewerWindowClosed
 
     Private _blnAdobeSetUpCheck As Boolean = False
@@ -26,15 +28,25 @@ Public Class AHPDFViewerManager
     ''' <summary> 印刷ボタンを表示するか否か </summary>
     Private _PrintButtonVisible As Boolean = False
 
+    ''' <summary> 指定のPDFファイルを指定のタイトルのウィンドウで開く </summary>
+    Public Function ShowPDF(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String, strWindowTitle As String) As Boolean Implements IAHPDFViewerManager.ShowPDF
+        Return ShowWebPDF_Sub(strFileName, intPageNo, strErrorMessage, strFileName, strWindowTitle)
+    End Function
+
+    ''' <summary> PDFウィンドウを開いているか否か </summary>
+    Public Function IsBusy() As Boolean Implements IAHPDFViewerManager.IsBusy
+        Return _dicPDFWindow IsNot Nothing AndAlso _dicPDFWindow.Count > 0
+    End Function
+
     ''' <summary>
     ''' The full path is the window ID and the bare file name is the title, so each distinct path
     ''' gets its own window.
     ''' </summary>
-    Public Function ShowWebPDF(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String) As Boolean
+    Public Function ShowWebPDF(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String) As Boolean Implements IAHPDFViewerManager.ShowWebPDF
         Return ShowWebPDF_Sub(strFileName, intPageNo, strErrorMessage, strFileName, IO.Path.GetFileName(strFileName))
     End Function
 
-    Public Sub Close()
+    Public Sub Close() Implements IAHPDFViewerManager.Close
         Try
             If _dicPDFWindow Is Nothing Then Exit Sub
             Dim arrayPDFWindow As AHPDFViewer() = _dicPDFWindow.Values.ToArray
@@ -65,7 +77,7 @@ Public Class AHPDFViewerManager
     '''                           あった場合、ウインドウが閉じられ削除されます。<br/>
     '''                           IAHPDFViewerManager 作成時の ShowWebPDF_SubメソッドのwindowIDに指定した値でも画面が閉じられます。
     '''                        </param>
-    Public Sub Close(strPDFPath As String)
+    Public Sub Close(strPDFPath As String) Implements IAHPDFViewerManager.Close
         Try
             If _dicPDFWindow Is Nothing Then Exit Sub
             Dim pdfwindow As AHPDFViewer
@@ -98,7 +110,7 @@ Public Class AHPDFViewerManager
     ''' Closes every window and drops the dictionary. A later Show call builds a new one, so the
     ''' manager stays usable.
     ''' </summary>
-    Public Sub Dispose()
+    Public Sub Dispose() Implements IAHPDFViewerManager.Dispose
         If _dicPDFWindow Is Nothing Then Exit Sub
         If _dicPDFWindow.Count > 0 Then
             Me.Close()
@@ -117,7 +129,7 @@ Public Class AHPDFViewerManager
     ''' <param name="intPageNo">表示開始ページインデックス 1～</param>
     ''' <param name="strErrorMessage">エラーメッセージが記述される</param>
     ''' <param name="strKeyWord">初期検索文字列</param>
-    Public Function ShowWebPDFWithKeyWord(strFileName As String, intPageNo As Integer, strKeyWord As String, ByRef strErrorMessage As String) As Boolean
+    Public Function ShowWebPDFWithKeyWord(strFileName As String, intPageNo As Integer, strKeyWord As String, ByRef strErrorMessage As String) As Boolean Implements IAHPDFViewerManager.ShowWebPDFWithKeyWord
         If String.IsNullOrWhiteSpace(strKeyWord) Then Return ShowWebPDF(strFileName, intPageNo, strErrorMessage)
         Return ShowWebPDFWithKeyWord_Sub(strFileName, intPageNo, strKeyWord, strErrorMessage, strFileName, IO.Path.GetFileName(strFileName))
     End Function
@@ -131,7 +143,7 @@ Public Class AHPDFViewerManager
     ''' <param name="strKeyWord">初期検索文字列</param>
     ''' <param name="windowID">PDF表示管理ID</param>
     ''' <param name="PDFWindowTitle">AHPDFViewer ウィンドウタイトル指定</param>
-    Public Function ShowWebPDFWithKeyWord_Sub(strFileName As String, intPageNo As Integer, strKeyWord As String, ByRef strErrorMessage As String, windowID As String, PDFWindowTitle As String) As Boolean
+    Public Function ShowWebPDFWithKeyWord_Sub(strFileName As String, intPageNo As Integer, strKeyWord As String, ByRef strErrorMessage As String, windowID As String, PDFWindowTitle As String) As Boolean Implements IAHPDFViewerManager.ShowWebPDFWithKeyWord_Sub
         ' With a blank keyword this delegates to ShowWebPDF_Sub, and only on that path does a page
         ' number of -99999 print instead of showing.
         If String.IsNullOrWhiteSpace(strKeyWord) Then Return ShowWebPDF_Sub(strFileName, intPageNo, strErrorMessage, windowID, PDFWindowTitle)
@@ -238,7 +250,7 @@ Public Class AHPDFViewerManager
 
     End Function
 
-    Public Function ShowWebPDF_Sub(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String, windowID As String, PDFWindowTitle As String) As Boolean
+    Public Function ShowWebPDF_Sub(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String, windowID As String, PDFWindowTitle As String) As Boolean Implements IAHPDFViewerManager.ShowWebPDF_Sub
 
         If Not IO.File.Exists(strFileName) Then
             strErrorMessage = "指定のファイル:" & strFileName & " がありません。" & vbNewLine & "ファイルをご確認ください。" & vbNewLine & "ファイルをパスの通りの位置に配置するか、ファイルのパスを設定し直す必要があります。"
@@ -345,7 +357,7 @@ Public Class AHPDFViewerManager
 
     End Function
 
-    Private Function PrintDirectPDF(strFilePath As String, ByRef strErrorMessage As String) As Boolean
+    Public Function PrintDirectPDF(strFilePath As String, ByRef strErrorMessage As String) As Boolean Implements IAHPDFViewerManager.PrintDirectPDF
         Dim avsview As PDFPageViewCtrl = Nothing
         Dim blnOK As Boolean = False
         Try

@@ -1,4 +1,3 @@
-Imports DAO = DalteMex.DataLib.DAO
 
 '
 '*は使用しない
@@ -1488,7 +1487,7 @@ Public Class DAOAccess
 
         ' 条件に合うレコードを抽出　→　キー、値へ変換　→　辞書作成
         Dim query = dicDao_field構造体 _
-                     .Where(Function(x) x.Key.Split(CChar(",")).Item(1) = strTarget.ToString) _
+                     .Where(Function(x) x.Key.Split(CChar(","))(1) = strTarget.ToString) _
                      .ToDictionary(Function(x) x.Key _
                                    , Function(x) x.Value _
                                    )

@@ -175,7 +175,7 @@ Partial Public Class Kiniri_ViewModel
                 ' to the basic-price branch, which also does nothing for them.
                 Case "東京都", "広島県", "神奈川県"
 
-                    Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
+                    Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
                     Dim lst検索対象 As List(Of 検索対象) = 二分探索_T156(pdfコード, dicパラメータセンタ_優先順)
 
                     lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
@@ -268,7 +268,7 @@ Partial Public Class Kiniri_ViewModel
                 Select Case dic設定("発注者")
                     Case "東京都", "広島県", "神奈川県"
 
-                        Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
+                        Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
                         Dim lst検索対象 As List(Of 検索対象) = 二分探索_T116(pdfコード, dicパラメータセンタ_優先順)
 
                         lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
@@ -402,8 +402,8 @@ Partial Public Class Kiniri_ViewModel
             ' type.
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T156_単価表_明細"), List(Of 検索対象))
-            Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細"), List(Of 検索対象))
+            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             Dim str階層優先順 As String = skDic.valueGet2(dicパラメータセンタ設定, "単価表機能設定,階層優先順", "")
@@ -451,8 +451,8 @@ Partial Public Class Kiniri_ViewModel
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T116_基礎単価_明細"), List(Of 検索対象))
-            Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細"), List(Of 検索対象))
+            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             ' Here a new settings dictionary holds the parameter-center settings under "パラメータセンタ".
@@ -495,9 +495,9 @@ Partial Public Class Kiniri_ViewModel
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T154_単価表_機械運転_明細"), List(Of 検索対象))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T154_単価表_機械運転_明細"), List(Of 検索対象))
 
-            Dim dic階層 = TryCast(Application.Current.Properties("T154_単価表_機械運転_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T154_単価表_機械運転_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             Dim dic = New Dictionary(Of String, Object)
@@ -541,9 +541,9 @@ Partial Public Class Kiniri_ViewModel
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T124_損料単価_明細"), List(Of 検索対象))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T124_損料単価_明細"), List(Of 検索対象))
 
-            Dim dic階層 = TryCast(Application.Current.Properties("T124_損料単価_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T124_損料単価_明細_dic階層"), Dictionary(Of Integer, String))
 
             Dim dic = New Dictionary(Of String, Object)
             dic.Add("パラメータセンタ", dicパラメータセンタ設定)

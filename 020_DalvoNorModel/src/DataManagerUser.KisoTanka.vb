@@ -132,7 +132,7 @@ Public Class DataManager_Hyoujyun_KisoTanka
             End If
             Dim rows = From r In ds_Hyoujyun_KisoTanka.T110 _
                 Where r.L000_設計書No = L000 _
-                    And r.A000_基礎単価カウントID = A000
+                    And r.A000_基礎単価標準ID = A000
             If rows.Count > 0 Then
                 ' This is the table's own row, so edits made through dr_T110 change the dataset.
                 dr_T110 = rows(0)

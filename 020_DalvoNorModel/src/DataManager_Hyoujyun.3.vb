@@ -273,7 +273,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T184 Is Nothing Then Return False
             ' Only A000 is set; all other columns take the table's column defaults. The row is
             ' added to the dataset, not written.
-            Dim row As DataRow = ds_Hyoujyun.T184.NewRow
+            Dim row As System.Data.DataRow = ds_Hyoujyun.T184.NewRow
             row(ds_Hyoujyun.T184.A000_出力帳票カウントIDColumn.ColumnName) = A000
             ds_Hyoujyun.T184.Rows.Add(row)
             Return True
@@ -315,7 +315,7 @@ Partial Public Class DataManager_Hyoujyun
                                                          ByVal L001 As Integer) As Boolean
         Try
             If ds_Hyoujyun.T182 Is Nothing Then Return False
-            Dim row As DataRow = ds_Hyoujyun.T182.NewRow
+            Dim row As System.Data.DataRow = ds_Hyoujyun.T182.NewRow
             row(ds_Hyoujyun.T182.L000_設計書NoColumn.ColumnName) = L000
             row(ds_Hyoujyun.T182.A000_出力帳票カウントIDColumn.ColumnName) = A000
             row(ds_Hyoujyun.T182.A001_種類_Label_文字枠_Line_線_Shape_四角_Trans_データ項目_Buzai_部材集計_計算式関数区分_書出しColumn.ColumnName) = A001
@@ -346,7 +346,7 @@ Partial Public Class DataManager_Hyoujyun
                 For Each rowFrom In rows
                     ' Each copy is a new Added row, so saving inserts it under ToL000 while the
                     ' source rows stay unchanged.
-                    Dim rowTo As DataRow = ds_Hyoujyun.T182.NewRow
+                    Dim rowTo As System.Data.DataRow = ds_Hyoujyun.T182.NewRow
                     rowTo(ds_Hyoujyun.T182.L000_設計書NoColumn.ColumnName) = ToL000
                     rowTo(ds_Hyoujyun.T182.A000_出力帳票カウントIDColumn.ColumnName) = rowFrom.A000_出力帳票カウントID
                     rowTo(ds_Hyoujyun.T182.A001_種類_Label_文字枠_Line_線_Shape_四角_Trans_データ項目_Buzai_部材集計_計算式関数区分_書出しColumn.ColumnName) = rowFrom.A001_種類_Label_文字枠_Line_線_Shape_四角_Trans_データ項目_Buzai_部材集計_計算式関数区分_書出し

@@ -507,7 +507,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T180 t WHERE t.L000>=L000_OVER AND t.L000<L000_UNDER
             '***************************************
-            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
+            Dim rows_T180 = ds_Hyoujyun.T180.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000_設計書No < L000_UNDER).ToList
             ' The caller's list is replaced by a new list, not appended to, so rows already in
             ' it are dropped. On no match it becomes an empty list, not Nothing.
             lstT180 = rows_T180
@@ -537,7 +537,7 @@ Partial Public Class DataManager_Hyoujyun
             '***************************************
             'データ抽出 ... SELECT t.* FROM ds_Hyoujyun.T182 t WHERE t.L000>=L000_OVER AND t.L000<L000_UNDER
             '***************************************
-            Dim rows_T182 = ds_Hyoujyun.T182.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000 < L000_UNDER).ToList
+            Dim rows_T182 = ds_Hyoujyun.T182.Where(Function(temp) temp.L000_設計書No >= L000_OVER AndAlso temp.L000_設計書No < L000_UNDER).ToList
             ' Same replacing rule as the T180 range lookup: whatever list the caller passed in
             ' is discarded.
             lstT182 = rows_T182

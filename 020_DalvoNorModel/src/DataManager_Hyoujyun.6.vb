@@ -156,7 +156,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T131 Is Nothing Then Return False
             'L4で指定された部署Ｍ番号
             Dim dw_Rows As EnumerableRowCollection(Of DataSet_Hyoujyun.T131Row) = ds_Hyoujyun.T131.Where(
-                    Function(a) lstCTP_DATの年のみ.Contains(a.歩掛年月日.Year))
+                    Function(a) lstCTP_DATの年のみ.Contains(a.D000_対象年月日.Year))
 
             '権限が無い物は以下の条件追加
             '抽出条件　歩掛年月日＝前年　かつ　見積期間（Ｄ0)のうちD0～D1期間内に含まれる歩掛年月日
@@ -171,7 +171,7 @@ Partial Public Class DataManager_Hyoujyun
                     ' Each entry without 権限 adds another equality filter on top of the earlier
                     ' ones, so they combine with AND. Two such entries with different dates leave
                     ' no row, and the method then returns False.
-                    dw_Rows = dw_Rows.Where(Function(a) a.歩掛年月日 = dt歩掛年月日)
+                    dw_Rows = dw_Rows.Where(Function(a) a.D000_対象年月日 = dt歩掛年月日)
                 End If
             Next
 

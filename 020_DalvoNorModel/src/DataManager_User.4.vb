@@ -199,7 +199,7 @@ Partial Public Class DataManager_User
             ' Matches are appended to lstT280, so the caller must create the list, and rows
             ' already in it stay. A Nothing list ends in an ApplicationException.
             Dim rows = (From row In ds_User.T280
-                        Where row.A000_帳票パターンカウントID.Left(LEFT_A000.Length) = LEFT_A000 AndAlso
+                        Where Strings.Left(row.A000_帳票パターンカウントID, LEFT_A000.Length) = LEFT_A000 AndAlso
                             row.L003_行No = L003
                         )
             If rows.Count > 0 Then

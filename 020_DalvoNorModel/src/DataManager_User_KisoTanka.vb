@@ -125,7 +125,7 @@ Public Class DataManager_User_KisoTanka
 
             drwList = From tbl As DataSet_User_KisoTanka.T210Row In ds_User_KisoTanka.T210
                       Where tbl.L000_設計書No = L000 And
-                        tbl.A000_基礎単価カウントID = A000
+                        tbl.A000_基礎単価標準ID = A000
 
 
             ' With no match, dr_T210 keeps whatever the caller passed in. With several

@@ -159,7 +159,7 @@ Public Class Row_T031_設計書_積算
   ''' <summary>
   ''' This is one helper shared by all accessors that read or write entries of T031_M900_M_予備8.
   ''' </summary>
-  Private sd As New ObraNex.DalviLin
+  Private sd As New DalviLin
 
   Public Property T031_M900_単価パターン_更新日 As Date
     Set(value As Date)
@@ -1565,7 +1565,7 @@ Public Class Row_T031_設計書_積算
       row_計算設定マスター.HyoujyunUser = T031_A042_計算設定マスター_標準ユーザー
       row_計算設定マスター.ID = T031_A042_計算設定マスター_ID
       ' This local helper shadows the class field sd within this method.
-      Dim sd As New ObraNex.DalviLin
+      Dim sd As New DalviLin
       Dim v1 = sd.PrmGet(T031_M900_M_予備8, "パラメータセンタ設定")
       ' The keyword comes from the "基本入力設定" section of the nested "パラメータセンタ設定" value inside the
       ' packed text. It is then passed through KeywordHenkanToKey, and the converted form replaces
@@ -1583,7 +1583,7 @@ Public Class Row_T031_設計書_積算
   ''' the caller.
   ''' </summary>
   Public Function get計算設定_コード置き換え() As String
-    Dim sd As New ObraNex.DalviLin
+    Dim sd As New DalviLin
     Dim v1 = sd.PrmGet(T031_M900_M_予備8, "パラメータセンタ設定")
     Return sd.Get_dicserializeValue(v1, "基礎単価機能設定", "コードの置き換え")
   End Function

@@ -162,7 +162,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 ' the row goes when 複数設計書No_以降削除 is 2 or less. The 130000–139999 range keeps
                 ' the string six digits long for Substring(4, 1).
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
-                    Dim r_rem = lstT031_複数設計書_表題.Where(Function(c) c.L001_積算No = ro.L001_積算No).FirstOrDefault
+                    Dim r_rem = lstT031_複数設計書_表題.Where(Function(c) c.T031_L001_積算ID = ro.L001_積算No).FirstOrDefault
                     If r_rem IsNot Nothing Then
                         lstT031_複数設計書_表題.Remove(r_rem)
                     End If
@@ -178,7 +178,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                                                                    c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999)
                 Dim no = ro.L001_積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
-                    Dim r_rem = lstT031_複数設計書_明細.Where(Function(c) c.L001_積算No = ro.L001_積算No).FirstOrDefault
+                    Dim r_rem = lstT031_複数設計書_明細.Where(Function(c) c.T031_L001_積算ID = ro.L001_積算No).FirstOrDefault
                     If r_rem IsNot Nothing Then
                         lstT031_複数設計書_明細.Remove(r_rem)
                     End If

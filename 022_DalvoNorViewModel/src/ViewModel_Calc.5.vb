@@ -147,7 +147,7 @@ M910:
             End If
             If Dsp Then
                 Beep()
-                Call MsgBox(Msg, vbCritical + vbMsgBoxHelpButton, "確認")
+                Call MsgBox(Msg, vbCritical + vbMsgBoxHelp, "確認")
             End If
 
         Catch ex As Exception

@@ -47,7 +47,7 @@ Partial Public Class ViewModel_Haccyuusya
 
             ' The standard-side data manager is built for each call from CS_Hyoujyun. The user
             ' side uses the shared _dm_User field.
-            Dim dm = New DataManager_Hyoujyun(CS_Hyoujyun)
+            Dim dm = New DataManager_Hyoujyun(Global_Variable.CS_Hyoujyun)
 
             ' Several settings share one memo column as "key=value" entries. Each write hands
             ' PrmSet the column's current text and one "key=value" string, and its result replaces

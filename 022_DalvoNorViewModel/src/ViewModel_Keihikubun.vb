@@ -45,8 +45,8 @@ Public Class ViewModel_Keihikubun
                 _dm_Hyoujyun.T166_Fill(_dsHyoujyun)
             End If
         Catch ex As Exception
-            myEventlog.WriteEntry(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
-            Call myFilelog.Append(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
+            myEventlog.WriteEntry(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
+            Call myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
         End Try
     End Sub
 
@@ -87,8 +87,8 @@ Public Class ViewModel_Keihikubun
             End If
             row_Keihikubun.Comments = ""
         Catch ex As Exception
-            myEventlog.WriteEntry(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
-            Call myFilelog.Append(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
+            myEventlog.WriteEntry(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
+            Call myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
             Return False
         End Try
         Return True
@@ -133,8 +133,8 @@ Public Class ViewModel_Keihikubun
                 End If
             Next
         Catch ex As Exception
-            myEventlog.WriteEntry(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
-            Call myFilelog.Append(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
+            myEventlog.WriteEntry(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
+            Call myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
         End Try
     End Function
 
@@ -172,8 +172,8 @@ Public Class ViewModel_Keihikubun
                 End If
             End If
         Catch ex As Exception
-            myEventlog.WriteEntry(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
-            Call myFilelog.Append(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
+            myEventlog.WriteEntry(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
+            Call myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
         End Try
     End Function
 
@@ -215,8 +215,8 @@ Public Class ViewModel_Keihikubun
             End Try
             Return True
         Catch ex As Exception
-            myEventlog.WriteEntry(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
-            Call myFilelog.Append(ex.Message, Diagnostics.EventLogEntryType.Warning, 1)
+            myEventlog.WriteEntry(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
+            Call myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Warning, 1)
         End Try
     End Function
 

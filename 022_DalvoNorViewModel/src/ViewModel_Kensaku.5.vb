@@ -59,7 +59,7 @@ Partial Public Class ViewModel_Kensaku
                 Next
                 Dim str複数KeyWords() As String =
                           Split(str複数KeyWord検索用, " ")
-                For Each str In str複数KeyWords
+                For Each str As String In str複数KeyWords
                     If Not (String.IsNullOrWhiteSpace(str)) AndAlso
                        Not (dic検索をかける文字列.ContainsKey(str)) Then
                         dic検索をかける文字列.Add(str, "")
@@ -326,7 +326,7 @@ Partial Public Class ViewModel_Kensaku
 
             '日付を除去する
             Dim str日付除外後 As String = ""
-            For Each str In Split(strKeyWord, " ")
+            For Each str As String In Split(strKeyWord, " ")
                 If Not (IsDate(str.Trim & "01/01")) AndAlso
                    Not (IsDate(str.Trim & "01月01日")) Then
                     str日付除外後 &= " " & str
@@ -334,7 +334,7 @@ Partial Public Class ViewModel_Kensaku
             Next
             strKeyWord = str日付除外後
 
-            For Each str In Split(str除外文字列, " ")
+            For Each str As String In Split(str除外文字列, " ")
                 If Not (String.IsNullOrWhiteSpace(str)) Then
                     strKeyWord = Replace(strKeyWord, str.Trim, "")
                 End If
@@ -423,7 +423,7 @@ Partial Public Class ViewModel_Kensaku
 
             str文字列 = Replace(str文字列, "ｰ", "-")
             Dim strKatakana() As String = skData.GetKatakana(str文字列, True)
-            For Each str In strKatakana
+            For Each str As String In strKatakana
                 str文字列 = Replace(str文字列, str, Replace(str, "-", "[a]"))
             Next
             str文字列 = Replace(str文字列, "-", " ")

@@ -8,7 +8,7 @@ Imports DalvoNor.Model
 Partial Public Class ViewModel_PropertyData_設計書
     Inherits ViewModel_PropertyData_Base
 
-    Public Function UpdatePropertyData(Row設計書T030 As Row_T030_設計書, RowT031 As Row_T031_設計書_積算, dicProperty As Dictionary(Of String, Object)) As Boolean
+    Public Overloads Function UpdatePropertyData(Row設計書T030 As Row_T030_設計書, RowT031 As Row_T031_設計書_積算, dicProperty As Dictionary(Of String, Object)) As Boolean
         Dim Result As Boolean
 
 

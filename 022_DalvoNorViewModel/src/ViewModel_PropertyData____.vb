@@ -374,7 +374,7 @@ Partial Public Class ViewModel_PropertyData_設計書
                         ' Each key is overwritten if present and added if not. Dictionary.Add
                         ' would throw on a duplicate key, so this lets the same dictionary be
                         ' filled repeatedly.
-                        If dicProperty.ContainsKey(C00_BASE) Then
+                        If dicProperty.ContainsKey("対象年度") Then
                             dicProperty("対象年度") = Row設計書T031.T031_D000_歩掛年月日
                         Else
                             dicProperty.Add("対象年度", Row設計書T031.T031_D000_歩掛年月日)

@@ -21,7 +21,7 @@ Public Class ViewModel_T030_設計書_Master_標準
         ' Fields assigned below are still Nothing while MyBase.New runs, so any override that
         ' the base constructor calls cannot use them.
         MyBase.New(arg設計書No)
-        _dm_Hyojun = New Model.DataManager_Hyoujyun(CS_Hyoujyun)
+        _dm_Hyojun = New Model.DataManager_Hyoujyun(Global_Variable.CS_Hyoujyun)
         ' This takes the dataset object that is kept in the application properties. It is
         ' Nothing if the key is missing or holds another type.
         _dsHyojun = TryCast(Application.Current.Properties("dataset_hyoujyun"), Model.DataSet_Hyoujyun)
@@ -34,7 +34,7 @@ Public Class ViewModel_T030_設計書_Master_標準
 
         ' The design number is taken from the given row, and the row is kept.
         MyBase.New(row計算設定マスタ.L000_設計書No)
-        _dm_Hyojun = New Model.DataManager_Hyoujyun(CS_Hyoujyun)
+        _dm_Hyojun = New Model.DataManager_Hyoujyun(Global_Variable.CS_Hyoujyun)
         _dsHyojun = TryCast(Application.Current.Properties("dataset_hyoujyun"), Model.DataSet_Hyoujyun)
         _row_keisanSetteiMaster = row計算設定マスタ
 

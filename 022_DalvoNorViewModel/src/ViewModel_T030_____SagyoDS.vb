@@ -13,7 +13,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
     Public Sub New(arg設計書No As Integer)
         MyBase.New(arg設計書No)
 
-        _dm_Sagyo = New Model.DataManager_Sagyo(CS_Sagyo)
+        _dm_Sagyo = New Model.DataManager_Sagyo(Global_Variable.CS_Sagyo)
 
         ' TryCast leaves _dsSagyo as Nothing when the application property is missing or of
         ' another type. Every member below uses it without a check.

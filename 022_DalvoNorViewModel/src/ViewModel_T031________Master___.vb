@@ -10,7 +10,7 @@ Partial Public Class ViewModel_T031_設計書_積算_Master_標準
 
     Implements INotifyPropertyChanged
 
-    Dim _dm_Hyojun As New DataManager_Hyoujyun(CS_Hyoujyun)
+    Dim _dm_Hyojun As New DataManager_Hyoujyun(Global_Variable.CS_Hyoujyun)
     ''' <summary>
     ''' TryCast yields Nothing if the application property is missing or holds another type.
     ''' </summary>

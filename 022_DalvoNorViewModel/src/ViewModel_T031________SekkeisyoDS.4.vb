@@ -194,7 +194,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 
                 If int複数設計書No >= 複数設計書No_以降削除 Then
                     'まず表題から削除
-                    Dim row抽出 = lstT031_複数設計書_表題.Where(Function(c) c.L000_設計書No = 設計書No And (c.L001_積算No = row.L001_積算No)).FirstOrDefault
+                    Dim row抽出 = lstT031_複数設計書_表題.Where(Function(c) c.T031_L001_積算ID = row.L001_積算No).FirstOrDefault
                     ' The row is removed from the on-screen title list before the data row is
                     ' deleted; FirstOrDefault gives Nothing when the list does not show it.
                     If row抽出 IsNot Nothing Then lstT031_複数設計書_表題.Remove(row抽出)
@@ -219,7 +219,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                 Dim str1 = CInt(複数設計書No.ToString.Substring(4, 1))
                 If str1 >= 複数設計書No_以降削除 Then
                     'まず明細から削除
-                    Dim row抽出 = lstT031_複数設計書_明細.Where(Function(c) c.L000_設計書No = 設計書No And (c.L001_積算No = row.L001_積算No)).FirstOrDefault
+                    Dim row抽出 = lstT031_複数設計書_明細.Where(Function(c) c.T031_L001_積算ID = row.L001_積算No).FirstOrDefault
                     ' The on-screen detail list is kept in step with the table in the same way
                     ' as the title list.
                     If row抽出 IsNot Nothing Then lstT031_複数設計書_明細.Remove(row抽出)

@@ -3,7 +3,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
 using System.Linq;
-using Extensions;
+using DalteMex.DataLib.Extensions;
 
 namespace DalteMex.DataLib
 {

@@ -1,3 +1,4 @@
+using System;
 using System.Data;
 using System.Data.Common;
 
@@ -71,7 +72,7 @@ namespace DalteMex.DataLib
 	/// Represents a connection that returns typed recordsets.
 	/// </summary>
 	/// <typeparam name="TRecordset">The recordset type.</typeparam>
-	public interface IConnection<TRecordset> where TRecordset : IRecordset
+	public interface IConnection<TRecordset> : IConnection, IDisposable where TRecordset : IRecordset
 	{
 		TRecordset Execute(string CommandText);
 

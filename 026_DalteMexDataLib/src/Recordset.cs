@@ -9,7 +9,6 @@ using System;
 using System.Data;
 using System.Runtime.Serialization;
 using System.Xml.Serialization;
-using Extensions;
 using DalteMex.DataLib.Extensions;
 
 namespace DalteMex.DataLib

@@ -2,7 +2,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
 using System.Linq;
-using DalteMex.Extensions;
+using DalteMex.DataLib.Extensions;
 
 namespace DalteMex.DataLib
 {

@@ -1,7 +1,7 @@
 using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
-using DalteMex.Extensions;
+using DalteMex.DataLib.Extensions;
 
 namespace DalteMex.DataLib 
 {

@@ -1,6 +1,6 @@
 using System.Data;
 using System.Data.Common;
-using DalteMex.Extensions;
+using DalteMex.DataLib.Extensions;
 
 namespace DalteMex.DataLib
 {

@@ -25,7 +25,7 @@ Public Class ControlManager
     ''' owners until a control is reached. Returns Nothing, after a message box, when an owner is
     ''' unset or the type is not handled.
     ''' </summary>
-    Friend Shared Function getParentContainerControl(sender As ComponentModel.Component) As Object
+    Friend Shared Function getParentContainerControl(sender As System.ComponentModel.Component) As Object
         Dim wParent As System.Windows.Forms.Control
         If TypeOf sender Is UserControl Or TypeOf sender Is Form Then
             Return sender
@@ -180,6 +180,15 @@ Public Class ControlManager
     End Try
     Return False
 
+  End Function
+
+  ''' <summary>
+  ''' Calls the form's handler of a VB6 event, (sender, e): the same lookup, picking the overload
+  ''' that takes the types of sender and e. Nothing as sender is looked up as Object.
+  ''' </summary>
+  Public Function 汎用メソッド呼び出し(senderControl As Control, Handles名 As String, sender As Object, e As Object) As Boolean
+    Dim senderType As Type = If(sender Is Nothing, GetType(Object), sender.GetType)
+    Return 汎用メソッド呼び出し(senderControl, Handles名, New Object() {sender, e}, New Type() {senderType, e.GetType})
   End Function
 
   ''' <summary>

@@ -105,7 +105,7 @@ Public Class VB6TreeView
             ' With no argRelative the key is rebuilt from relative元txt: the first character is
             ' kept and the numeric rest is shifted by relativeの差, so "G12" with -1 gives "G11".
             ' Val reads a non-numeric rest as 0.
-            relative = Strings.Left(relative元txt, 1) & VB6_Format(Val(Mid(relative元txt, 2)) + relativeの差, "#0")
+            relative = Strings.Left(relative元txt, 1) & Functions.VB6Function.VB6_Format(Val(Mid(relative元txt, 2)) + relativeの差, "#0")
         Else
             relative = argRelative
         End If
@@ -159,7 +159,7 @@ Public Class VB6TreeView
                 Dim parentKey As String
                 Dim childFlg As Boolean = False
                 If String.IsNullOrEmpty(argRelative) Then
-                    parentKey = Strings.Left(relative元txt, 1) & VB6_Format(Val(Mid(relative元txt, 2)) + relativeの差, "#0")
+                    parentKey = Strings.Left(relative元txt, 1) & Functions.VB6Function.VB6_Format(Val(Mid(relative元txt, 2)) + relativeの差, "#0")
                 Else
                     Select Case relationship
                         Case 2 ' コレクションに追加した後に挿入

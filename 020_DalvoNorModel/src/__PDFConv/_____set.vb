@@ -22,18 +22,18 @@ Namespace 画像PDFConv
                 ' Two checks are registered. "個別登録単価" with "含む" covers the title band 728–1882 by
                 ' 266–334. "単価" with "一致" sits just below it, 347–389, around the right end of
                 ' that band.
-                Dim 帳票判定 As New DalvoNor.Model.H2_帳票判定Class
+                Dim 帳票判定 As New H2_帳票判定Class
                 帳票判定.キーワード = "個別登録単価"
                 帳票判定.キーワード一致 = "含む"
-                Dim 座標 As New DalvoNor.Model.H2_座標Class
+                Dim 座標 As New H2_座標Class
                 座標 = set座標(728, 1882, 266, 334)
                 帳票判定.座標 = 座標
-                帳票定義.lst帳票判定 = New List(Of DalvoNor.Model.H2_帳票判定Class)
+                帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
                 帳票定義.lst帳票判定.Add(帳票判定)
-                帳票判定 = New DalvoNor.Model.H2_帳票判定Class
+                帳票判定 = New H2_帳票判定Class
                 帳票判定.キーワード = "単価"
                 帳票判定.キーワード一致 = "一致"
-                座標 = New DalvoNor.Model.H2_座標Class
+                座標 = New H2_座標Class
                 座標 = set座標(1742, 1943, 347, 389)
                 帳票判定.座標 = 座標
                 帳票定義.lst帳票判定.Add(帳票判定)
@@ -190,18 +190,18 @@ Namespace 画像PDFConv
 
                 ' Two checks are registered. "登録単価一覧表" with "含む" covers 467–1935 by 339–399. "単価"
                 ' with "一致" sits just below it at 1387–1637 by 421–465.
-                Dim 帳票判定 As New DalvoNor.Model.H2_帳票判定Class
+                Dim 帳票判定 As New H2_帳票判定Class
                 帳票判定.キーワード = "登録単価一覧表"
                 帳票判定.キーワード一致 = "含む"
-                Dim 座標 As New DalvoNor.Model.H2_座標Class
+                Dim 座標 As New H2_座標Class
                 座標 = set座標(467, 1935, 339, 399)
                 帳票判定.座標 = 座標
-                帳票定義.lst帳票判定 = New List(Of DalvoNor.Model.H2_帳票判定Class)
+                帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
                 帳票定義.lst帳票判定.Add(帳票判定)
-                帳票判定 = New DalvoNor.Model.H2_帳票判定Class
+                帳票判定 = New H2_帳票判定Class
                 帳票判定.キーワード = "単価"
                 帳票判定.キーワード一致 = "一致"
-                座標 = New DalvoNor.Model.H2_座標Class
+                座標 = New H2_座標Class
                 座標 = set座標(1387, 1637, 421, 465)
                 帳票判定.座標 = 座標
                 帳票定義.lst帳票判定.Add(帳票判定)
@@ -362,13 +362,13 @@ Namespace 画像PDFConv
                 帳票定義.発注者 = "神奈川県"
                 帳票定義.定義区分 = "工種別内訳"
 
-                Dim 帳票判定 As New DalvoNor.Model.H2_帳票判定Class
+                Dim 帳票判定 As New H2_帳票判定Class
                 帳票判定.キーワード = "内訳書"
                 帳票判定.キーワード一致 = "一致"
-                Dim 座標 As New DalvoNor.Model.H2_座標Class
+                Dim 座標 As New H2_座標Class
                 座標 = set座標(1457, 2074, 260, 360)
                 帳票判定.座標 = 座標
-                帳票定義.lst帳票判定 = New List(Of DalvoNor.Model.H2_帳票判定Class)
+                帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
                 帳票定義.lst帳票判定.Add(帳票判定)
 
                 ' 表名 reuses 座標 with the same rectangle as the 内訳書 check, so the title that
@@ -539,15 +539,15 @@ Namespace 画像PDFConv
                 帳票定義.発注者 = "神奈川県"
                 帳票定義.定義区分 = "単価表"
 
-                Dim 帳票判定 As New DalvoNor.Model.H2_帳票判定Class
+                Dim 帳票判定 As New H2_帳票判定Class
                 帳票判定.キーワード = "内訳明細書"
                 帳票判定.キーワード一致 = "一致"
                 ' The check region spans 1400–2500, but 表名 is read from the narrower 1457–2074 and
                 ' is not moved by 補正X or 補正Y.
-                Dim 座標 As New DalvoNor.Model.H2_座標Class
+                Dim 座標 As New H2_座標Class
                 座標 = set座標(1400, 2500, 260, 341)
                 帳票判定.座標 = 座標
-                帳票定義.lst帳票判定 = New List(Of DalvoNor.Model.H2_帳票判定Class)
+                帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
                 帳票定義.lst帳票判定.Add(帳票判定)
 
                 Dim 認識文字種 As H2_認識文字種Class = New H2_認識文字種Class
@@ -747,16 +747,16 @@ Namespace 画像PDFConv
                 帳票定義.定義区分 = "単価表"
 
                 ' The keyword holds two titles joined by "|", matched under "一致".
-                Dim 帳票判定 As New DalvoNor.Model.H2_帳票判定Class
+                Dim 帳票判定 As New H2_帳票判定Class
                 帳票判定.キーワード = "代価表|単価表"
                 帳票判定.キーワード一致 = "一致"
                 ' This rectangle, 1388–2019 by 257–347, is repeated for the 表名 field below.
                 ' Changing one without the other makes the check and the read-out look at
                 ' different areas.
-                Dim 座標 As New DalvoNor.Model.H2_座標Class
+                Dim 座標 As New H2_座標Class
                 座標 = set座標(1388, 2019, 257, 347)
                 帳票判定.座標 = 座標
-                帳票定義.lst帳票判定 = New List(Of DalvoNor.Model.H2_帳票判定Class)
+                帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
                 帳票定義.lst帳票判定.Add(帳票判定)
 
                 Dim 認識文字種 As H2_認識文字種Class = New H2_認識文字種Class

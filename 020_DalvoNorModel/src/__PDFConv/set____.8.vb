@@ -334,7 +334,7 @@ Partial Public Class set帳票定義
             帳票定義.定義区分 = "内訳書"
 
             '帳票判定取得
-            Dim H2_帳票判定 As New 共通.H2_帳票判定Class
+            Dim H2_帳票判定 As New H2_帳票判定Class
 
             ' "明" is checked with "一致" rather than "含む", inside the region x 310–3204, y 339–399
             ' after set座標 reorders the X pair.
@@ -350,7 +350,7 @@ Partial Public Class set帳票定義
 
             ' A second judgement entry is added to the same list. This layout is identified by
             ' both "明" and "単価".
-            H2_帳票判定 = New 共通.H2_帳票判定Class
+            H2_帳票判定 = New H2_帳票判定Class
 
             H2_帳票判定.キーワード = "単価"
             H2_帳票判定.キーワード一致 = "一致"

@@ -17,8 +17,6 @@ Namespace Global.DalvoNor
 Namespace ViewModel
 Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 	Inherits ViewModel_T031_設計書_積算
-	Private _dm_Sekkeisyo As DataManager_Sekkeisyo
-	Private _dsSekkeisyo As DataSet_Sekkeisyo
 
 #Region "Lコマンド"		'2019/02/06
 	Public Overrides Function update_複数設計書レコード(更新_複数設計書No As Integer, row複数設計書 As Row_複数設計書) As Boolean

@@ -2,7 +2,7 @@ Imports DalvoNor.Model
 Imports FenleTra.WPF
 Namespace パラメータセンタ
 Public Class ViewModel_システム
-   Inherits DalvoNor.ViewModel.パラメータセンタ.ViewModel_施工パッケージ設定
+   Inherits DalvoNor.ViewModel.ViewModel_施工パッケージ設定
    Public Sub New()
       _設定グループ名 = "システム"
    End Sub

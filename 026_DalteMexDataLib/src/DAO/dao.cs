@@ -128,7 +128,7 @@ namespace DAO
 	[Guid("00000039-0000-0010-8000-00AA006D2EA4")]
 	[DefaultMember("Databases")]
 	[TypeIdentifier()]
-	public interface Workspace: _DAO
+	public interface Workspace: _Workspace
 	{
 		[DispId(0)]
 		Databases Databases
@@ -149,7 +149,7 @@ namespace DAO
 	[Guid("00000071-0000-0010-8000-00AA006D2EA4")]
 	[DefaultMember("TableDefs")]
 	[TypeIdentifier()]
-	public interface Database: _DAO
+	public interface Database: _Database
 	{
 		[DispId(0)]
 		TableDefs TableDefs
@@ -212,7 +212,7 @@ namespace DAO
 	[Guid("00000027-0000-0010-8000-00AA006D2EA4")]
 	[DefaultMember("Value")]
 	[TypeIdentifier()]
-	public interface Property: _DAO
+	public interface Property: _Property
 	{
 		[DispId(0)]
 		object Value

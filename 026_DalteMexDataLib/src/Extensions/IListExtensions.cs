@@ -1,7 +1,7 @@
 using System.Collections.Generic;
 using System.Linq;
 
-namespace Extensions
+namespace DalteMex.DataLib.Extensions
 {
     public static class IListExtensions
     {

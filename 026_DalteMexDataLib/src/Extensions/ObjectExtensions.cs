@@ -1,4 +1,4 @@
-namespace Extensions
+namespace DalteMex.DataLib.Extensions
 {
     public static class ObjectExtensions
     {

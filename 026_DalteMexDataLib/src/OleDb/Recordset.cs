@@ -5,7 +5,6 @@ using System.Data.Common;
 using System.Data.OleDb;
 using System.Diagnostics.CodeAnalysis;
 using DalteMex.DataLib.Extensions;
-using static DalteMex.DataLib.Data;
 
 namespace DalteMex.DataLib.OleDb
 {

@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
 using Oracle.DataAccess.Client;
-using static DalteMex.DataLib.Data;
 
 namespace DalteMex.DataLib.OraClient
 {

@@ -1,7 +1,7 @@
 using System;
 using System.Data;
 
-namespace DalteMex.DataLib.OraClient
+namespace DalteMex.DataLib
 {
     /// <summary>
     /// Maps SqlDbType to the CLR type used when fields are appended.

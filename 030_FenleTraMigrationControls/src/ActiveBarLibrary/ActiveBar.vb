@@ -81,7 +81,7 @@ Public Class ActiveBar
             For Each bnd As Band In Bands
                 If bnd.Items IsNot Nothing Then
                     Dim intCnt As Integer = 0
-                    For Each item As ToolStripItem In bnd.Items()
+                    For Each item As System.Windows.Forms.ToolStripItem In bnd.Items()
                         If item.Available Then
 
                             Dim sep As ToolStripSeparator = TryCast(item, ToolStripSeparator)
@@ -184,7 +184,7 @@ Public Class ActiveBar
         End Get
     End Property
 
-    Default Public ReadOnly Property Bands(ByVal key As String) As Band
+    Public ReadOnly Property Bands(ByVal key As String) As Band
         Get
             ' The search includes items without children. If nothing matches, a warning is logged
             ' and an empty Band is returned, never Nothing.
@@ -249,7 +249,7 @@ Public Class ActiveBar
 
     Private Function GetBands_Sub(bln子無し含める As Boolean, ts As ToolStrip, ByRef local_lstBands As List(Of Band)) As Boolean
 
-        For Each item As ToolStripItem In ts.Items
+        For Each item As System.Windows.Forms.ToolStripItem In ts.Items
             If TypeOf item Is ToolStripSeparator Then
             ElseIf (TypeOf item Is abl_ToolStripMenuItem) Or (TypeOf item Is abl_ToolStripDropDownButton) Then
 
@@ -295,7 +295,7 @@ Public Class ActiveBar
             Dim rtnList As New List(Of ToolStripMenuItem)
             For Each bnd In lstBands
                 If bnd.ToolStrip IsNot Nothing Then
-                    For Each tisd As ToolStripItem In bnd.ToolStrip.Items
+                    For Each tisd As System.Windows.Forms.ToolStripItem In bnd.ToolStrip.Items
                         If tisd.Name = key Then
 
                             ' Only strips registered with Attach are searched, and the first name
@@ -319,7 +319,7 @@ Public Class ActiveBar
         Get
             For Each bnd In lstBands
                 If bnd.ToolStrip IsNot Nothing Then
-                    For Each tisd As ToolStripItem In bnd.ToolStrip.Items
+                    For Each tisd As System.Windows.Forms.ToolStripItem In bnd.ToolStrip.Items
                         ' The type is tested before the name, so same-named items of other types
                         ' are passed over. Returns Nothing when there is no match.
                         If TypeOf tisd Is ToolStripDropDownButton AndAlso tisd.Name = key Then

@@ -86,7 +86,7 @@ Public Class Slot
             End Select
             ' The getter passes the stored name through activeBarName, while the setter stores
             ' value unchanged. Reading Name back may therefore not return the string that was set.
-            Return activeBarName(ret)
+            Return ActiveBar_CommonMethod.activeBarName(ret)
         End Get
         Set(value As String)
             Select Case True

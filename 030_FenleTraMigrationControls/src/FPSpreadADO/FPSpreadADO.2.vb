@@ -9,7 +9,12 @@ Namespace FPSpreadADO
 Partial Public Class fpSpread
     Inherits FarPoint.Win.Spread.FpSpread
 
-    Public ReadOnly Property RowHeight(ByVal lRow As Integer) As Double
+    ''' <summary>
+    ''' lRow is 1-based; 0 is the column header row, -1 all rows (the stored value when read), and
+    ''' -2 the current row, or the header when _Row is -1. Unlike ColWidth, a value set is always
+    ''' divided by Twip_To_Pixcel, whatever UnitType is.
+    ''' </summary>
+    Public Property RowHeight(ByVal lRow As Integer) As Double
         Get
             Dim lHeight As Double
             Select Case lRow
@@ -44,6 +49,38 @@ Partial Public Class fpSpread
             End Select
             Return lHeight
         End Get
+        Set(ByVal Value As Double)
+            Select Case lRow
+                Case 0
+                    'Column Header
+                    Sheets(0).ColumnHeader.Rows(0).Height = Value / Twip_To_Pixcel
+                Case -1
+                    ' All rows
+                    For I As Integer = 0 To Sheets(0).RowCount - 1
+                        Sheets(0).Rows(I).Height = Value / Twip_To_Pixcel
+                    Next
+
+                Case -2
+                    ' All selected rows (Explicit as in multiple selections)
+                    ' Assume only current row and active cell defined by _row and _col
+                    If _Row >= 0 AndAlso _Row < Sheets(0).RowCount Then
+                        ' not Header and not No columns
+                        Sheets(0).Rows(_Row).Height = Value / Twip_To_Pixcel
+                    ElseIf _Row = -1 Then
+                        ' Column header and row control cells,  ( no columns )
+                        Sheets(0).ColumnHeader.Rows(0).Height = Value / Twip_To_Pixcel
+                    End If
+                Case Else
+                    ' Rows.Count >= lRow keeps lRow - 1 inside the sheet. A larger row number is
+                    ' ignored.
+                    If Sheets(0).Rows.Count >= lRow Then
+                        Sheets(0).Rows(lRow - 1).Height = Value / Twip_To_Pixcel
+                    End If
+            End Select
+
+            _RowHeight = Value
+
+        End Set
     End Property
 
 

@@ -1008,7 +1008,7 @@ Partial Public Class fpSpread
         Set(Value As OperationModeConstants)
             Try
                 AddFirstSheet()
-                MyBase.Sheets(0).OperationMode = Value
+                MyBase.Sheets(0).OperationMode = CType(Value, FarPoint.Win.Spread.OperationMode)
                 Me._OperationMode = Value
             Catch ex As Exception
                 MessageBox.Show("OperationMode error")
@@ -1020,7 +1020,7 @@ Partial Public Class fpSpread
             If MyBase.Sheets(0).OperationMode = FarPoint.Win.Spread.OperationMode.MultiSelect Then
                 Return OperationModeConstants.OperationModeMulti
             Else
-                Return MyBase.Sheets(0).OperationMode
+                Return CType(MyBase.Sheets(0).OperationMode, OperationModeConstants)
             End If
         End Get
     End Property

@@ -111,7 +111,7 @@ Namespace FPSpreadADO
             ' BeginInvoke runs this after the current message has been handled, so the active cell
             ' has settled first.
             BeginInvoke(New Action(Sub()
-                                       fpSpread_Change(Me, New FarPoint.Win.Spread.ChangeEventArgs(Me.Sheets(0).ActiveCell.Column.Index, Me.Sheets(0).ActiveCell.Row.Index, True))
+                                       fpSpread_Change(Me, New FarPoint.Win.Spread.ChangeEventArgs(Me.GetRootWorkbook(), Me.Sheets(0).ActiveCell.Row.Index, Me.Sheets(0).ActiveCell.Column.Index))
                                        If blnCombo自動確定 Then
                                            ' Clearing before moving leaves exactly one selected
                                            ' cell, the new active cell.

@@ -36,7 +36,7 @@ Namespace Global.FenleTra.Migration.Functions
             Else
                 ' The default limit of -1 returns all substrings. CompareMethod.Binary matches the
                 ' separator case-sensitively.
-                VB6Split = Split(argString, argSeparator, limit, comp)
+                VB6Split = Strings.Split(argString, argSeparator, limit, comp)
             End If
         End Function
 
@@ -195,7 +195,7 @@ Namespace Global.FenleTra.Migration.Functions
             Try
                 ' Len counts characters (UTF-16 code units), not Shift_JIS bytes, so "漢字" gives 2;
                 ' use LenB for the byte count. Nothing gives 0.
-                result = Len(value)
+                result = Strings.Len(value)
             Catch ex As Exception
                 MessageBox.Show("vb6_Len" & vbCrLf & ex.ToString)
                 result = 0
@@ -218,7 +218,7 @@ Namespace Global.FenleTra.Migration.Functions
                 If IsDBNull(value) Then
                     result = 0
                 Else
-                    result = Len(value)
+                    result = Strings.Len(value)
                 End If
             Catch ex As Exception
                 MessageBox.Show("vb6_Len" & vbCrLf & ex.ToString)

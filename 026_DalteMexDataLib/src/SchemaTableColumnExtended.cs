@@ -1,6 +1,6 @@
 using System.Data.Common;
 
-namespace MigrationSupport.DataLib
+namespace DalteMex.DataLib
 {
 	/// <summary>
 	/// Schema table column names, used as string keys into a reader's schema rows.

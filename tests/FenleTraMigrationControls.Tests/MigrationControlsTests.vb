@@ -1,0 +1,58 @@
+Imports FenleTra.Migration.Controls
+Imports FenleTra.Migration.Functions
+
+Public Class MigrationControlsTests
+
+    <Fact>
+    Public Sub SpreadTakesVB6CellAddressesAndActions()
+        Using spread As New FPSpreadADO.fpSpread
+            spread.MaxCols = 3
+            spread.MaxRows = 4
+            spread.SetText(2, 1, "a")
+            spread.SetText(2, 2, "b")
+            spread.Col = 2
+            spread.Row = 3
+            spread.Text = "c"
+
+            Dim text As String = ""
+            Assert.True(spread.GetText(2, 3, text))
+            Assert.Equal("c", text)
+
+            spread.Row = 1
+            spread.Action = FPSpreadADO.ActionConstants.ActionDeleteRow
+            spread.GetText(2, 1, text)
+            Assert.Equal("b", text)
+            Assert.Equal(4, spread.MaxRows)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBSortsAndFindsRowsOfItsTable()
+        Dim xa As New XArrayDBObject.XArrayDB With {.AllowSort = True}
+        xa.ReDim(1, 3, 1, 2)
+        xa.Value(1, 1) = "pear" : xa.Value(1, 2) = 3
+        xa.Value(2, 1) = "apple" : xa.Value(2, 2) = 1
+        xa.Value(3, 1) = "fig" : xa.Value(3, 2) = 2
+        xa.QuickSort(1, 3, 2, XArrayDBObject.XORDER.XORDER_ASCEND, XArrayDBObject.XTYPE.XTYPE_INTEGER)
+
+        Assert.Equal({"apple", "fig", "pear"}, xa.BindingDataView.Cast(Of Data.DataRowView)().Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal(1, xa.Find(1, 1, "pear"))
+        Assert.Equal(0, xa.Find(1, 1, "plum"))
+    End Sub
+
+    <Fact>
+    Public Sub VB6FunctionsCountShiftJisBytes()
+        Assert.Equal(6, VB6Function.LenB("漢字ab"))
+        Assert.Equal("漢", VB6Function.LeftB("漢字ab", 2))
+        Assert.Equal("字a", VB6Function.MidB("漢字ab", 3, 3))
+        Assert.Equal({"a", "b", ""}, VB6Function.VB6Split("a,b,", ","))
+    End Sub
+
+    <Fact>
+    Public Sub CommonDialogDropsTrailingFilterSeparators()
+        Dim dialog As New skCommonDialog
+        dialog.Filter = "Text (*.txt)|*.txt|All|*.*||"
+        Assert.Equal("Text (*.txt)|*.txt|All|*.*", dialog.Filter)
+    End Sub
+
+End Class
