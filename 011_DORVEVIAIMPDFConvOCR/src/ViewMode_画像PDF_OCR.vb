@@ -16,6 +16,8 @@ Public Class ViewMode_画像PDF_OCR
     Private _dic誤認識辞書 As Dictionary(Of String, String)
     Private _str発注者 As String
     Private _lst行 As List(Of String)
+    'エクセル変換が数える行番号（見出しと判る表のタイトル行は数えない）
+    Private _int行番号 As Integer
 
     ''' <summary> OCRエンジンがこのコンピュータで動作しない時は、メッセージを出して終了する </summary>
     Public Sub OCR_対応CPUチェック()
@@ -39,6 +41,7 @@ Public Class ViewMode_画像PDF_OCR
             Dim strPage As String = IO.Path.GetFileNameWithoutExtension(strImage)
             strPage = strPage.Substring(strPage.LastIndexOf("_page", StringComparison.OrdinalIgnoreCase) + "_page".Length)
             _lst行 = New List(Of String)
+            _int行番号 = 0
             Using image As New Bitmap(strImage)
                 _image = image
                 Dim 帳票定義 As H2_帳票定義Class = get帳票定義(threadManager.全帳票定義)
@@ -85,14 +88,15 @@ Public Class ViewMode_画像PDF_OCR
 
     Private Sub 文字認識(帳票定義 As H2_帳票定義Class, 文字 As H2_文字Class, intPageNo As Integer, lst誤認識 As List(Of H2_誤認識リスト))
         Dim str認識 As String = セル認識(文字.領域座標, 文字.認識文字種, 文字.改行, 0, Nothing)
-        If str認識 <> "" Then 行追加(帳票定義, "文字", 文字.名称, 0, 0, str認識, "", 文字.領域座標, 文字.コード識別キーワード, 文字.認識文字種, intPageNo, lst誤認識)
+        If str認識 <> "" Then 行追加(帳票定義, "文字", 文字.名称, 0, 0, str認識, Nothing, 文字.領域座標, 文字.コード識別キーワード, 文字.認識文字種, intPageNo, lst誤認識)
     End Sub
 
     ''' <summary> タイトル行（row=0, col=0）と、明細の各行・各列のセル（row=1～, col=列-1）を認識する </summary>
     Private Sub 表認識(帳票定義 As H2_帳票定義Class, 表 As H2_表Class, intPageNo As Integer, lst誤認識 As List(Of H2_誤認識リスト))
         Dim タイトル座標 As New H2_座標Class With {.x = 表.領域座標.x, .x1 = 表.領域座標.x1, .y = 表.領域座標.y, .y1 = 表.領域座標.y + 表.タイトル行高さ * 表.タイトル行数}
         Dim strタイトル As String = セル認識(タイトル座標, Nothing, "削除", 0, Nothing)
-        If strタイトル <> "" Then 行追加(帳票定義, "表", "", 0, 0, strタイトル, "", タイトル座標, "", Nothing, intPageNo, lst誤認識)
+        If strタイトル <> "" Then 行追加(帳票定義, "表", "", 0, 0, strタイトル, Nothing, タイトル座標, "", Nothing, intPageNo, lst誤認識)
+        If StrConv(_vm.空白除去(strタイトル), VbStrConv.Wide).Contains(StrConv(表.タイトル列キーワード, VbStrConv.Wide)) Then _int行番号 -= 1
         If 表.lst列 Is Nothing Then Exit Sub
         For int明細 As Integer = 0 To 表.明細行数 - 1
             For Each 列 In 表.lst列
@@ -151,7 +155,7 @@ Public Class ViewMode_画像PDF_OCR
             str区分 = "確認"
         End If
         If str区分 <> "" Then
-            lst誤認識.Add(New H2_誤認識リスト With {.帳票名 = 帳票定義.帳票名, .区分 = str区分, .PageNo = intPageNo, .テキストデータ行番号 = _lst行.Count,
+            lst誤認識.Add(New H2_誤認識リスト With {.帳票名 = 帳票定義.帳票名, .区分 = str区分, .PageNo = intPageNo, .テキストデータ行番号 = _int行番号,
                 .定義区分 = 帳票定義.定義区分, .項目名 = str項目名, .領域属性 = str領域属性, .座標 = 座標,
                 .認識文字列１ = _skData.skReplace(str認識, "【改行】", "[改行]"), .認識文字列２ = _skData.skReplace(str認識２, "【改行】", "[改行]"),
                 .採用文字列 = _skData.skReplace(str認識, "【改行】", "[改行]"), .誤認識文字列 = "", .置換候補 = "", .訂正文字列 = "", .行情報 = ""})
@@ -159,5 +163,6 @@ Public Class ViewMode_画像PDF_OCR
         _lst行.Add("帳票名=" & 帳票定義.帳票名 & ";定義区分=" & 帳票定義.定義区分 & ";領域属性=" & str領域属性 & ";領域属性字種=" & str項目名 &
                   ";row=" & introw & ";col=" & intcol & ";x=" & 座標.x & ";x1=" & 座標.x1 & ";y=" & 座標.y & ";y1=" & 座標.y1 &
                   ";コード識別キーワード=" & strコード識別キーワード & ";text=" & _skData.KeywordHenkanToWord(str認識) & ";")
+        _int行番号 += 1
     End Sub
 End Class

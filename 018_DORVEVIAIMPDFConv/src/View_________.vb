@@ -6,6 +6,8 @@ Public Class View_エクセル変換実行
     Private _int罫線回数 As Integer
     Private _ViewModel_画像PDF1 As New ViewModel_画像PDF
     Private _intText行番号 As Integer = 0
+    '非COMのオブジェクトは参照を外すだけにする
+    Private _mershal As New FenleTra.Common.Runtime.Mershal
 
     Public Sub New()
 
@@ -342,13 +344,13 @@ Public Class View_エクセル変換実行
                     End If
                 Next
 
-                Call System.Runtime.InteropServices.Marshal.ReleaseComObject(sheet2)
+                Call _mershal.ReleaseComObject(sheet2)
                 If _ViewModel_画像PDF1.Application終了(OutputFolder) Then
                     book1.Close(False)
                     excelApp.Quit()
 
-                    Call System.Runtime.InteropServices.Marshal.ReleaseComObject(book1)
-                    Call System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+                    Call _mershal.ReleaseComObject(book1)
+                    Call _mershal.ReleaseComObject(excelApp)
                     Environment.Exit(1)
                 End If
 
@@ -429,8 +431,8 @@ Public Class View_エクセル変換実行
             book1.Close(True)
             excelApp.Quit()
 
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(book1)
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+            _mershal.ReleaseComObject(book1)
+            _mershal.ReleaseComObject(excelApp)
             Return True
         Catch oE As Exception
             MessageBox.Show(oE.ToString)
@@ -438,7 +440,7 @@ Public Class View_エクセル変換実行
             Return False
 
         Finally
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
+            _mershal.ReleaseComObject(excelApp)
             _skFile.Textfile_Output(IO.Path.Combine(OutputFolder, "終了.inf"), " ")
 
         End Try

@@ -1,6 +1,6 @@
 ' Stand-in for the IdrEngine Japanese OCR engine, which is not to be had here. Recognition is handed on to the
 ' tesseract command (Debian packages tesseract-ocr and tesseract-ocr-jpn): the area of the page image is cut out,
-' read as one block of Japanese text, and the words come back as lines with the left edge of the first one. The
+' read as one block of Japanese and Latin text (jpn+eng), and the words come back as lines with the left edge of the first one. The
 ' character-class mask limits tesseract to those characters when it names no kana or kanji. The processing modes
 ' are held as given; tesseract has no equivalent for them.
 
@@ -80,7 +80,7 @@ Public Class Engine
                 If (charClass And &H3) <> 0 Then whitelist &= "-+.,()%/:*#&"
                 whitelist &= defineChar
             End If
-            Dim run = EngineFactory.Tesseract("""" & file & """ stdout -l jpn --psm 6" &
+            Dim run = EngineFactory.Tesseract("""" & file & """ stdout -l jpn+eng --psm 6" &
                 If(whitelist = "", "", " -c tessedit_char_whitelist=""" & whitelist & """") & " tsv")
             ' TSV columns: level, page, block, paragraph, line, word, left, top, width, height, conf, text
             Dim lines As New List(Of String)

@@ -1,35 +1,15 @@
 Imports DalvoNor.Model.画像PDFConv
 
 Public Class IMPDFConvTests
+    Implements IDisposable
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "IMPDFConvTests_" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(_folder)
     End Sub
 
-    ''' <summary>A PDF of the given pages (width x height in points), each with one line of text.</summary>
-    Friend Shared Sub WritePdf(path As String, ParamArray sizes As Drawing.Size())
-        Dim objects As New List(Of String) From {"<</Type/Catalog/Pages 2 0 R>>", ""}
-        Dim kids As New List(Of String)
-        For Each size In sizes
-            Dim content = "BT /F1 24 Tf 20 40 Td (Page " & kids.Count + 1 & ") Tj ET"
-            objects.Add("<</Length " & content.Length & ">>stream" & vbLf & content & vbLf & "endstream")
-            objects.Add("<</Type/Page/Parent 2 0 R/MediaBox[0 0 " & size.Width & " " & size.Height & "]/Contents " & objects.Count & " 0 R/Resources<</Font<</F1 " & (sizes.Length * 2 + 3) & " 0 R>>>>>>")
-            kids.Add(objects.Count & " 0 R")
-        Next
-        objects(1) = "<</Type/Pages/Kids[" & String.Join(" ", kids) & "]/Count " & kids.Count & ">>"
-        objects.Add("<</Type/Font/Subtype/Type1/BaseFont/Helvetica>>")
-        Dim sb As New Text.StringBuilder("%PDF-1.4" & vbLf)
-        Dim offsets As New List(Of Integer)
-        For i = 0 To objects.Count - 1
-            offsets.Add(sb.Length)
-            sb.Append(i + 1 & " 0 obj" & objects(i) & "endobj" & vbLf)
-        Next
-        Dim xref = sb.Length
-        sb.Append("xref" & vbLf & "0 " & objects.Count + 1 & vbLf & "0000000000 65535 f " & vbLf)
-        offsets.ForEach(Sub(o) sb.Append(o.ToString("D10") & " 00000 n " & vbLf))
-        sb.Append("trailer<</Size " & objects.Count + 1 & "/Root 1 0 R>>" & vbLf & "startxref" & vbLf & xref & vbLf & "%%EOF")
-        File.WriteAllText(path, sb.ToString, Text.Encoding.ASCII)
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(_folder, True)
     End Sub
 
     Private Shared Function ReadText(path As String) As String
@@ -41,7 +21,7 @@ Public Class IMPDFConvTests
     <Fact>
     Public Sub JPG変換_writes_one_jpeg_a_page_and_the_PDF_information()
         Dim pdf = Path.Combine(_folder, "見積.pdf")
-        WritePdf(pdf, New Drawing.Size(200, 100), New Drawing.Size(100, 300))
+        TestPdf.WritePdf(pdf, New Drawing.Size(200, 100), New Drawing.Size(100, 300))
         Dim outFolder = Path.Combine(_folder, "out")
 
         Assert.True(New View_PDF_Jpeg変換().JPG変換("広島県", outFolder, "", pdf, 144))
@@ -64,7 +44,7 @@ Public Class IMPDFConvTests
             帳票 & "領域属性=表;領域属性字種=数量;row=1;col=1;x=1182;x1=1500;y=550;y1=649;コード識別キーワード=;text=1-2;"}, enc)
         File.WriteAllLines(Path.Combine(_folder, "est_page10.txt"), {
             帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=広島県;"}, enc)
-        Dim 数値 As New H2_誤認識リスト With {.PageNo = 2, .テキストデータ行番号 = 3, .区分 = "数値", .項目名 = "数量", .定義区分 = "工種別内訳",
+        Dim 数値 As New H2_誤認識リスト With {.PageNo = 2, .テキストデータ行番号 = 2, .区分 = "数値", .項目名 = "数量", .定義区分 = "工種別内訳",
             .認識文字列１ = "1-2", .採用文字列 = "1-2", .座標 = New H2_座標Class With {.x = 1182, .x1 = 1500, .y = 550, .y1 = 649}}
         Dim lst As New List(Of H2_誤認識リスト) From {数値}
 
@@ -74,12 +54,14 @@ Public Class IMPDFConvTests
             Dim book As New NPOI.XSSF.UserModel.XSSFWorkbook(fs)
             Assert.Equal({"0000_0002", "0001_0010"}, Enumerable.Range(0, book.NumberOfSheets).Select(Function(i) book.GetSheetName(i)).ToArray)
             Dim sheet = book.GetSheet("0000_0002")
-            Assert.Equal("帳票タイトル=工種別内訳書", sheet.GetRow(数値.Excel_row - 4).GetCell(0).StringCellValue)
-            Assert.Equal("1-2", sheet.GetRow(数値.Excel_row - 1).GetCell(数値.Excel_col - 1).StringCellValue)
+            Assert.Equal("帳票タイトル=工種別内訳書", sheet.GetRow(0).GetCell(0).StringCellValue)
+            Assert.Equal({"費目・工種・施工名称など", "数量"}, {sheet.GetRow(1).GetCell(0).StringCellValue, sheet.GetRow(1).GetCell(1).StringCellValue})
+            Assert.Equal({3, 2}, {数値.Excel_row, 数値.Excel_col})
+            Assert.Equal("1-2", sheet.GetRow(2).GetCell(1).StringCellValue)
         End Using
         Dim csv = ReadText(Path.Combine(_folder, "est_誤認識リスト.csv"))
-        Assert.StartsWith("2,0," & 数値.Excel_col & "," & 数値.Excel_row & ",数値,工種別内訳,,数量,1182,1500,550,649,", csv)
-        Assert.Contains("道路改良", lst.Where(Function(r) r.区分 = "").Select(Function(r) r.採用文字列))
+        Assert.StartsWith("2,0,2,3,数値,工種別内訳,,数量,1182,1500,550,649,,,1-2,,,1-2,False" & vbCrLf, csv)
+        Assert.Contains("  道路改良", lst.Where(Function(r) r.区分 = "").Select(Function(r) r.採用文字列))
         Assert.Contains("工種別内訳書", ReadText(Path.Combine(_folder, "est_テキスト.txt")))
         Assert.True(File.Exists(Path.Combine(_folder, "終了.inf")))
     End Sub

@@ -1,0 +1,45 @@
+Public Class AHPDFViewerManagerTests
+    Implements IDisposable
+    Private ReadOnly _pdf As String = Path.Combine(Path.GetTempPath(), "AHPDFViewerTests_" & Guid.NewGuid().ToString("N") & ".pdf")
+
+    Public Sub New()
+        WritePdf(_pdf, New Size(200, 100), New Size(100, 300))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        File.Delete(_pdf)
+    End Sub
+
+    <Fact>
+    Public Sub ShowWebPDF_opens_a_window_that_Close_shuts_with_the_closed_event()
+        Dim manager As New AHPDFViewerManager
+        Dim closed As New List(Of String)
+        AddHandler manager.PDFViewerWindowClosed, Sub(sender, e) closed.Add(e.WindowID)
+        Dim strErr As String = ""
+
+        Assert.True(manager.ShowWebPDF(_pdf, 2, strErr))
+        Dim viewer = Windows.Forms.Application.OpenForms.OfType(Of AHPDFViewer).Single()
+        Assert.Equal(Path.GetFileName(_pdf), viewer.WindowTitle)
+        Assert.True(manager.IsBusy())
+
+        manager.Close(_pdf)
+
+        Assert.Equal({_pdf}, closed)
+        Assert.False(manager.IsBusy())
+        Assert.Empty(Windows.Forms.Application.OpenForms.OfType(Of AHPDFViewer))
+    End Sub
+
+    <Fact>
+    Public Sub Page_count_and_sizes_come_from_the_PDF_and_a_missing_file_has_none()
+        Dim manager As New AHPDFViewerManager
+        Dim missing = Path.ChangeExtension(_pdf, ".missing.pdf")
+        Dim strErr As String = ""
+
+        Assert.Equal(2, manager.GetPageCount(_pdf))
+        Assert.Equal({New Point(200, 100), New Point(100, 300)}, manager.GetPageSizeAll(_pdf).OrderBy(Function(p) p.Key).Select(Function(p) p.Value))
+        Assert.Equal(0, manager.GetPageCount(missing))
+        Assert.Empty(manager.GetPageSizeAll(missing))
+        Assert.False(manager.ShowWebPDF(missing, 1, strErr))
+        Assert.Contains(missing, strErr)
+    End Sub
+End Class
