@@ -108,6 +108,14 @@ Partial Module E000B
                 Select Case mn1
                     Case 11 To 14 '大きいｱｲｺﾝ / 小さいｱｲｺﾝ / 一覧 / 詳細
                         E000MnuLsv(frm).View = Choose(mn1 - 10, View.LargeIcon, View.SmallIcon, View.List, View.Details)
+                    Case 3 'ﾌﾟﾛﾊﾟﾃｨ（選択したｸﾞﾙｰﾌﾟ。V010Get が作業領域 tin000 = intTool + 10 を読む）
+                        Dim i0 As Short = frm.VSIT(0).SelectedIndex
+                        Dim gis As ListView = frm.TabControl1.TabPages(i0).Controls("SplitContainer" & i0.ToString).Panel1.Controls("GistView" & i0.ToString)
+                        If gis IsNot Nothing AndAlso gis.SelectedItems.Count > 0 Then
+                            Dim v010 As New V010F
+                            Call V010Sho(v010, frm, 10, 0)
+                            If v010.intCancel = 0 Then Call E000MnuSet(frm)
+                        End If
                     Case 40 'ﾌﾟﾛﾊﾟﾃｨ一括設定
                         Dim r010 As New R010F
                         Call R010Sho(r010, frm)
@@ -179,8 +187,8 @@ Partial Module E000B
 
         cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
         For i = 10 To 13
-            cmd.CommandText = "DELETE FROM t_" & Format(i, "0000") & " WHERE tin000 = " & (frm.intTool + My.Settings.Work_ID)
-            If Not cmd.Execute(My.Settings.ADODB_ConnectionClass) Then Log(1, cmd.Exception, EventLogEntryType.Warning)
+            cmd.CommandText = "DELETE FROM t_" & Format(i, "0000") & " WHERE tin000 = ?"
+            If Not cmd.Execute(My.Settings.ADODB_ConnectionClass, Nothing, 0, New Object() {frm.intTool + My.Settings.Work_ID}) Then Log(1, cmd.Exception, EventLogEntryType.Warning)
         Next
         For Each itm As ListViewItem In E000MnuLsv(frm).SelectedItems
             frm.lngMID = CInt(Mid(itm.Name, 2))

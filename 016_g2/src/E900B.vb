@@ -158,40 +158,35 @@ Module E900
     ''' to the temp folder under the name E200Get gives it, and keeps the name in strFile.
     ''' </summary>
     Public Function E900GetTmp(ByRef frm As Object) As Boolean
-        Dim o As New ADODB_Processing.Recordset
         Dim rs(1) As ADODB.Recordset
-        Dim sts As ADODB.Stream
-        Dim strKey As String = " WHERE tin000 = " & (frm.intTool + 20) & " AND int000 = " & frm.lngUID & " AND int001 = " & frm.lngMID
 
-        If Not o.Open(My.Settings.ADODB_ConnectionClass, rs(0), SQL_SELECT_FROM("t_0010") & strKey, 0, 1) Then
-            Log(1, o.Exception, EventLogEntryType.Warning)
-            Return False
-        End If
         Try
-            If rs(0).BOF Or rs(0).EOF Then Return False
-            If Not o.Open(My.Settings.ADODB_ConnectionClass, rs(1), SQL_SELECT_FROM("t_0011") & strKey, 0, 1) Then
-                Log(2, o.Exception, EventLogEntryType.Warning)
-                Return False
-            End If
-            Try
-                If rs(1).BOF Or rs(1).EOF Then Return False
-                frm.strFile = ValidFileName(rs(0).Fields("vch010").Value) & "-" & frm.lngUID & "-" & frm.lngMID & ".xls"
-                sts = New ADODB.StreamClass
-                sts.Type = ADODB.StreamTypeEnum.adTypeBinary
-                sts.Open()
-                sts.Write(rs(1).Fields("ima010").Value)
-                sts.SaveToFile(E900Pth(frm.strFile), ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
-                sts.Close()
-                Return True
-            Finally
-                o.Close(rs(1))
-            End Try
+            If Not E900Sel(frm, "vch010 FROM t_0010", rs(0)) OrElse rs(0).EOF Then Return False
+            If Not E900Sel(frm, "ima010 FROM t_0011", rs(1)) OrElse rs(1).EOF Then Return False
+            frm.strFile = ValidFileName(rs(0).Fields("vch010").Value) & "-" & frm.lngUID & "-" & frm.lngMID & ".xls"
+            System.IO.File.WriteAllBytes(E900Pth(frm.strFile), rs(1).Fields("ima010").Value)
+            Return True
         Catch ex As Exception
-            Log(3, ex.Message, EventLogEntryType.Error)
+            Log(1, ex.Message, EventLogEntryType.Error)
             Return False
         Finally
-            o.Close(rs(0))
+            For Each r As ADODB.Recordset In rs
+                If r IsNot Nothing Then r.Close()
+            Next
         End Try
+    End Function
+
+    ''' <summary>
+    ''' SELECT strWhat of frmWork.lngMID in the work area (tin000 = intTool + 20).
+    ''' </summary>
+    Private Function E900Sel(ByVal frm As Object, ByVal strWhat As String, ByRef rs As ADODB.Recordset) As Boolean
+        Dim cmd As New ADODB_Processing.Command
+
+        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
+        cmd.CommandText = "SELECT " & strWhat & " WHERE tin000 = ? AND int000 = ? AND int001 = ?"
+        If cmd.Execute(My.Settings.ADODB_ConnectionClass, rs, 0, New Object() {frm.intTool + 20, frm.lngUID, frm.lngMID}) Then Return True
+        Log(1, cmd.Exception, EventLogEntryType.Warning)
+        Return False
     End Function
 
     ''' <summary>
@@ -312,9 +307,7 @@ Module E900
     ''' of intTool + 20).
     ''' </summary>
     Public Function E900TmpUpd(ByRef frm As Object) As Boolean
-        Dim o As New ADODB_Processing.Recordset
-        Dim rs(0) As ADODB.Recordset
-        Dim sts As ADODB.Stream
+        Dim cmd As New ADODB_Processing.Command
         Dim tp As TabPage_Parameter
         Dim strFile As String = frm.strFile
 
@@ -323,28 +316,11 @@ Module E900
             If tp.lngMID = frm.lngMID And tp.intSheet = 0 Then strFile = tp.strFile : Exit For
         Next
         If Not System.IO.File.Exists(E900Pth(strFile)) Then Return False
-        If Not o.Open(My.Settings.ADODB_ConnectionClass, rs(0), SQL_SELECT_FROM("t_0011") & " WHERE tin000 = " & (frm.intTool + 20) & " AND int000 = " & frm.lngUID & " AND int001 = " & frm.lngMID, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) Then
-            Log(1, o.Exception, EventLogEntryType.Warning)
-            Return False
-        End If
-        Try
-            If rs(0).BOF Or rs(0).EOF Then Return False
-            sts = New ADODB.StreamClass
-            sts.Type = ADODB.StreamTypeEnum.adTypeBinary
-            sts.Open()
-            sts.LoadFromFile(E900Pth(strFile))
-            rs(0).Fields("ima010").Value = sts.Read()
-            sts.Close()
-            If o.Update(rs(0)) Then Return True
-            Log(2, o.Exception, EventLogEntryType.Warning)
-            o.CancelUpdate(rs(0))
-            Return False
-        Catch ex As Exception
-            Log(3, ex.Message, EventLogEntryType.Error)
-            Return False
-        Finally
-            o.Close(rs(0))
-        End Try
+        cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
+        cmd.CommandText = "UPDATE t_0011 SET ima010 = ? WHERE tin000 = ? AND int000 = ? AND int001 = ?"
+        If cmd.Execute(My.Settings.ADODB_ConnectionClass, Nothing, 0, New Object() {System.IO.File.ReadAllBytes(E900Pth(strFile)), frm.intTool + 20, frm.lngUID, frm.lngMID}) Then Return True
+        Log(1, cmd.Exception, EventLogEntryType.Warning)
+        Return False
     End Function
 
     ''' <summary>

@@ -197,7 +197,7 @@ Friend Class M050F
         ' After a new row, the grid and the viewer are refreshed.
         Select Case intInd
             Case Is = 0 ' ’20MasterFile
-                M050Mei(Me, 0, intLoc, bytKub, lngTbl, lngRec, 0)
+                M050Mei(Me, 0, intLoc, bytKub, lngTbl, lngRec)
                 M050Ole(Me, 0, intLoc, bytKub, lngTbl, lngRec, lngRow)
         End Select
         Return True
@@ -668,7 +668,7 @@ Friend Class M050F
                 Else
                     bytKub = 0
                 End If
-                M050Mei(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec, 0)
+                M050Mei(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec)
                 With Me._TDBGrid_0.Sheets(0)
                     M050Ole(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec, .ActiveRowIndex)
                 End With
@@ -721,7 +721,7 @@ Friend Class M050F
                 sender.ActiveSheet.AddRowToDataSource(e.Row, True)
                 Select Case intInd
                     Case Is = 0
-                        M050Mei(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec, 0)
+                        M050Mei(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec)
                         M050Ole(Me, 0, bytKub, Me.bytKub, Me.lngTbl, Me.lngRec, e.Row)
                 End Select
             End If

@@ -35,6 +35,11 @@ Partial Module ModuB
     Public Const P_Gazo_Pos As Integer = 45      '図の出力位置 0左上 1右上 2中央 3左下 4右下
 End Module
 
+'R010F（ﾌﾟﾛﾊﾟﾃｨ一括設定）: 工程表 日付線の項目は lngFie = -2 * Cst_MstAll
+Friend Module R010Fun_frm
+    Public Const Cst_MstAll As Integer = 1
+End Module
+
 '書式種別（R000F の intKind）
 Public Enum FormKind_Data_Kind As Short
     None = 0

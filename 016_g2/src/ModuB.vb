@@ -3,7 +3,6 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 
 Imports System.Xml
-Imports System.Security.Cryptography
 Imports System.IO
 Imports System.Drawing.Printing
 Imports System.Runtime.InteropServices

@@ -28,7 +28,14 @@ Namespace FarPoint.Win.Spread
         Public Event TextTipFetch As EventHandler(Of TextTipFetchEventArgs)
         Public Event ShapeActivated As EventHandler
 
-        Public ReadOnly Property Sheets As New SheetViewCollection(Me)
+        Private _sheets As SheetViewCollection
+        ''' <summary>Made on first use: under Mono the Control constructor already reads Text, which a derived control may read through Sheets.</summary>
+        Public ReadOnly Property Sheets As SheetViewCollection
+            Get
+                If _sheets Is Nothing Then _sheets = New SheetViewCollection(Me)
+                Return _sheets
+            End Get
+        End Property
         Private _activeSheetIndex As Integer
         Private _editor As Control
         Private _editRow, _editCol As Integer

@@ -328,7 +328,7 @@ Namespace FarPoint.Win.Spread.DrawingSpace
     Public Enum Sizing : None : Width : Height : WidthAndHeight : End Enum
 
     ''' <summary>A shape drawn over a sheet: its bounds, colours and the moves it allows, as set.</summary>
-    Public Class PSShape
+    Public Class PSObject
         Public Property Name As String
         Public Property Tag As Object
         Public Property Visible As Boolean = True
@@ -354,6 +354,10 @@ Namespace FarPoint.Win.Spread.DrawingSpace
         Public Sub SetBounds(x As Integer, y As Integer, width As Integer, height As Integer)
             Left = x : Top = y : Me.Width = width : Me.Height = height
         End Sub
+    End Class
+
+    Public Class PSShape
+        Inherits PSObject
     End Class
 
     Public Class RectangleShape

@@ -25,5 +25,15 @@ Public Class SkSecurityXML
         End Using
     End Sub
 
+    ''' <summary>Replaces the document with the element elementName encrypted as Decrypt reads it back.</summary>
+    Public Sub Encrypt(ByVal xmlDoc As XmlDocument, ByVal elementName As String, ByVal strKey As String, ByVal strIV As String)
+        Dim data As Byte() = Encoding.UTF8.GetBytes(xmlDoc.GetElementsByTagName(elementName)(0).OuterXml)
+        Using rijndael As New RijndaelManaged
+            rijndael.Key = SHA256.Create().ComputeHash(Encoding.UTF8.GetBytes(strKey))
+            rijndael.IV = MD5.Create().ComputeHash(Encoding.UTF8.GetBytes(strIV))
+            xmlDoc.LoadXml("<EncryptedData>" & System.Convert.ToBase64String(rijndael.CreateEncryptor().TransformFinalBlock(data, 0, data.Length)) & "</EncryptedData>")
+        End Using
+    End Sub
+
 End Class
 End Namespace
