@@ -312,6 +312,7 @@ Namespace DAO
                 ix.Create(td.Name)
             Next
             td.Appended = True
+            Items.Add(td)
             Refresh()
         End Sub
 

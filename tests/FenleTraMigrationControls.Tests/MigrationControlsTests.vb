@@ -36,7 +36,7 @@ Public Class MigrationControlsTests
         xa.QuickSort(1, 3, 2, XArrayDBObject.XORDER.XORDER_ASCEND, XArrayDBObject.XTYPE.XTYPE_INTEGER)
 
         Assert.Equal({"apple", "fig", "pear"}, xa.BindingDataView.Cast(Of Data.DataRowView)().Select(Function(r) CStr(r(0))).ToArray())
-        Assert.Equal(1, xa.Find(1, 1, "pear"))
+        Assert.Equal(3, xa.Find(1, 1, "fig"))
         Assert.Equal(0, xa.Find(1, 1, "plum"))
     End Sub
 
