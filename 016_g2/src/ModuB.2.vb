@@ -86,11 +86,11 @@ Partial Module ModuB
                 'ワーク領域取得
                 If WorkNo() Then
                     '' Ver1.7.7 2012/07/02 起動時にデータベースのサイズチェックを追加
-                    Dim Con_Str = New System.Data.OleDb.OleDbConnectionStringBuilder()
+                    Dim Con_Str = New System.Data.Common.DbConnectionStringBuilder()
                     ' The size and free-space checks take the file path from
                     ' databaseConnectionString, not from the ADODB string built above.
-                    Con_Str.ConnectionString = My.Settings.databaseConnectionString
-                    Dim fi As New System.IO.FileInfo(Con_Str.DataSource)
+                    Con_Str.ConnectionString = My.Settings.databaseConnectionString.Replace("\", IO.Path.DirectorySeparatorChar)
+                    Dim fi As New System.IO.FileInfo(Con_Str("Data Source"))
                     ' 1024 * 1024 * 1024 * 1.5 is 1,610,612,736 bytes. The 1.5 makes the product a
                     ' Double, so the comparison is done in Double.
                     If fi.Length > 1024 * 1024 * 1024 * 1.5 Then ' ﾊﾞｲﾄ
@@ -105,7 +105,7 @@ Partial Module ModuB
                     End If
 
                     ''空き容量チェック( System.IO.DriveInfo(ドライブ名) )
-                    Dim di As System.IO.DriveInfo = New System.IO.DriveInfo(System.IO.Path.GetDirectoryName(Con_Str.DataSource))
+                    Dim di As System.IO.DriveInfo = New System.IO.DriveInfo(System.IO.Path.GetDirectoryName(Con_Str("Data Source")))
                     ' 1024 * 1024 * 512 is 536,870,912 bytes. The message text says 500MB, but the
                     ' comparison uses this figure.
                     If di.AvailableFreeSpace < (1024 * 1024 * 512) Then '' 512MB未満 ?

@@ -74,8 +74,8 @@ Partial Friend Class N100F
     Friend WithEvents _Timer_2 As System.Windows.Forms.Timer
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents p11 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents p12 As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents p11 As System.Windows.Forms.ContextMenuStrip
+    Public WithEvents p12 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents p10m0142 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents m01m0190 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents m01m0191 As System.Windows.Forms.ToolStripMenuItem

@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Windows
 Imports GrapeCity.Windows.SpreadGrid
 Imports H2.Innsatu
-Imports H2.Select
+Imports DORVEVIA.Select
 Imports DalvoNor.Model
 Imports DalvoNor.ViewModel
 Imports Microsoft.VisualBasic.DateAndTime

@@ -93,7 +93,7 @@ Public Class Cyokkou_ViewModel_KisoTanka
 
             Next
             Me._myFilelog.Append(((Microsoft.VisualBasic.DateAndTime.Timer - wkStartTime).ToString("0.0000") & "秒 T114をデータセットに読み込み時間"), EventLogEntryType.Information, 1)
-            Diagnostics.Trace.WriteLine((Microsoft.VisualBasic.DateAndTime.Timer - wkStartTime).ToString("0.0000") & "秒 T114をデータセットに読み込み時間")
+            System.Diagnostics.Trace.WriteLine((Microsoft.VisualBasic.DateAndTime.Timer - wkStartTime).ToString("0.0000") & "秒 T114をデータセットに読み込み時間")
             ' strMessage is only filled from cached IDs, so the box appears on repeat requests,
             ' not the first.
             If String.IsNullOrEmpty(strMessage) = False Then MessageBox.Show(strMessage)

@@ -298,7 +298,7 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
                                 row.検索モード = "検索対象_名称"
                             End If
 
-                            lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Mizuma(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
+                            lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Tortebex(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
                             ' The hits become the input of the next search item, so each item
                             ' narrows the previous result.
                             lst検索対象 = ViewModel_Kensaku1.lstKensakuTaisyoMeisai_to_lst検索対象(lstCopy歩掛_基礎単価)
@@ -322,7 +322,7 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
                 ' search.
                 row.最大検索結果件数 = 0
                 row.検索モード = ""
-                lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Mizuma(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
+                lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Tortebex(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
             End If
             If Not String.IsNullOrWhiteSpace(copy使用キーワードすべて) Then
                 ' The exclusion pass works on the latest hits.
@@ -333,7 +333,7 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
                 row.除外キーワード = copy使用キーワードすべて
                 row.最大検索結果件数 = 0
                 row.検索モード = "検索対象_名称"
-                lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Mizuma(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
+                lstCopy歩掛_基礎単価 = vm.検索エンジンMain_検索実行_Tortebex(row, 歩掛年月, HyoujiomMode, For_Msg, lst検索対象, dic設定, dic階層)
             End If
             If Not String.IsNullOrWhiteSpace(copy使用キーワード) Then
                 copy使用キーワード = copy使用キーワード & " "

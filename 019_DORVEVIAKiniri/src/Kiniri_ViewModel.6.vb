@@ -1,14 +1,13 @@
 Option Strict Off
 Option Explicit On
 
-Imports H2.Select
+Imports DORVEVIA.Select
 Imports DalvoNor.Model
 Imports DalvoNor.ViewModel
 Imports IH.Sekisan
 Imports FenleTra.Common
 Imports FenleTra.Common.SkLog
 Imports FenleTra.WPF
-Imports fenleTra.WPF.Gakusyu
 Imports System.Runtime.InteropServices
 Imports System.Data.SqlTypes
 Imports FenleTra.Common.ObraNex
@@ -175,7 +174,7 @@ Partial Public Class Kiniri_ViewModel
                 ' to the basic-price branch, which also does nothing for them.
                 Case "東京都", "広島県", "神奈川県"
 
-                    Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
+                    Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
                     Dim lst検索対象 As List(Of 検索対象) = 二分探索_T156(pdfコード, dicパラメータセンタ_優先順)
 
                     lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
@@ -268,7 +267,7 @@ Partial Public Class Kiniri_ViewModel
                 Select Case dic設定("発注者")
                     Case "東京都", "広島県", "神奈川県"
 
-                        Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
+                        Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
                         Dim lst検索対象 As List(Of 検索対象) = 二分探索_T116(pdfコード, dicパラメータセンタ_優先順)
 
                         lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
@@ -396,14 +395,14 @@ Partial Public Class Kiniri_ViewModel
     Public Function 二分探索_T156(strPdfコード As String, dicパラメータセンタ設定 As Dictionary(Of String, Object), bln完全一致 As Boolean, rec検索キーワード As Row_Select_検索キーワード) As List(Of 検索対象)
         Try
 
-            Dim ViewModel_Select As New H2.Select.Select_ViewModel_Data_単価表
+            Dim ViewModel_Select As New DORVEVIA.Select.Select_ViewModel_Data_単価表
             ' The detail list and the hierarchy map are read from Application.Current.Properties
             ' right after this call. TryCast yields Nothing if a key is missing or holds another
             ' type.
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細"), List(Of 検索対象))
-            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T156_単価表_明細"), List(Of 検索対象))
+            Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             Dim str階層優先順 As String = skDic.valueGet2(dicパラメータセンタ設定, "単価表機能設定,階層優先順", "")
@@ -447,12 +446,12 @@ Partial Public Class Kiniri_ViewModel
 
             rec検索キーワード.マスター区分 = "D"
 
-            Dim ViewModel_Select As New H2.Select.Select_ViewModel_Data_基礎単価
+            Dim ViewModel_Select As New DORVEVIA.Select.Select_ViewModel_Data_基礎単価
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細"), List(Of 検索対象))
-            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T116_基礎単価_明細"), List(Of 検索対象))
+            Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             ' Here a new settings dictionary holds the parameter-center settings under "パラメータセンタ".
@@ -491,13 +490,13 @@ Partial Public Class Kiniri_ViewModel
     Public Function 二分探索_T154(strPdfコード As String, dicパラメータセンタ設定 As Dictionary(Of String, Object), bln完全一致 As Boolean) As List(Of 検索対象)
         Try
 
-            Dim ViewModel_Select As New H2.Select.Select_ViewModel_Data_単価表_機械運転
+            Dim ViewModel_Select As New DORVEVIA.Select.Select_ViewModel_Data_単価表_機械運転
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T154_単価表_機械運転_明細"), List(Of 検索対象))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T154_単価表_機械運転_明細"), List(Of 検索対象))
 
-            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T154_単価表_機械運転_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim dic階層 = TryCast(Application.Current.Properties("T154_単価表_機械運転_明細_dic階層"), Dictionary(Of Integer, String))
 
 
             Dim dic = New Dictionary(Of String, Object)
@@ -537,13 +536,13 @@ Partial Public Class Kiniri_ViewModel
     Public Function 二分探索_T124(strPdfコード As String, dicパラメータセンタ設定 As Dictionary(Of String, Object), bln完全一致 As Boolean) As List(Of 検索対象)
         Try
 
-            Dim ViewModel_Select As New H2.Select.Select_ViewModel_Data_損料単価
+            Dim ViewModel_Select As New DORVEVIA.Select.Select_ViewModel_Data_損料単価
             ViewModel_Select.getItemsSource_Meisai_テキスト対応版()
 
 
-            Dim lst検索対象 As List(Of 検索対象) = TryCast(System.Windows.Application.Current.Properties("T124_損料単価_明細"), List(Of 検索対象))
+            Dim lst検索対象 As List(Of 検索対象) = TryCast(Application.Current.Properties("T124_損料単価_明細"), List(Of 検索対象))
 
-            Dim dic階層 = TryCast(System.Windows.Application.Current.Properties("T124_損料単価_明細_dic階層"), Dictionary(Of Integer, String))
+            Dim dic階層 = TryCast(Application.Current.Properties("T124_損料単価_明細_dic階層"), Dictionary(Of Integer, String))
 
             Dim dic = New Dictionary(Of String, Object)
             dic.Add("パラメータセンタ", dicパラメータセンタ設定)

@@ -96,7 +96,7 @@ Partial Public Class Kiniri_ViewModel
                                 ' method reset, so the later searches decide.
                                 If Not String.IsNullOrWhiteSpace(lst抽出(0).A001) AndAlso lst抽出(0).A001.StartsWith("B3K") Then
                                     Dim lst構成比 As New List(Of KensakuTaisyoMeisai_Model)
-                                    ViewModel_Kensaku1.Yobidashi_Shiborikomi_構成比検索(_dic設定, _M900, lst構成比, str施工パッケージバージョン, str発注者, lst抽出(0).A001)
+                                    ViewModel_Kensaku1.Yobidashi_Shiborikomi_構成比検索(_dic設定, _M900, lst構成比, str施工パッケージバージョン, _str発注者, lst抽出(0).A001)
                                     If lst構成比.Count <> 1 Then
                                         '構成比照合できない場合はQ.E.Dクリアに回す
                                         str候補決定方法 = ""
@@ -132,7 +132,7 @@ Partial Public Class Kiniri_ViewModel
                                 If Not String.IsNullOrWhiteSpace(strパラメーター) Then
                                     Dim str判定の値 As String = ""
                                     ViewModel_Kensaku1.Yobidashi_Shiborikomi_条件選択値検索(_dic設定, _M900, lst抽出,
-                                                                                str施工パッケージバージョン, str発注者, strパラメーター, str判定の値)
+                                                                                str施工パッケージバージョン, _str発注者, strパラメーター, str判定の値)
                                     ' The method is set only if nothing set it earlier and the
                                     ' selection search returned rows.
                                     If String.IsNullOrWhiteSpace(str候補決定方法) AndAlso lst抽出.Count > 0 Then
@@ -148,7 +148,7 @@ Partial Public Class Kiniri_ViewModel
                         If lst抽出.Count = 1 Then
                             str候補 = lst抽出(0).A001
                         End If
-                        ViewModel_Kensaku1.Yobidashi_Shiborikomi_構成比検索(_dic設定, _M900, lst構成比検索項目値, str施工パッケージバージョン, str発注者, str候補)
+                        ViewModel_Kensaku1.Yobidashi_Shiborikomi_構成比検索(_dic設定, _M900, lst構成比検索項目値, str施工パッケージバージョン, _str発注者, str候補)
 
                         Dim lst構成比 As New List(Of KensakuTaisyoMeisai_Model)
                         ' Keeps the search rows whose code appears in the composition-ratio

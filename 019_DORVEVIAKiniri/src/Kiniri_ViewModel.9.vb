@@ -102,7 +102,7 @@ Partial Public Class Kiniri_ViewModel
                     st以前条件.規格 = ""
                     lst検索対象 = ViewModel_Kensaku1.テキストファイル_To_KensakuTaisyoMeisai_Model(dic設定("検索データ"))
                     Dim dicT214_基礎単価User_明細_dic階層 As New Dictionary(Of Integer, String)
-                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT214_基礎単価User_明細_dic階層)
+                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT214_基礎単価User_明細_dic階層)
                 Case "T214"
                     'R2,2,5 ユーザー単価用検索対象
                     st以前条件.マスター区分 = "DZ"
@@ -115,7 +115,7 @@ Partial Public Class Kiniri_ViewModel
                     st以前条件.規格 = ""
                     lst検索対象 = ViewModel_Kensaku1.マスターテキスト読込(strTable, lst検索対象)       '見積・内訳単価の検索
                     Dim dicT214_基礎単価User_明細_dic階層 As Dictionary(Of Integer, String) = TryCast(Application.Current.Properties("T214_基礎単価User_明細_dic階層"), Dictionary(Of Integer, String))
-                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT214_基礎単価User_明細_dic階層)
+                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT214_基礎単価User_明細_dic階層)
                 Case "T156_T254", "T156"           '20230116    単価表
                     st以前条件.マスター区分 = "B"
                     strHyoumen = skDic.ValueGet(skDic.ValueGet(dic設定_2, "単価表機能設定", ""), "階層優先順", "")      '20200408 追加
@@ -152,9 +152,9 @@ Partial Public Class Kiniri_ViewModel
                         Case "T156"
                             ' T156 uses the 単価表 engine, while T156_T254 searches the same list
                             ' with the 基礎単価 engine.
-                            Detail_result = viewModel_マスター検索_単価表.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT156_単価表_明細_dic階層)
+                            Detail_result = viewModel_マスター検索_単価表.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT156_単価表_明細_dic階層)
                         Case "T156_T254"    'R2,2,17
-                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT156_単価表_明細_dic階層)
+                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT156_単価表_明細_dic階層)
                     End Select
                 Case "T116_T214", "T116"             '20230116
                     st以前条件.マスター区分 = "D"  '単価表検索時区分を「B」デフォルト、その他の場合、「D」を
@@ -179,12 +179,12 @@ Partial Public Class Kiniri_ViewModel
                             ' value T214 uses as マスター区分; a row whose A010 is Nothing throws,
                             ' and the Catch returns an empty list.
                             lst検索対象 = lst検索対象.Where(Function(a) a.A010.StartsWith("DZ") = False).ToList
-                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT116_基礎単価_明細_dic階層)
+                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT116_基礎単価_明細_dic階層)
                         Case "T116_T214"
                             ' T116_T214 keeps those rows and also adds T214 data to the list
                             ' and the hierarchy map before searching.
                             ViewModel_Kensaku1.T214データ追加(lst検索対象, dicT116_基礎単価_明細_dic階層)        '20190528
-                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT116_基礎単価_明細_dic階層)        '20190528
+                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT116_基礎単価_明細_dic階層)        '20190528
                     End Select
                     '▲20230302 県単検索に備えた検索対象絞り込み
 
@@ -208,7 +208,7 @@ Partial Public Class Kiniri_ViewModel
                     For Each Tanni As String In strTanni
                         If String.IsNullOrWhiteSpace(st以前条件.単位) OrElse
                             StrConv(StrConv(st以前条件.単位, VbStrConv.Wide), VbStrConv.Uppercase).Contains(Tanni) Then
-                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT124_損料単価_明細_dic階層)
+                            Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT124_損料単価_明細_dic階層)
                             Exit For
                         End If
                     Next
@@ -238,7 +238,7 @@ Partial Public Class Kiniri_ViewModel
                             st以前条件.単位 = "h"
                         End If
                     End If
-                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Mizuma(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT154_単価表_機械運転_明細_dic階層)
+                    Detail_result = viewModel_Kensaku_Meisai.検索エンジンMain_検索実行_Tortebex(st以前条件, strKizunbi, strSearchMode, strKeyWordHenkan, lst検索対象, dic設定, dicT154_単価表_機械運転_明細_dic階層)
                 Case Else
                     ' An unknown table is only reported; filtering and return still run on the
                     ' empty result.

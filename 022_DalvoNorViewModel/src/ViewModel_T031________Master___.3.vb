@@ -40,12 +40,13 @@ Partial Public Class ViewModel_T031_設計書_積算_Master_標準
 
 
     ''' <summary>
-    ''' Takes the first standard-master row whose D203 matches, even if there are duplicates.
-    ''' When no row matches it returns False and leaves both the active row and 積算ID unchanged.
+    ''' Takes the first standard-master row of this master (L000) whose 積算No matches, even if
+    ''' there are duplicates. When no row matches it returns False and leaves both the active row
+    ''' and 積算ID unchanged.
     ''' </summary>
     Protected Overrides Function 積算DatasetChange(arg積算ID As Integer) As Boolean
         Dim drSelect = From dr In _dsHyojun.T131
-                       Where dr.D202_工種別階層コード = CommonConst.CommonConst_Master_標準 AndAlso dr.D203_種別別階層コード = arg積算ID
+                       Where dr.L000_設計書No = CInt(設計書No) AndAlso dr.L001_積算No = arg積算ID
 
         If drSelect.Count > 0 Then
             active_DatasetRow_T131 = drSelect.First
@@ -94,12 +95,12 @@ Partial Public Class ViewModel_T031_設計書_積算_Master_標準
     End Sub
 
     ''' <summary>
-    ''' Rows are keyed by text, so L001 = 3 matches "設計書施工情報(3)". Returns Nothing when no row
-    ''' matches, and callers then skip the write.
+    ''' The row of this master (L000) and 積算No L001. Returns Nothing when no row matches, and
+    ''' callers then skip the write.
     ''' </summary>
     Private Function getDataSetRow_L000_L001(L001 As Integer) As DataSet_Hyoujyun.T131Row
         Return (From dr In _dsHyojun.T131
-                Where dr.L001_工種_種別_細別 = String.Format("設計書施工情報({0})", L001)).FirstOrDefault
+                Where dr.L000_設計書No = CInt(設計書No) AndAlso dr.L001_積算No = L001).FirstOrDefault
     End Function
 
     ''' <summary>
