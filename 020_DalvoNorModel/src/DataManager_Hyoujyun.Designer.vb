@@ -178,13 +178,15 @@ Partial Public Class DataManager_Hyoujyun
     End Function
     ''' <summary>
     ''' 工順マスタ2
+    ''' The parameter names are the callers': L000_OVER is the L000 looked for, L001_UNDER the lowest L001
+    ''' and M010_NOTNULL the highest (rows with an M010 only).
     ''' </summary>
     ''' <returns></returns>
-    Public Function T176_FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_Hyoujyun As DataSet_Hyoujyun, L000 As Integer, L001_OVER As Integer, L001_UNDER As Integer) As Boolean
+    Public Function T176_FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_Hyoujyun As DataSet_Hyoujyun, L000_OVER As Integer, L001_UNDER As Integer, M010_NOTNULL As Integer) As Boolean
         Try
             Dim dt As New DataSet_HyoujyunTableAdapters.T176TableAdapter
             dt.Connection.ConnectionString = _strConnectionString
-            dt.FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_Hyoujyun.T176, L000, L001_OVER, L001_UNDER)
+            dt.FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_Hyoujyun.T176, L000_OVER, L001_UNDER, M010_NOTNULL)
             Return True
         Catch ex As Exception
             Throw New ApplicationException(ex.Message)

@@ -25,11 +25,12 @@ Partial Public Class DataManager_User
 #End Region
 
 #Region "T276"
-    Public Function T276_FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_User As DataSet_User, L000 As Integer, L001_OVER As Integer, L001_UNDER As Integer) As Boolean
+    ' The names are the callers': L000_OVER is the L000 looked for, L001_UNDER the lowest L001 and M010_NOTNULL the highest (rows with an M010 only).
+    Public Function T276_FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_User As DataSet_User, L000_OVER As Integer, L001_UNDER As Integer, M010_NOTNULL As Integer) As Boolean
         Try
             With New DataSet_UserTableAdapters.T276TableAdapter
                 .Connection.ConnectionString = _strConnectionString
-                .FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_User.T276, L000, L001_OVER, L001_UNDER)
+                .FillBy_L000_OVER_L001_AND_UNDER_L001_AND_M010_NOTNULL(ds_User.T276, L000_OVER, L001_UNDER, M010_NOTNULL)
             End With
             Return True
         Catch ex As Exception

@@ -517,7 +517,7 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
         
         Private columnA010_単位 As Global.System.Data.DataColumn
         
-        Private columnM020_単位あわせ As Global.System.Data.DataColumn
+        Private columnM020_単位換算式 As Global.System.Data.DataColumn
         
         Private columnC010_単価 As Global.System.Data.DataColumn
         
@@ -609,9 +609,9 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public ReadOnly Property M020_単位あわせColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property M020_単位換算式Column() As Global.System.Data.DataColumn
             Get
-                Return Me.columnM020_単位あわせ
+                Return Me.columnM020_単位換算式
             End Get
         End Property
         
@@ -668,9 +668,9 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Overloads Function AddT110Row(ByVal B000_制御 As Byte, ByVal L000_設計書No As Integer, ByVal A000_基礎単価標準ID As String, ByVal A002_ワーク_差分更新用 As String, ByVal A004_単価別ID As String, ByVal D010_更新日 As Date, ByVal A010_単位 As String, ByVal M020_単位あわせ As String, ByVal C010_単価 As Decimal, ByVal M900_M_予備1 As String) As T110Row
+        Public Overloads Function AddT110Row(ByVal B000_制御 As Byte, ByVal L000_設計書No As Integer, ByVal A000_基礎単価標準ID As String, ByVal A002_ワーク_差分更新用 As String, ByVal A004_単価別ID As String, ByVal D010_更新日 As Date, ByVal A010_単位 As String, ByVal M020_単位換算式 As String, ByVal C010_単価 As Decimal, ByVal M900_M_予備1 As String) As T110Row
             Dim rowT110Row As T110Row = CType(Me.NewRow,T110Row)
-            Dim columnValuesArray() As Object = New Object() {B000_制御, L000_設計書No, A000_基礎単価標準ID, A002_ワーク_差分更新用, A004_単価別ID, D010_更新日, A010_単位, M020_単位あわせ, C010_単価, M900_M_予備1}
+            Dim columnValuesArray() As Object = New Object() {B000_制御, L000_設計書No, A000_基礎単価標準ID, A002_ワーク_差分更新用, A004_単価別ID, D010_更新日, A010_単位, M020_単位換算式, C010_単価, M900_M_予備1}
             rowT110Row.ItemArray = columnValuesArray
             Me.Rows.Add(rowT110Row)
             Return rowT110Row
@@ -706,7 +706,7 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
             Me.columnA004_単価別ID = MyBase.Columns("A004_単価別ID")
             Me.columnD010_更新日 = MyBase.Columns("D010_更新日")
             Me.columnA010_単位 = MyBase.Columns("A010_単位")
-            Me.columnM020_単位あわせ = MyBase.Columns("M020_単位あわせ")
+            Me.columnM020_単位換算式 = MyBase.Columns("M020_単位換算式")
             Me.columnC010_単価 = MyBase.Columns("C010_単価")
             Me.columnM900_M_予備1 = MyBase.Columns("M900_M_予備1")
         End Sub
@@ -728,8 +728,8 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
             MyBase.Columns.Add(Me.columnD010_更新日)
             Me.columnA010_単位 = New Global.System.Data.DataColumn("A010_単位", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnA010_単位)
-            Me.columnM020_単位あわせ = New Global.System.Data.DataColumn("M020_単位あわせ", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnM020_単位あわせ)
+            Me.columnM020_単位換算式 = New Global.System.Data.DataColumn("M020_単位換算式", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnM020_単位換算式)
             Me.columnC010_単価 = New Global.System.Data.DataColumn("C010_単価", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnC010_単価)
             Me.columnM900_M_予備1 = New Global.System.Data.DataColumn("M900_M_予備1", GetType(String), Nothing, Global.System.Data.MappingType.Element)
@@ -741,7 +741,7 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
             Me.columnA002_ワーク_差分更新用.MaxLength = 30
             Me.columnA004_単価別ID.MaxLength = 30
             Me.columnA010_単位.MaxLength = 10
-            Me.columnM020_単位あわせ.MaxLength = 536870910
+            Me.columnM020_単位換算式.MaxLength = 536870910
             Me.columnM900_M_予備1.MaxLength = 536870910
         End Sub
         
@@ -909,16 +909,16 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property M020_単位あわせ() As String
+        Public Property M020_単位換算式() As String
             Get
                 Try 
-                    Return CType(Me(Me.tableT110.M020_単位あわせColumn),String)
+                    Return CType(Me(Me.tableT110.M020_単位換算式Column),String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException("テーブル 'T110' にある列 'M020_単位あわせ' の値は DBNull です。", e)
+                    Throw New Global.System.Data.StrongTypingException("テーブル 'T110' にある列 'M020_単位換算式' の値は DBNull です。", e)
                 End Try
             End Get
             Set
-                Me(Me.tableT110.M020_単位あわせColumn) = value
+                Me(Me.tableT110.M020_単位換算式Column) = value
             End Set
         End Property
         
@@ -990,14 +990,14 @@ Partial Public Class DataSet_Hyoujyun_KisoTanka
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function IsM020_単位あわせNull() As Boolean
-            Return Me.IsNull(Me.tableT110.M020_単位あわせColumn)
+        Public Function IsM020_単位換算式Null() As Boolean
+            Return Me.IsNull(Me.tableT110.M020_単位換算式Column)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub SetM020_単位あわせNull()
-            Me(Me.tableT110.M020_単位あわせColumn) = Global.System.Convert.DBNull
+        Public Sub SetM020_単位換算式Null()
+            Me(Me.tableT110.M020_単位換算式Column) = Global.System.Convert.DBNull
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

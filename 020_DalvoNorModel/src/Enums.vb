@@ -74,6 +74,10 @@ Public Enum Row_SetteiBase_編集モード
     ''' 社内OFF & ユーザーOFF & ピラミッドOFF : 8
     ''' </summary>
     社内OFF_ユーザーOFF_ピラミッドOFF = 8
+    ' Members of another version that 022 names
+    全員編集可 = 社内OK_ユーザーOK_ピラミッドOK
+    仮数入力 = 16
+    実行プログラム区分参照0013 = 32
 End Enum
 
 ''' <summary>
@@ -120,6 +124,28 @@ Public Enum Row_SetteiBase_表示モード
     ''' Row_SetteiBase.表示モードが9
     ''' </summary>
     社内_ピラミッド = 9
+    ' Members of another version that 022 names (values: aliases where the meaning is the same, new bits above 8 otherwise)
+    全て = 全表示
+    誰でも = 全表示
+    なし_0 = 全表示
+    表示 = 全表示
+    標準表示 = 全表示
+    [非表示] = 16
+    リストに表示しない = 32
+    高度な設定表示 = 64
+    標準非表示 = 128
+    未使用 = 256
+    リストから書き込みのみOK = 512
+    設計初心者以上 = 1024
+    自動積算権限時表示 = 2048
+    [_システム] = 4096
+    [_標準] = 8192
+    [_表示分離] = 16384
+    いつでも書き込み可能 = 32768
+    四国 = 65536
+    基本設定 = 131072
+    実行プログラム区分積算専用 = 262144
+    実行プログラム区分積算俯瞰用 = 524288
 End Enum
 
 ''' <summary>
@@ -191,6 +217,42 @@ Public Enum Row_SetteiBase_設定レベル
     ''' 設計書に関連した項目 : 2
     ''' </summary>
     積算 = 2
+    ' Members of another version that 022 names (aliases where the meaning is the same; the rest are multiples of 32, above the level bits)
+    [None] = 全て
+    Sistem = システム
+    Hattyusha = 発注者
+    Sekisan = 積算
+    [_システム] = システム
+    システム設定 = システム
+    Debug = 32
+    [_ユーザー] = 64
+    [_優先順設定] = 96
+    [_施工パッケージ] = 128
+    スーパーユーザー設定 = 160
+    トレーニング = 192
+    ユーザー設定 = 224
+    一般設定 = 256
+    上級設定 = 288
+    使い方に慣れる設定 = 320
+    参謀 = 352
+    川 = 384
+    常時使用 = 416
+    微調整 = 448
+    必須 = 480
+    標準非表示 = 512
+    機能OFF = 544
+    決定支援 = 576
+    管理者設定 = 608
+    設定レベル1 = 640
+    設定レベル10 = 672
+    設定レベル11 = 704
+    設定レベル2 = 736
+    設定レベル3 = 768
+    調整用 = 800
+    謀 = 832
+    開発者設定 = 864
+    [非表示] = 896
+    高度な設定 = 928
 End Enum
 
 ''' <summary>
@@ -244,3 +306,13 @@ Namespace 画像PDFConv
         ENTIRE = &HFFFFFFFFUI
     End Enum
 End Namespace
+
+''' <summary>
+''' 基本明細区分（積算Noの値）を表します
+''' </summary>
+Public Enum EnuKihonMeisaiKbn
+    ''' <summary>
+    ''' 直接工事費 : 0
+    ''' </summary>
+    直接工事費 = 0
+End Enum

@@ -34,3 +34,9 @@ Public Class Global_Const
     End Class
 
 End Class
+
+''' <summary>
+''' 製品種類設定（設定しない・業務委託・建築）を表すクラス。直工機能設定のテンプレートが作ります。
+''' </summary>
+Public Class Global_Const_製品種類
+End Class

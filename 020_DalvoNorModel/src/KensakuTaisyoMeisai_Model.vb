@@ -686,6 +686,19 @@ Public Class 検索対象
     Public Property 単位 As String
     Public Property T110_M900 As String
     ''' <summary>
+    ''' 適用開始 (D000) as text, as the 一覧定義 search compares it.
+    ''' </summary>
+    Public ReadOnly Property 適用開始率 As String
+        Get
+            Return D000.ToString
+        End Get
+    End Property
+    Public ReadOnly Property 適用終了率 As String
+        Get
+            Return D001.ToString
+        End Get
+    End Property
+    ''' <summary>
     ''' This property starts as "", so ToString prints an empty field when it has not been assigned.
     ''' </summary>
     Public Property 検索対象文字列 As String = ""

@@ -129,16 +129,16 @@ Public Class Row_U000_U040
     End Set
   End Property
 
-  Private _U000_L005_設計書階引用ID As System.Nullable(Of System.Int32)
+  Private _U000_L005_設計書階引用ID As System.Int32
   ''' <summary>
   '''   設計書階引用ID
   ''' </summary>
-  Public Property U000_L005_設計書階引用ID As System.Nullable(Of System.Int32)
+  Public Property U000_L005_設計書階引用ID As System.Int32
     Get
       Return _U000_L005_設計書階引用ID
     End Get
 
-    Set(ByVal value As System.Nullable(Of System.Int32))
+    Set(ByVal value As System.Int32)
       If Not (Object.Equals(value, _U000_L005_設計書階引用ID)) Then
         _U000_L005_設計書階引用ID = value
         NotifyPropertyChanged(columnU000_L005_設計書階引用ID)

@@ -202,7 +202,7 @@ Public MustInherit Class ViewModel_T030_設計書
                         Case NameOf(_T030_設計書.T030_M900_絞込キーワード)
                             varok.setDic基本情報(str帳票, "発注図書_発注者名", Me._T030_設計書.T030_M900_絞込キーワード)
 
-                        Case NameOf(_T030_設計書.T030_M015_追加項目)
+                        Case "T030_M015_追加項目"
                             ' Every extra item is written again, not just the one that changed.
                             For Each kvp As KeyValuePair(Of String, String) In Me._T030_設計書.[T030_M015_dic追加項目]
                                 varok.setDic任意登録項目(str帳票, kvp.Key, kvp.Value)

@@ -22,7 +22,7 @@ Partial Public Class ViewModel_PropertyData_設計書
 
         ' If several rows share the ID, the first one in list order is returned. If none
         ' matches, the result is Nothing.
-        Dim rows = (From r As Row_KeisanSettei_Meisai In lst計算設定明細 Where r.Hasuusyori_Koumoku_ID.Value = str端数処理設定項目ID).ToArray()
+        Dim rows = (From r As Row_KeisanSettei_Meisai In lst計算設定明細 Where r.名称_ID = str端数処理設定項目ID).ToArray()
         If rows.FirstOrDefault Is Nothing Then
             Return Nothing
         Else

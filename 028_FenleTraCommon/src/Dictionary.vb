@@ -10,7 +10,7 @@ Public Class Dictionary
     ''' <summary>
     ''' 値取得　キーが無い、又は値が Nothing の時は既定値を返す
     ''' </summary>
-    Public Function ValueGet(ByVal dic As IDictionary, ByVal strKey As String, ByVal defaultValue As Object) As Object
+    Public Function ValueGet(ByVal dic As IDictionary, ByVal strKey As String, Optional ByVal defaultValue As Object = Nothing) As Object
         If dic Is Nothing OrElse Not dic.Contains(strKey) OrElse dic(strKey) Is Nothing Then Return defaultValue
         Return dic(strKey)
     End Function
@@ -99,6 +99,20 @@ Public Class Dictionary
         Catch ex As Exception
             Return False
         End Try
+    End Function
+
+    ''' <summary>
+    ''' 区切り文字（階層・区分・辞書の接頭辞）を指定する直列化。JSON の文字列は区切り文字を使わないので、
+    ''' どの指定でも同じ文字列になり、同じ指定の dicserializeReverce で復元できる
+    ''' </summary>
+    Public Function dicserialize(ByVal intLevel As Integer, ByVal dic As IDictionary, ByRef strData As String,
+                                 ByVal strSeparator As String, ByVal strKubun As String, ByVal strDic As String) As Boolean
+        Return dicserialize(intLevel, dic, strData)
+    End Function
+
+    Public Function dicserializeReverce(ByVal intLevel As Integer, ByVal dic As IDictionary, ByVal strData As String,
+                                        ByVal strSeparator As String, ByVal strKubun As String, ByVal strDic As String) As Boolean
+        Return dicserializeReverce(intLevel, dic, strData)
     End Function
 
     ''' <summary>

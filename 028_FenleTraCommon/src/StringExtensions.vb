@@ -64,6 +64,7 @@ Public Module StringExtensions
     ''' <summary>
     ''' 文字列がすべてひらがなであるか判定する
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
     Public Function IsHiragana(ByVal str As String) As Boolean
         If String.IsNullOrEmpty(str) Then Return False
         ' Hiragana is the block U+3040 to U+309F. The long-vowel mark ー is outside it, so "らーめん"
@@ -74,6 +75,7 @@ Public Module StringExtensions
     ''' <summary>
     ''' ひらがなをカタカナに変換する
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
     Public Function HiraganaToKatakana(ByVal str As String) As String
         ' Nothing and "" are returned as given.
         If String.IsNullOrEmpty(str) Then Return str

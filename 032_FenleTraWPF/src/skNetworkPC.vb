@@ -16,7 +16,6 @@ Namespace skNetworkPC
     ''' <summary>One PC on the network; Path is its UNC root (\\name).</summary>
     Public Class DomainPCInfo
         Public Property Name As String
-        Public Property Domain As String
         Public ReadOnly Property Path As String
             Get
                 Return "\\" & Name
@@ -59,7 +58,7 @@ Namespace skNetworkPC
                 Dim list As New List(Of DomainPCInfo)
                 For i As Integer = 0 To read - 1
                     Dim info = CType(Marshal.PtrToStructure(buf + i * size, GetType(SERVER_INFO_100)), SERVER_INFO_100)
-                    list.Add(New DomainPCInfo With {.Name = info.name, .Domain = domain})
+                    list.Add(New DomainPCInfo With {.Name = info.name})
                 Next
                 Return list.ToArray
             Finally

@@ -51,25 +51,74 @@ Public Class GcSpreadGrid
     Public Property VerticalGridLine As BorderLine
     Public Property HorizontalScrollBarVisibility As ScrollBarVisibility
     Public Property VerticalScrollBarVisibility As ScrollBarVisibility
+    ''' <summary>When True, every cell made active is put into edit at once.</summary>
+    Public Property EditModePermanent As Boolean
     Private _activeCellPosition As CellPosition
+    Private _editing As Boolean
+    Private _rowEdited As Boolean
 
     Public Event AutoGeneratingColumn As EventHandler(Of SpreadAutoGeneratingColumnEventArgs)
     Public Event SelectionChanged As EventHandler
     Public Event CellEnter As EventHandler(Of SpreadCellEnterEventArgs)
     Public Event CellLeave As EventHandler(Of SpreadCellLeaveEventArgs)
     Public Event RowCollectionChanged As EventHandler(Of SpreadCollectionChangedEventArgs)
+    Public Event CellBeginEdit As EventHandler(Of SpreadCellBeginEditEventArgs)
+    Public Event CellEditEnded As EventHandler(Of SpreadCellEditEndedEventArgs)
+    Public Event RowEditEnded As EventHandler(Of SpreadRowEditEndedEventArgs)
+    Public Event SelectionChanging As EventHandler(Of SelectionChangingEventArgs)
 
-    ''' <summary>Moving the active cell raises CellLeave for the old cell and CellEnter for the new one.</summary>
+    ''' <summary>
+    ''' Moving the active cell ends a cell edit (CellEditEnded, and RowEditEnded when the row changes
+    ''' after an edit), raises CellLeave for the old cell and CellEnter for the new one.
+    ''' </summary>
     Public Property ActiveCellPosition As CellPosition
         Get
             Return _activeCellPosition
         End Get
         Set(value As CellPosition)
-            If _activeCellPosition IsNot Nothing Then RaiseEvent CellLeave(Me, New SpreadCellLeaveEventArgs)
+            If _activeCellPosition IsNot Nothing Then
+                EndEdit()
+                If value Is Nothing OrElse value.Row <> _activeCellPosition.Row Then EndRowEdit()
+                RaiseEvent CellLeave(Me, New SpreadCellLeaveEventArgs)
+            End If
             _activeCellPosition = value
-            If value IsNot Nothing Then RaiseEvent CellEnter(Me, New SpreadCellEnterEventArgs)
+            If value IsNot Nothing Then
+                RaiseEvent CellEnter(Me, New SpreadCellEnterEventArgs)
+                If EditModePermanent Then BeginEdit()
+            End If
         End Set
     End Property
+
+    Public ReadOnly Property ActiveCell As Cell
+        Get
+            Return If(ActiveRow Is Nothing OrElse ActiveColumn Is Nothing, Nothing, Item(ActiveRowIndex, ActiveColumnIndex))
+        End Get
+    End Property
+
+    ''' <summary>Puts the active cell into edit unless a CellBeginEdit handler cancels it.</summary>
+    Public Sub BeginEdit()
+        If _editing OrElse ActiveCell Is Nothing Then Return
+        Dim e As New SpreadCellBeginEditEventArgs With {.BeginEditAction = SpreadBeginEditAction.Programmatic}
+        RaiseEvent CellBeginEdit(Me, e)
+        _editing = Not e.Cancel
+        _rowEdited = _rowEdited OrElse _editing
+    End Sub
+
+    Private Sub EndEdit()
+        If Not _editing Then Return
+        _editing = False
+        RaiseEvent CellEditEnded(Me, New SpreadCellEditEndedEventArgs)
+    End Sub
+
+    Private Sub EndRowEdit()
+        If Not _rowEdited Then Return
+        _rowEdited = False
+        RaiseEvent RowEditEnded(Me, New SpreadRowEditEndedEventArgs)
+    End Sub
+
+    ''' <summary>Cells read their values through from the bound items, so nothing cached needs refreshing.</summary>
+    Public Sub RefreshCellValue()
+    End Sub
 
     ''' <summary>Each item of the source becomes a row; columns are generated from its properties when AutoGenerateColumns is on.</summary>
     Public Property ItemsSource As IEnumerable
@@ -189,7 +238,8 @@ Public Class GcSpreadGrid
 
     ''' <summary>Makes the given range the only selection and its first cell the active cell.</summary>
     Public Sub [Select](range As CellRange, type As SelectionType)
-        SelectedRanges.Clear()
+        RaiseEvent SelectionChanging(Me, New SelectionChangingEventArgs)
+        If type <> SelectionType.Add Then SelectedRanges.Clear()
         SelectedRanges.Add(range)
         ActiveCellPosition = New CellPosition(Math.Max(range.Row, 0), Math.Max(range.Column, 0))
         RaiseEvent SelectionChanged(Me, EventArgs.Empty)
@@ -209,6 +259,8 @@ Public Class GcSpreadGrid
     End Function
 
     Public Function CommitRowEdit(exitEditMode As Boolean) As Boolean
+        If exitEditMode Then EndEdit()
+        EndRowEdit()
         Return True
     End Function
 
@@ -237,8 +289,8 @@ Public Class GcSpreadGrid
     Public Sub ShowRow(row As Integer, position As VerticalPosition)
     End Sub
 
-    Protected Friend Sub OnRowCollectionChanged()
-        RaiseEvent RowCollectionChanged(Me, New SpreadCollectionChangedEventArgs)
+    Protected Friend Sub OnRowCollectionChanged(action As CollectionChangedAction)
+        RaiseEvent RowCollectionChanged(Me, New SpreadCollectionChangedEventArgs With {.Action = action})
     End Sub
 End Class
 
@@ -354,6 +406,7 @@ Public Class Column
     Public Property IsReadOnly As Boolean
     ''' <summary>Binds the column's cells to a property of each row's item, like DataField.</summary>
     Public Property Binding As BindingBase
+    Public Property CellBinding As BindingBase
 
     Public Property Visibility As Visibility
         Get
@@ -403,6 +456,12 @@ Public Class Row
         If Not _cells.ContainsKey(column) Then _cells(column) = New Cell(Me, column)
         Return _cells(column)
     End Function
+
+    Public ReadOnly Property Cells(column As Integer) As Cell
+        Get
+            Return Cell(column)
+        End Get
+    End Property
 End Class
 
 Public Class RowCollection
@@ -426,7 +485,7 @@ Public Class RowCollection
 
     Protected Overrides Sub OnCollectionChanged(e As Specialized.NotifyCollectionChangedEventArgs)
         MyBase.OnCollectionChanged(e)
-        Grid.OnRowCollectionChanged()
+        Grid.OnRowCollectionChanged(CType(e.Action, CollectionChangedAction))
     End Sub
 End Class
 
@@ -443,10 +502,13 @@ Public Class Cell
 
     Public ReadOnly Property InheritedStyle As New StyleInfo
 
-    Public ReadOnly Property Text As String
+    Public Property Text As String
         Get
             Return If(Value Is Nothing, "", Value.ToString)
         End Get
+        Set(value As String)
+            Me.Value = value
+        End Set
     End Property
 
     Public ReadOnly Property InheritedCellType As ICellType
@@ -460,7 +522,8 @@ Public Class Cell
         Get
             If _row.DataItem Is Nothing OrElse _row.Grid Is Nothing OrElse _column >= _row.Grid.Columns.Count Then Return Nothing
             Dim col = _row.Grid.Columns(_column)
-            If TypeOf col.Binding Is Binding Then Return DirectCast(col.Binding, Binding).Path?.Path
+            Dim b = If(col.CellBinding, col.Binding)
+            If TypeOf b Is Binding Then Return DirectCast(b, Binding).Path?.Path
             Dim f = col.DataField
             If TypeOf f Is PropertyDataField Then Return DirectCast(f, PropertyDataField).Property
             If TypeOf f Is BindingDataField AndAlso DirectCast(f, BindingDataField).Binding IsNot Nothing Then Return DirectCast(f, BindingDataField).Binding.Path?.Path
@@ -521,14 +584,24 @@ End Class
 
 Public Enum CellButtonVisibility
     NotShown
+    Never
     ShowForCurrentCell
     ShowAlways
 End Enum
 
 Public Enum SpreadUpdateSourceTrigger
     EditEnded
+    LostFocus
     CellValueChanging
 End Enum
+
+Public Class ComboBoxCellType
+    Implements ICellType
+    Public Property ItemsSource As IEnumerable
+    Public Property DropDownButtonVisibility As CellButtonVisibility
+    Public Property IsEditable As Boolean
+    Public Property UpdateSourceTrigger As SpreadUpdateSourceTrigger
+End Class
 
 Public Class ImageCellType
     Implements ICellType
@@ -664,6 +737,7 @@ End Enum
 Public Enum SelectionType
     SingleCell
     Range
+    Add
 End Enum
 
 Public Enum HorizontalPosition
@@ -695,6 +769,50 @@ Public Class SpreadCellLeaveEventArgs
 End Class
 
 Public Class SpreadCollectionChangedEventArgs
+    Inherits EventArgs
+    Public Property Action As CollectionChangedAction
+End Class
+
+''' <summary>The same members, in the same order, as NotifyCollectionChangedAction.</summary>
+Public Enum CollectionChangedAction
+    Add
+    Remove
+    Replace
+    Move
+    Reset
+End Enum
+
+Public Class SpreadCellBeginEditEventArgs
+    Inherits CancelEventArgs
+    Public Property BeginEditAction As SpreadBeginEditAction
+    Public Property EditCaretPosition As EditCaretPosition
+    Public Property ProcessNavigationKeys As ProcessNavigationKeys
+End Class
+
+Public Enum SpreadBeginEditAction
+    Programmatic
+    Click
+End Enum
+
+Public Enum EditCaretPosition
+    [Default]
+    All
+End Enum
+
+Public Enum ProcessNavigationKeys
+    [Default]
+    Enabled
+End Enum
+
+Public Class SpreadCellEditEndedEventArgs
+    Inherits EventArgs
+End Class
+
+Public Class SpreadRowEditEndedEventArgs
+    Inherits EventArgs
+End Class
+
+Public Class SelectionChangingEventArgs
     Inherits EventArgs
 End Class
 
