@@ -1,4 +1,4 @@
-﻿Option Explicit On
+Option Explicit On
 
 Imports DORVEVIA.IMPDFConv
 ''' <summary>

@@ -492,7 +492,12 @@ Partial Module O000B
                         fc.cBookExcel = fc.cBooksExcel.Open(System.IO.Path.GetTempPath() & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
                         fc.cBookExcel.Windows(1).DisplayGridlines = True
                         fc.cBookExcel.Windows(1).DisplayHeadings = True
-                        AppActivate(fc.cAppExcel.Caption)
+                        Try
+                            ' AppActivate raises an error when no window has that caption.
+                            AppActivate(fc.cAppExcel.Caption)
+                        Catch ex As Exception
+                            Log(1, ex.Message, EventLogEntryType.Error)
+                        End Try
                         ' This blocks until C000F closes. The template is rebuilt only when it
                         ' returns OK.
                         If fc.ShowDialog() = System.Windows.Forms.DialogResult.OK Then

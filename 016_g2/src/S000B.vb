@@ -198,14 +198,20 @@ Module S000B
     End Function
 
     ''' <summary>
-    ''' 保守ﾃﾞｰﾀのｴｸｽﾎﾟｰﾄ / ｲﾝﾎﾟｰﾄ: the masters (data kind 2) through T200.
+    ''' 保守ﾃﾞｰﾀのｴｸｽﾎﾟｰﾄ / ｲﾝﾎﾟｰﾄ: the masters (data kind 2) ticked in S010F (LoadArray) through T200.
     ''' </summary>
     Public Function S000MasOut(ByRef frm As S000F) As Boolean
-        Return T200B.T200Out(0, 0, 2)
+        Return S000MasSel() AndAlso T200B.T200Out(0, 0, 2)
     End Function
 
     Public Function S000MasIns(ByRef frm As S000F) As Boolean
-        Return T200B.T200Ins(10, 0, 2)
+        Return S000MasSel() AndAlso T200B.T200Ins(10, 0, 2)
+    End Function
+
+    Private Function S000MasSel() As Boolean
+        Dim frmSel As New S010F
+        S010Sho(frmSel)
+        Return frmSel.intCancel = 0
     End Function
 
     ''' <summary>

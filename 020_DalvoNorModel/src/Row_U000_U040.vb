@@ -14,14 +14,10 @@ Public Class Row_U000_U040
   Public Const columnU000_L004_設計書階層親No As String = "U000_L004_設計書階層親No"
   Public Const columnU000_L005_設計書階引用ID As String = "U000_L005_設計書階引用ID"
   Public Const columnU000_M900_M_予備1 As String = "U000_M900_M_予備1"
-  Public Const columnU040_L000_設計書No As String = "U040_L000_設計書No"
   Public Const columnU040_L001_積算No As String = "U040_L001_積算No"
-  Public Const columnU040_L002_階層ID As String = "U040_L002_階層ID"
   Public Const columnU040_A001_明細ID As String = "U040_A001_明細ID"
   Public Const columnU040_A004_ユーザーID As String = "U040_A004_ユーザーID"
   Public Const columnU040_A006_区分 As String = "U040_A006_区分"
-  Public Const columnU040_A007_標準ユーザー As String = "U040_A007_標準ユーザー"
-  Public Const columnU040_A008_Type As String = "U040_A008_Type"
   Public Const columnU040_A011_名称 As String = "U040_A011_名称"
   Public Const columnU040_A012_規格 As String = "U040_A012_規格"
   Public Const columnU040_A014_単位 As String = "U040_A014_単位"
@@ -163,23 +159,6 @@ Public Class Row_U000_U040
     End Set
   End Property
 
-  Private _U040_L000_設計書No As System.Nullable(Of System.Int32)
-  ''' <summary>
-  '''   設計書No
-  ''' </summary>
-  Public Property U040_L000_設計書No As System.Nullable(Of System.Int32)
-    Get
-      Return _U040_L000_設計書No
-    End Get
-
-    Set(ByVal value As System.Nullable(Of System.Int32))
-      If Not (Object.Equals(value, _U040_L000_設計書No)) Then
-        _U040_L000_設計書No = value
-        NotifyPropertyChanged(columnU040_L000_設計書No)
-      End If
-    End Set
-  End Property
-
   Private _U040_L001_積算No As System.Nullable(Of System.Int32)
   ''' <summary>
   '''   積算No
@@ -193,23 +172,6 @@ Public Class Row_U000_U040
       If Not (Object.Equals(value, _U040_L001_積算No)) Then
         _U040_L001_積算No = value
         NotifyPropertyChanged(columnU040_L001_積算No)
-      End If
-    End Set
-  End Property
-
-  Private _U040_L002_階層ID As System.Nullable(Of System.Int32)
-  ''' <summary>
-  '''   階層ID
-  ''' </summary>
-  Public Property U040_L002_階層ID As System.Nullable(Of System.Int32)
-    Get
-      Return _U040_L002_階層ID
-    End Get
-
-    Set(ByVal value As System.Nullable(Of System.Int32))
-      If Not (Object.Equals(value, _U040_L002_階層ID)) Then
-        _U040_L002_階層ID = value
-        NotifyPropertyChanged(columnU040_L002_階層ID)
       End If
     End Set
   End Property
@@ -261,40 +223,6 @@ Public Class Row_U000_U040
       If Not (Object.Equals(value, _U040_A006_区分)) Then
         _U040_A006_区分 = value
         NotifyPropertyChanged(columnU040_A006_区分)
-      End If
-    End Set
-  End Property
-
-  Private _U040_A007_標準ユーザー As String
-  ''' <summary>
-  '''   標準ユーザー
-  ''' </summary>
-  Public Property U040_A007_標準ユーザー As String
-    Get
-      Return _U040_A007_標準ユーザー
-    End Get
-
-    Set(ByVal value As String)
-      If Not (Object.Equals(value, _U040_A007_標準ユーザー)) Then
-        _U040_A007_標準ユーザー = value
-        NotifyPropertyChanged(columnU040_A007_標準ユーザー)
-      End If
-    End Set
-  End Property
-
-  Private _U040_A008_Type As String
-  ''' <summary>
-  '''   Type
-  ''' </summary>
-  Public Property U040_A008_Type As String
-    Get
-      Return _U040_A008_Type
-    End Get
-
-    Set(ByVal value As String)
-      If Not (Object.Equals(value, _U040_A008_Type)) Then
-        _U040_A008_Type = value
-        NotifyPropertyChanged(columnU040_A008_Type)
       End If
     End Set
   End Property
@@ -542,14 +470,10 @@ Public Class Row_U000_U040
       row.U000_L004_設計書階層親No = Value(r000, "L004")
       row.U000_L005_設計書階引用ID = Value(r000, "L005")
       row.U000_M900_M_予備1 = Value(r000, "M900")
-      row.U040_L000_設計書No = Value(r040, "L000")
       row.U040_L001_積算No = Value(r040, "L001")
-      row.U040_L002_階層ID = Value(r040, "L002")
       row.U040_A001_明細ID = Value(r040, "A001")
       row.U040_A004_ユーザーID = Value(r040, "A004")
       row.U040_A006_区分 = Value(r040, "A006")
-      row.U040_A007_標準ユーザー = Value(r040, "A007")
-      row.U040_A008_Type = Value(r040, "A008")
       row.U040_A011_名称 = Value(r040, "A011")
       row.U040_A012_規格 = Value(r040, "A012")
       row.U040_A014_単位 = Value(r040, "A014")

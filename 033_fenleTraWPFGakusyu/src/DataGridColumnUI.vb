@@ -9,8 +9,4 @@ Public Class DataGridColumnUI
     Public Shared Function GetColumnName(ByVal obj As DependencyObject) As String
         Return CStr(obj.GetValue(ColumnNameProperty))
     End Function
-
-    Public Shared Sub SetColumnName(ByVal obj As DependencyObject, ByVal value As String)
-        obj.SetValue(ColumnNameProperty, value)
-    End Sub
 End Class

@@ -14,9 +14,7 @@ End Class
 Public Interface IService1
     <OperationContract> Function TourokuKoyukey(UserKoyukey As String, Account As String, Password As String) As ProtectInfo
     <OperationContract> Function GetProtectInfoByKoyukey(UserKoyukey As String) As ProtectInfo
-    <OperationContract> Function GetProtectInfoByKoyukeyWithLicenseUsed(UserKoyukey As String, blnLicenseUsed As Boolean) As ProtectInfo
     <OperationContract> Function ReleaseProtectByKoyukey(UserKoyukey As String) As Boolean?
-    <OperationContract> Function CheckCloudLicenseOnline() As Integer
 End Interface
 
 Public Class Service1
@@ -30,16 +28,8 @@ Public Class Service1
         Return Nothing
     End Function
 
-    Public Function GetProtectInfoByKoyukeyWithLicenseUsed(UserKoyukey As String, blnLicenseUsed As Boolean) As ProtectInfo Implements IService1.GetProtectInfoByKoyukeyWithLicenseUsed
-        Return Nothing
-    End Function
-
     Public Function ReleaseProtectByKoyukey(UserKoyukey As String) As Boolean? Implements IService1.ReleaseProtectByKoyukey
         Return Nothing
-    End Function
-
-    Public Function CheckCloudLicenseOnline() As Integer Implements IService1.CheckCloudLicenseOnline
-        Return 0
     End Function
 
     ''' <summary>Serves the stand-in at the address over basic HTTP.</summary>

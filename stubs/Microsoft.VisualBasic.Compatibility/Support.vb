@@ -77,10 +77,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return X / TwipsPerPixel
         End Function
 
-        Public Function TwipsToPixelsY(ByVal Y As Double) As Double
-            Return Y / TwipsPerPixel
-        End Function
-
         Public Function PixelsToTwipsX(ByVal X As Double) As Double
             Return X * TwipsPerPixel
         End Function

@@ -7,10 +7,6 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
     Public Class PrintForm
         Public Enum PrintOption
-            FullWindow = 0
-            ClientAreaOnly = 1
-            Scrollable = 2
-            CompatibleModeFullWindow = 3
             CompatibleModeClientAreaOnly = 4
         End Enum
 

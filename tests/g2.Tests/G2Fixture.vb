@@ -7,7 +7,7 @@ Imports Mono.Data.Sqlite
 ''' <summary>
 ''' Does what g2 does behind its licence check: a fresh database from the shipped schema (g2Database.sql) in a
 ''' temp folder, the registry's DataPath pointing at it, then ModuB.Application_Startup (connection string,
-''' S000Opn, SQL_SET, WorkNo). The registry of the test run is a folder of its own (MONO_REGISTRY_PATH).
+''' S000Opn, SQL_SET, WorkNo). The registry and the saved settings of the test run are folders of its own.
 ''' </summary>
 Public Module G2Fixture
 
@@ -20,9 +20,10 @@ Public Module G2Fixture
     Sub New()
         Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Folder, "registry"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Folder, "settings"))
     End Sub
 
-    ''' <summary>Creates the database afresh and opens it as the program's start does.</summary>
+    ''' <summary>Creates the database afresh, sets the settings back to their defaults and opens it as the program's start does.</summary>
     Public Sub Open()
         Close()
         File.Delete(Database)
@@ -33,6 +34,7 @@ Public Module G2Fixture
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+        Global.g2.My.Settings.Reset()
         Registry.SetValue("HKEY_LOCAL_MACHINE\Software\CalvaNor\g2", "DataPath", Folder)
         ' the folders Application_Initialize makes before the licence check
         Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "CalvaNor", "g2"))
@@ -46,10 +48,10 @@ Public Module G2Fixture
         If Global.g2.My.Settings.ADODB_ConnectionClass IsNot Nothing Then S000Cls()
     End Sub
 
-    ''' <summary>Rows that a query gives on the session's database file (read straight from SQLite).</summary>
-    Public Function Rows(ByVal sql As String) As DataTable
+    ''' <summary>Rows that a query gives on the session's database file, or another (read straight from SQLite).</summary>
+    Public Function Rows(ByVal sql As String, Optional ByVal file As String = Nothing) As DataTable
         Dim table As New DataTable
-        Using cn As New SqliteConnection("Data Source=" & Database)
+        Using cn As New SqliteConnection("Data Source=" & If(file, Database))
             cn.Open()
             Using da As New SqliteDataAdapter(sql, cn)
                 da.Fill(table)
@@ -59,24 +61,56 @@ Public Module G2Fixture
     End Function
 
     ''' <summary>
-    ''' Answers the next open form titled caption (a MessageBox or a dialog) with result, from another thread, while
-    ''' the test's own call shows it modally. The task gives the title, or Nothing when no such box came in 20 s.
+    ''' Runs action on the next open form whose title starts with caption (a MessageBox or a dialog), from another
+    ''' thread, while the test's own call shows it modally. Start it before that call. The task gives the form's
+    ''' title, or Nothing when no such form came in 20 s.
     ''' </summary>
-    Public Function Answer(ByVal caption As String, Optional ByVal result As DialogResult = DialogResult.OK) As Threading.Tasks.Task(Of String)
+    Public Function OnForm(ByVal caption As String, ByVal action As Action(Of Form)) As Threading.Tasks.Task(Of String)
         Return Threading.Tasks.Task.Run(
             Function() As String
                 Dim limit As Date = Now.AddSeconds(20)
                 Do While Now < limit
-                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                        If f.Text = caption AndAlso f.Visible Then
-                            f.Invoke(Sub() f.DialogResult = result)
-                            Return caption
-                        End If
-                    Next
                     Threading.Thread.Sleep(100)
+                    Dim f As Form = Nothing
+                    Try
+                        f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.Text.StartsWith(caption))
+                    Catch ex As InvalidOperationException
+                    End Try
+                    If f IsNot Nothing Then
+                        Dim title As String = f.Text
+                        f.Invoke(Sub() action(f))
+                        Return title
+                    End If
                 Loop
                 Return Nothing
             End Function)
+    End Function
+
+    ''' <summary>Closes the next form titled caption with result (OK for a MessageBox).</summary>
+    Public Function Answer(ByVal caption As String, Optional ByVal result As DialogResult = DialogResult.OK) As Threading.Tasks.Task(Of String)
+        Return OnForm(caption, Sub(f) f.DialogResult = result)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file dialog titled caption with file, as a user who types it and presses Open/Save (Mono's
+    ''' file dialog: the second plain ComboBox is the file name, the second Button is Open/Save).
+    ''' </summary>
+    Public Function ChooseFile(ByVal caption As String, ByVal file As String) As Threading.Tasks.Task(Of String)
+        Return OnForm(caption,
+            Sub(f)
+                Dim all = Descendants(f)
+                all.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).ElementAt(1).Text = file
+                all.OfType(Of Button)().ElementAt(1).PerformClick()
+            End Sub)
+    End Function
+
+    Private Function Descendants(ByVal c As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each child As Control In c.Controls
+            all.Add(child)
+            all.AddRange(Descendants(child))
+        Next
+        Return all
     End Function
 
 End Module

@@ -1,4 +1,4 @@
-''' <summary>Jobs 14 and 15: patterns (H000F/H100F) and template maintenance (O000F, U000F, T100F, V000F/V010F, J000F).</summary>
+''' <summary>Jobs 14 to 16: patterns (H000F), template maintenance (O000F with U000F and T100Upd) and item properties (R000F).</summary>
 Public Class TemplateTests
     Inherits G2Session
 
@@ -13,42 +13,78 @@ Public Class TemplateTests
         End Using
     End Sub
 
-    ''' <summary>Acts on the next form titled caption, on its own thread, while the test's call shows it modally.</summary>
-    Private Shared Function Press(ByVal caption As String, ByVal act As Action(Of Form)) As Threading.Tasks.Task(Of Boolean)
-        Return Threading.Tasks.Task.Run(
-            Function() As Boolean
-                Dim limit As Date = Now.AddSeconds(20)
-                Do While Now < limit
-                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                        If f.Text = caption AndAlso f.Visible Then
-                            f.Invoke(Sub() act(f))
-                            Return True
-                        End If
-                    Next
-                    Threading.Thread.Sleep(100)
-                Loop
-                Return False
-            End Function)
+    ''' <summary>
+    ''' The first half of O000Sho's new-template path (mode 0): the key row, the working copy (tin000 30) and the blank
+    ''' workbook that Excel saves and U000Add stores.
+    ''' </summary>
+    Private Shared Function WorkTemplate() As O000F
+        ' O000F's constructor shows the main window, whose Shown reports the unpassed licence type.
+        Dim first = If(Global.g2.My.MyProject.Forms.N100F.IsHandleCreated, Nothing, G2Fixture.Answer("確認"))
+        Dim frm As New O000F With {.intTool = 0, .intMode = MODE.MODE_NEW}
+        If first IsNot Nothing Then first.Wait()
+        frm.TabPageArray_ReDim(0) : frm.TmpItemArray_ReDim(0) : frm.SheetColumnArray_ReDim(0, 0) : frm.SheetRowArray_ReDim(0, 0)
+        Dim lngUID As Integer = 0
+        Assert.True(U000AddKey(frm, lngUID))
+        frm.lngUID = lngUID
+        Assert.True(O000DelKey(frm, 30, 0, -1) AndAlso O000GetKey(frm, 0, 30) AndAlso O000New(frm) AndAlso O000Del(frm, 30))
+        Assert.True(U000Add(frm, lngUID))
+        Return frm
     End Function
 
+    ''' <summary>The rest of the new-template path without its modal dialogs, then O000Fun's save to tin000 0.</summary>
     <Fact>
-    Public Sub O000_NewTemplate_WizardStoresTemplateAndWorkbook()
-        Dim wizard = Press("新規作成" & ChrW(12288) & "ｳｨｻﾞｰﾄﾞ", Sub(f)
-                                                                 Dim u As U000F = f
-                                                                 u.ImText(0).Text = "見積書"
-                                                                 u.Command_Renamed(3).PerformClick()
-                                                             End Sub)
-        Dim items = Press("項目選択", Sub(f) CType(f, T100F).Command_Renamed(0).PerformClick())
-        Dim lngUID As Integer = 0
-        Assert.True(O000Sho(0, 0, lngUID))
-        Assert.True(wizard.Result)
-        Assert.True(items.Result)
-        Dim rows = G2Fixture.Rows("SELECT tin000, int000, vch010 FROM t_1010")
-        For Each r As DataRow In rows.Rows : Console.WriteLine(String.Join("|", r.ItemArray)) : Next
-        rows = G2Fixture.Rows("SELECT tin000, int000, length(ima010) FROM t_1011")
-        For Each r As DataRow In rows.Rows : Console.WriteLine(String.Join("|", r.ItemArray)) : Next
+    Public Sub O000_NewTemplate_SavesTemplateRowAndWorkbook()
+        Dim frm = WorkTemplate()
+        Dim wizard As New U000F With {.frm = frm}
+        U000Ini(wizard)
+        wizard.ImText(0).Text = "見積書"
+        wizard.intCancel = 0
+        U000Fun(wizard)
+        frm.Text = wizard.strCap
+        Assert.True(T100Upd(frm, ""))
+        Assert.True(O000PutKey(frm, 30, 0) AndAlso O000DelKey(frm, 30, 0, -1) AndAlso O000Del(frm, 0) AndAlso O000Put(frm, 30, 0) AndAlso O000Del(frm, 30))
+        Dim rows = G2Fixture.Rows("SELECT tin000, vch010, vch000 FROM t_1010 WHERE int000 = " & frm.lngUID)
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal("見積書", rows.Rows(0)("vch010"))
+        Assert.Equal(0, CInt(rows.Rows(0)("tin000")))
+        rows = G2Fixture.Rows("SELECT tin000, ima010 FROM t_1011 WHERE int000 = " & frm.lngUID)
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(0, CInt(rows.Rows(0)("tin000")))
+        Using book As New NPOI.HSSF.UserModel.HSSFWorkbook(New MemoryStream(CType(rows.Rows(0)("ima010"), Byte())))
+            Assert.Equal(1, book.NumberOfSheets)
+        End Using
     End Sub
 
+    ''' <summary>R000F on one item of the working template: the item list (O000Set), R000Get, then R000Put of a new kind and item.</summary>
+    <Fact>
+    Public Sub R000_ItemProperty_StoresKindAndItem()
+        Dim frm = WorkTemplate()
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
+            cn.Open()
+            Using cmd = cn.CreateCommand()
+                cmd.CommandText = "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, int003, vch010, vch020) VALUES (0, 1, 0, 1, 1, 0, '工事名', 'imtext');" &
+                    "INSERT INTO t_1012 (tin000, int000, sin000, int001, int002, int005, tin010, tin020, sin010, sin011, sin020, sin021, sin023, int010, int011, int012, int013, int020, int021, int022, int023, vch010, vch022) " &
+                    "VALUES (30, " & frm.lngUID & ", 0, 1, 0, 0, 0, 1, 1, 0, 0, 0, 11, 1, 1, 1, 1, 10, 10, 100, 20, '工事名', 'MS Gothic');" &
+                    "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 45) INSERT INTO t_1013 (tin000, int000, int001, int002, int003, int010) SELECT 30, " & frm.lngUID & ", 1, i, 0, 0 FROM n"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        O000Set(frm, 30)
+        frm.ListView(0).Items(0).Selected = True
+        Dim r000 As New R000F With {.frm = frm}
+        r000.PropertyArray_ReDim(0)
+        Assert.True(R000Get(r000))
+        R000Ini(r000)
+        r000.Combo(11).SelectedIndex = 1
+        r000.CheckBox13.Checked = True
+        r000._ImNumber_13.Value = 3
+        Assert.True(R000Put(r000))
+        Dim rows = G2Fixture.Rows("SELECT sin011, int013 FROM t_1012 WHERE tin000 = 30 AND int000 = " & frm.lngUID)
+        Assert.Equal(1, CInt(rows.Rows(0)("sin011")))
+        Assert.Equal(3, CInt(rows.Rows(0)("int013")))
+    End Sub
+
+    ''' <summary>H000F's maintenance set (tin000 20): a pattern, a tab through its InputBox, a template entry and its V000F property.</summary>
     <Fact>
     Public Sub H000_PatternMaintenance_AddsPatternTabAndTemplate()
         AddTemplate(1, 5, "内訳書")
@@ -66,9 +102,18 @@ Public Class TemplateTests
         Assert.True(H000Set(frm, 20, lng000, 0))
         Dim lv As ListView = frm.TabControl1.TabPages(0).Controls("ListView0")
         Assert.Equal("内訳書", lv.Items(0).Text)
-        Dim rows = G2Fixture.Rows("SELECT tin010, int010 FROM t_1021 WHERE tin000 = 20 AND sin002 >= 0")
+        ' The entry's property (V000F, from the pattern screen): page order and note.
+        lv.Items(0).Selected = True
+        Dim v000 As New V000F With {.frm = frm, .bytID = 20}
+        Assert.True(V000Get(v000))
+        v000._ImNumber_7.Value = 3
+        v000.imText(9).Text = "別紙"
+        Assert.True(V000Put(v000))
+        Dim rows = G2Fixture.Rows("SELECT tin010, int010, sin020, vch021 FROM t_1021 WHERE tin000 = 20 AND sin002 >= 0")
         Assert.Equal(1, rows.Rows.Count)
         Assert.Equal(5, CInt(rows.Rows(0)("int010")))
+        Assert.Equal(3, CInt(rows.Rows(0)("sin020")))
+        Assert.Equal("別紙", rows.Rows(0)("vch021"))
     End Sub
 
 End Class

@@ -1,3 +1,4 @@
+Imports FX
 ''' <summary>
 ''' Fills one DataSet_G2 with the project hierarchy, card fields and template entries for document
 ''' output. Rows are added to the same member dataset on every call and are not cleared here.

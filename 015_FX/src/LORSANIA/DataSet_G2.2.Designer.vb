@@ -1,3 +1,4 @@
+Imports FX
 Partial Public Class DataSet_G2
     Inherits Global.System.Data.DataSet
     

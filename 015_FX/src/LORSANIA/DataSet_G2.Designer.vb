@@ -1,6 +1,7 @@
 Option Strict Off
 Option Explicit On
 
+Imports FX
 Partial Public Class DataSet_G2
     Inherits Global.System.Data.DataSet
     

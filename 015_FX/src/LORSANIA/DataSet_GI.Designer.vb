@@ -1,3 +1,4 @@
+Imports FX
 Partial Public Class DataSet_GI
     Inherits Global.System.Data.DataSet
     

@@ -1,3 +1,4 @@
+Imports FX
 Imports System.IO
 Imports System.Reflection
 Imports System.Text

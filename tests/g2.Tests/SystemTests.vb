@@ -1,0 +1,49 @@
+''' <summary>Job 19, S000F system settings: backup, restore, compact, master export/import; the stored choice.</summary>
+Public Class SystemTests
+    Inherits G2Session
+
+    <Fact>
+    Public Sub BackupThenRestore_BringsBackTheSavedRows()
+        Dim backup As String = Path.Combine(G2Fixture.Folder, "backup.accdb")
+        Dim chosen = G2Fixture.ChooseFile("ﾃﾞｰﾀのﾊﾞｯｸｱｯﾌﾟ", backup)
+        Dim done = G2Fixture.Answer("確認")
+        Dim ok = S000Bak(New S000F)
+        Assert.NotNull(chosen.Result)
+        Assert.NotNull(done.Result)
+        Assert.True(ok)
+        Assert.True(File.Exists(backup))
+
+        Dim cmd As New ADODB_Processing.Command
+        cmd.CommandText = "DELETE FROM s_0000"
+        Assert.True(cmd.Execute(Global.g2.My.Settings.ADODB_ConnectionClass))
+        Assert.Equal(0, G2Fixture.Rows("SELECT * FROM s_0000").Rows.Count)
+
+        chosen = G2Fixture.ChooseFile("ﾃﾞｰﾀのﾘｽﾄｱ", backup)
+        Dim sure = G2Fixture.Answer("確認", DialogResult.Yes).ContinueWith(Function(t) G2Fixture.Answer("確認").Result)
+        Assert.True(S000Res(New S000F))
+        Assert.NotNull(sure.Result)
+        Assert.Equal(1, G2Fixture.Rows("SELECT * FROM s_0000").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub MasterExportThenImport_CarriesTheTickedMasters()
+        Dim cmd As New ADODB_Processing.Command
+        cmd.CommandText = "INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001得意先')"
+        Assert.True(cmd.Execute(Global.g2.My.Settings.ADODB_ConnectionClass))
+        cmd.CommandText = "INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 1, 1, '株式会社テスト')"
+        Assert.True(cmd.Execute(Global.g2.My.Settings.ADODB_ConnectionClass))
+        Dim export As String = Path.Combine(G2Fixture.Folder, "master.accdb")
+
+        Dim ticked = G2Fixture.OnForm("マスター保守データ選択", Sub(f) CType(f, S010F).Command_Renamed(0).PerformClick())
+        Dim chosen = G2Fixture.ChooseFile("ﾏｽﾀｰ保守 ｴｸｽﾎﾟｰﾄ", export)
+        Dim done = G2Fixture.Answer("確認")
+        Dim ok = S000MasOut(New S000F)
+        Assert.NotNull(ticked.Result)
+        Assert.NotNull(chosen.Result)
+        Assert.NotNull(done.Result)
+        Assert.True(ok)
+        Dim copied = G2Fixture.Rows("SELECT vch010 FROM t_2000 WHERE int000 = 1", export)
+        Assert.Equal("株式会社テスト", CStr(copied.Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+End Class
