@@ -18,6 +18,7 @@ Namespace ADODB
             Dim rs As New Recordset
             Dim sql As String = Recordset.SelectText(CommandText)
             If Regex.IsMatch(sql, "^\s*SELECT\b", RegexOptions.IgnoreCase) Then
+                rs.Parameters = CType(Parameters, Object())
                 rs.Open(sql, ActiveConnection, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
                 RecordsAffected = -1
             Else

@@ -26,6 +26,8 @@ Namespace ADODB
         Private m_Changed As Boolean()
         Private m_Adding As Boolean
         Private m_Deleted As Boolean
+        ''' <summary>The values of the ? marks of a SELECT that Command.Execute runs.</summary>
+        Friend Parameters As Object()
 
         Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
 
@@ -59,15 +61,22 @@ Namespace ADODB
                 End If
             End If
             m_Names.Clear() : m_Types.Clear() : m_Rows.Clear() : m_RowIds.Clear()
-            Using cmd As SqliteCommand = m_Connection.CreateCommand(sql), reader As SqliteDataReader = cmd.ExecuteReader()
-                For i As Integer = first To reader.FieldCount - 1
-                    m_Names.Add(reader.GetName(i))
-                    m_Types.Add(reader.GetDataTypeName(i))
-                Next
-                While reader.Read()
-                    If first = 1 Then m_RowIds.Add(reader.GetInt64(0))
-                    m_Rows.Add(ReadValues(reader, first))
-                End While
+            Using cmd As SqliteCommand = m_Connection.CreateCommand(sql)
+                If Parameters IsNot Nothing Then
+                    For Each value As Object In Parameters
+                        cmd.Parameters.Add(New SqliteParameter With {.Value = Connection.ToDb(value)})
+                    Next
+                End If
+                Using reader As SqliteDataReader = cmd.ExecuteReader()
+                    For i As Integer = first To reader.FieldCount - 1
+                        m_Names.Add(reader.GetName(i))
+                        m_Types.Add(reader.GetDataTypeName(i))
+                    Next
+                    While reader.Read()
+                        If first = 1 Then m_RowIds.Add(reader.GetInt64(0))
+                        m_Rows.Add(ReadValues(reader, first))
+                    End While
+                End Using
             End Using
             m_Position = 0
             m_Edit = Nothing
@@ -132,9 +141,16 @@ Namespace ADODB
                 m_Edit = CType(CurrentRow().Clone(), Object())
                 m_Changed = New Boolean(m_Names.Count - 1) {}
             End If
-            m_Edit(index) = If(value, DBNull.Value)
+            m_Edit(index) = If(value Is Nothing OrElse IsDBNull(value), DBNull.Value, Coerce(m_Types(index), value))
             m_Changed(index) = True
         End Sub
+
+        ''' <summary>As ADO does, a value takes its column's type: text in a date column is read as a date, True in a number column is -1.</summary>
+        Private Shared Function Coerce(ByVal typeName As String, ByVal value As Object) As Object
+            If TypeOf value Is String AndAlso typeName.StartsWith("DATE", StringComparison.OrdinalIgnoreCase) Then Return CDate(value)
+            If TypeOf value Is Boolean AndAlso typeName.IndexOf("INT", StringComparison.OrdinalIgnoreCase) >= 0 Then Return CShort(value)
+            Return value
+        End Function
 
         Private Function CurrentRow() As Object()
             If m_Position < 0 OrElse m_Position >= m_Rows.Count OrElse m_Deleted Then Throw New InvalidOperationException(NoCurrentRecord)
