@@ -31,7 +31,7 @@ Public NotInheritable Class A020F
         Dim description As String = My.Application.Info.Description
 
         ' Each extra line is appended after the assembly description, separated by CRLF.
-        description = description & vbCrLf & String.Format("データバージョン {0}", Database_version.ToString)                'データバージョン
+        description = description & vbCrLf & String.Format("データバージョン {0}", Database_version)                'データバージョン
         description = description & vbCrLf & String.Format("ユーザー名 {0}", User_Name)                           '情報：ユーザー名
         description = description & vbCrLf & String.Format("プロダクトID {0}", User_Code.ToString)                            '保護識別子(プロダクトID)
         ' Choose is 1-based: Protect_Type 1 gives HASP and 4 gives FeliCa. Any other value gives

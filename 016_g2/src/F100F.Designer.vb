@@ -325,6 +325,7 @@ Partial Class F100F
         '
         Me.FpSpread4_SheetView1.Reset()
         Me.FpSpread4_SheetView1.SheetName = "Sheet1"
+        Me.FpSpread4_SheetView1.ColumnHeaderRowCount = 2
         '
         'TabPage7
         '

@@ -215,8 +215,8 @@ Module S000B
     End Function
 
     ''' <summary>
-    ''' True when the database of strCnn holds every s_/t_ table of the open database, so data can
-    ''' pass between the two.
+    ''' True when the open database holds every s_/t_ table of the database of strCnn (an export file
+    ''' holds only the tables of its data kind), so data can pass between the two.
     ''' </summary>
     Public Function S000Ver(ByVal intKub As Short, ByVal intMode As Short, ByVal strCnn As String) As Boolean
         Dim cat(1) As ADOX.Catalog
@@ -231,12 +231,12 @@ Module S000B
         End If
         Try
             cat(0) = New ADOX.Catalog
-            cat(0).let_ActiveConnection(My.Settings.ADODB_ConnectionClass_Sys)
+            cat(0).let_ActiveConnection(My.Settings.ADODB_ConnectionClass)
             For Each tbl In cat(0).Tables
                 strNam.Add(tbl.Name)
             Next
             cat(1) = New ADOX.Catalog
-            cat(1).let_ActiveConnection(My.Settings.ADODB_ConnectionClass)
+            cat(1).let_ActiveConnection(My.Settings.ADODB_ConnectionClass_Sys)
             For Each tbl In cat(1).Tables
                 If tbl.Type = "TABLE" And (Left(tbl.Name, 2) = "s_" Or Left(tbl.Name, 2) = "t_") And Not strNam.Contains(tbl.Name) Then
                     MessageBox.Show("ﾃﾞｰﾀのﾊﾞｰｼﾞｮﾝが違います。（" & tbl.Name & "）", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

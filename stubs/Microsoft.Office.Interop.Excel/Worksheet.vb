@@ -230,10 +230,11 @@ Public Class Worksheet
         Book.SaveAs(Filename, FileFormat)
     End Sub
 
-    ''' <summary>Puts the cell comments of src on the same cells of dst (a copy into another workbook leaves them out).</summary>
+    ''' <summary>Puts the cell comments of src on the same cells of dst (a copy into another workbook leaves them out, or some).</summary>
     Friend Shared Sub CopyComments(src As ISheet, dst As ISheet)
         If src.DrawingPatriarch Is Nothing Then Exit Sub
         For Each kv In src.GetCellComments()
+            If dst.GetCellComment(kv.Key) IsNot Nothing Then Continue For
             NewComment(dst, kv.Key.Row, kv.Key.Column, kv.Value.String.String).Visible = kv.Value.Visible
         Next
     End Sub

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 11: the editors E100F to E500F and F100F with the E900F palette, on a document made here.</summary>
+''' <summary>Jobs 5 to 13: the editors (E100F to E400F, F100F) with E900F's preview, E060F and P000F to P200F, on a document made here.</summary>
 Public Class EditorTests
     Inherits G2Session
 
@@ -16,10 +16,15 @@ Public Class EditorTests
         End Using
     End Sub
 
-    ''' <summary>A template workbook (one sheet, A1 holding its title) as the program keeps it in t_0011.ima010.</summary>
+    ''' <summary>A template workbook as the program keeps it in t_0011.ima010: one sheet, A1 its title, B2 commented with item 1.</summary>
     Friend Shared Function Workbook(ByVal strSheet As String) As Byte()
         Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook
-        book.CreateSheet(strSheet).CreateRow(0).CreateCell(0).SetCellValue(strSheet)
+        Dim sh = book.CreateSheet(strSheet)
+        sh.CreateRow(0).CreateCell(0).SetCellValue(strSheet)
+        ' B2 takes item 1: the comment names the item whose value the output writes there
+        Dim cm = sh.CreateDrawingPatriarch().CreateCellComment(New NPOI.HSSF.UserModel.HSSFClientAnchor(0, 0, 0, 0, 2, 1, 4, 4))
+        cm.String = New NPOI.HSSF.UserModel.HSSFRichTextString("1")
+        sh.CreateRow(1).CreateCell(1).CellComment = cm
         Using ms As New MemoryStream
             book.Write(ms)
             Return ms.ToArray()
@@ -27,12 +32,15 @@ Public Class EditorTests
     End Function
 
     ''' <summary>
-    ''' The document window (tool 1, document 1) that opens the editors. Creating it shows N100F, whose timer would
-    ''' start the start menu (mainNext) in the next modal loop: the tests stop it.
+    ''' The document window (tool 1, document 1) that opens the editors. Creating it shows N100F: its Shown finds no
+    ''' user type (the licence check gave none) and says so, and its timer would start the start menu (mainNext) in the
+    ''' next modal loop: the tests answer the one and stop the other.
     ''' </summary>
     Friend Shared Function Document() As E000F
+        Dim box = If(Global.g2.My.Forms.N100F.Visible, Nothing, G2Fixture.Answer("確認"))
         Dim doc As New E000F With {.intTool = 1, .lngUID = 1, .intMode = 1}
         Global.g2.My.Forms.N100F.Timer_Renamed(0).Enabled = False
+        box?.Wait()
         Return doc
     End Function
 
@@ -43,13 +51,12 @@ Public Class EditorTests
     Friend Shared Function DocumentWith(ByVal strName As String, ByVal intKind As Short) As E000F
         Exec(Workbook(strName),
              "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, sin003, sin010, sin020, tin010, int010, int011, vch010, vch021) VALUES (11, 1, 0, 0, 0, -1, 0, 0, 0, 0, 0, 0, '書類', '書類')",
-             "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, sin003, sin010, sin011, sin020, tin010, int010, int011, vch000, vch010, vch011, vch021, dat010) VALUES (11, 1, 5, 0, " & intKind & ", 0, 0, 0, 0, 1, 0, 0, 0, '', '" & strName & "', '', '書類', '2024-04-01 00:00:00')",
+             "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, sin003, sin010, sin011, sin020, tin010, int010, int011, vch000, vch010, vch011, vch021, dat010) VALUES (11, 1, 5, 0, " & intKind & ", 0, 0, 0, 0, 0, 0, 0, 0, '', '" & strName & "', '', '書類', '2024-04-01 00:00:00')",
              "INSERT INTO t_0011 (tin000, int000, int001, sin010, ima010) VALUES (11, 1, 5, 0, @ima)")
         Dim doc = Document()
         Assert.True(E000Tab(doc, 10))
         E000Set(doc, 10)
         Dim lv As ListView = CType(doc.TabControl1.TabPages(0).Controls("SplitContainer0"), SplitContainer).Panel2.Controls("ListView0")
-        Console.WriteLine("DBG " & doc.TabControl1.TabPages.Count & " " & String.Join(",", lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Name & "/" & i.Text)))
         lv.Items("T5").Selected = True
         Return doc
     End Function
@@ -63,7 +70,7 @@ Public Class EditorTests
 
     <Fact>
     Public Sub E100_BasicSettings_SavesEditedItem()
-        Dbg.Watch() : AddTextItem("旧工事")
+        AddTextItem("旧工事")
         Dim doc = Document()
         Dim frm As New E100F
         Assert.True(E100Sho(frm, doc, 1))
@@ -76,13 +83,109 @@ Public Class EditorTests
         Assert.Equal("新工事", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0036 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' Template 5 of kind intKind showing item 1 (the text item) on its page, opened in its editor (sho), the item
+    ''' edited there; E900F's preview then has Q000F (mode strMode) run E000Out, which writes the template with the
+    ''' values into temp.xls: B2, the cell whose comment names item 1, holds the new value.
+    ''' </summary>
+    Private Shared Sub EditAndOutput(Of T As Form)(ByVal intKind As Short, ByVal strMode As String, ByVal frm As T, ByVal sho As Func(Of E000F, T, Boolean))
+        AddTextItem("旧工事")
+        ' property 9 (0: not a table row) lets the item print as it is
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)")
+        Dim doc = DocumentWith("見積書", intKind)
+        Assert.True(sho(doc, frm))
+        Dim page As TabPage = CObj(frm).TabControl2.TabPages(0)
+        Assert.Equal("見積書", page.Text)
+        page.Controls("imtext0").Text = "新工事"
+        Dim strEx As String = ""
+        Assert.True(E000Out(New Q000F With {.strMode = strMode, .frm = frm}, doc, 1, strEx), strEx)
+        Using st = File.OpenRead(Path.Combine(Path.GetTempPath(), "CalvaNor", "g2", "temp.xls"))
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(st).GetSheet("見積書")
+            Assert.Equal("新工事", sh.GetRow(1).GetCell(1).StringCellValue)
+        End Using
+    End Sub
+
     <Fact>
-    Public Sub E200_Card_ShowsTemplateSheet()
-        Dbg.Watch()
+    Public Sub E200_Card_WritesEditedItemIntoTemplateWorkbook()
+        EditAndOutput(0, "E200", New E200F, Function(doc, f) E200Sho(f, doc, 1, 0))
+    End Sub
+
+    <Fact>
+    Public Sub E300_Table_WritesEditedItemIntoTemplateWorkbook()
+        EditAndOutput(1, "E300", New E300F, Function(doc, f) E300Sho(f, doc, 1))
+    End Sub
+
+    <Fact>
+    Public Sub E400_HierarchyTable_WritesEditedItemIntoTemplateWorkbook()
+        EditAndOutput(2, "E400", New E400F, Function(doc, f) E400Sho(f, doc, 1))
+    End Sub
+
+    <Fact>
+    Public Sub E060_SubmissionPreparation_TakesKindAndGroupFromTab()
         Dim doc = DocumentWith("見積書", 0)
-        Dim frm As New E200F
-        Assert.True(E200Sho(frm, doc, 1, 0))
-        Assert.Equal("見積書", frm.TabControl2.TabPages(0).Text)
+        doc.TabControl1.TabPages(0).Text = "施工中"
+        Dim frm As New E060F
+        AddHandler frm.Shown, Sub() frm.Button1.PerformClick()
+        E060Sho(frm, doc, "提出準備")
+        Assert.Equal(0, frm.intCancel)
+        Assert.Equal(1, frm.intKub)
+        Assert.Equal(frm.RadioButton2.Text, frm.strTab)
+        Assert.Equal(Today.ToLongDateString & frm.RadioButton2.Text, frm.strGroup)
+    End Sub
+
+    <Fact>
+    Public Sub P000_OutputSettings_StoresChoiceInDocument()
+        Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, sin001) VALUES (11, 1, 0, 0)")
+        Dim doc = Document()
+        Dim frm As New P000F
+        AddHandler frm.Shown, Sub()
+                                  frm.Option0(1).Checked = True
+                                  frm.intChange = -1
+                                  frm.Command_Renamed(0).PerformClick()
+                              End Sub
+        P000Sho(frm, doc)
+        Assert.Equal(1, frm.PrintOut)
+        Assert.Equal(1, CInt(G2Fixture.Rows("SELECT sin000 FROM t_0020 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub P200_SubmissionFolder_StoredWithDocument()
+        Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, sin001) VALUES (11, 1, 0, 0)")
+        Dim doc = Document()
+        Dim frm As New P200F
+        AddHandler frm.Shown, Sub()
+                                  frm.Label3.Text = G2Fixture.Folder
+                                  frm.intChange = -1
+                                  frm.Button1.PerformClick()
+                              End Sub
+        P200Sho(frm, doc, "ﾌｧｲﾙ書出")
+        Assert.Equal(G2Fixture.Folder, frm.strPath)
+        Assert.Equal(G2Fixture.Folder, CStr(G2Fixture.Rows("SELECT tex011 FROM t_0020 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub P100_PageNumbering_ListsDocumentTemplates()
+        Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, sin001) VALUES (11, 1, 0, 0)")
+        Dim doc = DocumentWith("見積書", 0)
+        Dim frm As New P100F
+        Dim listed As String = Nothing
+        AddHandler frm.Shown, Sub()
+                                  listed = String.Join(",", frm.ListView(0).Items.Cast(Of ListViewItem).Select(Function(it) it.Text))
+                                  frm.Command_Renamed(1).PerformClick()
+                              End Sub
+        P100Sho(frm, doc, 0)
+        Assert.Equal("見積書", listed)
+    End Sub
+
+    <Fact>
+    Public Sub F100_ProcessChart_ShowsDayColumnsOfItsPeriod()
+        Dim doc = DocumentWith("工程表", 100)
+        Dim frm As New F100F
+        Assert.True(F100Sho(frm, doc, 1))
+        Dim sheet = frm.FpSpread4.Sheets(0)
+        Assert.Equal(CInt(DateDiff(DateInterval.Day, frm.datSta, frm.datEnd)) + 1, sheet.ColumnCount)
+        Assert.Equal(Format(frm.datSta.Day, "00"), sheet.ColumnHeader.Cells(1, 0).Text)
     End Sub
 
 End Class

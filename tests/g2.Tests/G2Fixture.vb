@@ -21,6 +21,18 @@ Public Module G2Fixture
         Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Folder, "registry"))
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Folder, "settings"))
+        ' A message box that no test answers would hang the run: after 30 s it is closed (the test then fails).
+        Dim watchdog As New Threading.Thread(
+            Sub()
+                Do
+                    Threading.Thread.Sleep(30000)
+                    For Each f As Form In OpenBoxes()
+                        Console.WriteLine("g2.Tests: unanswered box closed: " & f.Text)
+                        f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                    Next
+                Loop
+            End Sub) With {.IsBackground = True}
+        watchdog.Start()
     End Sub
 
     ''' <summary>Creates the database afresh, sets the settings back to their defaults and opens it as the program's start does.</summary>
@@ -73,8 +85,8 @@ Public Module G2Fixture
                     Threading.Thread.Sleep(100)
                     Dim f As Form = Nothing
                     Try
-                        f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.Text.StartsWith(caption))
-                    Catch ex As InvalidOperationException
+                        f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Not x.IsDisposed AndAlso x.Visible AndAlso x.Text.StartsWith(caption))
+                    Catch ex As Exception ' the list changes under us
                     End Try
                     If f IsNot Nothing Then
                         Dim title As String = f.Text
@@ -92,6 +104,14 @@ Public Module G2Fixture
     End Function
 
     ''' <summary>
+    ''' Raises Activated on the next form titled caption, as a window manager does when the form comes up (Xvfb has
+    ''' none, and Q000F runs its job on Activated).
+    ''' </summary>
+    Public Function Activate(ByVal caption As String) As Threading.Tasks.Task(Of String)
+        Return OnForm(caption, Sub(f) GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+    End Function
+
+    ''' <summary>
     ''' Answers the next file dialog titled caption with file, as a user who types it and presses Open/Save (Mono's
     ''' file dialog: the second plain ComboBox is the file name, the second Button is Open/Save).
     ''' </summary>
@@ -102,6 +122,22 @@ Public Module G2Fixture
                 all.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).ElementAt(1).Text = file
                 all.OfType(Of Button)().ElementAt(1).PerformClick()
             End Sub)
+    End Function
+
+    Private ReadOnly Seen As New Dictionary(Of Form, Integer)
+
+    ''' <summary>Message boxes seen open at two watchdog rounds in a row.</summary>
+    Private Function OpenBoxes() As List(Of Form)
+        Dim open As New List(Of Form)
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                If f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
+                    If Seen.ContainsKey(f) Then open.Add(f) Else Seen(f) = 1
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+        Return open
     End Function
 
     Private Function Descendants(ByVal c As Control) As List(Of Control)

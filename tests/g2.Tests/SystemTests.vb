@@ -36,6 +36,7 @@ Public Class SystemTests
 
         Dim ticked = G2Fixture.OnForm("マスター保守データ選択", Sub(f) CType(f, S010F).Command_Renamed(0).PerformClick())
         Dim chosen = G2Fixture.ChooseFile("ﾏｽﾀｰ保守 ｴｸｽﾎﾟｰﾄ", export)
+        Dim progress = G2Fixture.Activate("ﾏｽﾀｰ保守 ｴｸｽﾎﾟｰﾄ中")
         Dim done = G2Fixture.Answer("確認")
         Dim ok = S000MasOut(New S000F)
         Assert.NotNull(ticked.Result)
@@ -44,6 +45,42 @@ Public Class SystemTests
         Assert.True(ok)
         Dim copied = G2Fixture.Rows("SELECT vch010 FROM t_2000 WHERE int000 = 1", export)
         Assert.Equal("株式会社テスト", CStr(copied.Rows.Cast(Of DataRow)().Single()(0)))
+
+        cmd.CommandText = "DELETE FROM t_2000 WHERE int000 = 1"
+        Assert.True(cmd.Execute(Global.g2.My.Settings.ADODB_ConnectionClass))
+        ticked = G2Fixture.OnForm("マスター保守データ選択", Sub(f) CType(f, S010F).Command_Renamed(0).PerformClick())
+        chosen = G2Fixture.ChooseFile("ﾏｽﾀｰ保守 ｲﾝﾎﾟｰﾄ", export)
+        progress = G2Fixture.Activate("ﾏｽﾀｰ保守 ｲﾝﾎﾟｰﾄ中")
+        done = G2Fixture.Answer("確認")
+        Assert.True(S000MasIns(New S000F))
+        Assert.NotNull(done.Result)
+        Dim back = G2Fixture.Rows("SELECT vch010 FROM t_2000 WHERE tin000 = 0 AND int000 = 1")
+        Assert.Equal("株式会社テスト", CStr(back.Rows.Cast(Of DataRow)().Single()(0)))
+    End Sub
+
+    <Fact>
+    Public Sub Compact_WithoutTheJetEngine_ReportsAndReopensTheDatabase()
+        Dim box = G2Fixture.Answer("確認")
+        Assert.False(S000CompactDatabase(New S000F))
+        Assert.NotNull(box.Result)
+        Assert.True(WorkNo())
+    End Sub
+
+    <Fact>
+    Public Sub EnvironmentSettings_OK_StoresTheKindNames()
+        Global.g2.My.MyProject.Forms.N100F.intMode = 2
+        Dim ok = G2Fixture.OnForm("環境設定",
+            Sub(f)
+                Dim frm = CType(f, S100F)
+                frm.TextBox(500).Text = "工種テスト"
+                frm.intChange = -1
+                frm.Command_Renamed(0).PerformClick()
+            End Sub)
+        Dim frmS100 As New S100F
+        S100B.S100Sho(frmS100)
+        Assert.NotNull(ok.Result)
+        Assert.Equal(0, CInt(frmS100.intCancel))
+        Assert.Equal("工種テスト", CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\CalvaNor\g2\kind", "00", Nothing)))
     End Sub
 
 End Class

@@ -1,0 +1,23 @@
+''' <summary>Job 25, C000F: waits while Excel has the workbook and closes when Excel closes it, saving an edit.</summary>
+Public Class ExcelWaitTests
+    Inherits G2Session
+
+    <Fact>
+    Public Sub ExcelWait_ExcelClosesTheWorkbook_SavesTheEditAndCloses()
+        Dim file As String = Path.Combine(G2Fixture.Folder, "c000.xls")
+        Dim app As New Microsoft.Office.Interop.Excel.Application
+        Dim book As Object = app.Workbooks.Add()
+        book.SaveAs(file)
+        Dim frm As New C000F With {.cAppExcel = app, .cBooksExcel = app.Workbooks, .cBookExcel = book, .intMode = 0}
+        Dim user = G2Fixture.OnForm(frm.Text, ' C000F has no title: the one form open
+            Sub(f)
+                book.Worksheets(1).Cells(1, 1).Value = "工事名"
+                app.Quit()
+            End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowDialog())
+        Assert.NotNull(user.Result)
+        Dim saved As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(file)
+        Assert.Equal("工事名", CStr(saved.Worksheets(1).Cells(1, 1).Value))
+    End Sub
+
+End Class
