@@ -33,6 +33,7 @@ Public Class Application
     ''' <summary>The XLM macros handed to ExecuteExcel4Macro, in order (none is run).</summary>
     Public ReadOnly Property Macros As New List(Of String)
     Public ReadOnly Property ActiveWorkbook As Workbook
+    Public ReadOnly Property CommandBars As New Microsoft.Office.Core.CommandBars
 
     Public Sub New()
         Workbooks = New Workbooks(Me)

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 13: the editors (E100F to E400F, F100F) with E900F's preview, E060F and P000F to P200F, on a document made here.</summary>
+''' <summary>Jobs 5 to 13: the editors (E100F to E500F, F100F) with E900F's preview, E060F and P000F to P200F, on a document made here.</summary>
 Public Class EditorTests
     Inherits G2Session
 
@@ -121,6 +121,20 @@ Public Class EditorTests
         EditAndOutput(2, "E400", New E400F, Function(doc, f) E400Sho(f, doc, 1))
     End Sub
 
+    ''' <summary>E500Sho also opens the template in Excel (E900F's combo); closing with OK saves the edited item.</summary>
+    <Fact>
+    Public Sub E500_Text_WritesEditedItemIntoTemplateWorkbookAndSavesIt()
+        Dim frm As New E500F
+        EditAndOutput(3, "E500", frm, Function(doc, f) E500Sho(f, doc, 1))
+        Assert.Equal(frm.strFile, frm.tBookExcel.Name)
+        Assert.Equal("旧工事", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0036 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
+        frm.intChange = -1
+        frm.intCancel = 0
+        Assert.False(E500Fun(frm))
+        Assert.Null(frm.tAppExcel)
+        Assert.Equal("新工事", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0036 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub E060_SubmissionPreparation_TakesKindAndGroupFromTab()
         Dim doc = DocumentWith("見積書", 0)
@@ -186,6 +200,22 @@ Public Class EditorTests
         Dim sheet = frm.FpSpread4.Sheets(0)
         Assert.Equal(CInt(DateDiff(DateInterval.Day, frm.datSta, frm.datEnd)) + 1, sheet.ColumnCount)
         Assert.Equal(Format(frm.datSta.Day, "00"), sheet.ColumnHeader.Cells(1, 0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub F100_ProcessChart_WritesItemIntoOutputWorkbook()
+        AddTextItem("工事A")
+        ' property 9 (0: not a table row) lets the item print as it is
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)")
+        Dim doc = DocumentWith("工程表", 100)
+        Dim frm As New F100F
+        Assert.True(F100Sho(frm, doc, 1))
+        Dim strEx As String = ""
+        Assert.True(E000Out(New Q000F With {.strMode = "F100", .frm = frm}, doc, 1, strEx), strEx)
+        Using st = File.OpenRead(Path.Combine(Path.GetTempPath(), "CalvaNor", "g2", "temp.xls"))
+            Assert.Equal("工事A", New NPOI.HSSF.UserModel.HSSFWorkbook(st).GetSheet("工程表").GetRow(1).GetCell(1).StringCellValue)
+        End Using
     End Sub
 
 End Class
