@@ -79,8 +79,9 @@ Partial Module ModuB
                                     ' %TEMP%\Manufacturer\ProductName, leaving subfolders alone.
                                     ' Files are removed permanently rather than sent to the
                                     ' Recycle Bin. GetFiles throws if the folder does not exist.
+                                    ' FileIO.FileSystem itself: Mono's My.Computer.FileSystem.DeleteFile with a UIOption deletes a folder of that name.
                                     For Each file In My.Computer.FileSystem.GetFiles(System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
-                                        My.Computer.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                                        FileIO.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                                     Next
                                 End If
 
@@ -98,7 +99,7 @@ Partial Module ModuB
                                     '全てのファイルを削除する
                                     Dim file As String
                                     For Each file In My.Computer.FileSystem.GetFiles(System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
-                                        My.Computer.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                                        FileIO.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                                     Next
 
                                 End If
@@ -142,7 +143,7 @@ Partial Module ModuB
                                     '全てのファイルを削除する
                                     Dim file As String
                                     For Each file In My.Computer.FileSystem.GetFiles(System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName, FileIO.SearchOption.SearchTopLevelOnly, "*.*")
-                                        My.Computer.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                                        FileIO.FileSystem.DeleteFile(file, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                                     Next
                                 Else
                                 End If

@@ -167,7 +167,8 @@ Partial Friend Class N100F
                 For Each strFileName In My.Computer.FileSystem.GetFiles( _
                     System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName, _
                     Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.*")
-                    My.Computer.FileSystem.DeleteFile(strFileName, FileIO.UIOption.OnlyErrorDialogs, _
+                    ' FileIO.FileSystem itself: Mono's My.Computer.FileSystem.DeleteFile with a UIOption deletes a folder of that name.
+                    FileIO.FileSystem.DeleteFile(strFileName, FileIO.UIOption.OnlyErrorDialogs, _
                     FileIO.RecycleOption.DeletePermanently)
                 Next
             End If

@@ -8,8 +8,9 @@ Public Class ExcelWaitTests
         Dim app As New Microsoft.Office.Interop.Excel.Application
         Dim book As Object = app.Workbooks.Add()
         book.SaveAs(file)
-        Dim frm As New C000F With {.cAppExcel = app, .cBooksExcel = app.Workbooks, .cBookExcel = book, .intMode = 0}
-        Dim user = G2Fixture.OnForm(frm.Text, ' C000F has no title: the one form open
+        ' C000F has no title of its own: the test names it to find it among the open windows
+        Dim frm As New C000F With {.cAppExcel = app, .cBooksExcel = app.Workbooks, .cBookExcel = book, .intMode = 0, .Text = "C000F"}
+        Dim user = G2Fixture.OnForm(frm.Text,
             Sub(f)
                 book.Worksheets(1).Cells(1, 1).Value = "工事名"
                 app.Quit()

@@ -55,8 +55,23 @@ Public Module G2Fixture
         Assert.False(Global.g2.My.Settings.S000F_Next)
     End Sub
 
-    ''' <summary>Closes the database as N100End does.</summary>
+    ''' <summary>
+    ''' Closes the database as N100End does. The main window's timers that a test armed (closing a document starts
+    ''' the start menu on a later tick) are stopped, and forms a test left open are closed, so that neither runs into
+    ''' the next test.
+    ''' </summary>
     Public Sub Close()
+        ' the main window, also when hidden (a hidden form is not in OpenForms); m_N100F is Nothing until it is made
+        Dim main As N100F = Global.g2.My.MyProject.Forms.m_N100F
+        If main IsNot Nothing Then
+            For i As Short = 0 To 2
+                main.Timer_Renamed(i).Enabled = False
+                main.Timer_Renamed(i).Tag = ""
+            Next
+        End If
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f IsNot main AndAlso Not f.Modal Then f.Dispose()
+        Next
         If Global.g2.My.Settings.ADODB_ConnectionClass IsNot Nothing Then S000Cls()
     End Sub
 
