@@ -37,7 +37,7 @@ Public Class EditorTests
     ''' next modal loop: the tests answer the one and stop the other.
     ''' </summary>
     Friend Shared Function Document() As E000F
-        Dim box = If(Global.g2.My.Forms.N100F.Visible, Nothing, G2Fixture.Answer("確認"))
+        Dim box = If(Global.g2.My.Forms.N100F.IsHandleCreated, Nothing, G2Fixture.Answer("確認"))
         Dim doc As New E000F With {.intTool = 1, .lngUID = 1, .intMode = 1}
         Global.g2.My.Forms.N100F.Timer_Renamed(0).Enabled = False
         box?.Wait()
