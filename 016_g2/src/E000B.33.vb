@@ -10,6 +10,7 @@ Partial Module E000B
     Public Sub E000Mnu(ByRef frm As Object, ByRef mn0 As Short, ByRef mn1 As Short, ByRef mn2 As Short, ByRef mn3 As Short, ByRef mn4 As Short)
         Dim strMsg As String = ""
         Dim i As Integer
+        Dim lngNID As Integer
 
         Select Case mn0
             Case 0 'ファイル
@@ -32,16 +33,17 @@ Partial Module E000B
                 Select Case mn1
                     Case 2 'ｺﾋﾟｰ
                         Call E000MnuCop(frm)
-                    Case 3 '貼り付け
-                        Call E000Mei(frm, 2, 0, 0, 0)
+                    Case 3 '貼り付け（新しい int001 は使用中の最大値の次から）
+                        If E000MID(frm, lngNID) Then Call E000Mei(frm, 2, 0, 0, lngNID)
                         Call E000MnuSet(frm)
                     Case 5 '追加
                         Dim t000 As New T000F
                         Dim dat As New Common.Data
                         Call T000Sho(t000, 3, 1, frm.intTool, 0, Nothing)
                         If t000.intCancel = 0 Then
+                            Call E000MID(frm, lngNID)
                             For i = 0 To UBound(t000.lngRec) - 1
-                                Call E000Mei(frm, 0, t000.bytKub(i), t000.lngRec(i), 0)
+                                Call E000Mei(frm, 0, t000.bytKub(i), t000.lngRec(i), lngNID)
                                 If dat.UnLock(My.Settings.ADODB_ConnectionClass, "t_1010", t000.bytKub(i), t000.lngRec(i)) = False Then
                                     Log(1, dat.Exception, EventLogEntryType.Warning)
                                 End If
