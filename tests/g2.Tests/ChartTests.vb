@@ -1,0 +1,64 @@
+''' <summary>Job 10: F100F 工程表 with a chart item (grid 101), its bar and monthly quantities, and its output; job 15: T100F item select.</summary>
+Public Class ChartTests
+    Inherits G2Session
+
+    ''' <summary>
+    ''' Template 5 of document 1 as a process chart: item 2 is the chart (table 101, kub 0) whose grid columns
+    ''' s_0001 defines (":col=N:" rows of table 101); item 1 the monthly quantities (table 103, mon010, months 1
+    ''' to 3) that the template's B2 names. The period is April to June 2024 (t_0032); work item 10001 (掘削工,
+    ''' 120 m3) under 直接工事費 has its bar (t_0102) and an April quantity of 40 (t_0103).
+    ''' </summary>
+    Private Shared Function Chart() As F100F
+        Dim sql As New List(Of String) From {
+            "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, vch010, vch020) VALUES (0, 101, 0, 0, 0, '工程表', 'command')",
+            "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, vch010, vch020, tex010) VALUES " &
+                "(0, 101, 0, 0, 6010, '工種', 'imtext', ':col=0:width=100:'), (0, 101, 0, 0, 1010, '数量', 'imnumber', ':col=1:width=60:'), " &
+                "(0, 101, 0, 0, 6013, '単位', 'imtext', ':col=2:width=40:'), (0, 101, 0, 0, 4001, 'ｺｰﾄﾞ', 'imnumber', ':col=3:width=0:'), " &
+                "(0, 101, 0, 0, 3010, '区分', 'imnumber', ':col=4:width=0:')",
+            "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES " &
+                "(11, 1, 5, 1, 1, 0, 103, 0, 1010, 1, 0, 0, 0, '月別数量', 'MS UI Gothic', 9, 10, 10, 100, 20), (11, 1, 5, 2, 2, 0, 101, 0, 0, 1, 0, 0, 0, '工程表', 'MS UI Gothic', 9, 10, 40, 100, 20)",
+            "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 110) INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) " &
+                "SELECT 11, 1, 5, k, i, CASE WHEN k = 1 AND i IN (4, 7, 9, 11) THEN 1 WHEN k = 1 AND i = 10 THEN 3 ELSE 0 END FROM n, (SELECT 1 AS k UNION SELECT 2)",
+            "INSERT INTO t_0032 (tin000, int000, tin001, int001, dat010) VALUES (11, 1, 0, 2, '2024-04-01 00:00:00'), (11, 1, 0, 3, '2024-06-30 00:00:00')",
+            "INSERT INTO t_0100 (tin000, int000, int001, int002, int003) VALUES (11, 1, 10, 0, 1), (11, 1, 30, 2, 1), (11, 1, 10001, 10, 1)",
+            "INSERT INTO t_0102 (tin000, int000, tin001, int001, int002, dat010, dat011) VALUES (11, 1, 0, 1, 10001, '2024-04-11 00:00:00', '2024-04-20 00:00:00')",
+            "INSERT INTO t_0103 (tin000, int000, tin001, int001, int002, mon010, dat010) VALUES (11, 1, 0, 0, 10001, 40, '2024-04-01 00:00:00')"}
+        For t As Integer = 0 To 2
+            sql.Add("INSERT INTO t_0101 (tin000, int000, tin001, int001, sin010, sin020, mon010, mon011, mon012, rea010, vch010, vch011, vch012, vch013, tex010) VALUES " &
+                    "(11, 1, " & t & ", -1, 0, 0, 0, 0, 0, 20, '', '', '', '', ''), (11, 1, " & t & ", 10, 0, 0, 1, 0, 0, 0, '直接工事費', '', '', '式', ''), " &
+                    "(11, 1, " & t & ", 30, 0, 0, 1, 0, 0, 0, '経費', '', '', '式', ''), (11, 1, " & t & ", 10001, -1, 0, 120, 0, 0, 0, '掘削工', '', '', 'm3', '')")
+        Next
+        EditorTests.Exec(Nothing, sql.ToArray())
+        Dim doc = EditorTests.DocumentWith("工程表", 100)
+        Dim frm As New F100F
+        Assert.True(F100Sho(frm, doc, 1))
+        Return frm
+    End Function
+
+    ''' <summary>The grid lists the work items under their headings (tree node T10 chosen); the bar spans its ten days on its row.</summary>
+    <Fact>
+    Public Sub F100_ChartItem_ListsWorkItemWithItsBar()
+        Dim frm = Chart()
+        Assert.Equal("T10", frm.TreeView(0).SelectedNode.Name)
+        Dim grid = frm.FpSpread1.Sheets(0)
+        Assert.Equal({"直接工事費", "掘削工", "経費"}, Enumerable.Range(0, 3).Select(Function(r) grid.Cells(r, 0).Text).ToArray())
+        Dim bar = frm.FpSpread4.Sheets(0).GetShape("Activity1")
+        Dim w = frm.FpSpread4.Sheets(0).GetColumnWidth(1)
+        Assert.Equal(10 * w, bar.Left)
+        Assert.Equal(10 * w, bar.Width)
+        Assert.Equal(24, bar.Top)
+    End Sub
+
+    ''' <summary>E000Out through F100Out: the comment of B2 names item 1, whose April quantity goes into B2.</summary>
+    <Fact>
+    Public Sub F100_MonthlyQuantity_WrittenIntoOutputWorkbook()
+        Dim frm = Chart()
+        Dim strEx As String = ""
+        Assert.True(E000Out(New Q000F With {.strMode = "F100", .frm = frm}, frm.frm, 1, strEx), strEx)
+        Using st = File.OpenRead(Path.Combine(Path.GetTempPath(), "CalvaNor", "g2", "temp.xls"))
+            Dim row = New NPOI.HSSF.UserModel.HSSFWorkbook(st).GetSheet("工程表").GetRow(1)
+            Assert.Equal(40, row.GetCell(1).NumericCellValue)
+        End Using
+    End Sub
+
+End Class
