@@ -61,4 +61,42 @@ Public Class ChartTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The item catalogue: group 1 (工事概要) under kub 0's root with item 工事名, group 2 (工期) under group 1 with
+    ''' item 着手日. T100Sho on a new template's working copy (as O000F's 書換え does): the tree lists the groups, choosing
+    ''' group 1 lists its item, ▽ adds it and OK stores it with the template (t_1012, tin000 30).
+    ''' </summary>
+    <Fact>
+    Public Sub T100_ItemSelect_ListsCatalogueAndStoresChosenItem()
+        EditorTests.Exec(Nothing, "INSERT INTO s_0000 (tin000, int000, int001, int002, vch010) VALUES (0, 1, 0, 1, '工事概要'), (0, 2, 1, 1, '工期')",
+            "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, int003, vch010, vch020) VALUES (0, 36, 0, 1, 6010, 1, '工事名', 'imtext'), (0, 32, 0, 2, 2010, 2, '着手日', 'imdate')")
+        Dim first = If(Global.g2.My.MyProject.Forms.N100F.IsHandleCreated, Nothing, G2Fixture.Answer("確認"))
+        Dim frm As New O000F With {.intTool = 0, .intMode = MODE.MODE_NEW}
+        If first IsNot Nothing Then first.Wait()
+        Dim lngUID As Integer = 0
+        Assert.True(U000AddKey(frm, lngUID))
+        frm.lngUID = lngUID
+        Dim tree As String = Nothing, listed As String = Nothing
+        Dim t100 As New T100F
+        Dim shown = G2Fixture.OnForm("項目選択",
+            Sub(f)
+                Dim tv = t100.TreeView(0)
+                tree = String.Join(",", tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Name & "=" & n.Text & "(" & String.Join(",", n.Nodes.Cast(Of TreeNode).Select(Function(c) c.Text)) & ")"))
+                tv.SelectedNode = tv.Nodes("T01")
+                listed = String.Join(",", t100.ListView(0).Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                t100.ListView(0).Items(0).Selected = True
+                t100.Command_Renamed(2).PerformClick()
+                t100.Command_Renamed(0).PerformClick()
+            End Sub)
+        T100Sho(t100, frm)
+        Assert.Equal("項目選択", shown.Result)
+        Assert.Equal("T01=工事概要(工期)", tree)
+        Assert.Equal("工事名", listed)
+        Assert.Equal(0, t100.intCancel)
+        Dim rows = G2Fixture.Rows("SELECT vch010, tin010, int010, int011, int012 FROM t_1012 WHERE tin000 = 30 AND int000 = " & lngUID)
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal("工事名", rows.Rows(0)("vch010"))
+        Assert.Equal({0, 36, 1, 6010}, {"tin010", "int010", "int011", "int012"}.Select(Function(c) CInt(rows.Rows(0)(c))).ToArray())
+    End Sub
+
 End Class
