@@ -99,4 +99,40 @@ Public Class ChartTests
         Assert.Equal({0, 36, 1, 6010}, {"tin010", "int010", "int011", "int012"}.Select(Function(c) CInt(rows.Rows(0)(c))).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' The chart's small dialogs, each closed with OK as the user does: F110F (rate decimals) stores its choice in the
+    ''' chart's settings row (t_0101 int001 -1), F103F (quantity update) and F104F (copy settings) their check boxes.
+    ''' </summary>
+    <Fact>
+    Public Sub F103_F104_F110_ChartDialogs_StoreTheirChoices()
+        Dim frm = Chart()
+        Dim f110 As New F110F
+        Dim shown = G2Fixture.OnForm("換算率の小数桁設定", Sub(f)
+                                                          f110.Combo(0).SelectedIndex = 1
+                                                          f110.Command_Renamed(0).PerformClick()
+                                                      End Sub)
+        F110Sho(f110, frm)
+        Assert.NotNull(shown.Result)
+        Assert.Equal(2, CInt(G2Fixture.Rows("SELECT sin020 FROM t_0101 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 0 AND int001 = -1").Rows(0)(0)))
+        Dim f103 As New F103F
+        shown = G2Fixture.OnForm("施工数量更新", Sub(f)
+                                                f103.Check(0).Checked = Not f103.Check(0).Checked
+                                                f103.Command_Renamed(0).PerformClick()
+                                            End Sub)
+        F103Sho(f103, frm)
+        Assert.NotNull(shown.Result)
+        Assert.True(Global.g2.My.Settings.F100F_SekouSuu_ShowForm)
+        Dim f104 As New F104F
+        shown = G2Fixture.OnForm("複写設定", Sub(f)
+                                            f104.Check(0).Checked = True
+                                            f104.Check(1).Checked = False
+                                            f104.Command_Renamed(0).PerformClick()
+                                        End Sub)
+        F104Sho(f104, frm, "掘削工", 0)
+        Assert.NotNull(shown.Result)
+        Assert.Equal("掘削工", f104.Label1.Text)
+        Assert.True(frm.blnCopVer)
+        Assert.False(frm.blnCopSuu)
+    End Sub
+
 End Class
