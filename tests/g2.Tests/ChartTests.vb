@@ -6,7 +6,8 @@ Public Class ChartTests
     ''' Template 5 of document 1 as a process chart: item 2 is the chart (table 101, kub 0) whose grid columns
     ''' s_0001 defines (":col=N:" rows of table 101); item 1 the monthly quantities (table 103, mon010, months 1
     ''' to 3) that the template's B2 names. The period is April to June 2024 (t_0032); work item 10001 (掘削工,
-    ''' 120 m3) under 直接工事費 has its bar (t_0102) and an April quantity of 40 (t_0103).
+    ''' 120 m3) under 直接工事費 has its bar (t_0102), linked after the bar of 10002 (t_0104, grid 104's columns from
+    ''' s_0001), and an April quantity of 40 (t_0103).
     ''' </summary>
     Private Shared Function Chart() As F100F
         Dim sql As New List(Of String) From {
@@ -15,18 +16,24 @@ Public Class ChartTests
                 "(0, 101, 0, 0, 6010, '工種', 'imtext', ':col=0:width=100:'), (0, 101, 0, 0, 1010, '数量', 'imnumber', ':col=1:width=60:'), " &
                 "(0, 101, 0, 0, 6013, '単位', 'imtext', ':col=2:width=40:'), (0, 101, 0, 0, 4001, 'ｺｰﾄﾞ', 'imnumber', ':col=3:width=0:'), " &
                 "(0, 101, 0, 0, 3010, '区分', 'imnumber', ':col=4:width=0:')",
+            "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, vch010, vch020, tex010) VALUES " &
+                "(0, 104, 0, 0, 0, '', 'imnumber', ':col=0:width=0:'), (0, 104, 0, 0, 4000, '', 'imnumber', ':col=1:width=0:'), (0, 104, 0, 0, 1, '', 'imnumber', ':col=2:width=0:'), " &
+                "(0, 104, 0, 0, 4001, '', 'imnumber', ':col=3:width=0:'), (0, 104, 0, 0, 4002, '', 'imnumber', ':col=4:width=0:'), (0, 104, 0, 0, 4003, '先行タスク', 'combo', ':col=5:width=200:'), " &
+                "(0, 104, 0, 0, 6010, '備考', 'imtext', ':col=6:width=100:')",
             "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES " &
                 "(11, 1, 5, 1, 1, 0, 103, 0, 1010, 1, 0, 0, 0, '月別数量', 'MS UI Gothic', 9, 10, 10, 100, 20), (11, 1, 5, 2, 2, 0, 101, 0, 0, 1, 0, 0, 0, '工程表', 'MS UI Gothic', 9, 10, 40, 100, 20)",
             "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 110) INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) " &
                 "SELECT 11, 1, 5, k, i, CASE WHEN k = 1 AND i IN (4, 7, 9, 11) THEN 1 WHEN k = 1 AND i = 10 THEN 3 ELSE 0 END FROM n, (SELECT 1 AS k UNION SELECT 2)",
             "INSERT INTO t_0032 (tin000, int000, tin001, int001, dat010) VALUES (11, 1, 0, 2, '2024-04-01 00:00:00'), (11, 1, 0, 3, '2024-06-30 00:00:00')",
-            "INSERT INTO t_0100 (tin000, int000, int001, int002, int003) VALUES (11, 1, 10, 0, 1), (11, 1, 30, 2, 1), (11, 1, 10001, 10, 1)",
-            "INSERT INTO t_0102 (tin000, int000, tin001, int001, int002, dat010, dat011) VALUES (11, 1, 0, 1, 10001, '2024-04-11 00:00:00', '2024-04-20 00:00:00')",
+            "INSERT INTO t_0100 (tin000, int000, int001, int002, int003) VALUES (11, 1, 10, 0, 1), (11, 1, 30, 2, 1), (11, 1, 10001, 10, 1), (11, 1, 10002, 10, 2)",
+            "INSERT INTO t_0102 (tin000, int000, tin001, int001, int002, dat010, dat011) VALUES (11, 1, 0, 1, 10001, '2024-04-11 00:00:00', '2024-04-20 00:00:00'), (11, 1, 0, 2, 10002, '2024-04-01 00:00:00', '2024-04-08 00:00:00')",
+            "INSERT INTO t_0104 (tin000, int000, tin001, int001, int002, int003, sin020, sin021, vch010) VALUES (11, 1, 0, 1, 1, 2, 0, 0, '床掘後')",
             "INSERT INTO t_0103 (tin000, int000, tin001, int001, int002, mon010, dat010) VALUES (11, 1, 0, 0, 10001, 40, '2024-04-01 00:00:00')"}
         For t As Integer = 0 To 2
             sql.Add("INSERT INTO t_0101 (tin000, int000, tin001, int001, sin010, sin020, mon010, mon011, mon012, rea010, vch010, vch011, vch012, vch013, tex010) VALUES " &
                     "(11, 1, " & t & ", -1, 0, 0, 0, 0, 0, 20, '', '', '', '', ''), (11, 1, " & t & ", 10, 0, 0, 1, 0, 0, 0, '直接工事費', '', '', '式', ''), " &
-                    "(11, 1, " & t & ", 30, 0, 0, 1, 0, 0, 0, '経費', '', '', '式', ''), (11, 1, " & t & ", 10001, -1, 0, 120, 0, 0, 0, '掘削工', '', '', 'm3', '')")
+                    "(11, 1, " & t & ", 30, 0, 0, 1, 0, 0, 0, '経費', '', '', '式', ''), (11, 1, " & t & ", 10001, -1, 0, 120, 0, 0, 0, '掘削工', '', '', 'm3', ''), " &
+                    "(11, 1, " & t & ", 10002, -1, 0, 50, 0, 0, 0, '床掘工', '', '', 'm3', '')")
         Next
         EditorTests.Exec(Nothing, sql.ToArray())
         Dim doc = EditorTests.DocumentWith("工程表", 100)
@@ -41,7 +48,7 @@ Public Class ChartTests
         Dim frm = Chart()
         Assert.Equal("T10", frm.TreeView(0).SelectedNode.Name)
         Dim grid = frm.FpSpread1.Sheets(0)
-        Assert.Equal({"直接工事費", "掘削工", "経費"}, Enumerable.Range(0, 3).Select(Function(r) grid.Cells(r, 0).Text).ToArray())
+        Assert.Equal({"直接工事費", "掘削工", "床掘工", "経費"}, Enumerable.Range(0, 4).Select(Function(r) grid.Cells(r, 0).Text).ToArray())
         Dim bar = frm.FpSpread4.Sheets(0).GetShape("Activity1")
         Dim w = frm.FpSpread4.Sheets(0).GetColumnWidth(1)
         Assert.Equal(10 * w, bar.Left)
@@ -133,6 +140,36 @@ Public Class ChartTests
         Assert.Equal("掘削工", f104.Label1.Text)
         Assert.True(frm.blnCopVer)
         Assert.False(frm.blnCopSuu)
+    End Sub
+
+    ''' <summary>
+    ''' F102F on bar 1 (as its context menu's プロパティ): the other bar is offered as predecessor, the bar's link is listed,
+    ''' and OK saves the edited note with the link (t_0104).
+    ''' </summary>
+    <Fact>
+    Public Sub F102_Links_ListsPredecessorAndSavesLink()
+        Dim frm = Chart()
+        frm.lngMID = 1
+        frm.intInd = 1
+        Dim f102 As New F102F
+        Dim choices As String() = Nothing
+        Dim shown = G2Fixture.OnForm("ﾘﾝｸ設定", Sub(f)
+                                                  Dim sheet = f102.FpSpread4.Sheets(0)
+                                                  choices = CType(sheet.Columns(5).CellType, FarPoint.Win.Spread.CellType.ComboBoxCellType).ItemData
+                                                  sheet.SetActiveCell(0, 6)
+                                                  f102.FpSpread4.EditMode = True
+                                                  f102.FpSpread4.EditingControl.Text = "床掘完了後"
+                                                  f102.FpSpread4.EditMode = False
+                                                  f102.Command_Renamed(0).PerformClick()
+                                              End Sub)
+        F102Sho(f102, frm)
+        Assert.NotNull(shown.Result)
+        Assert.Equal({"2"}, choices)
+        Assert.Equal(0, f102.intCancel)
+        Dim rows = G2Fixture.Rows("SELECT int001, int003, vch010 FROM t_0104 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 0 AND int002 = 1")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal(2, CInt(rows.Rows(0)("int003")))
+        Assert.Equal("床掘完了後", rows.Rows(0)("vch010"))
     End Sub
 
 End Class
