@@ -1,4 +1,4 @@
-''' <summary>Job 10: F100F 工程表 with a chart item (grid 101), its bar and monthly quantities, and its output; job 15: T100F item select.</summary>
+''' <summary>Job 10: F100F 工程表 (chart item, bar, monthly quantities and their output; links F102F, F103F, F104F, F110F); job 15: T100F item select.</summary>
 Public Class ChartTests
     Inherits G2Session
 
@@ -115,26 +115,26 @@ Public Class ChartTests
         Dim frm = Chart()
         Dim f110 As New F110F
         Dim shown = G2Fixture.OnForm("換算率の小数桁設定", Sub(f)
-                                                          f110.Combo(0).SelectedIndex = 1
-                                                          f110.Command_Renamed(0).PerformClick()
-                                                      End Sub)
+            f110.Combo(0).SelectedIndex = 1
+            f110.Command_Renamed(0).PerformClick()
+        End Sub)
         F110Sho(f110, frm)
         Assert.NotNull(shown.Result)
         Assert.Equal(2, CInt(G2Fixture.Rows("SELECT sin020 FROM t_0101 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 0 AND int001 = -1").Rows(0)(0)))
         Dim f103 As New F103F
         shown = G2Fixture.OnForm("施工数量更新", Sub(f)
-                                                f103.Check(0).Checked = Not f103.Check(0).Checked
-                                                f103.Command_Renamed(0).PerformClick()
-                                            End Sub)
+            f103.Check(0).Checked = Not f103.Check(0).Checked
+            f103.Command_Renamed(0).PerformClick()
+        End Sub)
         F103Sho(f103, frm)
         Assert.NotNull(shown.Result)
         Assert.True(Global.g2.My.Settings.F100F_SekouSuu_ShowForm)
         Dim f104 As New F104F
         shown = G2Fixture.OnForm("複写設定", Sub(f)
-                                            f104.Check(0).Checked = True
-                                            f104.Check(1).Checked = False
-                                            f104.Command_Renamed(0).PerformClick()
-                                        End Sub)
+            f104.Check(0).Checked = True
+            f104.Check(1).Checked = False
+            f104.Command_Renamed(0).PerformClick()
+        End Sub)
         F104Sho(f104, frm, "掘削工", 0)
         Assert.NotNull(shown.Result)
         Assert.Equal("掘削工", f104.Label1.Text)
@@ -154,14 +154,14 @@ Public Class ChartTests
         Dim f102 As New F102F
         Dim choices As String() = Nothing
         Dim shown = G2Fixture.OnForm("ﾘﾝｸ設定", Sub(f)
-                                                  Dim sheet = f102.FpSpread4.Sheets(0)
-                                                  choices = CType(sheet.Columns(5).CellType, FarPoint.Win.Spread.CellType.ComboBoxCellType).ItemData
-                                                  sheet.SetActiveCell(0, 6)
-                                                  f102.FpSpread4.EditMode = True
-                                                  f102.FpSpread4.EditingControl.Text = "床掘完了後"
-                                                  f102.FpSpread4.EditMode = False
-                                                  f102.Command_Renamed(0).PerformClick()
-                                              End Sub)
+            Dim sheet = f102.FpSpread4.Sheets(0)
+            choices = CType(sheet.Columns(5).CellType, FarPoint.Win.Spread.CellType.ComboBoxCellType).ItemData
+            sheet.SetActiveCell(0, 6)
+            f102.FpSpread4.EditMode = True
+            f102.FpSpread4.EditingControl.Text = "床掘完了後"
+            f102.FpSpread4.EditMode = False
+            f102.Command_Renamed(0).PerformClick()
+        End Sub)
         F102Sho(f102, frm)
         Assert.NotNull(shown.Result)
         Assert.Equal({"2"}, choices)
