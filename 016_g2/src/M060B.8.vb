@@ -120,7 +120,7 @@ Partial Module M060B
 					End If
 					' The file bytes are kept in the table ending in 5 within the same block of
 					' ten, so 123 reads t_0125. The row is keyed by int004.
-					strSql = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")) & " WHERE tin000 = " & CStr(bytKub + bytID) & " AND int000 = " & CStr(lngRec) & " AND int001 = " & CStr(intC)
+					strSql = SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) & " WHERE tin000 = " & CStr(bytKub + bytID) & " AND int000 = " & CStr(lngRec) & " AND int001 = " & CStr(intC)
 					If rec.Open(My.Settings.ADODB_ConnectionClass, rst(1), strSql, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly, -1) Then
 						Try
 							If Not rst(1).BOF And Not rst(1).EOF Then

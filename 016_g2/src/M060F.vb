@@ -403,7 +403,7 @@ Friend Class M060F
     ''' intChange marks any change. intSheetChange is raised only in edit mode, and it alone decides
     ''' whether the sheet is saved and written back on return to select mode.
     ''' </summary>
-    Private Sub mAppExcel_SheetChange(ByVal Sh As Object, ByVal Target As Microsoft.Office.Interop.Excel.Range)
+    Private Sub mAppExcel_SheetChange(ByVal Sh As Object, ByVal Target As Microsoft.Office.Interop.Excel.Range) Handles mAppExcel.SheetChange
         intChange = -1
         If intLoc = -1 Then
             intSheetChange = -1
