@@ -28,6 +28,7 @@ Module E900
         Font_Size(E900F)
         frmWork.frmE900 = E900F
         E900F.ComboBox0.SelectedIndex = 0
+        E900F.ComboBox1.SelectedIndex = 0
         E900F.RadioButtonArray(0).Checked = True
         frmWork.AddOwnedForm(E900F)
         E900F.Show()

@@ -1,8 +1,9 @@
 Imports Mono.Data.Sqlite
+Imports System.Xml.Linq
 
 ''' <summary>
 ''' Job 17, the masters beyond M000F: M060F (sheet masters t_2060/t_2065) opened from the 保守>ﾏｽﾀｰ menu, edited
-''' and saved through ADODB. M010F-M050F and the M500F selector fill their grids through OleDb TableAdapters.
+''' and saved through ADODB. Job 23, L100B: the detail import from GI's XML (as FX writes it) into the process chart.
 ''' </summary>
 Public Class MasterScreenTests
     Inherits G2Session
@@ -54,6 +55,29 @@ Public Class MasterScreenTests
         Dim wb As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(file)
         Assert.Equal("新", CStr(wb.Worksheets(1).Cells(1, 1).Value))
         Assert.True(IsDBNull(G2Fixture.Rows("SELECT vchlock FROM t_2060 WHERE int000 = 0").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>A 明細情報 record as FX writes it for G2_meisai (GItoG2_meisai), with the 施工日数 and 備考 that the importers also read.</summary>
+    Private Shared Function Record(ByVal id As Integer, ByVal parent As Integer, ByVal name As String, ByVal unit As String, ByVal qty As Decimal, ByVal price As Decimal, ByVal days As Integer) As XElement
+        Return <明細情報><ID1><%= id %></ID1><ParentID><%= parent %></ParentID><Line>1</Line><区分>D</区分><名称><%= name %></名称>
+                   <規格></規格><単位><%= unit %></単位><数量><%= qty %></数量><算定数量><%= qty %></算定数量><単価><%= price %></単価>
+                   <金額><%= qty * price %></金額><集計区分>0</集計区分><施工日数><%= days %></施工日数><備考></備考></明細情報>
+    End Function
+
+    <Fact>
+    Public Sub L100_GI_PutsBreakdownFromXmlIntoProcessChart()
+        Dim temp As String = Path.Combine(G2Fixture.Folder, "temp.xml")
+        Call (<FX><%= Record(10, 0, "直接工事費", "式", 1, 0, 0) %><%= Record(11, 10, "土工", "m3", 2, 1000, 3) %></FX>).Save(temp)
+        Dim ds As New DataSet
+        ds.ReadXml(temp)
+
+        Dim doc = EditorTests.DocumentWith("工程表", 100)
+        Dim frm As New F100F
+        Assert.True(F100Sho(frm, doc, 1))
+        Assert.True(L100_GIPut(frm, ds, 5, False, False))
+        Dim rows = G2Fixture.Rows("SELECT int001, vch011, mon010, mon012, mon013 FROM t_0101 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 0 AND int001 IN (10, 11) ORDER BY int001")
+        Assert.Equal({"直接工事費", "土工"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("vch011"))).ToArray())
+        Assert.Equal({2D, 2000D, 3D}, {CDec(rows.Rows(1)("mon010")), CDec(rows.Rows(1)("mon012")), CDec(rows.Rows(1)("mon013"))})
     End Sub
 
 End Class
