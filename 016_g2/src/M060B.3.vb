@@ -264,7 +264,7 @@ Partial Module M060B
                                                 ' overwrites temp.xls. File.Copy throws if the
                                                 ' Manufacturer\ProductName folder under the temp
                                                 ' path does not exist.
-                                                System.IO.File.Copy(eFile, System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName & "\temp.xls", True)
+                                                System.IO.File.Copy(.FileName, System.IO.Path.GetTempPath() & Manufacturer & "\" & My.Application.Info.ProductName & "\temp.xls", True)
 
                                                 ' One Excel instance is created and kept on the
                                                 ' form; later loads reuse it and only make it

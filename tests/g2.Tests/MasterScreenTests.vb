@@ -57,6 +57,38 @@ Public Class MasterScreenTests
         Assert.True(IsDBNull(G2Fixture.Rows("SELECT vchlock FROM t_2060 WHERE int000 = 0").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub M060_PaletteAttachesWorkbookToLevel_SavedWithItsNames()
+        Execute("INSERT INTO t_2060 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001様式');" &
+                "INSERT INTO t_2060 (tin000, int000, int001, int002, int003, vch010) VALUES (0, 1, 2, 0, 1, '見積書')")
+        Dim file As String = Path.Combine(G2Fixture.Folder, "mitsumori.xls")
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook
+        book.CreateSheet("見積").CreateRow(0).CreateCell(0).SetCellValue("見積書")
+        Dim name = book.CreateName()
+        name.NameName = "工事名"
+        name.RefersToFormula = "'見積'!$A$1"
+        Using st = IO.File.Create(file)
+            book.Write(st)
+        End Using
+        Global.g2.My.Settings.N100F_Menu1 = 6
+        Global.g2.My.Settings.N100F_Menu2 = 0
+        menu03()
+        Dim frm As M060F = Application.OpenForms.OfType(Of M060F)().Single()
+        frm.TreeView(0).SelectedNode = frm.TreeView(0).Nodes("T2")
+        Dim dialog = G2Fixture.ChooseFile("マスターシートファイル", file)
+        Application.OpenForms.OfType(Of M900F)().Single().Command_Renamed(21).PerformClick()
+        Assert.NotNull(dialog.Result)
+        frm.Option_Renamed(0).Checked = True
+
+        Dim level = G2Fixture.Rows("SELECT tin000, int004, tex010 FROM t_2060 WHERE int000 = 1")
+        Assert.Equal({0, "工事名"}, {CInt(level.Rows(0)("tin000")), level.Rows(0)("tex010")})
+        Dim sheet = G2Fixture.Rows("SELECT tin000, int001, ima010 FROM t_2065")
+        Assert.Equal({0, CInt(level.Rows(0)("int004"))}, {CInt(sheet.Rows(0)("tin000")), CInt(sheet.Rows(0)("int001"))})
+        Using ms As New MemoryStream(CType(sheet.Rows(0)("ima010"), Byte()))
+            Assert.Equal("見積書", New NPOI.HSSF.UserModel.HSSFWorkbook(ms).GetSheet("見積").GetRow(0).GetCell(0).StringCellValue)
+        End Using
+    End Sub
+
     ''' <summary>A 明細情報 record as FX writes it for G2_meisai (GItoG2_meisai), with the 施工日数 and 備考 that the importers also read.</summary>
     Private Shared Function Record(ByVal id As Integer, ByVal parent As Integer, ByVal name As String, ByVal unit As String, ByVal qty As Decimal, ByVal price As Decimal, ByVal days As Integer) As XElement
         Return <明細情報><ID1><%= id %></ID1><ParentID><%= parent %></ParentID><Line>1</Line><区分>D</区分><名称><%= name %></名称>
