@@ -132,7 +132,7 @@ Partial Module M060B
                     If shtArr > 1 Then
                     ElseIf int001 < frm.lngUser Then
                         '部店
-                        log_f_SQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")) _
+                        log_f_SQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) _
                             & " WHERE tin000 = " & CStr(bytKub + 20) _
                             & " AND int000 = " & CStr(lngRec) _
                             & " AND int001 = " & int001.ToString
@@ -162,7 +162,7 @@ Partial Module M060B
                         End If
                     Else
                         '定款
-                        log_f_SQL = "DELETE FROM t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000") _
+                        log_f_SQL = "DELETE FROM t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000") _
                             & " WHERE tin000 = " & CStr(bytKub + 20) _
                             & " AND int000 = " & CStr(lngRec) _
                             & " AND int001 = " & int001.ToString

@@ -103,7 +103,7 @@ Partial Module M060B
                                 If lng004 < frm.lngUser Then
                                     ' The companion table keeps the tens and sets the units digit
                                     ' to 5, e.g. lngTbl 2061 -> t_2065 and 2068 -> t_2065.
-                                    strSQL = ModuB.SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10 * 10) + 5, "0000")) & _
+                                    strSQL = ModuB.SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) & _
                                         " WHERE tin000 = " & bytKub + 20 & _
                                         " AND int000 = " & lngRec & _
                                         " AND int001 = " & lng004.ToString
@@ -131,7 +131,7 @@ Partial Module M060B
                                         Return False
                                     End If
                                 Else
-                                    strSQL = "DELETE FROM t_" & VB6.Format((lngTbl \ 10 * 10) + 5, "0000") & _
+                                    strSQL = "DELETE FROM t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000") & _
                                         " WHERE tin000 = " & bytKub + 20 & _
                                         " AND int000 = " & lngRec & _
                                         " AND int001 = " & lng004.ToString
