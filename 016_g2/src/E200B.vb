@@ -1159,7 +1159,7 @@ R0200:
                                 ' Image fields (code group 5) of tables 40 and 50 are read from
                                 ' the matching table ending in 5: 40 reads "t_0045" and 50 reads
                                 ' "t_0055".
-                                strTable = SQL_SELECT_FROM("t_" & Support.Format(shtColMax \ 10 * 10 + 5, "0000"))
+                                strTable = SQL_SELECT_FROM("t_" & Support.Format((shtColMax \ 10) * 10 + 5, "0000"))
                             Case Else
                                 strTable = SQL_SELECT_FROM("t_" & Support.Format(shtColMax, "0000"))
                         End Select

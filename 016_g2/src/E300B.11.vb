@@ -19,7 +19,7 @@ Partial Module E300B
 
             ' The counter table takes the grid table's decade with last digit 5: lngTbl 1234 gives
             ' t_1235.
-            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(typGrid.lngTbl \ 10 * 10 + 5, "0000")) & " " &
+            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((typGrid.lngTbl \ 10) * 10 + 5, "0000")) & " " &
                      "WHERE tin000 = " & .intTool + 20 & " " &
                      "AND int000 = " & .lngUID & " " &
                      "AND tin001 = " & typGrid.bytKub & " " &

@@ -131,7 +131,7 @@ Partial Module E300B
 
                                             ' The attachment table number uses integer division:
                                             ' 40 gives t_0045 and 50 gives t_0055.
-                                            tempTable = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                                            tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                             sTmp = SQL_SELECT_FROM(tempTable) & _
                                                     " WHERE tin000 = " & intTool + 20 & _
                                                     " AND int000 = " & lngUID & _
@@ -216,7 +216,7 @@ Partial Module E300B
                                                                 ' The attachment delete has no int002 filter, so
                                                                 ' every attachment row of this record is removed,
                                                                 ' whatever number it carries.
-                                                                .CommandText = "DELETE FROM t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000") & _
+                                                                .CommandText = "DELETE FROM t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000") & _
                                                                         " WHERE tin000 = " & intTool + 20 & _
                                                                         " AND int000 = " & lngUID & _
                                                                         " AND tin001 = " & bytKub & _
@@ -288,7 +288,7 @@ Partial Module E300B
                                                                         lngCnt = aryrecTBL(3).Fields("int002").Value
 
                                                                         If intGAId > 0 Then
-                                                                            tempTable = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                                                                            tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                                                             sTmp = SQL_SELECT_FROM(tempTable) & _
                                                                                     " WHERE tin000 = " & intTool & _
                                                                                     " AND int000 = " & lngCID & _
@@ -437,7 +437,7 @@ Partial Module E300B
                                                 If OLE_Set(frm, tblcntl, wkFrm) Or OLE_Set(frm, tblcntl + 1, wkFrm) Then
                                                     intGAId = tblcntl
 
-                                                    tempTable = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                                                    tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                                     sTmp = SQL_SELECT_FROM(tempTable) & _
                                                             " WHERE tin000 = " & intTool + 20 & _
                                                             " AND int000 = " & lngUID & _
@@ -522,7 +522,7 @@ Partial Module E300B
 
                                                                     If intGAId > 0 Then
                                                                         .CommandType = ADODB.CommandTypeEnum.adCmdText
-                                                                        .CommandText = "DELETE FROM t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000") & _
+                                                                        .CommandText = "DELETE FROM t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000") & _
                                                                                 " WHERE tin000 = " & intTool + 20 & _
                                                                                 " AND int000 = " & lngUID & _
                                                                                 " AND tin001 = " & bytKub & _
@@ -577,7 +577,7 @@ Partial Module E300B
                                                                                 ' attachments were enabled for the detail tab
                                                                                 ' itself.
                                                                                 If intGAId > 0 And intGAId = tblcntl Then
-                                                                                    tempTable = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                                                                                    tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                                                                     sTmp = SQL_SELECT_FROM(tempTable) & _
                                                                                             " WHERE tin000 = " & intTool & _
                                                                                             " AND int000 = " & lngCID & _
@@ -667,7 +667,7 @@ Partial Module E300B
                                                                                                         lngCnt = aryrecTBL(4).Fields("int002").Value
 
                                                                                                         If intGAId > 0 And intGAId = tblcntl + 1 Then
-                                                                                                            tempTable = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                                                                                                            tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                                                                                             sTmp = SQL_SELECT_FROM(tempTable) & _
                                                                                                                     " WHERE tin000 = " & intTool & _
                                                                                                                     " AND int000 = " & lngCID & _

@@ -28,14 +28,14 @@ Partial Module E300B
 
             ' The working table keeps the tens of lngTbl and ends in 5. For example, 1234 gives
             ' t_1235, and 42 gives t_0045.
-            rec = SQL_SELECT_FROM("t_" & VB6.Format(GCP.lngTbl \ 10 * 10 + 5, "0000"))
+            rec = SQL_SELECT_FROM("t_" & VB6.Format((GCP.lngTbl \ 10) * 10 + 5, "0000"))
 
             ' Opened updatable on the whole table only so a new row can be added to it.
             If rst.Open(My.Settings.ADODB_ConnectionClass, rsts(4), rec, CursorType:=CursorTypeEnum.adOpenDynamic, LockType:=LockTypeEnum.adLockOptimistic) Then
                 Try
                     ' Source rows carry tool + 20 in tin000. The copy is restamped with tool +
                     ' Work_ID.
-                    rec = SQL_SELECT_FROM("t_" & VB6.Format(GCP.lngTbl \ 10 * 10 + 5, "0000")) _
+                    rec = SQL_SELECT_FROM("t_" & VB6.Format((GCP.lngTbl \ 10) * 10 + 5, "0000")) _
                         & " WHERE tin000 = " & frm.intTool + 20 & " AND int000 = " & frm.lngUID _
                         & " AND tin001 = " & GCP.bytKub & " AND int001 = " & GCP.lngRec _
                         & " AND int002 = " & lng002.ToString

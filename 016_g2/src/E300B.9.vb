@@ -505,7 +505,7 @@ Partial Module E300B
 
             'SQL文作成
             strPrs = New String() {"DELETE FROM t_", _
-                                   VB6.Format(typColumn.lngTbl \ 10 * 10 + 5, "0000"), _
+                                   VB6.Format((typColumn.lngTbl \ 10) * 10 + 5, "0000"), _
                                    " WHERE tin000 = ", _
                                    frm.intTool + 20, _
                                    " AND int000 = ", _
@@ -517,7 +517,7 @@ Partial Module E300B
                                    " AND int002 = ", _
                                    lng002.ToString}
             ' The document table number is the column's table rounded down to its tens plus 5. For
-            ' example, lngTbl 41 gives 41 \ 10 * 10 + 5 = 45, so the rows go from t_0045.
+            ' example, lngTbl 41 gives (41 \ 10) * 10 + 5 = 45, so the rows go from t_0045.
             strSQL = String.Concat(strPrs)
 
             'コマンドオブジェクトへ

@@ -213,7 +213,7 @@ Partial Module E400B
                                                     End If
                                             End Select
                                         Case 5
-                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")) _
+                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) _
                                                    & " WHERE tin000 = " & (frm.intTool + 20) _
                                                    & " AND int000 = " & frm.lngUID _
                                                    & " AND tin001 = " & bytKub _

@@ -1337,7 +1337,7 @@ Module E500B
                             ' Fields whose thousands digit is 5 are read from a companion table
                             ' whose number ends in 5: 40 reads "t_0045" and 50 reads "t_0055". All
                             ' other fields use "t_0040" or "t_0050".
-                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000"))
+                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000"))
                         Else
                             strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl, "0000"))
                         End If

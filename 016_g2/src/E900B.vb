@@ -30,7 +30,6 @@ Module E900
         ' The process chart's 当初/変更/実施 choice: F100F reads it as the t_0101 group (tin001) it shows.
         If frmWork.Name = "F100F" Then E900F.ComboBox1.SelectedIndex = frmWork.intSta : E900F.ComboBox1.Visible = True
         E900F.ComboBox0.SelectedIndex = 0
-        E900F.ComboBox1.SelectedIndex = 0
         E900F.RadioButtonArray(0).Checked = True
         frmWork.AddOwnedForm(E900F)
         E900F.Show()

@@ -436,7 +436,7 @@ Partial Module F100B
                         ' a different table is read.
                         Select Case intKYO \ 1000
                             Case 5
-                                strSQL = SQL_SELECT_FROM("t_" & VB6.Format(intVAL \ 10 * 10 + 5, "0000"))
+                                strSQL = SQL_SELECT_FROM("t_" & VB6.Format((intVAL \ 10) * 10 + 5, "0000"))
                             Case Else
                                 strSQL = SQL_SELECT_FROM("t_" & VB6.Format(intVAL, "0000"))
                         End Select

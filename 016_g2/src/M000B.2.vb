@@ -144,12 +144,12 @@ Partial Module M000B
                                     ' lngTbl and sets that digit to 5, so lngTbl 1234 and 1230
                                     ' both give t_1235. This table is only touched when OLE_Set
                                     ' returns True.
-                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(typGRID_Parameter.lngTbl \ 10 * 10 + 5, "0000"))   'Recordsetを取得する
+                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((typGRID_Parameter.lngTbl \ 10) * 10 + 5, "0000"))   'Recordsetを取得する
 
                                     If rsT.Open(My.Settings.ADODB_ConnectionClass, rs(2), strSQL, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, -1) = True Then
                                         'Recordsetを取得する成功
                                         Try
-                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(typGRID_Parameter.lngTbl \ 10 * 10 + 5, "0000")) & _
+                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((typGRID_Parameter.lngTbl \ 10) * 10 + 5, "0000")) & _
                                             " WHERE tin000 = " & CStr(typGRID_Parameter.bytKub + 20) & _
                                             " AND int000 = " & CStr(typGRID_Parameter.lngRec) & _
                                             " AND int001 = " & lngRecID.ToString     'データコピー
@@ -358,12 +358,12 @@ Partial Module M000B
                         ' child calls, here for the active column instead of column 0.
                         frm.GridArray_Get(intInd, intActiveColumn, typGRID_Parameter)
                         If OLE_Set(frm, intInd, Nothing) Then
-                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(typGRID_Parameter.lngTbl \ 10 * 10 + 5, "0000"))   'Recordsetを取得する
+                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((typGRID_Parameter.lngTbl \ 10) * 10 + 5, "0000"))   'Recordsetを取得する
 
                             If rsT.Open(My.Settings.ADODB_ConnectionClass, rs(2), strSQL, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, -1) = True Then
                                 'Recordsetを取得する成功
                                 Try
-                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(typGRID_Parameter.lngTbl \ 10 * 10 + 5, "0000")) & _
+                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((typGRID_Parameter.lngTbl \ 10) * 10 + 5, "0000")) & _
                                     " WHERE tin000 = " & CStr(typGRID_Parameter.bytKub + 20) & _
                                     " AND int000 = " & CStr(typGRID_Parameter.lngRec) & _
                                     " AND int001 = " & lngRecID.ToString             'データコピー

@@ -100,14 +100,14 @@ Partial Module M000B
                                 If OLE_Set(frm, intInd, Nothing) Then
 
                                     ' The extra table number is the grid table number rounded down
-                                    ' to tens, plus 5: 2013 \ 10 * 10 + 5 = 2015.
-                                    strSQL = "t_" & VB6.Format(udtP.lngTbl \ 10 * 10 + 5, "0000")
+                                    ' to tens, plus 5: (2013 \ 10) * 10 + 5 = 2015.
+                                    strSQL = "t_" & VB6.Format((udtP.lngTbl \ 10) * 10 + 5, "0000")
 
                                     strSQL = SQL_SELECT_FROM(strSQL)
 
                                     If rst.Open(My.Settings.ADODB_ConnectionClass, ado(2), strSQL, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic) Then
                                         Try
-                                            strSQL = "t_" & VB6.Format(udtP.lngTbl \ 10 * 10 + 5, "0000")
+                                            strSQL = "t_" & VB6.Format((udtP.lngTbl \ 10) * 10 + 5, "0000")
                                             strSQL = SQL_SELECT_FROM(strSQL) & " WHERE tin000 = " & CStr(udtP.bytKub + My.Settings.Work_ID) & " AND int000 = " & udtP.lngRec & " AND int001 = " & intP01.ToString
                                             If rst.Open(My.Settings.ADODB_ConnectionClass, ado(3), strSQL, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly) Then
                                                 Try

@@ -546,9 +546,9 @@ Module M020B
                 frm.Label(5).Visible = True
             Else
                 ' The attachment table is the record's table with its last digit replaced by 5, so
-                ' both grids share one table. lngTbl 2020 or 2021 gives 2020 \ 10 * 10 + 5 = 2025,
+                ' both grids share one table. lngTbl 2020 or 2021 gives (2020 \ 10) * 10 + 5 = 2025,
                 ' i.e. "t_2025".
-                strDsn = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                strDsn = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                 strQue = SQL_SELECT_FROM(strDsn) _
                 & " WHERE tin000 = " & CStr(bytKub + bytID) _
                 & " AND int000 = " & CStr(lngRec) _

@@ -1721,7 +1721,7 @@ Module M040B
                 ' Integer division drops the last digit before 5 is added. lngTbl 2041 gives 2040
                 ' + 5 = 2045 and the table "t_2045", so all tables in the same ten share one sheet
                 ' table.
-                strF = "t_" + VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                strF = "t_" + VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                 strSQL = SQL_SELECT_FROM(strF) & _
                          " WHERE tin000 = " & (bytKub + bytID) & _
                          " AND int000 = " & lngRec & _

@@ -824,7 +824,7 @@ Module M050B
                 ' The attachment always comes from the +5 table of the decade, lngTbl \ 10 * 10 +
                 ' 5, so lngTbl 2050 and 2053 both read t_2055.
                 wfStr = SQL_SELECT_FROM("t_" & _
-                            VB6.Format(lngTbl \ 10 * 10 + 5, "0000")) & _
+                            VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) & _
                         " WHERE tin000 = " & CStr(CByte(bytKub + bytID)) & _
                         " AND int000 = " & CStr(lngRec) & _
                         " AND int001 = " & intPrm.ToString

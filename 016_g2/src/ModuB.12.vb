@@ -63,7 +63,7 @@ Partial Module ModuB
                     ' t_0055.
                     Select Case lngFie \ 1000
                         Case 5
-                            strFromKey = "t_" & VB6.Format(lngTbl \ 10 * 10 + 5, "0000")
+                            strFromKey = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                             strSelectKey = SQL_SELECT_FROM(strFromKey)
                         Case Else
                             strFromKey = "t_" & VB6.Format(lngTbl, "0000")

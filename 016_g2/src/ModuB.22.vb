@@ -108,7 +108,7 @@ Partial Module ModuB
                                 " AND int001 = " & lngRec
                         ' Clears the group's existing defaults from the index table here and from
                         ' the grid table next. The grid table is the same tens block with 5 in the
-                        ' units place: lngTable \ 10 * 10 + 5 turns 40 into 45 and 50 into 55.
+                        ' units place: (lngTable \ 10) * 10 + 5 turns 40 into 45 and 50 into 55.
                         ' Both deletes run before any copy, so a Yes replaces the defaults instead
                         ' of adding to them, and a No ends with the deletes alone.
                         objCommand.CommandType = ADODB.CommandTypeEnum.adCmdText
@@ -126,7 +126,7 @@ Partial Module ModuB
                             Exit Function
                         End If
                         '束データ消去　（グリッド行）
-                        strSQL = "DELETE FROM t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000") & _
+                        strSQL = "DELETE FROM t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000") & _
                                 " WHERE tin000 = " & CStr(frm.intTool) & _
                                 " AND int000 = 0" & _
                                 " AND tin001 = " & bytKbn & _
@@ -234,13 +234,13 @@ Partial Module ModuB
 
                             'グリッド行
                             '対象テーブルロック
-                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000"))
+                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
                             ' The grid rows repeat the same steps against the grid table (e.g. 40
                             ' → 45), read with the same source keys.
                             If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
                                 Try
                                     '書込テーブル
-                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000")) & _
+                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000")) & _
                                             " WHERE tin000 = " & CStr(frm.intTool + 20) & _
                                             " AND int000 = " & CStr(frm.lngUID) & _
                                             " AND tin001 = " & bytKbn & _
@@ -500,7 +500,7 @@ Partial Module ModuB
                                             ' The grid table is cleared only when OLE_Set returns
                                             ' True for this grid. Otherwise only the index rows
                                             ' are replaced.
-                                            strSQL = "DELETE FROM t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000") & _
+                                            strSQL = "DELETE FROM t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000") & _
                                                     " WHERE tin000 = " & CStr(frm.intTool) & _
                                                     " AND int000 = 0" & _
                                                     " AND tin001 = " & bytKbn & _
@@ -594,13 +594,13 @@ Partial Module ModuB
                                                 'グリッド行
                                                 If OLE_Set(frm, intCou, frmW) Then
                                                     '対象テーブルロック
-                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000"))
+                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
                                                     ' Same gate as for the delete: grid rows are copied
                                                     ' only when OLE_Set returns True.
                                                     If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
                                                         Try
                                                             '書込テーブル
-                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000")) & _
+                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000")) & _
                                                                     " WHERE tin000 = " & CStr(frm.intTool + 20) & _
                                                                     " AND int000 = " & CStr(frm.lngUID) & _
                                                                     " AND tin001 = " & bytKbn & _
@@ -694,7 +694,7 @@ Partial Module ModuB
                                         End If
                                         '束データ消去　（グリッド行）
                                         If OLE_Set(frm, intCou, frmW) Then
-                                            strSQL = "DELETE FROM t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000") & _
+                                            strSQL = "DELETE FROM t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000") & _
                                                     " WHERE tin000 = " & CStr(frm.intTool) & _
                                                     " AND int000 = 0" & _
                                                     " AND tin001 = " & bytKbn & _
@@ -728,7 +728,7 @@ Partial Module ModuB
                                         '追加グリッド
                                         If OLE_Set(frm, intCou + 1, frmW) Then
                                             '束データ消去　（グリッド行）
-                                            strSQL = "DELETE FROM t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000") & _
+                                            strSQL = "DELETE FROM t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000") & _
                                                     " WHERE tin000 = " & CStr(frm.intTool) & _
                                                     " AND int000 = 0" & _
                                                     " AND tin001 = " & bytKbn & _
@@ -819,11 +819,11 @@ Partial Module ModuB
                                                 'グリッド行
                                                 If OLE_Set(frm, intCou, frmW) Then
                                                     '対象テーブルロック
-                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000"))
+                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
                                                     If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
                                                         Try
                                                             '書込テーブル
-                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000")) & _
+                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000")) & _
                                                                     " WHERE tin000 = " & CStr(frm.intTool + 20) & _
                                                                     " AND int000 = " & CStr(frm.lngUID) & _
                                                                     " AND tin001 = " & bytKbn & _
@@ -947,14 +947,14 @@ Partial Module ModuB
                                                 '追加グリッド
                                                 If OLE_Set(frm, intCou + 1, frmW) Then
                                                     '対象テーブルロック
-                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000"))
+                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
                                                     ' These rows go into the grid table lngTable \ 10 *
                                                     ' 10 + 5, read with the same keys as for the first
                                                     ' grid, and only when OLE_Set accepts intCou + 1.
                                                     If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
                                                         Try
                                                             '書込テーブル
-                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000")) & _
+                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000")) & _
                                                                     " WHERE tin000 = " & CStr(frm.intTool + 20) & _
                                                                     " AND int000 = " & CStr(frm.lngUID) & _
                                                                     " AND tin001 = " & bytKbn & _
@@ -1039,7 +1039,7 @@ Partial Module ModuB
                                         End If
                                         '束データ消去　（グリッド行）
                                         If OLE_Set(frm, intCou, frmW) Then
-                                            strSQL = "DELETE FROM t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000") & _
+                                            strSQL = "DELETE FROM t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000") & _
                                                     " WHERE tin000 = " & CStr(frm.intTool) & _
                                                     " AND int000 = 0" & _
                                                     " AND tin001 = " & bytKbn & _
@@ -1126,11 +1126,11 @@ Partial Module ModuB
                                                 'グリッド行
                                                 If OLE_Set(frm, intCou, frmW) Then
                                                     '対象テーブルロック
-                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000"))
+                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
                                                     If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
                                                         Try
                                                             '書込テーブル
-                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTable \ 10 * 10 + 5, "0000")) & _
+                                                            strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000")) & _
                                                                     " WHERE tin000 = " & CStr(frm.intTool + 20) & _
                                                                     " AND int000 = " & CStr(frm.lngUID) & _
                                                                     " AND tin001 = " & bytKbn & _

@@ -104,7 +104,7 @@ Partial Module ModuB
                     frm._Label_5.Visible = False
                     ' The attachment table number is the record's table rounded down to a multiple
                     ' of 10, plus 5. For example, 123 gives t_0125.
-                    strSql = SQL_SELECT_FROM("t_" & VB6.Format(frm.lngTbl \ 10 * 10 + 5, "0000")) & " WHERE tin000 = " & CStr(frm.bytKub + 20) & " AND int000 = " & CStr(frm.lngRec) & " AND int001 = " & lng001.ToString()
+                    strSql = SQL_SELECT_FROM("t_" & VB6.Format((frm.lngTbl \ 10) * 10 + 5, "0000")) & " WHERE tin000 = " & CStr(frm.bytKub + 20) & " AND int000 = " & CStr(frm.lngRec) & " AND int001 = " & lng001.ToString()
                     If rcdList.Open(My.Settings.ADODB_ConnectionClass, rcdMas(0), strSql, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) Then
                         Try
                             ' An existing row gets its file and timestamp replaced. Otherwise a
