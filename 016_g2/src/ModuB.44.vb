@@ -40,21 +40,21 @@ Friend Module R010Fun_frm
     Public Const Cst_MstAll As Integer = 1
 End Module
 
-'書式種別（R000F の intKind）
+'書式種別（R000F の intKind = Kind_Put の値。T100New の種別ごとの値の並びと R000F の詳細設定先から）
 Public Enum FormKind_Data_Kind As Short
     None = 0
-    Contracts_Approval = 1
-    Number_Integer = 2
+    Contracts_Approval = -1
+    Number_Integer = 1
     Removal_Accounting = 3
-    Number_Double = 4
-    Number_Money_Double = 5
-    Kind_Number_Text = 6
-    Formula = 7
-    Date_Japanese = 8
-    Date_Japanese_MD = 9
-    Check_Box = 10
-    Date_Japanese_YM = 11
-    Date_Japanese_Y = 12
+    Number_Double = 10
+    Number_Money_Double = 19
+    Kind_Number_Text = 2
+    Formula = 100
+    Date_Japanese = 101
+    Date_Japanese_MD = 102
+    Check_Box = 103
+    Date_Japanese_YM = 104
+    Date_Japanese_Y = 105
 End Enum
 
 Public Enum Rec_Kind As Integer

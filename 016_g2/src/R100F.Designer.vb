@@ -100,7 +100,7 @@
         Me._Label_7.Text = "カラー１："
         Me._Combo_7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_7, CType(7, Short))
-        Me._Combo_7.Items.AddRange(New Object() {"色なし", "ｾﾙ", "ﾊﾞｰ"})
+        Me._Combo_7.Items.AddRange(New Object() {"標準", "経費を出力"})
         Me._Combo_7.Location = New System.Drawing.Point(112, 8)
         Me._Combo_7.Name = "_Combo_7"
         Me._Combo_7.Size = New System.Drawing.Size(297, 20)
@@ -111,7 +111,7 @@
         Me._Label_8.Text = "カラー２："
         Me._Combo_8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_8, CType(8, Short))
-        Me._Combo_8.Items.AddRange(New Object() {"色なし", "ｾﾙ", "ﾊﾞｰ"})
+        Me._Combo_8.Items.AddRange(New Object() {"当初を出力する", "変更を出力する", "実施を出力する"})
         Me._Combo_8.Location = New System.Drawing.Point(112, 34)
         Me._Combo_8.Name = "_Combo_8"
         Me._Combo_8.Size = New System.Drawing.Size(297, 20)
@@ -138,7 +138,7 @@
         Me._Label_101.Text = "ｸﾞﾘｯﾄﾞ："
         Me._Combo_101.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_101, CType(101, Short))
-        Me._Combo_101.Items.AddRange(New Object() {"なし", "実線", "点線"})
+        Me._Combo_101.Items.AddRange(New Object() {"当初明細を基準にする", "変更明細を基準にする", "実施明細を基準にする"})
         Me._Combo_101.Location = New System.Drawing.Point(112, 86)
         Me._Combo_101.Name = "_Combo_101"
         Me._Combo_101.Size = New System.Drawing.Size(297, 20)

@@ -128,7 +128,7 @@
         Me._Label_7.Text = "カラー１："
         Me._Combo_7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_7, CType(7, Short))
-        Me._Combo_7.Items.AddRange(New Object() {"色なし", "ｾﾙ", "ﾊﾞｰ"})
+        Me._Combo_7.Items.AddRange(New Object() {"標準", "経費を出力"})
         Me._Combo_7.Location = New System.Drawing.Point(112, 8)
         Me._Combo_7.Name = "_Combo_7"
         Me._Combo_7.Size = New System.Drawing.Size(297, 20)
@@ -139,7 +139,7 @@
         Me._Label_8.Text = "カラー２："
         Me._Combo_8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_8, CType(8, Short))
-        Me._Combo_8.Items.AddRange(New Object() {"色なし", "ｾﾙ", "ﾊﾞｰ"})
+        Me._Combo_8.Items.AddRange(New Object() {"当初を出力する", "変更を出力する", "実施を出力する"})
         Me._Combo_8.Location = New System.Drawing.Point(112, 34)
         Me._Combo_8.Name = "_Combo_8"
         Me._Combo_8.Size = New System.Drawing.Size(297, 20)
@@ -150,7 +150,7 @@
         Me._Label_101.Text = "ｸﾞﾘｯﾄﾞ："
         Me._Combo_101.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_101, CType(101, Short))
-        Me._Combo_101.Items.AddRange(New Object() {"なし", "実線", "点線"})
+        Me._Combo_101.Items.AddRange(New Object() {"当初明細を基準にする", "変更明細を基準にする", "実施明細を基準にする"})
         Me._Combo_101.Location = New System.Drawing.Point(112, 60)
         Me._Combo_101.Name = "_Combo_101"
         Me._Combo_101.Size = New System.Drawing.Size(297, 20)
@@ -161,7 +161,7 @@
         Me._Label_102.Text = "目盛："
         Me._Combo_102.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_102, CType(102, Short))
-        Me._Combo_102.Items.AddRange(New Object() {"日", "週", "月"})
+        Me._Combo_102.Items.AddRange(New Object() {"直工・経費の明細", "それ以外の明細"})
         Me._Combo_102.Location = New System.Drawing.Point(112, 86)
         Me._Combo_102.Name = "_Combo_102"
         Me._Combo_102.Size = New System.Drawing.Size(297, 20)
@@ -172,7 +172,7 @@
         Me._Label_103.Text = "単位："
         Me._Combo_103.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_103, CType(103, Short))
-        Me._Combo_103.Items.AddRange(New Object() {"数量", "金額", "率"})
+        Me._Combo_103.Items.AddRange(New Object() {"累計を出力しない", "累計を出力する", "月ごとの合計を出力する"})
         Me._Combo_103.Location = New System.Drawing.Point(112, 112)
         Me._Combo_103.Name = "_Combo_103"
         Me._Combo_103.Size = New System.Drawing.Size(297, 20)

@@ -27,7 +27,7 @@ Friend Class R103F
 
     Private Sub CheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged, CheckBox10.CheckedChanged, CheckBox11.CheckedChanged, CheckBox105.CheckedChanged
         ' The tag names the number field the check box switches.
-        Me.Controls.Find("_ImNumber_" & sender.Tag, True)(0).Enabled = sender.Checked
+        For Each c As Control In Me.Controls.Find("_ImNumber_" & sender.Tag, True) : c.Enabled = sender.Checked : Next
         If TypeOf Me.ActiveControl Is System.Windows.Forms.CheckBox Then intChange = -1
     End Sub
 

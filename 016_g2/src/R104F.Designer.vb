@@ -220,7 +220,7 @@
         Me._Label_101.Text = "ｸﾞﾘｯﾄﾞ："
         Me._Combo_101.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_101, CType(101, Short))
-        Me._Combo_101.Items.AddRange(New Object() {"なし", "実線", "点線"})
+        Me._Combo_101.Items.AddRange(New Object() {"当初明細を基準にする", "変更明細を基準にする", "実施明細を基準にする"})
         Me._Combo_101.Location = New System.Drawing.Point(112, 38)
         Me._Combo_101.Name = "_Combo_101"
         Me._Combo_101.Size = New System.Drawing.Size(297, 20)
@@ -248,7 +248,7 @@
         Me._Label_8.Text = "カラー２："
         Me._Combo_8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_8, CType(8, Short))
-        Me._Combo_8.Items.AddRange(New Object() {"色なし", "ｾﾙ", "ﾊﾞｰ"})
+        Me._Combo_8.Items.AddRange(New Object() {"当初を出力する", "変更を出力する", "実施を出力する"})
         Me._Combo_8.Location = New System.Drawing.Point(112, 90)
         Me._Combo_8.Name = "_Combo_8"
         Me._Combo_8.Size = New System.Drawing.Size(297, 20)
@@ -441,7 +441,7 @@
         Me._Label_18.Text = "種類："
         Me._Combo_18.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_18, CType(18, Short))
-        Me._Combo_18.Items.AddRange(New Object() {"バー", "線", "矢印"})
+        Me._Combo_18.Items.AddRange(New Object() {"なし", "矢印", "開いた矢印", "鋭い矢印", "ひし形矢印", "円形矢印"})
         Me._Combo_18.Location = New System.Drawing.Point(112, 532)
         Me._Combo_18.Name = "_Combo_18"
         Me._Combo_18.Size = New System.Drawing.Size(297, 20)
@@ -452,7 +452,7 @@
         Me._Label_19.Text = "記号："
         Me._Combo_19.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_19, CType(19, Short))
-        Me._Combo_19.Items.AddRange(New Object() {"なし", "▽", "▼", "○", "●", "◇", "◆"})
+        Me._Combo_19.Items.AddRange(New Object() {"なし", "矢印", "開いた矢印", "鋭い矢印", "ひし形矢印", "円形矢印"})
         Me._Combo_19.Location = New System.Drawing.Point(112, 558)
         Me._Combo_19.Name = "_Combo_19"
         Me._Combo_19.Size = New System.Drawing.Size(297, 20)
@@ -463,7 +463,7 @@
         Me._Label_20.Text = "文字位置："
         Me._Combo_20.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_20, CType(20, Short))
-        Me._Combo_20.Items.AddRange(New Object() {"なし", "上", "下", "左", "右"})
+        Me._Combo_20.Items.AddRange(New Object() {"始点矢印ｻｲｽﾞ1", "始点矢印ｻｲｽﾞ2", "始点矢印ｻｲｽﾞ3", "始点矢印ｻｲｽﾞ4", "始点矢印ｻｲｽﾞ5", "始点矢印ｻｲｽﾞ6", "始点矢印ｻｲｽﾞ7", "始点矢印ｻｲｽﾞ8", "始点矢印ｻｲｽﾞ9"})
         Me._Combo_20.Location = New System.Drawing.Point(112, 584)
         Me._Combo_20.Name = "_Combo_20"
         Me._Combo_20.Size = New System.Drawing.Size(297, 20)
@@ -474,7 +474,7 @@
         Me._Label_21.Text = "文字色："
         Me._Combo_21.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_21, CType(21, Short))
-        Me._Combo_21.Items.AddRange(New Object() {"黒", "赤", "青", "緑"})
+        Me._Combo_21.Items.AddRange(New Object() {"終点矢印ｻｲｽﾞ1", "終点矢印ｻｲｽﾞ2", "終点矢印ｻｲｽﾞ3", "終点矢印ｻｲｽﾞ4", "終点矢印ｻｲｽﾞ5", "終点矢印ｻｲｽﾞ6", "終点矢印ｻｲｽﾞ7", "終点矢印ｻｲｽﾞ8", "終点矢印ｻｲｽﾞ9"})
         Me._Combo_21.Location = New System.Drawing.Point(112, 610)
         Me._Combo_21.Name = "_Combo_21"
         Me._Combo_21.Size = New System.Drawing.Size(297, 20)

@@ -171,7 +171,7 @@
         Me._Label_12.Text = "開始記号："
         Me._Combo_12.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_12, CType(12, Short))
-        Me._Combo_12.Items.AddRange(New Object() {"なし", "▽", "▼", "○", "●", "◇", "◆"})
+        Me._Combo_12.Items.AddRange(New Object() {"出力しない", "出力する"})
         Me._Combo_12.Location = New System.Drawing.Point(112, 64)
         Me._Combo_12.Name = "_Combo_12"
         Me._Combo_12.Size = New System.Drawing.Size(297, 20)
@@ -182,7 +182,7 @@
         Me._Label_13.Text = "終了記号："
         Me._Combo_13.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_13, CType(13, Short))
-        Me._Combo_13.Items.AddRange(New Object() {"なし", "▽", "▼", "○", "●", "◇", "◆"})
+        Me._Combo_13.Items.AddRange(New Object() {"折れ点の左上", "折れ点の右上", "折れ点の左下", "折れ点の右下"})
         Me._Combo_13.Location = New System.Drawing.Point(112, 90)
         Me._Combo_13.Name = "_Combo_13"
         Me._Combo_13.Size = New System.Drawing.Size(297, 20)
@@ -248,7 +248,7 @@
         Me._Label_18.Text = "種類："
         Me._Combo_18.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_18, CType(18, Short))
-        Me._Combo_18.Items.AddRange(New Object() {"バー", "線", "矢印"})
+        Me._Combo_18.Items.AddRange(New Object() {"なし", "矢印", "開いた矢印", "鋭い矢印", "ひし形矢印", "円形矢印"})
         Me._Combo_18.Location = New System.Drawing.Point(112, 220)
         Me._Combo_18.Name = "_Combo_18"
         Me._Combo_18.Size = New System.Drawing.Size(297, 20)
@@ -259,7 +259,7 @@
         Me._Label_19.Text = "記号："
         Me._Combo_19.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_19, CType(19, Short))
-        Me._Combo_19.Items.AddRange(New Object() {"なし", "▽", "▼", "○", "●", "◇", "◆"})
+        Me._Combo_19.Items.AddRange(New Object() {"なし", "矢印", "開いた矢印", "鋭い矢印", "ひし形矢印", "円形矢印"})
         Me._Combo_19.Location = New System.Drawing.Point(112, 246)
         Me._Combo_19.Name = "_Combo_19"
         Me._Combo_19.Size = New System.Drawing.Size(297, 20)
@@ -270,7 +270,7 @@
         Me._Label_20.Text = "文字位置："
         Me._Combo_20.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_20, CType(20, Short))
-        Me._Combo_20.Items.AddRange(New Object() {"なし", "上", "下", "左", "右"})
+        Me._Combo_20.Items.AddRange(New Object() {"始点矢印ｻｲｽﾞ1", "始点矢印ｻｲｽﾞ2", "始点矢印ｻｲｽﾞ3", "始点矢印ｻｲｽﾞ4", "始点矢印ｻｲｽﾞ5", "始点矢印ｻｲｽﾞ6", "始点矢印ｻｲｽﾞ7", "始点矢印ｻｲｽﾞ8", "始点矢印ｻｲｽﾞ9"})
         Me._Combo_20.Location = New System.Drawing.Point(112, 272)
         Me._Combo_20.Name = "_Combo_20"
         Me._Combo_20.Size = New System.Drawing.Size(297, 20)
@@ -281,7 +281,7 @@
         Me._Label_21.Text = "文字色："
         Me._Combo_21.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Combo.SetIndex(Me._Combo_21, CType(21, Short))
-        Me._Combo_21.Items.AddRange(New Object() {"黒", "赤", "青", "緑"})
+        Me._Combo_21.Items.AddRange(New Object() {"終点矢印ｻｲｽﾞ1", "終点矢印ｻｲｽﾞ2", "終点矢印ｻｲｽﾞ3", "終点矢印ｻｲｽﾞ4", "終点矢印ｻｲｽﾞ5", "終点矢印ｻｲｽﾞ6", "終点矢印ｻｲｽﾞ7", "終点矢印ｻｲｽﾞ8", "終点矢印ｻｲｽﾞ9"})
         Me._Combo_21.Location = New System.Drawing.Point(112, 298)
         Me._Combo_21.Name = "_Combo_21"
         Me._Combo_21.Size = New System.Drawing.Size(297, 20)
