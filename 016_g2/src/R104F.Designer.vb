@@ -160,9 +160,9 @@
         Me._VSIT_0.Name = "_VSIT_0"
         Me._VSIT_0.Size = New System.Drawing.Size(405, 24)
         Me._VSIT_0.TabPages.Add("基本")
-        Me._VSIT_0.TabPages.Add("予定")
-        Me._VSIT_0.TabPages.Add("実施")
+        Me._VSIT_0.TabPages.Add("当初")
         Me._VSIT_0.TabPages.Add("変更")
+        Me._VSIT_0.TabPages.Add("実施")
         Me._VSE_1.Controls.Add(Me._Label_101)
         Me._VSE_1.Controls.Add(Me._Combo_101)
         Me._VSE_1.Controls.Add(Me._Label_105)

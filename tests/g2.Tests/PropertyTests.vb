@@ -183,4 +183,39 @@ Public Class PropertyTests
         Assert.Equal(1, CInt(row("sin021")))
     End Sub
 
+    ''' <summary>
+    ''' J000F (no caller in the program) on template 5 of document 1: it lists the document's item, R000F there stores its
+    ''' direction in the working copy (t_0013, tin000 31), and OK writes it back to the document (tin000 11).
+    ''' </summary>
+    <Fact>
+    Public Sub J000_DocumentTemplate_StoresItemPropertyInTheDocument()
+        EditorTests.Exec(Nothing,
+            "INSERT INTO t_0012 (tin000, int000, sin000, int001, int002, int005, tin010, tin020, sin010, sin011, sin020, sin021, sin023, int010, int011, int012, int013, int020, int021, int022, int023, vch010, vch022) VALUES (11, 1, 1, 5, 1, 0, 0, 1, 1, 0, 0, 0, 11, 1, 1, 1, 1, 10, 10, 100, 20, '項目', 'MS Gothic')",
+            "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 45) INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) SELECT 11, 1, 5, 1, i, 0 FROM n")
+        Dim doc = EditorTests.DocumentWith("見積書", 0)
+        Dim items As Integer = -1
+        Dim shown = G2Fixture.OnForm("見積書",
+            Sub(f)
+                Dim j000 = CType(f, J000F)
+                j000.intChange = -1
+                Try
+                    items = j000.ListView(0).Items.Count
+                    j000.ListView(0).Items(0).Selected = True
+                    Dim r000 As New R000F With {.frm = j000}
+                    r000.PropertyArray_ReDim(0)
+                    Assert.True(R000Get(r000))
+                    r000.PropertyArray(1).lngDat = 1 ' 右向き, as R000F's Combo(1) sets it
+                    Assert.True(R000Put(r000))
+                Finally
+                    j000.Command_Renamed(0).PerformClick()
+                End Try
+            End Sub)
+        Dim master = G2Fixture.Answer("確認", DialogResult.No) ' not into the maintenance templates
+        J000Sho(New J000F, doc, 0, 1, 5)
+        Assert.Equal("見積書", shown.Result)
+        Assert.NotNull(master.Result)
+        Assert.Equal(1, items)
+        Assert.Equal(1, CInt(G2Fixture.Rows("SELECT int010 FROM t_0013 WHERE tin000 = 11 AND int001 = 5 AND int002 = 1 AND int003 = 1").Rows(0)(0)))
+    End Sub
+
 End Class
