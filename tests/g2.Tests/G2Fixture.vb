@@ -100,7 +100,7 @@ Public Module G2Fixture
                     Threading.Thread.Sleep(100)
                     Dim f As Form = Nothing
                     Try
-                        f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Not x.IsDisposed AndAlso x.Visible AndAlso x.Text.StartsWith(caption))
+                        f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Not x.IsDisposed AndAlso x.Visible AndAlso CBool(ShownRaised.GetValue(x)) AndAlso x.Text.StartsWith(caption))
                     Catch ex As Exception ' the list changes under us
                     End Try
                     If f IsNot Nothing Then
@@ -138,6 +138,12 @@ Public Module G2Fixture
                 all.OfType(Of Button)().ElementAt(1).PerformClick()
             End Sub)
     End Function
+
+    ''' <summary>
+    ''' Mono's mark that a form's Shown was raised: a form is Visible before its Load ends, and a Load that pumps
+    ''' messages would run the test's action before the form has set itself up.
+    ''' </summary>
+    Private ReadOnly ShownRaised As Reflection.FieldInfo = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
     Private ReadOnly Seen As New Dictionary(Of Form, Integer)
 
