@@ -138,9 +138,9 @@ Public Class Q000F
     ''' </summary>
     ''' <remarks></remarks>
     Public Function Thread_Show() As Boolean
+        Dim showForm As New Q010F
         Try
 
-            Dim showForm As New Q010F
             ' Button1 never sets DialogResult, so every close ends here as Cancel and raises the
             ' stop flag.
             If (showForm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
@@ -151,7 +151,7 @@ Public Class Q000F
 
 
         Catch ex As Threading.ThreadAbortException
-            Q010F.Close()
+            showForm.Close()
 
         End Try
 
