@@ -29,7 +29,7 @@ Friend Class T500F
     Public blnShown As Boolean
     Public blnListView As Boolean
     Public strFile As String
-    Public strPath As String
+    Public strPath As String = ""
 
     Public GridArray() As Grid_Parameter
     Protected hs_CompanyInfo As System.Collections.Hashtable
