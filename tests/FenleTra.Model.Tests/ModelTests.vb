@@ -34,7 +34,8 @@ Public Class ModelTests
         Dim rows As New List(Of TreeView_Model) From {
             New TreeView_Model("H", "2", "1", 2, 0, False, "B", Nothing),
             New TreeView_Model("H", "3", "1", 1, 0, False, "A", Nothing),
-            New TreeView_Model("H", "4", "3", 1, 0, False, "A-1", Nothing)}
+            New TreeView_Model("H", "4", "3", 1, 0, False, "A-1", Nothing),
+            New TreeView_Model("H", "5", "4", 1, 0, False, "A-1-a", Nothing)}
         Dim root As New TreeView_Model("H", "1", "0", 1, 0, True, "root", Nothing, rows)
 
         Assert.Equal({"A", "B"}, root.Children.Select(Function(c) c._Text).ToArray())
@@ -42,6 +43,8 @@ Public Class ModelTests
 
         Dim path = New TreeView_Model_List().FindList({root}, "H", "4")
         Assert.Equal({"root", "A", "A-1"}, path.Values.Select(Function(c) c._Text).ToArray())
+        path = New TreeView_Model_List().FindList({root}, "H", "5")
+        Assert.Equal({"root", "A", "A-1", "A-1-a"}, path.Values.Select(Function(c) c._Text).ToArray())
         Assert.Null(New TreeView_Model_List().FindList({root}, "U", "4"))
     End Sub
 End Class

@@ -361,8 +361,9 @@ Public Class TreeView_Model
                 If rslt IsNot Nothing Then
 
                     'KEY 「今の階層の位置」VALUE「今の位置まで通った子の階層の位置」
-                    Me.findKekka.Add(Me.findKekka.Last.Key + 1, txml)
-                    Me.findKekka.Add(Me.findKekka.Last.Key + 1, rslt)
+                    For Each kekka As TreeView_Model In txml.findKekka.Values
+                        Me.findKekka.Add(Me.findKekka.Last.Key + 1, kekka)
+                    Next
                     Return rslt
 
                 End If
