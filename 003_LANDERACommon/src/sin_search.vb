@@ -601,7 +601,7 @@ Public Class sin_search
             If Not String.IsNullOrEmpty(haccyusya) Then
                 Dim chk As Boolean = False
                 For Each fha In Split(haccyusya, "/")
-                    If retRow.フルパス.Contains("\" & fha & "\") Then
+                    If retRow.フルパス.Contains(System.IO.Path.DirectorySeparatorChar & fha & System.IO.Path.DirectorySeparatorChar) Then
                         '含む
                         chk = True
                         Exit For

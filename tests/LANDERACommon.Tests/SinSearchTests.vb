@@ -25,6 +25,9 @@ Public Class SinSearchTests
         Assert.Equal("道路改良工事", row.工事名)
         Assert.Equal("令和02年04月", row.単価適用日)
         Assert.Equal("表示", row.ページ番号_金入)
+        ' With the authority named, its folder's rows are kept.
+        rows = New sin_search().sin_search_HKWeb("", "金入り", "広島県", "", "", #4/1/2020#, #3/31/2021#, False)
+        Assert.Equal("金入_001.pdf", Assert.Single(rows).ファイル名)
     End Sub
 
     <Fact>
