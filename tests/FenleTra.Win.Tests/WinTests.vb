@@ -26,10 +26,13 @@ Public Class WinTests
         Dim untagged As New TextBox With {.Name = "free", .Text = "そのまま"}
         frm.Controls.AddRange({txt, chk, untagged})
         Dim settings As New TestSettings
+        settings.Reset()
         Dim cfg As New SkConfigIOManager With {.MySettings = settings}
 
         cfg.MyConfigSave(frm)
         Assert.True(settings.Checked1)
+        ' The caller's settings reach disk: a fresh copy reads the saved value.
+        Assert.True(New TestSettings().Checked1)
         txt.Text = ""
         chk.Checked = False
         untagged.Text = "変更"

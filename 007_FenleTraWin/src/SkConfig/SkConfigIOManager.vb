@@ -58,7 +58,7 @@ Public Class SkConfigIOManager
                         Case Else
                             MsgBox("設定保存先の指定が間違えている可能性があります。")
                             ' Exit Sub ends the loop, so controls after this one are not saved and
-                            ' My.Settings.Save is not reached.
+                            ' the settings' Save is not reached.
                             Exit Sub
                     End Select
                 End If
@@ -67,7 +67,7 @@ Public Class SkConfigIOManager
             End Try
         Next
         ' One save after the loop commits every control's value together.
-        My.Settings.Save()
+        Me.appsettingObject.Save()
     End Sub
 
     '******My.Settings全般設定ロード Subお（SkMySettings Class Event）******
