@@ -178,7 +178,7 @@ Public Class ControlConfigManager
     Dim collcfg As IEnumerable(Of ControlPropertyConfig)
     ' The user file is tried first. When it has no entries for the form and mode, GetDefaultConfig
     ' supplies dealer entries, then system entries.
-    Dim xmlser = New SkXmlSerializer("PropertyGakusyu", GakusyuFolderPath, OptionName & "_ﾕｰｻﾞｰ")
+    Dim xmlser = New SkXmlSerializer("PropertyGakusyu", GakusyuFolderPath, "_ﾕｰｻﾞｰ")
 
     ' An unreadable or missing user file counts as empty and falls through to the defaults. Errors
     ' from the default files in GetDefaultConfig are not caught here.
@@ -1018,8 +1018,6 @@ VISIBLE_JUMP:
   Public Sub Initialize(ByVal FormName As String, ByVal FormMode As String, ByVal GakusyuFolderPath As String)
 
     Try
-      ' Initialize, Save and SaveAfterLoad pass "_ﾕｰｻﾞｰ" as the third argument, while Load passes
-      ' OptionName & "_ﾕｰｻﾞｰ". The two agree only when OptionName is empty.
       Dim xmlread_user = New SkXmlSerializer("PropertyGakusyu", GakusyuFolderPath, "_ﾕｰｻﾞｰ")
       Try
         configsorce = xmlread_user.Load(Of ControlPropertyConfig)()

@@ -22,6 +22,9 @@ Public Class ControlConfigManagerTests
         Assert.Equal("あ", only.SetteiValue)
         loaded.Load("FormB", "通常", _folder, "")
         Assert.Equal("い", Assert.Single(loaded.configsorce).SetteiValue)
+        ' A caller that loads with an option name finds the layout it saved.
+        loaded.Load("FormA", "通常", _folder, "ｵﾌﾟｼｮﾝ")
+        Assert.Equal("あ", Assert.Single(loaded.configsorce).SetteiValue)
     End Sub
 
     <Fact>
