@@ -821,7 +821,7 @@ Module M050B
             If intRowIndex = -1 Then
                 frm.Label(5).Visible = True
             Else
-                ' The attachment always comes from the +5 table of the decade, lngTbl \ 10 * 10 +
+                ' The attachment always comes from the +5 table of the decade, (lngTbl \ 10) * 10 +
                 ' 5, so lngTbl 2050 and 2053 both read t_2055.
                 wfStr = SQL_SELECT_FROM("t_" & _
                             VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) & _

@@ -384,7 +384,7 @@ Partial Module ModuB
                                                 ' Rounds the table number down to a multiple of ten
                                                 ' and adds 5. For example, 123 becomes 125 and 130
                                                 ' becomes 135.
-                                                lngTbl(i) = CInt(prmGrd.lngTbl \ 10 * 10) + 5
+                                                lngTbl(i) = CInt((prmGrd.lngTbl \ 10) * 10) + 5
                                                 lngRec(i) = prmGrd.lngRec
 
                                                 Select Case i
@@ -430,7 +430,7 @@ Partial Module ModuB
                                                     ' When the active column has no DataField, this
                                                     ' falls back to the same table rounding and fixed
                                                     ' position as the _OLE_5 branch above.
-                                                    lngTbl(i) = CInt(lngTbl(i) \ 10 * 10) + 5
+                                                    lngTbl(i) = CInt((lngTbl(i) \ 10) * 10) + 5
                                                     lngPos(i) = 5010
                                                 End If
                                             End If

@@ -948,7 +948,7 @@ Partial Module ModuB
                                                 If OLE_Set(frm, intCou + 1, frmW) Then
                                                     '対象テーブルロック
                                                     strSQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTable \ 10) * 10 + 5, "0000"))
-                                                    ' These rows go into the grid table lngTable \ 10 *
+                                                    ' These rows go into the grid table (lngTable \ 10) *
                                                     ' 10 + 5, read with the same keys as for the first
                                                     ' grid, and only when OLE_Set accepts intCou + 1.
                                                     If objRecordset.Open(My.Settings.ADODB_ConnectionClass, rdoTable(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) = True Then
