@@ -33,7 +33,9 @@ Partial Class calender_setting_form
         Me.colNiti = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colYoubi = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colData1 = New System.Windows.Forms.DataGridViewCheckBoxColumn
-        Me.colKoumoku1 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colData2 = New System.Windows.Forms.DataGridViewCheckBoxColumn
+        Me.colData3 = New System.Windows.Forms.DataGridViewCheckBoxColumn
+        Me.colData4 = New System.Windows.Forms.DataGridViewCheckBoxColumn
         CType(Me.S_date_DataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.S_dateBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.nudNen, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -81,7 +83,7 @@ Partial Class calender_setting_form
         Me.dgvDate.AllowUserToAddRows = False
         Me.dgvDate.AllowUserToDeleteRows = False
         Me.dgvDate.AutoGenerateColumns = False
-        Me.dgvDate.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colNiti, Me.colYoubi, Me.colData1, Me.colKoumoku1})
+        Me.dgvDate.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colNiti, Me.colYoubi, Me.colData1, Me.colData2, Me.colData3, Me.colData4})
         Me.dgvDate.DataSource = Me.S_dateBindingSource
         Me.dgvDate.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvDate.Name = "dgvDate"
@@ -96,9 +98,15 @@ Partial Class calender_setting_form
         Me.colData1.DataPropertyName = "Data1"
         Me.colData1.HeaderText = "休日"
         Me.colData1.Width = 50
-        Me.colKoumoku1.DataPropertyName = "Koumoku1"
-        Me.colKoumoku1.HeaderText = "天候"
-        Me.colKoumoku1.Width = 240
+        Me.colData2.DataPropertyName = "Data2"
+        Me.colData2.HeaderText = "曇"
+        Me.colData2.Width = 50
+        Me.colData3.DataPropertyName = "Data3"
+        Me.colData3.HeaderText = "雨"
+        Me.colData3.Width = 50
+        Me.colData4.DataPropertyName = "Data4"
+        Me.colData4.HeaderText = "雪"
+        Me.colData4.Width = 50
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(424, 600)
@@ -132,5 +140,7 @@ Partial Class calender_setting_form
     Friend WithEvents colNiti As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colYoubi As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colData1 As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents colKoumoku1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colData2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colData3 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colData4 As System.Windows.Forms.DataGridViewCheckBoxColumn
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' 休日・天候設定: one month of the shared calendar s_date (UserID ''), a row per day with the
-''' holiday flag (Data1, read by the process chart F100) and the weather (Koumoku1). A month
+''' holiday flag (Data1, read by the process chart F100) and the weather flags (Data2 曇, Data3 雨,
+''' Data4 雪, read by F100's weather output; none set prints 晴). A month
 ''' without rows gets one row per day. The month shown last is kept in the lock row (Nen, Tuki,
 ''' Niti 0, claimed by this machine while the screen is open) as "nen=...;tuki=...".
 ''' </summary>
@@ -33,7 +34,7 @@ Public Class calender_setting_form
 
     ''' <summary>
     ''' Loads intNen / intTuki; a month not yet in s_date is added day by day (not a holiday, no
-    ''' weather) and saved with the next 保存.
+    ''' weather flag) and saved with the next 保存.
     ''' </summary>
     Private Sub Calender_Fill()
         S_dateTableAdapter.FillBy(S_date_DataSet.s_date, intNen, intTuki)
