@@ -4449,7 +4449,7 @@ Partial Public Class DataSet_GI
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New(ByVal initExpressions As Boolean)
             MyBase.New
-            Me.TableName = "Table_kaisoumeisai"
+            Me.TableName = "Table_KaisouMeisai"
             Me.BeginInit
             Me.InitClass
             If (initExpressions = true) Then
