@@ -48,10 +48,10 @@ Friend Class XmlConverter
         Dim result As Boolean
         Try
             ds = dataset
-            StrDataType = Me.cls_DicSyori.ValueGet(dicPrm, "XMLタイプ", "FX")
+            StrDataType = Me.cls_DicSyori.ValueGet(dicPrm, "XMLタイプ", "LORSANIA")
 
-            ' Embedded resource name, for example "FX." & systemID & "to" & type & ".xml".
-            Dim definitions As XDocument = loadXMLDefinition("FX." & StrSystemID & "to" & StrDataType)
+            ' Embedded resource name, for example "LORSANIA." & systemID & "to" & type & ".xml".
+            Dim definitions As XDocument = loadXMLDefinition("LORSANIA." & StrSystemID & "to" & StrDataType)
             ' loadXMLDefinition returns an empty document when the resource is missing or
             ' unreadable, and that ends the conversion here.
             If definitions.Document.ToString = "" Then Return False
