@@ -1,5 +1,4 @@
 Imports Mono.Data.Sqlite
-Imports System.Xml.Linq
 
 ''' <summary>
 ''' Job 17, the masters beyond M000F: M060F (sheet masters t_2060/t_2065) opened from the 保守>ﾏｽﾀｰ menu with its M900F palette, edited
