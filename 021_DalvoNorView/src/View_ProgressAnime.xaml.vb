@@ -437,8 +437,6 @@ Public Class View_ProgressAnime
 
         brushcolor_処理中Text = DirectCast(converter.ConvertFromString("White"), System.Windows.Media.SolidColorBrush)
 
-        ' If MainBackGroudColor is not found, TryFindResource gives Nothing for both the
-        ' in-progress fill and background.
         brushcolor_処理中 = brushcolor_Black
         brushcolor_処理中backgroud = brushcolor_Black
 

@@ -288,8 +288,6 @@ Public Class View_ProgressAnime_画像認識
     Dim brushcolor_完了backgroud, brushcolor_未実施backgroud, brushcolor_処理中backgroud As SolidColorBrush
     Private Sub ColorInitialize()
         Dim bc As New BrushConverter()
-        ' TryFindResource returns Nothing when the key is absent. In that case both 処理中
-        ' brushes are Nothing.
         Dim brushcolor_処理 As SolidColorBrush = CType(Me.TryFindResource("MainBackGroudColor"), SolidColorBrush)
         brushcolor_完了 = DirectCast(bc.ConvertFromString("#FF86D1E3"), SolidColorBrush)
         brushcolor_未実施 = DirectCast(bc.ConvertFromString("#FFF0F0EF"), SolidColorBrush)
