@@ -23,6 +23,15 @@ Partial Public Class ExTreeView
         End Set
     End Property
 
+    Public Property ItemTemplate As DataTemplate
+        Get
+            Return TreeView1.ItemTemplate
+        End Get
+        Set(value As DataTemplate)
+            TreeView1.ItemTemplate = value
+        End Set
+    End Property
+
     Public Property NodeEditMode As Boolean = False
 
     Public Property Treeview_CheckBox_Visibility As System.Windows.Visibility
