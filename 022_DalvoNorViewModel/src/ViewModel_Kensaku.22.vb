@@ -55,6 +55,7 @@ Partial Public Class ViewModel_Kensaku
                         ' end, nothing is kept.
                         If (開始値 <= w数値) And (w数値 <= 終了値) Then
                             new_lst検索対象Model.Add(wModel)
+                            Exit For
                         End If
                     Next
                 End If

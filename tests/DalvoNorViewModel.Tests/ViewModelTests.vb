@@ -32,10 +32,11 @@ Public Class ViewModelTests
     <Fact>
     Public Sub KeywordSearchNarrowsHitsToTheNumericRange()
         Dim vm = Create(Of ViewModel_Kensaku)()
-        Dim hits = {"管 φ100", "管 φ150", "管 φ250", "継手"}.Select(Function(n) New KensakuTaisyoMeisai_Model With {.名称 = n}).ToList
+        Dim hits = {"管 φ100", "管 φ150", "管 φ250", "継手", "異径管 φ150×100"}.Select(Function(n) New KensakuTaisyoMeisai_Model With {.名称 = n}).ToList
         Dim 数値範囲検索 = GetType(ViewModel_Kensaku).GetMethod("数値範囲検索", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Dim kept = DirectCast(数値範囲検索.Invoke(vm, New Object() {hits, "100～200"}), List(Of KensakuTaisyoMeisai_Model))
-        Assert.Equal({"管 φ100", "管 φ150"}, kept.Select(Function(m) m.名称))
+        ' A name holding two numbers in the range is kept once.
+        Assert.Equal({"管 φ100", "管 φ150", "異径管 φ150×100"}, kept.Select(Function(m) m.名称))
         ' "-" and "^" separate the bounds as well; no range keeps every hit.
         Assert.Single(DirectCast(数値範囲検索.Invoke(vm, New Object() {hits, "200-300"}), List(Of KensakuTaisyoMeisai_Model)))
         Assert.Same(hits, 数値範囲検索.Invoke(vm, New Object() {hits, ""}))
