@@ -40,22 +40,28 @@ Public Class DownLoadTests
         Dim files As New Dictionary(Of String, Byte()) From {
             {"done.bin", Enumerable.Range(0, 3000).Select(Function(i) CByte(i Mod 251)).ToArray},
             {"half.bin", Enumerable.Range(0, 50000).Select(Function(i) CByte(i Mod 241)).ToArray},
-            {"new.bin", Enumerable.Range(0, 20000).Select(Function(i) CByte(i Mod 239)).ToArray}}
+            {"new.bin", Enumerable.Range(0, 20000).Select(Function(i) CByte(i Mod 239)).ToArray},
+            {"changed.bin", Enumerable.Range(0, 10000).Select(Function(i) CByte(i Mod 233)).ToArray}}
         Dim baseUrl As String = Nothing
         Dim listener = StartServer(files, baseUrl)
         Try
             Dim product = "DownLoadTest_" & Guid.NewGuid.ToString("N")
             Dim list = files.Select(Function(f) New DownLoadData With {.uri = baseUrl & f.Key, .destPath = Path.Combine(dir, f.Key),
                                                                       .version = "1", .TotalBytesToReceive = f.Value.Length}).ToList
-            ' The last run saved all three, finished done.bin and stopped half.bin at 20000 bytes.
-            Call New FenleTra.Common.Xml.SkXmlSerializer("DownLoadData", product, "").Save(list.Take(2).ToList)
+            ' The last run saved all three, finished done.bin and stopped half.bin at 20000 bytes;
+            ' changed.bin has a new version since, and its old file of 777 bytes is on disk.
+            Dim saved = list.Take(2).ToList
+            saved.Add(New DownLoadData With {.uri = list(3).uri, .destPath = list(3).destPath, .version = "1", .TotalBytesToReceive = 777})
+            list(3).version = "2"
+            Call New FenleTra.Common.Xml.SkXmlSerializer("DownLoadData", product, "").Save(saved)
             File.WriteAllBytes(list(0).destPath, files("done.bin"))
             File.WriteAllBytes(list(1).destPath, files("half.bin").Take(20000).ToArray)
+            File.WriteAllBytes(list(3).destPath, New Byte(776) {})
 
             Dim all = list.ToList
             Dim dl As New DownLoad(2)
-            ' done.bin leaves the list; half.bin goes on from the bytes on disk.
-            Assert.Equal(2, dl.checkTotalBytesToReceive(list, product, ""))
+            ' done.bin leaves the list; half.bin goes on from the bytes on disk, changed.bin downloads anew.
+            Assert.Equal(3, dl.checkTotalBytesToReceive(list, product, ""))
             Assert.DoesNotContain(all(0), list)
             Assert.Equal(20000, all(1).BytesReceivedResumeOnly)
 

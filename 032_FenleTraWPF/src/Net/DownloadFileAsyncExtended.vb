@@ -50,7 +50,9 @@ Public Class DownloadFileAsyncExtended
 		_isBusy = True
 		_cancel = False
 		Dim request As HttpWebRequest = CType(WebRequest.Create(_url), HttpWebRequest)
-		Dim offset As Long = If(resumeDownload AndAlso File.Exists(_localFilePath), New FileInfo(_localFilePath).Length, 0L)
+		' A list item with no resume offset (a changed version, or a larger file) downloads anew.
+		Dim data As DownLoadData = TryCast(_userToken, DownLoadData)
+		Dim offset As Long = If(resumeDownload AndAlso File.Exists(_localFilePath) AndAlso (data Is Nothing OrElse data.BytesReceivedResumeOnly > 0), New FileInfo(_localFilePath).Length, 0L)
 		If offset > 0 Then request.AddRange(offset)
 		Dim state As New HttpWebRequestState(_localFilePath, request, offset > 0, _userToken)
 		Threading.ThreadPool.QueueUserWorkItem(AddressOf Download, state)
