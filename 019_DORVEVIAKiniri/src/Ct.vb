@@ -1,4 +1,3 @@
-Imports System.Windows
 Imports DalvoNor.Model
 
 ' The record access of the legacy ct program (modules GlobB and ModAB of namespace Ct), with only

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports DalvoNor.Model
-Imports System.Windows
 
 Partial Public Class ViewModel_Kensaku
 

@@ -1,4 +1,3 @@
-Imports System.Windows
 Imports DalvoNor.Model
 Imports FenleTra.Common
 Imports FenleTra.Common.SkLog
