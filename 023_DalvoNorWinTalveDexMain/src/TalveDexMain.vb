@@ -10,6 +10,8 @@ Module TalveDexMain
         Dim manager As New TalveDexMainManager
         AddHandler manager.PDFViewerWindowClosed, Sub(sender, e) Dispatcher.CurrentDispatcher.InvokeShutdown()
         manager.StartExe()
+        Dim pump As New DispatcherTimer(TimeSpan.FromMilliseconds(50), DispatcherPriority.Background, Sub() Application.DoEvents(), Dispatcher.CurrentDispatcher)
+        pump.Start()
         Dispatcher.Run()
     End Sub
 End Module
