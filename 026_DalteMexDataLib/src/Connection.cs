@@ -74,7 +74,7 @@ namespace DalteMex.DataLib
         }
 
         /// <summary>
-        /// Created lazily as a SqlConnection on first access. While closed, it takes the connection
+        /// Created lazily by CreateDbConnection on first access. While closed, it takes the connection
         /// string again from Properties, so edits made between opens apply on the next Open. An
         /// open connection is left alone because its string cannot be changed while open.
         /// </summary>
@@ -83,7 +83,7 @@ namespace DalteMex.DataLib
             get
             {
                 if(_dbConnection == null)
-                    _dbConnection = new SqlConnection(ConnectionString);
+                    _dbConnection = CreateDbConnection();
                 else if (_dbConnection.State == System.Data.ConnectionState.Closed)
                     _dbConnection.ConnectionString = ConnectionString;
 
