@@ -38,6 +38,10 @@ Public Class MigrationControlsTests
         Assert.Equal({"apple", "fig", "pear"}, xa.BindingDataView.Cast(Of Data.DataRowView)().Select(Function(r) CStr(r(0))).ToArray())
         Assert.Equal(3, xa.Find(1, 1, "fig"))
         Assert.Equal(0, xa.Find(1, 1, "plum"))
+
+        xa.Value(1, 1) = "30" : xa.Value(2, 1) = "5" : xa.Value(3, 1) = "100"
+        xa.QuickSort(1, 3, 1, XArrayDBObject.XORDER.XORDER_DESCEND, XArrayDBObject.XTYPE.XTYPE_LONG)
+        Assert.Equal({"100", "30", "5"}, xa.BindingDataView.Cast(Of Data.DataRowView)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
 
     <Fact>

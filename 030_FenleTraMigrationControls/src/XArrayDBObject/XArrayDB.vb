@@ -615,6 +615,13 @@ Namespace XArrayDBObject
                     strTemp = String.Empty
                     ' Column indices outside the bounds are skipped silently.
                     If iColumnC >= _colLB AndAlso iColumnC - _colLB < _tblarryDB.Columns.Count Then
+                        ' The view compares by the column's type, so a sort type other than the
+                        ' column's (an untyped column holds text) types the column first, which
+                        ' replaces the table as DefaultColumnType does.
+                        If sortorder <> XTYPE.XTYPE_DEFAULT AndAlso sortorder <> DefaultColumnType(iColumnC) AndAlso (DefaultColumnType(iColumnC) <> XTYPE.XTYPE_DEFAULT OrElse sortorder <> XTYPE.XTYPE_STRING) Then
+                            DefaultColumnType(iColumnC) = sortorder
+                            If _dvTable.Table IsNot _tblarryDB Then _dvTable = _tblarryDB.DefaultView
+                        End If
                         strColumnName = _tblarryDB.Columns(iColumnC - _colLB).ColumnName
 
                         strTemp = strTemp & strColumnName
