@@ -192,13 +192,15 @@ Namespace ADODB
                 Else
                     rowId = m_RowIds(m_Position)
                     If cols.Count > 0 Then
-                        cmd.CommandText = "UPDATE [" & m_Table & "] SET " & String.Join(", ", cols.Select(Function(i) "[" & m_Names(i) & "] = @p" & i)) & " WHERE rowid = " & rowId
+                        cmd.CommandText = "UPDATE [" & m_Table & "] SET " & String.Join(", ", cols.Select(Function(i) "[" & m_Names(i) & "] = @p" & i)) & " WHERE rowid = @rowid"
+                        cmd.Parameters.AddWithValue("@rowid", rowId)
                         cmd.ExecuteNonQuery()
                     End If
                 End If
                 ' The row is read back, so defaults and the stored types show in it.
                 cmd.Parameters.Clear()
-                cmd.CommandText = "SELECT " & m_SelectList & " FROM [" & m_Table & "] WHERE rowid = " & rowId
+                cmd.CommandText = "SELECT " & m_SelectList & " FROM [" & m_Table & "] WHERE rowid = @rowid"
+                cmd.Parameters.AddWithValue("@rowid", rowId)
                 Using reader As SqliteDataReader = cmd.ExecuteReader()
                     reader.Read()
                     m_Rows(m_Position) = ReadValues(reader, 0)
@@ -217,7 +219,8 @@ Namespace ADODB
         Public Sub Delete(Optional ByVal AffectRecords As AffectEnum = AffectEnum.adAffectCurrent)
             CheckUpdatable()
             CurrentRow()
-            Using cmd As SqliteCommand = m_Connection.CreateCommand("DELETE FROM [" & m_Table & "] WHERE rowid = " & m_RowIds(m_Position))
+            Using cmd As SqliteCommand = m_Connection.CreateCommand("DELETE FROM [" & m_Table & "] WHERE rowid = @rowid")
+                cmd.Parameters.AddWithValue("@rowid", m_RowIds(m_Position))
                 cmd.ExecuteNonQuery()
             End Using
             m_Rows.RemoveAt(m_Position)

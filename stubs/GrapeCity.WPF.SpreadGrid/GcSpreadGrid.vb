@@ -55,7 +55,6 @@ Public Class GcSpreadGrid
     Public Property EditModePermanent As Boolean
     Private _activeCellPosition As CellPosition
     Private _editing As Boolean
-    Private _rowEdited As Boolean
 
     Public Event AutoGeneratingColumn As EventHandler(Of SpreadAutoGeneratingColumnEventArgs)
     Public Event SelectionChanged As EventHandler
@@ -64,12 +63,11 @@ Public Class GcSpreadGrid
     Public Event RowCollectionChanged As EventHandler(Of SpreadCollectionChangedEventArgs)
     Public Event CellBeginEdit As EventHandler(Of SpreadCellBeginEditEventArgs)
     Public Event CellEditEnded As EventHandler(Of SpreadCellEditEndedEventArgs)
-    Public Event RowEditEnded As EventHandler(Of SpreadRowEditEndedEventArgs)
     Public Event SelectionChanging As EventHandler(Of SelectionChangingEventArgs)
 
     ''' <summary>
-    ''' Moving the active cell ends a cell edit (CellEditEnded, and RowEditEnded when the row changes
-    ''' after an edit), raises CellLeave for the old cell and CellEnter for the new one.
+    ''' Moving the active cell ends a cell edit (CellEditEnded), raises CellLeave for the old cell and
+    ''' CellEnter for the new one.
     ''' </summary>
     Public Property ActiveCellPosition As CellPosition
         Get
@@ -78,7 +76,6 @@ Public Class GcSpreadGrid
         Set(value As CellPosition)
             If _activeCellPosition IsNot Nothing Then
                 EndEdit()
-                If value Is Nothing OrElse value.Row <> _activeCellPosition.Row Then EndRowEdit()
                 RaiseEvent CellLeave(Me, New SpreadCellLeaveEventArgs)
             End If
             _activeCellPosition = value
@@ -101,19 +98,12 @@ Public Class GcSpreadGrid
         Dim e As New SpreadCellBeginEditEventArgs With {.BeginEditAction = SpreadBeginEditAction.Programmatic}
         RaiseEvent CellBeginEdit(Me, e)
         _editing = Not e.Cancel
-        _rowEdited = _rowEdited OrElse _editing
     End Sub
 
     Private Sub EndEdit()
         If Not _editing Then Return
         _editing = False
         RaiseEvent CellEditEnded(Me, New SpreadCellEditEndedEventArgs)
-    End Sub
-
-    Private Sub EndRowEdit()
-        If Not _rowEdited Then Return
-        _rowEdited = False
-        RaiseEvent RowEditEnded(Me, New SpreadRowEditEndedEventArgs)
     End Sub
 
     ''' <summary>Cells read their values through from the bound items, so nothing cached needs refreshing.</summary>
@@ -260,7 +250,6 @@ Public Class GcSpreadGrid
 
     Public Function CommitRowEdit(exitEditMode As Boolean) As Boolean
         If exitEditMode Then EndEdit()
-        EndRowEdit()
         Return True
     End Function
 

@@ -28,10 +28,6 @@ Public Class Application
     Public ReadOnly Property Version As String = "16.0"
     ''' <summary>What the last Select chose: a Range, a Shape or a ShapeRange.</summary>
     Public Property Selection As Object
-    ''' <summary>Set by Copy (1) and Cut (2) of a range or shapes.</summary>
-    Public Property CutCopyMode As Integer
-    ''' <summary>The XLM macros handed to ExecuteExcel4Macro, in order (none is run).</summary>
-    Public ReadOnly Property Macros As New List(Of String)
     Public ReadOnly Property ActiveWorkbook As Workbook
     Public ReadOnly Property CommandBars As New Microsoft.Office.Core.CommandBars
 
@@ -63,8 +59,8 @@ Public Class Application
         End Get
     End Property
 
+    ''' <summary>No XLM macro is run here.</summary>
     Public Function ExecuteExcel4Macro(ByVal [String] As String) As Object
-        Macros.Add([String])
         Return Nothing
     End Function
 

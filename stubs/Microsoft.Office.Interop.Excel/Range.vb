@@ -504,12 +504,11 @@ Public Class Range
     ''' <summary>Copies the values to Destination, or their text (tab-separated) to the clipboard.</summary>
     Public Sub Copy(Optional Destination As Object = Nothing)
         If Workbook.IsMissing(Destination) Then
-            Application.CutCopyMode = 1
             Dim lines = Enumerable.Range(A(0), A(2) - A(0) + 1).Select(Function(r) String.Join(vbTab, Enumerable.Range(A(1), A(3) - A(1) + 1).Select(Function(c) CStr(Cell(r, c).Text))))
             Try
                 Global.System.Windows.Forms.Clipboard.SetText(String.Join(vbCrLf, lines) & vbCrLf)
             Catch ex As Exception
-                ' No clipboard (no desktop session): the copy mode alone is kept.
+                ' No clipboard (no desktop session): nothing is copied.
             End Try
         Else
             Dim d = DirectCast(Destination, Range)
@@ -520,11 +519,7 @@ Public Class Range
 
     Public Sub Cut(Optional Destination As Object = Nothing)
         Copy(Destination)
-        If Workbook.IsMissing(Destination) Then
-            Application.CutCopyMode = 2
-        Else
-            Value = Nothing
-        End If
+        If Not Workbook.IsMissing(Destination) Then Value = Nothing
     End Sub
 
 

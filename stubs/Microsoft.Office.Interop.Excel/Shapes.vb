@@ -84,8 +84,6 @@ Public Class Shape
     Public Property Height As Single
     Public Property HorizontalFlip As Boolean
     Public Property VerticalFlip As Boolean
-    ''' <summary>The file of a picture.</summary>
-    Public Property SourceFile As String
     Public ReadOnly Property Line As New LineFormat
     Public ReadOnly Property Fill As New FillFormat
     Public ReadOnly Property TextFrame As New TextFrame
@@ -154,13 +152,11 @@ Public Class ShapeRange
         Next
     End Sub
 
-    ''' <summary>Copying shapes is recorded (CutCopyMode); no picture of them is made here.</summary>
+    ''' <summary>No picture of the shapes is made here.</summary>
     Public Sub Copy()
-        If List.Count > 0 Then List(0).Parent.Application.CutCopyMode = 1
     End Sub
 
     Public Sub Cut()
-        If List.Count > 0 Then List(0).Parent.Application.CutCopyMode = 2
     End Sub
 
     Public Sub CopyPicture(Optional Appearance As Object = Nothing, Optional Format As Object = Nothing)
@@ -272,7 +268,6 @@ Public Class Pictures
             h = img.Height * 0.75F
         End Using
         Dim s = _ws.Shapes.Add(13, "Picture", 0, 0, w, h)
-        s.SourceFile = Global.System.IO.Path.GetFullPath(Filename)
         Return s
     End Function
 End Class
