@@ -63,6 +63,25 @@ Public Class PDFConvTests
         End Try
     End Sub
 
+    <Theory>
+    <InlineData("東京都")>
+    <InlineData("広島県")>
+    Public Sub 誤認識辞書_EveryKeyIsAppliedAfterManyReplacementsOfAnother(str発注者 As String)
+        Dim setter As New set帳票定義
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString & ".txt")
+        Dim strMes As String = ""
+        Try
+            setter.set誤認識辞書保存_ToFile(path, New Dictionary(Of String, String) From {{"舗裝", "舗装"}})
+            Dim dic = setter.set誤認識辞書読込_FromFile(path, setter.set誤認識辞書_システム(str発注者), strMes)
+            Assert.Equal("アスファルト舗装工", setter.認識結果置換_分割(str発注者, "アスファルト舗裝工", dic))
+            ' a cell of many lines: twenty 十工 before it must not use up the replacements of 舗裝
+            Dim strLines As String = String.Concat(Enumerable.Repeat("十工【改行】", 20))
+            Assert.Equal(strLines.Replace("十工", "土工") & "アスファルト舗装工", setter.認識結果置換_分割(str発注者, strLines & "アスファルト舗裝工", dic))
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub 誤認識辞書_FromText_SkipsBadLinesAndPutsBlankReplacementsLast()
         Dim setter As New set帳票定義

@@ -701,16 +701,12 @@ Partial Public Class set帳票定義
 
             Trace.WriteLine(str認識文字列)
 
-            Dim int無限ループ防止 As Integer = 0
-
             For Each H2_誤認識辞書 As KeyValuePair(Of String, String) In dic誤認識辞書_システム
 
                 'システム事前設定
                 Dim str書換前 As String = StrConv(StrConv(str認識文字列, vbWide), vbUpperCase)
 
-                ' The counter is declared outside the dictionary loop, so it caps all replacements
-                ' for this string at 20 in total, not 20 per key. Once the cap is reached, later
-                ' keys are no longer applied.
+                Dim int無限ループ防止 As Integer = 0
                 While str書換前.IndexOf(H2_誤認識辞書.Key) > -1 AndAlso int無限ループ防止 < 20
 
                     Dim str検索位置 As Integer = str書換前.IndexOf(H2_誤認識辞書.Key)
