@@ -75,7 +75,7 @@ Public Class ViewMode_画像PDF_OCR
 
     ''' <summary> 文字領域と表を上から順に認識してテキスト行にする </summary>
     Private Sub 帳票認識(帳票定義 As H2_帳票定義Class, intPageNo As Integer, lst誤認識 As List(Of H2_誤認識リスト))
-        Dim 表 As H2_表Class = If(帳票定義.lst表 Is Nothing OrElse 帳票定義.lst表.Count = 0, Nothing, 帳票定義.lst表(0))
+        Dim 表 As H2_表Class = If(帳票定義.lst表 Is Nothing OrElse 帳票定義.lst表.Count = 0 OrElse 帳票定義.lst表(0).領域座標 Is Nothing, Nothing, 帳票定義.lst表(0))
         Dim lst文字 = If(帳票定義.lst文字, New List(Of H2_文字Class)).OrderBy(Function(文字) 文字.領域座標.y).ToList
         For Each 文字 In lst文字.Where(Function(w) 表 Is Nothing OrElse w.領域座標.y < 表.領域座標.y)
             文字認識(帳票定義, 文字, intPageNo, lst誤認識)

@@ -43,4 +43,22 @@ Public Class OCRTests
         Assert.Equal({"数値", "1-2", "数量"}, {数値.区分, 数値.認識文字列１, 数値.項目名})
         Assert.Equal({1, 2}, {数値.PageNo, 数値.テキストデータ行番号})
     End Sub
+
+    <Fact>
+    Public Sub Run1_reads_a_総括情報表_page_whose_table_has_no_area_and_goes_on_to_the_next_page()
+        ' 広島県_総括情報表: judged by 総括情報表, 前世代 and 変更回数 (exact); its dummy table has no 領域座標.
+        WritePage(Path.Combine(_folder, "sum_page1.jpg"), ("総括情報表", 1560, 270, 64), ("前世代", 1755, 860, 34),
+                  ("変更回数", 70, 460, 34), ("道路改良工事", 700, 600, 48))
+        WritePage(Path.Combine(_folder, "sum_page2.jpg"), ("工種別内訳書", 1200, 260, 64), ("費目・工種・施工名称など", 60, 410, 34),
+                  ("備考", 2890, 410, 34), ("1,250", 1250, 570, 48))
+        Dim manager As New ViewModel_ThreadManager With {.runThreads = 1, .str発注者 = "広島県", .outputFolder = _folder}
+
+        manager.Run1(_folder, Path.Combine(_folder, "sum.pdf"))
+
+        Dim page1 = File.ReadAllLines(Path.Combine(_folder, "sum_page1.txt"), Text.Encoding.GetEncoding("shift_jis"))
+        Assert.Contains(page1, Function(line) line.StartsWith("帳票名=広島県_総括情報表;定義区分=基本情報;領域属性=文字;領域属性字種=項目値1;") AndAlso line.EndsWith(";text=道路改良工事;"))
+        Assert.DoesNotContain(page1, Function(line) line.Contains("領域属性=表;"))
+        Dim page2 = File.ReadAllLines(Path.Combine(_folder, "sum_page2.txt"), Text.Encoding.GetEncoding("shift_jis"))
+        Assert.Contains(page2, Function(line) line.StartsWith("帳票名=広島県_工種別内訳;") AndAlso line.EndsWith(";text=1[カンマ]250;"))
+    End Sub
 End Class
