@@ -25,6 +25,29 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub Get全帳票種類_個別設定TakesOnlyTheDefinitionsOfTheImagesKind()
+        Dim 全帳票定義 As New H2_全帳票定義Class
+        Dim countDefault = 121
+        Try
+            g_Cnst.ImageConv.座標取得 = "個別設定(内訳書)"
+            g_MyImagePath = "a_page1.jpg"
+            積算_全体工種関連.項目_K(g_MyImagePath) = 1
+            Call New set帳票定義().Get全帳票種類(全帳票定義)
+            Assert.Equal(countDefault, 全帳票定義.lst帳票定義.Count)
+            ' a 内訳書 image: only the individually set 内訳書 definitions, of which there are none
+            積算_全体工種関連.項目_K(g_MyImagePath) = 2
+            Call New set帳票定義().Get全帳票種類(全帳票定義)
+            Assert.Empty(全帳票定義.lst帳票定義)
+        Finally
+            g_Cnst.ImageConv.座標取得 = Nothing
+            g_MyImagePath = Nothing
+            積算_全体工種関連.項目_K.Clear()
+        End Try
+        Call New set帳票定義().Get全帳票種類(全帳票定義)
+        Assert.Equal(countDefault, 全帳票定義.lst帳票定義.Count)
+    End Sub
+
+    <Fact>
     Public Sub GenerateScaled帳票定義s_ScalesACloneAndKeepsTheSource()
         Dim 帳票 As New H2_帳票定義Class With {.帳票名 = "A", .lst帳票判定 = New List(Of H2_帳票判定Class), .lst表 = New List(Of H2_表Class) From {New H2_表Class}}
         Dim setter As New set帳票定義

@@ -65,6 +65,10 @@ Namespace 画像PDFConv
     Public Property イメージフォルダ As String
     Public Property テキストフォルダ As String
     Public Property エクセルフォルダ As String
+    ''' <summary>
+    ''' 帳票定義の座標の取得方法。"個別設定(見積書)"・"個別設定(内訳書)" の時、その画像の帳票定義だけを使う（既定は空）
+    ''' </summary>
+    Public Property 座標取得 As String
 
   End Class
   Public Class H2_全派生定義Class

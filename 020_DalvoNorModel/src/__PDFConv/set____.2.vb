@@ -26,6 +26,23 @@ Namespace 画像PDFConv
 
                 'リストを作成
                 全帳票定義.lst帳票定義 = New List(Of H2_帳票定義Class)
+                If g_Cnst.ImageConv.座標取得 = "個別設定(見積書)" Then
+                    If 積算_全体工種関連.項目_K(g_MyImagePath) = 1 Then
+                        Get帳票定義_見積書(全帳票定義)
+                        Exit Sub
+
+                    End If
+                End If
+
+
+                If g_Cnst.ImageConv.座標取得 = "個別設定(内訳書)" Then
+                    If 積算_全体工種関連.項目_K(g_MyImagePath) = 2 Then
+                        Get帳票定義_内訳書(全帳票定義)
+                        Exit Sub
+
+                    End If
+                End If
+
                 '広島県
                 Dim 帳票定義 As New H2_帳票定義Class
 
