@@ -25,6 +25,29 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub Get全帳票種類_個別設定TakesOnlyTheDefinitionsOfTheImagesKind()
+        Dim 全帳票定義 As New H2_全帳票定義Class
+        Dim countDefault = 121
+        Try
+            g_Cnst.ImageConv.座標取得 = "個別設定(内訳書)"
+            g_MyImagePath = "a_page1.jpg"
+            積算_全体工種関連.項目_K(g_MyImagePath) = 1
+            Call New set帳票定義().Get全帳票種類(全帳票定義)
+            Assert.Equal(countDefault, 全帳票定義.lst帳票定義.Count)
+            ' a 内訳書 image: only the individually set 内訳書 definitions, of which there are none
+            積算_全体工種関連.項目_K(g_MyImagePath) = 2
+            Call New set帳票定義().Get全帳票種類(全帳票定義)
+            Assert.Empty(全帳票定義.lst帳票定義)
+        Finally
+            g_Cnst.ImageConv.座標取得 = Nothing
+            g_MyImagePath = Nothing
+            積算_全体工種関連.項目_K.Clear()
+        End Try
+        Call New set帳票定義().Get全帳票種類(全帳票定義)
+        Assert.Equal(countDefault, 全帳票定義.lst帳票定義.Count)
+    End Sub
+
+    <Fact>
     Public Sub GenerateScaled帳票定義s_ScalesACloneAndKeepsTheSource()
         Dim 帳票 As New H2_帳票定義Class With {.帳票名 = "A", .lst帳票判定 = New List(Of H2_帳票判定Class), .lst表 = New List(Of H2_表Class) From {New H2_表Class}}
         Dim setter As New set帳票定義
@@ -58,6 +81,25 @@ Public Class PDFConvTests
             ' a "[:]" condition replaces only where one of its words is in the text
             Assert.Equal("排水口", setter.認識結果置換_分割("広島県", "排水ロ", dic))
             Assert.Equal("ロ", setter.認識結果置換_分割("広島県", "ロ", dic))
+        Finally
+            IO.File.Delete(path)
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData("東京都")>
+    <InlineData("広島県")>
+    Public Sub 誤認識辞書_EveryKeyIsAppliedAfterManyReplacementsOfAnother(str発注者 As String)
+        Dim setter As New set帳票定義
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid.ToString & ".txt")
+        Dim strMes As String = ""
+        Try
+            setter.set誤認識辞書保存_ToFile(path, New Dictionary(Of String, String) From {{"舗裝", "舗装"}})
+            Dim dic = setter.set誤認識辞書読込_FromFile(path, setter.set誤認識辞書_システム(str発注者), strMes)
+            Assert.Equal("アスファルト舗装工", setter.認識結果置換_分割(str発注者, "アスファルト舗裝工", dic))
+            ' a cell of many lines: twenty 十工 before it must not use up the replacements of 舗裝
+            Dim strLines As String = String.Concat(Enumerable.Repeat("十工【改行】", 20))
+            Assert.Equal(strLines.Replace("十工", "土工") & "アスファルト舗装工", setter.認識結果置換_分割(str発注者, strLines & "アスファルト舗裝工", dic))
         Finally
             IO.File.Delete(path)
         End Try
