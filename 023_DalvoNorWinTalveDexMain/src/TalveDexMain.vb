@@ -8,9 +8,12 @@ Module TalveDexMain
     <STAThread>
     Sub Main()
         Dim manager As New TalveDexMainManager
-        AddHandler manager.PDFViewerWindowClosed, Sub(sender, e) Dispatcher.CurrentDispatcher.InvokeShutdown()
-        manager.StartExe()
         Dim pump As New DispatcherTimer(TimeSpan.FromMilliseconds(50), DispatcherPriority.Background, Sub() Application.DoEvents(), Dispatcher.CurrentDispatcher)
+        AddHandler manager.PDFViewerWindowClosed, Sub(sender, e)
+                                                      pump.Stop()
+                                                      Dispatcher.CurrentDispatcher.InvokeShutdown()
+                                                  End Sub
+        manager.StartExe()
         pump.Start()
         Dispatcher.Run()
     End Sub

@@ -45,6 +45,25 @@ Public Class MigrationControlsTests
     End Sub
 
     <Fact>
+    Public Sub XArrayDBStoresNumbersInANumericColumnAndNullForText()
+        Dim xa As New XArrayDBObject.XArrayDB
+        xa.ReDim(0, 2, 0, 1)
+        xa.DefaultColumnType(1) = XArrayDBObject.XTYPE.XTYPE_DOUBLE
+        xa.Value(0, 1) = 12.5
+        xa.Value(1, 1) = "7"
+        xa.Value(2, 1) = "abc"
+        Assert.Equal(12.5, xa.Value(0, 1))
+        Assert.Equal(7.0, xa.Value(1, 1))
+        Assert.Null(xa.Value(2, 1))
+
+        Dim x As New XArrayObject.XArray
+        x.ReDim(0, 0)
+        x(0, 0) = "12"
+        Assert.True(x.CompareValue(0, 0, 12))
+        Assert.True(x.CompareValue(0, 0, 12D))
+    End Sub
+
+    <Fact>
     Public Sub VB6FunctionsCountShiftJisBytes()
         Assert.Equal(6, VB6Function.LenB("漢字ab"))
         Assert.Equal("漢", VB6Function.LeftB("漢字ab", 2))
