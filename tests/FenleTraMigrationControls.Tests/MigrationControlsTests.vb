@@ -60,6 +60,7 @@ Public Class MigrationControlsTests
         x.ReDim(0, 0)
         x(0, 0) = "12"
         Assert.True(x.CompareValue(0, 0, 12))
+        Assert.True(x.CompareValue(0, 0, 12L))
         Assert.True(x.CompareValue(0, 0, 12D))
     End Sub
 

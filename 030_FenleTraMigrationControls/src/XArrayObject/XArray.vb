@@ -536,7 +536,7 @@ Public Class XArray
                 ' numeric string. The stored value's type picks the conversion applied to Value.
                 If _arryObj(index1, index2, index3) Is Nothing Then
                     boolresult = False
-                ElseIf _arryObj(index1, index2, index3) = DBNull.Value Then
+                ElseIf _arryObj(index1, index2, index3) Is DBNull.Value Then
                     boolresult = False
                 ElseIf TypeOf (_arryObj(index1, index2, index3)) Is Integer Then
                     '  IntegerとIntegerの比較
