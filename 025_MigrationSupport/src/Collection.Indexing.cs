@@ -45,7 +45,7 @@ namespace MigrationSupport
             }
             // Deal with Index Types that are not IConvertable
 
-            if (Index as string == null && (char)Index == '\0' && Index as char[] == null)
+            if (Index as string == null && (!(Index is char) || (char)Index == '\0') && Index as char[] == null)
             {
                 try
                 {
@@ -64,7 +64,7 @@ namespace MigrationSupport
                     throw new ArgumentException( "Argument_InvalidValue1");
                 }
                 // Argument is offically only integeral type. But some coercing is allowed.
-                return (int)Index;
+                return Convert.ToInt32(Index);
             }
             return -1;
         }
