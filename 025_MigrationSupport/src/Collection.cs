@@ -59,6 +59,9 @@ namespace MigrationSupport
         public void Clear()
         {
             keyData.Clear();
+            listData.Clear();
+            if (OneBased)
+                listData.Add(default(T));
         }
 
         /// <summary>
