@@ -18,7 +18,16 @@ namespace MigrationSupport.DataLib
 
         public Command()
         {
-            _parameters = new ParameterCollection<DbParameter>(_command);
+            _parameters = _command != null ? new ParameterCollection<DbParameter>(_command) : null;
+        }
+
+        private ParameterCollection<DbParameter> EnsureParameters()
+        {
+            if (_parameters == null && _command != null)
+            {
+                _parameters = new ParameterCollection<DbParameter>(_command);
+            }
+            return _parameters;
         }
 
         public virtual void Cancel()
@@ -203,7 +212,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _parameters;
+                var result = EnsureParameters();
                 return result;
             }
         }
@@ -241,7 +250,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _parameters;
+                var result = EnsureParameters();
                 return result;
             }
         }
