@@ -41,6 +41,7 @@ namespace MigrationSupport.DataLib
 					type = typeof(float);
 					break;
 				case DbType.Date:
+				case DbType.DateTime:
 					type = typeof(DateTime);
 					break;
 			}
