@@ -74,12 +74,15 @@ namespace MigrationSupport.DataLib
 
         private object CleanValue(object val)
         {
-            // Every value for a DateTime column is round-tripped through its string form. Anything
-            // unparsable becomes the substitute date, so DBNull written to a date column is stored
-            // as that date and not as null.
+            // DBNull and DateTime values for a DateTime column are kept as they are. Other values
+            // are round-tripped through their string form, and anything unparsable becomes the
+            // substitute date.
             if ((DataType == typeof(DateTime)))
-
+            {
+                if (val is DBNull || val is DateTime)
+                    return val;
                 return DateTime.TryParse(val.ToString(), out DateTime val2) ? val2 : _minDate;
+            }
             return val;
         }
         #endregion
