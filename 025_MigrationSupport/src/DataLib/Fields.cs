@@ -80,10 +80,12 @@ namespace MigrationSupport.DataLib
                 // result before using it.
                 if (!Recordset.HasColumn(columnName))
                     return default(TField);
-                // The column ordinal is used directly as a list index; this holds only while no
-                // columns were hidden at construction.
+                // The column ordinal is mapped to a list index by skipping hidden columns; a hidden
+                // column has no field and returns null.
                 var i = Recordset.GetOrdinal(columnName);
-                return this[i];
+                if (IsHidden(i))
+                    return default(TField);
+                return this[ListIndexOf(i)];
             }
         }
 
@@ -319,9 +321,33 @@ namespace MigrationSupport.DataLib
         /// <remarks>Deleting columns in a Firehose Recordset will throw an exception.</remarks>
         public void Delete(int index)
         {
-            // Only the table column is removed. The matching field stays in this collection, and
-            // later fields keep their old ordinals.
+            // The table column and its schema row are removed, and the fields from that position
+            // on are rebuilt so they wrap the shifted ordinals.
+            var position = ListIndexOf(index);
             Recordset.Table.Columns.RemoveAt(index);
+            if (Recordset.SchemaTable != null && index < Recordset.SchemaTable.Rows.Count)
+                Recordset.SchemaTable.Rows.RemoveAt(index);
+            if (position < Count)
+                RemoveRange(position, Count - position);
+            for (int i = index; i < Recordset.Table.Columns.Count; i++)
+                if (!IsHidden(i))
+                    Add(CreateField(i));
+        }
+
+        private bool IsHidden(int ordinal)
+        {
+            var schema = Recordset.SchemaTable;
+            return schema != null && schema.Columns.Contains(SchemaTableColumnExtended.IsHidden) && ordinal < schema.Rows.Count
+                && schema.Rows[ordinal][SchemaTableColumnExtended.IsHidden].ToBooleanOrDefault(false);
+        }
+
+        private int ListIndexOf(int ordinal)
+        {
+            var index = 0;
+            for (int i = 0; i < ordinal; i++)
+                if (!IsHidden(i))
+                    index++;
+            return index;
         }
         #endregion
 
