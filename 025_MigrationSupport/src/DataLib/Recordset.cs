@@ -728,7 +728,7 @@ namespace MigrationSupport.DataLib
 
 		public void CancelUpdate()
 		{
-			Table.RejectChanges();
+			Table.Rows[RowIndex].RejectChanges();
 		}
 
 		public void Clear()
@@ -769,8 +769,13 @@ namespace MigrationSupport.DataLib
 				case AffectEnum.adAffectCurrent:
 					// After Delete an Added row is removed at once, while other rows stay as
 					// Deleted until changes are accepted.
+					bool wasAdded = Table.Rows[RowIndex].RowState == DataRowState.Added;
 					Table.Rows[RowIndex].Delete();
 					_editMode = EditModeEnum.adEditDelete;
+					if (wasAdded) {
+						_insertPending = false;
+						return;
+					}
 					if (CanDelete) {
 						UpdateCurrentRow();
 						if (ActiveConnection != null && ActiveConnection.HasErrors)
@@ -838,15 +843,15 @@ namespace MigrationSupport.DataLib
 			tableView.RowFilter = criteria;
 			var foundMatch = false;
 			for (int i = 0; i < tableView.Count; i++) {
+				int newRow = Table.Rows.IndexOf(tableView[i].Row) + 1;
+				// A search starting at the current row can match that row itself, and earlier
+				// matches are passed over.
+				if (newRow < currentRow) continue;
 				// filter until desired match skips exhausted
 				if (hits < skipRecords) {
 					hits++;
 					continue;
 				}
-				int newRow = Table.Rows.IndexOf(tableView[i].Row) + 1;
-				// A search starting at the current row can match that row itself, and earlier
-				// matches are passed over.
-				if (newRow < currentRow) continue;
 				AbsolutePosition = newRow;
 				foundMatch = true;
 				break;
@@ -928,7 +933,7 @@ namespace MigrationSupport.DataLib
 		{
 			DataRowCollection rows = Table.Rows;
 			int rowCount = rows.Count;
-			int colCount = Table.Columns.Count;
+			int colCount = fields != null ? fields.Length : Table.Columns.Count;
 			// The array always holds every row of the table. Rows outside the requested range stay
 			// null. For example, startrow 3 and maxrows 2 fill only indexes 2 and 3.
 			var ra = new object[rowCount, colCount];
@@ -937,7 +942,7 @@ namespace MigrationSupport.DataLib
 				if (maxrows >= 0 && x + 1 >= startrow + maxrows) break;
 				DataRow row = rows[x];
 				for (int y = 0; y < colCount; y++) {
-					ra[x, y] = row[y];
+					ra[x, y] = fields == null ? row[y] : (fields[y] is string ? row[(string)fields[y]] : row[Convert.ToInt32(fields[y])]);
 				}
 			}
 			return ra;
@@ -983,6 +988,7 @@ namespace MigrationSupport.DataLib
 				var estSize = colCount * numRows * 12; // Estimate 12 bytes per subString
 				var ret = new StringBuilder(estSize);
 				for (var i = 0; i < numRows; i++) {
+					if (EOF) break;
 					for (var x = 0; x < colCount; x++) {
 						value = Fields[x].Value;
 						if ((value == null) || (DBNull.Value == value))
@@ -992,8 +998,8 @@ namespace MigrationSupport.DataLib
 						ret.Append(x != colCount - 1 ? columnDelimiter : "");
 					}
 					ret.Append(rowDelimiter);
-					// The row the cursor stands on at EOF is written before the loop stops, so a
-					// short recordset can stop early with fewer than numRows rows.
+					// The loop stops once EOF is reached, so a short recordset can stop early with
+					// fewer than numRows rows.
 					if (EOF) break;
 					MoveNext();
 				}
@@ -1061,6 +1067,8 @@ namespace MigrationSupport.DataLib
 			if (CursorLocation == CursorLocationEnum.adUseServer)
 				throw new Exception("Rowset does not support fetching backward.");
 			_absolutePosition = Table.Rows.Count;
+			_eof = false;
+			_bof = false;
             AttemptRaiseMoveComplete();
 		}
 
@@ -1089,9 +1097,9 @@ namespace MigrationSupport.DataLib
 		{
 			if (CursorLocation == CursorLocationEnum.adUseServer)
 				throw new Exception("Rowset does not support fetching backward.");
-			// Moving back from row 1 gives 0, which RowIndex turns into -1. No BOF check is made
-			// here.
+			// Moving back from row 1 sets BOF, which moves the position to the BOF marker.
 			AbsolutePosition--;
+			if (_absolutePosition < 1) BOF = true;
             AttemptRaiseMoveComplete();
         }
 
@@ -1232,6 +1240,7 @@ namespace MigrationSupport.DataLib
 		public void UpdateBatch(AffectEnum affectRecords = AffectEnum.adAffectAll)
 		{
 			if (Table != null && ActiveConnectionIsOpen) {
+				bool sent = false;
 				try {
 					if (LockType == LockTypeEnum.adLockBatchOptimistic) {
 						if (affectRecords == AffectEnum.adAffectCurrent)
@@ -1239,12 +1248,13 @@ namespace MigrationSupport.DataLib
 						else
 							UpdateAllRows();
 					}
+					sent = true;
 				} finally {
-					// Runs even when the write throws, so the local changes are accepted in any
-					// case. It also runs in non-batch modes, where nothing was sent.
-					if (affectRecords == AffectEnum.adAffectCurrent)
+					// The local changes are accepted only when the write did not throw. It also
+					// runs in non-batch modes, where nothing was sent.
+					if (sent && affectRecords == AffectEnum.adAffectCurrent)
 						Table.Rows[RowIndex].AcceptChanges();
-					else
+					else if (sent)
 						Table.AcceptChanges();
 
 					_editMode = EditModeEnum.adEditNone;
@@ -1395,7 +1405,7 @@ namespace MigrationSupport.DataLib
 		internal void OpenXmlDocument(string source)
 		{
 			//http://msdn.microsoft.com/en-us/library/windows/desktop/bb208036(v=vs.85).aspx
-			RecordsetData = new DataSet();
+			RecordsetData = CreateRecordsetData();
 			RecordsetData.Tables[DataTableName].ReadXmlSchema(source);
 			RecordsetData.Tables[DataTableName].ReadXml(source);
 			RecordsetData.Tables.Add(RecordsetData.Tables[DataTableName].CreateDataReader().GetSchemaTable());
