@@ -57,13 +57,13 @@ namespace MigrationSupport.DataLib
                         if (!HasRow(row))
                         {
                             ParentTable.ImportRow(row);
-                            // The pair is stored with the newly imported source row as Child and
-                            // the working row as Parent, the reverse of how the Modified and
-                            // Deleted branch reads the pairs.
+                            // The pair is stored with the working row as Child and the newly
+                            // imported source row as Parent, as the Modified and Deleted
+                            // branch reads the pairs.
                             Rows.Add(new RelationalDataRow
                             {
-                                Child = ParentTable.Rows[ParentTable.Rows.Count - 1],
-                                Parent = row
+                                Child = row,
+                                Parent = ParentTable.Rows[ParentTable.Rows.Count - 1]
                             });
                         }
                         break;
