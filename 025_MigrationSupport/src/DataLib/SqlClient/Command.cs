@@ -155,7 +155,7 @@ namespace MigrationSupport.DataLib.SqlClient
 			{
 				this.Connection.Close();
 			}
-			else
+			else if(!string.IsNullOrEmpty(connectionString))
 			{
 				this.Connection = new Connection(connectionString);
 				b = this.Connection.State == ConnectionState.Open;
@@ -173,7 +173,7 @@ namespace MigrationSupport.DataLib.SqlClient
 			{
 				this.Connection.Close();
 			}
-			else
+			else if(!object.Equals(connection, null))
 			{
 				// Throws InvalidCastException for anything that is not a Connection.
 				this.Connection = (Connection)connection;
@@ -225,6 +225,7 @@ namespace MigrationSupport.DataLib.SqlClient
         {
             Command ret = new Command();
             ret.InternalCommand = comm;
+            if (comm is SqlCommand) ret._parameterCol = new ParameterCollection((SqlCommand)comm);
             return ret;
         }
     }
