@@ -14,7 +14,9 @@ namespace MigrationSupport.DataLib.SqlClient
 
 		internal Field(Recordset recordset, int ordinal) 
 				: base(recordset, ordinal)
-		{ }
+		{
+			_properties = new PropertyCollection();
+		}
 		
 		/// <summary>
 		/// Replaces a DBNull value with a typed empty value for the column's provider type, so
@@ -51,8 +53,9 @@ namespace MigrationSupport.DataLib.SqlClient
 					case SqlDbType.Decimal:
 						return 0M;
 					case SqlDbType.Real:
-					case SqlDbType.Float:
 						return 0F;
+					case SqlDbType.Float:
+						return 0D;
 					case SqlDbType.Int:
 						return 0;
 					case SqlDbType.SmallInt:
