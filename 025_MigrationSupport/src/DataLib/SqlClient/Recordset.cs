@@ -226,7 +226,7 @@ namespace MigrationSupport.DataLib.SqlClient
             {
                 ActiveConnection = (Connection)connection;
 
-                if (ActiveConnection.State != ConnectionState.Open)
+                if (ActiveConnection != null && ActiveConnection.State != ConnectionState.Open)
                 {
                     ActiveConnection.Open();
                 }
