@@ -50,10 +50,10 @@ namespace MigrationSupport.DataLib
             catalogName = GetSchemaValue(schemaRow, SchemaTableColumnExtended.BaseCatalogName, ".");
             schemaName = GetSchemaValue(schemaRow, SchemaTableColumn.BaseSchemaName, ".");
             tableName = GetSchemaValue(schemaRow, SchemaTableColumn.BaseTableName, string.Empty);
-            // When the catalog is missing, or the schema is missing, the schema part becomes a
+            // When the catalog is present but the schema is missing, the schema part becomes a
             // bare "." so the catalog still joins the table name, e.g. "[db]." + "." + "[t]" gives
             // "[db]..[t]".
-            if (string.IsNullOrWhiteSpace(catalogName) || string.IsNullOrWhiteSpace(schemaName))
+            if (!string.IsNullOrWhiteSpace(catalogName) && string.IsNullOrWhiteSpace(schemaName))
             {
                 schemaName = ".";
             }
@@ -71,7 +71,7 @@ namespace MigrationSupport.DataLib
             TableName = GetSchemaValue(schemaRow, SchemaTableColumn.BaseTableName, String.Empty);
             // Same rule as the static overload, so a TableInfo's FullyQualifiedTableName matches
             // GetFullyQualifiedTableName for the same row.
-            if (string.IsNullOrWhiteSpace(CatalogName) || string.IsNullOrWhiteSpace(SchemaName))
+            if (!string.IsNullOrWhiteSpace(CatalogName) && string.IsNullOrWhiteSpace(SchemaName))
             {
                 SchemaName = ".";
             }
