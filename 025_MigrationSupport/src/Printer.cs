@@ -203,7 +203,7 @@ namespace MigrationSupport
         /// </summary>
         public void PrintWithoutCrlf(params object[] args)
         {
-            _vb6Printer.Print(args);
+            _vb6Printer.Write(args);
         }
         /// <summary>
         /// Lists fonts installed on the machine, sorted by name, not those the printer reports.
