@@ -276,12 +276,12 @@ namespace System
         {
             try
             {
-                // Open generic methods are invoked with a null target, so this path serves static
-                // methods such as extension methods, not instance methods.
+                // Open generic methods are closed with the explicit type arguments and invoked on
+                // the given target, which is null for static methods such as extension methods.
                 if (m.ContainsGenericParameters)
                 {
                     var gen = m.MakeGenericMethod(genericTypes);
-                    result = gen.Invoke(null, eargs);
+                    result = gen.Invoke(target, eargs);
                     // The result of Cast is left unwrapped, so the caller can enumerate it as a
                     // typed sequence.
                     if (gen.Name != "Cast")
