@@ -176,8 +176,8 @@ namespace System
         public static bool Like(this string source, string like, bool caseSensitive)
         {
             // The VB negated class "[!...]" becomes the regex "[^...]" before translation; other
-            // regex metacharacters such as + ( ) | pass through unescaped and keep their regex
-            // meaning.
+            // regex metacharacters such as + ( ) | outside brackets are escaped and match
+            // literally.
             like = like.Replace("[!", "[^");
 
             StringBuilder builder = new StringBuilder(like.Len() * 2);
@@ -212,9 +212,9 @@ namespace System
                             builder.Append(theChar);
                             break;
                         }
-                        // "?" maps to ".?", which also matches zero characters, so "a?c" matches
-                        // "ac" as well as "abc".
-                        builder.Append(".?");
+                        // "?" maps to ".", which matches exactly one character, so "a?c" matches
+                        // "abc" but not "ac".
+                        builder.Append(".");
                         break;
 
                     case '.':
@@ -240,7 +240,7 @@ namespace System
                         break;
 
                     default:
-                        builder.Append(theChar);
+                        builder.Append(inBrackets ? theChar.ToString() : Regex.Escape(theChar.ToString()));
                         break;
                 }
 
@@ -288,9 +288,9 @@ namespace System
         /// <returns></returns>
         public static string ReplaceStr(this string source, string find, string replace, int start)
         {
-            // Substr is 1-based, so start 1 keeps the whole string and start 0 makes Substring
-            // throw.
-            return source.Substr(start).Replace(find, replace);
+            // Substr is 1-based, so start 1 keeps the whole string; start 0 also keeps the whole
+            // string.
+            return (start == 0 ? source : source.Substr(start)).Replace(find, replace);
         }
 
         /// <summary>
@@ -1121,9 +1121,8 @@ namespace System
             }
             else
             {
-                // Every DateTime converts to -1 here, unlike ToInt and ToDbl, which return the OLE
-                // date number.
-                return -1;
+                // A DateTime converts to its OLE date number, as in ToInt and ToDbl.
+                return ((DateTime)obj).ToOADate().ToLng();
             }
         }
 
