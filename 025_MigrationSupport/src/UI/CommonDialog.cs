@@ -28,7 +28,7 @@ namespace MigrationSupport.UI
         private string _dialogTitle = "";
         private Color _color;
         private int _flags;
-        private System.Drawing.Font _font;
+        private System.Drawing.Font _font = Control.DefaultFont;
         private bool _cancelError;
         private string _helpFile;
         private short _helpCommand;
@@ -161,8 +161,7 @@ namespace MigrationSupport.UI
         {
             get
             {
-                // _font starts unset, so reading any font property, or changing one through Utils,
-                // before a font exists depends on how null is handled.
+                // _font starts as the default control font until a font is set or chosen.
                 return _font.Name;
             }
             set
@@ -355,6 +354,7 @@ namespace MigrationSupport.UI
             if (HasSuccess(openDiag) == true)
             {
                 _fileName = openDiag.FileName;
+                _fileTitle = System.IO.Path.GetFileName(openDiag.FileName);
             }
         }
 
@@ -363,6 +363,7 @@ namespace MigrationSupport.UI
             if (HasSuccess(saveDiag) == true)
             {
                 _fileName = saveDiag.FileName;
+                _fileTitle = System.IO.Path.GetFileName(saveDiag.FileName);
             }
             else
             {
