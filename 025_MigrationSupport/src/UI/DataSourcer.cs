@@ -168,7 +168,7 @@ namespace MigrationSupport.UI
 				{
 					var myrecordset = ds as Recordset;
 					myrecordset.MoveComplete -= rec_MoveComplete;
-					if(_bindingSources.ContainsKey(ds))
+					if(_bindingSources.ContainsKey(ds) && !IsBoundByOther(control, ds))
 					{
 						_bindingSources.Remove(ds);
 					}					
@@ -209,6 +209,18 @@ namespace MigrationSupport.UI
 				}
 				control.Refresh();
 			}
+		}
+
+		private bool IsBoundByOther(Control control, object ds)
+		{
+			foreach (var pair in _dataSources)
+			{
+				if (pair.Key != control && object.Equals(pair.Value, ds) && pair.Key.DataBindings.Count > 0)
+				{
+					return true;
+				}
+			}
+			return false;
 		}
 
 		private static void CreateControl(Control control)
