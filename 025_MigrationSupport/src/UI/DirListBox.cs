@@ -80,7 +80,11 @@ namespace MigrationSupport.UI
         {
             // Setting Path rebuilds the list, and the setter calls SelectPath again; the equality
             // check in the setter stops that from looping.
-            Path = path;
+            if (Path != path)
+            {
+                Path = path;
+                return;
+            }
             if (SelectedIndexChanged != null)
                 SelectedIndexChanged(this, EventArgs.Empty);
 
