@@ -26,9 +26,9 @@ namespace MigrationSupport.UI
 
             _comb.DrawItem += new DrawItemEventHandler(_comb_DrawItem);
 
-            // Only the first character of the start path is kept to build its drive root, e.g.
+            // The root of the start path is taken to match its drive, e.g.
             // "C:\\App" gives "c:\\", which is then matched against each drive name.
-            string startPath = new DriveInfo(GetStartPath().Substring(0, 1)).Name.ToLower();
+            string startPath = Path.GetPathRoot(GetStartPath()).ToLower();
 
             foreach (DriveInfo d in DriveInfo.GetDrives())
             {
@@ -147,7 +147,7 @@ namespace MigrationSupport.UI
 
                     foreach (Link<DriveInfo> item in _comb.Items)
                     {
-                        if (item.Value.Name == sValue)
+                        if (string.Equals(item.Value.Name, sValue, StringComparison.OrdinalIgnoreCase))
                         {
                             _comb.SelectedItem = item;
                             break;
