@@ -686,6 +686,8 @@ namespace MigrationSupport.UI
         /// </summary>
         private void wireUpTimer(ToolStripItem time, ToolStripItem date)
         {
+            if (_datetimeTimer != null)
+                _datetimeTimer.Dispose();
             _datetimeTimer = new Timer();
             int inter = 1000;
             if (date != null && time == null)
@@ -899,6 +901,7 @@ namespace MigrationSupport.UI
                 RemoveTouchedHandlers();
                 Controls.Clear();
                 CallMethod("InitializeComponent");
+                _formInitialized = false;
                 InitForm(true); 
             }
              catch 
@@ -1165,8 +1168,8 @@ namespace MigrationSupport.UI
         protected override void OnFormClosing(FormClosingEventArgs e)
         {
              // Hide sets formHiding, so a close that arrives while the form is only hidden is
-             // cancelled. FireActivate clears the flag again.
-             bool m = formHiding;
+             // cancelled, unless it comes from application exit. FireActivate and Close clear the flag again.
+             bool m = formHiding && e.CloseReason != CloseReason.ApplicationExitCall;
             if (m)
             {
                 e.Cancel = true;
@@ -1309,6 +1312,7 @@ namespace MigrationSupport.UI
             bool m = !_formClosing;
             if (m)
             {
+                formHiding = false;
                 try
                 {
                     base.Close();
