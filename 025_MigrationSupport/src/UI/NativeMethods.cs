@@ -13,7 +13,7 @@ namespace MigrationSupport.UI
 		protected const int UNIVERSAL_NAME_INFO_LEVEL = 0x00000001;
 
 
-		[DllImport("mpr.dll")]
+		[DllImport("mpr.dll", CharSet = CharSet.Auto)]
 		private static extern int WNetGetUniversalName(
 			string lpLocalPath,
 			[MarshalAs(UnmanagedType.U4)] int dwInfoLevel,
