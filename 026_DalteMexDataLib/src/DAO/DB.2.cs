@@ -74,8 +74,8 @@ namespace DalteMex.DataLib.DAO
             string ddb = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + NewDb;
             if (pwd.GetType() == typeof(string) && pwd.ToString().Length > 0)
             {
-                sdb += pwd.ToString();
-                ddb += pwd.ToString();
+                sdb += ";Jet OLEDB:Database Password=" + pwd.ToString();
+                ddb += ";Jet OLEDB:Database Password=" + pwd.ToString();
             }
             je.CompactDatabase(sdb, ddb);
         }
