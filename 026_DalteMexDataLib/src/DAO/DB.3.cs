@@ -42,8 +42,8 @@ namespace DalteMex.DataLib.DAO
             string sdb = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + OldDb;
             string ddb = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + NewDb;
             if (pwd.GetType()==typeof(string) && pwd.ToString().Length > 0) {
-                sdb += pwd.ToString();
-                ddb += pwd.ToString();
+                sdb += ";Jet OLEDB:Database Password=" + pwd.ToString();
+                ddb += ";Jet OLEDB:Database Password=" + pwd.ToString();
 
             }
             je.CompactDatabase(sdb, ddb);
@@ -100,7 +100,7 @@ namespace DalteMex.DataLib.DAO
             string connect_string = @"Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Db;
             if (ParamPwd != null && ParamPwd.Length != 0)
             {
-                connect_string = connect_string + ParamPwd;
+                connect_string = connect_string + ";Jet OLEDB:Database Password=" + ParamPwd + ";";
             }
 
             Catalog.ActiveConnection = connect_string;
