@@ -34,8 +34,8 @@ namespace DalteMex.DataLib.DAO {
       
             if (((string)Connect).IndexOf("Jet OLEDB:Database Password") == -1) {
                 int arg1 = ((string)Connect).LastIndexOf("=");
-                int arg2 = ((string)Connect).IndexOf(";", arg1);
-                pwd_string = ";Jet OLEDB:Database Password=" + ((string)Connect).Substring(arg1 + 1, arg2 - arg1);
+                int arg2 = arg1 == -1 ? -1 : ((string)Connect).IndexOf(";", arg1);
+                if (arg2 != -1) pwd_string = ";Jet OLEDB:Database Password=" + ((string)Connect).Substring(arg1 + 1, arg2 - arg1);
 
             } else {
                 pwd_string = (string)Connect;
@@ -64,8 +64,8 @@ namespace DalteMex.DataLib.DAO {
             string strConn = "";
             if (((string)Connect).IndexOf("Jet OLEDB:Database Password") == -1) {
                 int wvIntpos = ((string)Connect).LastIndexOf("=");
-                int wvIntutill = ((string)Connect).IndexOf(";", wvIntpos);
-                pwd_string = ";Jet OLEDB:Database Password=" + ((string)Connect).Substring(wvIntpos + 1, wvIntutill - wvIntpos);
+                int wvIntutill = wvIntpos == -1 ? -1 : ((string)Connect).IndexOf(";", wvIntpos);
+                if (wvIntutill != -1) pwd_string = ";Jet OLEDB:Database Password=" + ((string)Connect).Substring(wvIntpos + 1, wvIntutill - wvIntpos);
             } else {
                 pwd_string = (string)Connect;
             }
