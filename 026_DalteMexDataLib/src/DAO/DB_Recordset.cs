@@ -75,20 +75,26 @@ namespace DalteMex.DataLib.DAO
         public static void SaveChanges(OleDbConnection Database, DataTable dt) {
 
             String sql_string;
-            sql_string = "UPDATE " + dt.TableName + "SET ";
-            for (int i = 0;i < dt.Rows.Count - 1;i++) {
+            sql_string = "UPDATE " + dt.TableName + " SET ";
+            for (int i = 0;i < dt.Rows.Count;i++) {
                 if (dt.Rows[i].RowState == DataRowState.Added || dt.Rows[i].RowState == DataRowState.Modified) {
+                    sql_string = "UPDATE " + dt.TableName + " SET ";
+                    OleDbCommand command = new OleDbCommand();
+                    command.Connection = Database;
                     foreach (DataColumn dc in dt.Columns) {
-                        sql_string = sql_string + dc.ColumnName + "=" + dc.ToString() + ",";
+                        sql_string = sql_string + dc.ColumnName + "=?,";
+                        command.Parameters.Add(new OleDbParameter(dc.ColumnName, dt.Rows[i][dc]));
                     }
                     sql_string = sql_string.Trim(',');
                     sql_string = sql_string + " Where ROWID=" + i.ToString() + ";";
-                    DB.Execute(Database, sql_string);
+                    command.CommandText = sql_string;
+                    command.ExecuteNonQuery();
                 }
 
             }
             for (int i = dt.Rows.Count - 1;i >= 0;i += -1) {
                 if (dt.Rows[i].RowState == DataRowState.Deleted) {
+                    sql_string = "DELETE FROM " + dt.TableName;
                     sql_string = sql_string + " Where ROWID=" + i.ToString() + ";";
                     DB.Execute(Database, sql_string);
                 }
