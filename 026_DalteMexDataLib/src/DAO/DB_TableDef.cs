@@ -134,7 +134,7 @@ namespace DalteMex.DataLib.DAO {
                     else {
                         unionIndex = "";
                     }
-                    if (r["NULLS"] == "0") {
+                    if (r["NULLS"].ToString() == "0") {
                         if (primaryIndex != "") {
                             unionIndex = " WITH IGNORE NULL  ";
                         }
@@ -192,7 +192,7 @@ namespace DalteMex.DataLib.DAO {
                         else {
                             unionIndex = "";
                         }
-                        if (r["NULLS"] == "0") {
+                        if (r["NULLS"].ToString() == "0") {
                             if (primaryIndex!= "") {
                                 unionIndex = " WITH IGNORE NULL  ";
                             }
@@ -207,7 +207,9 @@ namespace DalteMex.DataLib.DAO {
                         objString = String.Format(" CREATE {0}  INDEX {1} ON {2} ( {3} )  {4}  ; ", unionIndex ,  memberIndex ,  targetTableName , strFldName , primaryIndex ); 
                         DB.Execute(targetDatabase, objString);
                         Indexes.Add(memberIndex, memberIndex + " Index Created");
-                        break;
+                        if (targetIndex != "") {
+                            break;
+                        }
 
                     }
                 }
@@ -259,11 +261,8 @@ namespace DalteMex.DataLib.DAO {
             j = 0;
             for (; j < memberSource.Length; j++) {
                 memberIndex = memberSource[j]["INDEX_NAME"].ToString ();
-                if (indexName != "") {
-                    if (memberDefault == memberIndex) {
-                        k = j;
-                        j = memberSource.Length;
-                    }
+                if (indexName != "" && indexName != memberIndex) {
+                    continue;
                 }
                 else {
                     k = 0;
@@ -287,7 +286,7 @@ namespace DalteMex.DataLib.DAO {
                     else {
                         unionIndex = "";
                     }
-                    if (memberSource[j]["NULLS"] == "0") {
+                    if (memberSource[j]["NULLS"].ToString() == "0") {
                         if (primaryIndex != "") {
                             unionIndex = " WITH IGNORE NULL  ";
                         }
@@ -302,6 +301,9 @@ namespace DalteMex.DataLib.DAO {
                     strFldName = strFldName.Trim(',');
                     objString = String.Format(" CREATE {0}  INDEX {1} ON {2} ( {3} )  {4}  ; ", unionIndex ,  memberIndex ,  targetTableName , strFldName , primaryIndex ); 
                     DB.Execute(targetDatabase, objString);
+                    if (indexName != "") {
+                        break;
+                    }
                 }
             }
         }
