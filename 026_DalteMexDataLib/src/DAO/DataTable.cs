@@ -34,8 +34,8 @@ namespace DalteMex.DataLib.DAO
         {
             get
             {
-                // With an empty table Rows.Count - 1 is -1, so EOF is false while rowID is 0.
-                if (rowID == Rows.Count - 1)
+                // EOF is true once rowID is past the last row; an empty table is at EOF while rowID is 0.
+                if (rowID >= Rows.Count)
                     return true;
                 else
                     return false;
@@ -151,7 +151,7 @@ namespace DalteMex.DataLib.DAO
         {
             DataRow aRow = NewRow();
             Rows.Add(aRow);
-            rowID = Rows.Count + 1;
+            rowID = Rows.Count - 1;
 
         }
 
@@ -176,9 +176,11 @@ namespace DalteMex.DataLib.DAO
         public void seek(string optValue, string searchString)
         {
             // The filter is Index + operator + value, for example Index "ID", "=" and "5" give
-            // "ID=5". If no row matches, rows[0] throws.
+            // "ID=5". If no row matches, NoMatch is set and the cursor is left as it was.
             DataRow[] rows = this.Select(searchKey + optValue + searchString);
-            rowID = (this.Rows.IndexOf(rows[0]) + 1);
+            matchrResult = (rows.Length == 0);
+            if (!matchrResult)
+                rowID = this.Rows.IndexOf(rows[0]);
         }
 
 
