@@ -25,7 +25,7 @@ namespace DalteMex
                 // The length intAfterNo - intPreNo keeps the ";" itself. For "x=abc;" the indexes
                 // are 1 and 5, so the result is "abc;".
                 string password = dbPassword.Substring(intPreNo + 1, intAfterNo - intPreNo);
-                openStr = "dbLangJapanese;PWD=" + password;
+                openStr = ";LANGID=0x0411;CP=932;COUNTRY=0;PWD=" + password;
             }
             dbDAO.CreateDatabase(dbName, openStr, strVariant);
         }
@@ -126,11 +126,10 @@ namespace DalteMex
                             objCont.Permissions = 0;
                         }
                     }
-                    // Closes dB inside the inner loop, after the first document of the first
-                    // container.
-                    dB.Close();
                 }
             }
+            // Closes dB once every container and document has been processed.
+            dB.Close();
         }
         #endregion
 
@@ -217,10 +216,21 @@ namespace DalteMex
                 }
             }
 
-            // Unlike the field loop, this reads the source table's Description with no existence
-            // check, so it fails when the source table has none.
-            prop = objTargetDB.TableDefs[targetTableName].CreateProperty("Description", DataTypeEnum.dbText, objSourceDB.TableDefs[sourceTableName].Properties["Description"].Value, null);
-            objTargetDB.TableDefs[targetTableName].Properties.Append(prop);
+            // Like the field loop, scans for the table's Description before reading it. An existing
+            // target Description is overwritten instead of appended.
+            bool hasSrcDesc = false;
+            foreach (_Property propForTbl in objSourceDB.TableDefs[sourceTableName].Properties)
+                if (propForTbl.Name == "Description") hasSrcDesc = true;
+            bool hasTarDesc = false;
+            foreach (_Property propForTbl in objTargetDB.TableDefs[targetTableName].Properties)
+                if (propForTbl.Name == "Description") hasTarDesc = true;
+            if (hasSrcDesc && hasTarDesc)
+                objTargetDB.TableDefs[targetTableName].Properties["Description"].Value = objSourceDB.TableDefs[sourceTableName].Properties["Description"].Value;
+            else if (hasSrcDesc)
+            {
+                prop = objTargetDB.TableDefs[targetTableName].CreateProperty("Description", DataTypeEnum.dbText, objSourceDB.TableDefs[sourceTableName].Properties["Description"].Value, null);
+                objTargetDB.TableDefs[targetTableName].Properties.Append(prop);
+            }
             objSourceDB.Close();
             objTargetDB.Close();
         }
