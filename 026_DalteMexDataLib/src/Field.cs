@@ -141,7 +141,7 @@ namespace DalteMex.DataLib
         /// </summary>
         private object CleanValue(object val)
         {
-            if (DataType == typeof(DateTime))
+            if (DataType == typeof(DateTime) && !(val is DBNull))
             {
                 DateTime dtVal;
                 if (DateTime.TryParse(val.ToString(), out dtVal))
