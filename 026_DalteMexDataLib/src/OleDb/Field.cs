@@ -57,6 +57,8 @@ namespace DalteMex.DataLib.OleDb
                         currentValue = default(Int32); break;
                     case OleDbType.Single:
                         currentValue = default(Single); break;
+                    case OleDbType.Double:
+                        currentValue = default(Double); break;
                     case OleDbType.SmallInt:
                         currentValue = default(Int16); break;
                     case OleDbType.TinyInt:
