@@ -139,11 +139,13 @@ namespace DalteMex.DataLib.OraClient
         public bool Prepared { get; set; }
 
         /// <summary>
-        /// Wraps a provider command, so the _parameterCol field stays null on this path.
+        /// Wraps a provider command; the _parameterCol field is rebuilt around it on this path.
         /// </summary>
         public static implicit operator Command( DbCommand comm )
         {
-            return new Command { InternalCommand = comm } ;
+            var command = new Command { InternalCommand = comm } ;
+            command._parameterCol = new ParameterCollection(comm as OracleCommand);
+            return command;
         }
     }
 }
