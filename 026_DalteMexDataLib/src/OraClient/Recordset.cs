@@ -157,19 +157,24 @@ namespace DalteMex.DataLib.OraClient
 		}
 
 		/// <summary>
-		/// Rewrites the query as SELECT COUNT(*) over everything from its first "from" or "FROM".
+		/// Rewrites the query as SELECT COUNT(*) over everything from its first "from" or "FROM", or
+		/// else its first "from" in any case.
 		/// </summary>
 		protected override int getRecordCount()
 		{
 			var recordCount = 0;
 			string query = _command.CommandText;
 
-			// Matches only all-lower or all-upper case. With neither present, count is -1 and
+			// Tries all-lower, then all-upper, then any case. With none present, count is -1 and
 			// Substring throws.
 			int count = query.IndexOf( "from" );
 			if ( count == -1 )
 			{
 				count = query.IndexOf( "FROM" );
+			}
+			if ( count == -1 )
+			{
+				count = query.IndexOf( "from", StringComparison.OrdinalIgnoreCase );
 			}
 
 			// For "select a from t where x=1" this keeps "from t where x=1", giving "select
@@ -178,7 +183,7 @@ namespace DalteMex.DataLib.OraClient
 
 			lastpart = "select count(*) " + lastpart;
 
-			var cmd = new OracleCommand
+			using var cmd = new OracleCommand
 			{
 				Connection = (OracleConnection) _activeConnection,
 				CommandText = lastpart,
@@ -186,7 +191,7 @@ namespace DalteMex.DataLib.OraClient
 
 			// Uses the connection named by _activeConnection, not the command's connection. The
 			// last row read wins.
-			OracleDataReader reader = cmd.ExecuteReader();
+			using OracleDataReader reader = cmd.ExecuteReader();
 			while ( reader.Read() )
 			{
 				recordCount = Convert.ToInt32( reader[0] );
