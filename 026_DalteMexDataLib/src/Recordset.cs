@@ -1040,6 +1040,7 @@ namespace DalteMex.DataLib
             {
                 this.AddNew();
                 this.Table.Rows[RowIndex][fieldlist.ToString()] = values;
+                _insertPending = false;
             }
             else if (fieldlist is Array)
             {
@@ -1050,10 +1051,12 @@ namespace DalteMex.DataLib
                 if (fieldListArray.OfType<string>().Count() == fieldListArray.Length)
                 {
                     this.AddNewFromStringArray(fieldListArray, values as Array);
+                    _insertPending = false;
                 }
                 else if (fieldListArray.OfType<int>().Count() == fieldListArray.Length)
                 {
                     this.AddNewFromIntArray(fieldListArray, values as Array);
+                    _insertPending = false;
                 }
             }
             else if (fieldlist == null || fieldlist == Type.Missing)
@@ -1109,7 +1112,7 @@ namespace DalteMex.DataLib
         /// </summary>
         public void CancelUpdate()
         {
-            this.Table.RejectChanges();
+            this.Table.Rows[RowIndex].RejectChanges();
         }
 
         /// <summary>
@@ -1770,10 +1773,15 @@ namespace DalteMex.DataLib
             }
             try
             {
-                // Only optimistic locking writes the current row right away. Other lock types only
-                // accept the row locally.
-                if (LockType == LockTypeEnum.adLockOptimistic)
+                // Optimistic and pessimistic locking write the current row right away. Other lock
+                // types only accept the row locally.
+                if (LockType == LockTypeEnum.adLockOptimistic || LockType == LockTypeEnum.adLockPessimistic)
                 {
+                    // Update sends a row added with AddNew now, as an insert.
+                    if (_insertPending && Table.Rows[RowIndex].RowState == DataRowState.Added)
+                    {
+                        _insertPending = false;
+                    }
                     this.UpdateCurrentRow();
 
                     if (this.ActiveConnection != null && this.ActiveConnection.HasErrors)
@@ -1931,7 +1939,7 @@ namespace DalteMex.DataLib
         /// <param Name="source">String</param>
         internal void OpenXmlDocument(String source) {
             
-            this.RecordsetData = new DataSet();
+            this.RecordsetData = CreateRecordsetData();
             this.RecordsetData.Tables[DataTableName].ReadXmlSchema(source);
             this.RecordsetData.Tables[DataTableName].ReadXml(source);
 
@@ -2270,6 +2278,7 @@ namespace DalteMex.DataLib
                 // values to the table's column count.
                 firstRow.ItemArray = _firstRow.Take(firstRow.ItemArray.Length).ToArray();
                 RecordsetData.Tables[DataTableName].Rows.InsertAt(firstRow, 0);
+                firstRow.AcceptChanges();
 
                 // The reader is kept aside for NextRecordset and cleared here, so later reads go
                 // through the loaded table.
