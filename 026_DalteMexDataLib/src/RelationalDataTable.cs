@@ -58,8 +58,8 @@ namespace DalteMex.DataLib
 					switch (row.RowState)
 					{
 						case DataRowState.Added:
-							// Skips rows already paired, so repeated calls do not import a row
-							// twice.
+							// Rows already paired are not imported again, so repeated calls do not
+							// import a row twice; their values are copied to the paired parent.
 							if (!HasRow(row))
 							{
 								ParentTable.ImportRow(row);
@@ -68,6 +68,17 @@ namespace DalteMex.DataLib
 									Child = row,
 									Parent = ParentTable.Rows[ParentTable.Rows.Count - 1]
 								});
+							}
+							else
+							{
+								foreach (var pair in Rows)
+								{
+									if (pair.Child == row)
+									{
+										pair.Parent.ItemArray = row.ItemArray;
+										break;
+									}
+								}
 							}
 							break;
 
