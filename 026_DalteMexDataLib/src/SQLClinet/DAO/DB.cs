@@ -31,9 +31,8 @@ namespace DalteMex.DataLib.SQLClinet.DAO
         {
             
             // Connect is appended as it stands, so it must begin with a ";" separator.
-            string connectionstring = "Provider=Microsoft.ACE.OLEDB.16.0;Data Source=" + Name + "';Persist Security Info=False;charset='sjis'" + Connect?.ToString();
-            // The string carries OLE DB keywords such as Provider, which SqlConnection does not
-            // accept.
+            string connectionstring = "Data Source=" + Name + ";Persist Security Info=False" + Connect?.ToString();
+            // The string carries only keywords that SqlConnection accepts.
             SqlConnection conn = new SqlConnection
             {
                 ConnectionString = connectionstring
@@ -148,24 +147,27 @@ namespace DalteMex.DataLib.SQLClinet.DAO
             string sql = "UPDATE " + QuoteIdentifier(dt.TableName) + " SET ";
             string delSql = "DELETE FROM " + QuoteIdentifier(dt.TableName) + "  ";
 
-            // The loop stops at Count - 1, so the last row is never sent.
-            for (int i = 0; i < dt.Rows.Count - 1; i++)
+            // The loop covers every row, the last included.
+            for (int i = 0; i < dt.Rows.Count; i++)
             {
                 if (dt.Rows[i].RowState == DataRowState.Added || dt.Rows[i].RowState == DataRowState.Modified)
                 {
+                    sql = "UPDATE " + QuoteIdentifier(dt.TableName) + " SET ";
+                    SqlCommand command = new SqlCommand { Connection = Database };
                     foreach (DataColumn column in dt.Columns)
                     {
-                        // column.ToString() gives the column's name or expression, not the row's
-                        // value.
-                        sql = sql + QuoteIdentifier(column.ColumnName) + "=" + column.ToString() + ",";
+                        // The row's value is passed as a parameter named after the column's
+                        // position.
+                        sql = sql + QuoteIdentifier(column.ColumnName) + "=@Col" + column.Ordinal + ",";
+                        command.Parameters.AddWithValue("@Col" + column.Ordinal, dt.Rows[i][column]);
                     }
 
                     // Trim removes the trailing comma after the last column.
                     sql = sql.Trim(',');
-                    // sql is never reset, so every changed row after the first adds onto the
-                    // earlier text.
+                    // sql starts afresh for each changed row.
                     sql = sql + " Where ROWID=" + i + ";";
-                    Execute(Database, sql);
+                    command.CommandText = sql;
+                    command.ExecuteNonQuery();
                 }
             }
 
@@ -277,9 +279,8 @@ namespace DalteMex.DataLib.SQLClinet.DAO
                     indextype = "";
                 }
 
-                // This compares object references with a string literal and does not compare
-                // values.
-                if (indexrow["NULLS"] == "0")
+                // This compares the NULLS value as text.
+                if (indexrow["NULLS"].ToString() == "0")
                 {
                     if (nulls != "")
                     {
