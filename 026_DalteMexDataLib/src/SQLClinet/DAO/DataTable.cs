@@ -89,7 +89,7 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
         {
             DataRow aRow = this.NewRow();
             this.Rows.Add(aRow);
-            this.rowID = this.Rows.Count + 1;
+            this.rowID = this.Rows.Count - 1;
         }
 
         /// <summary>
@@ -111,7 +111,9 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
         {
             DataRow[] foundRows;
             foundRows = this.Select(this.searchKey + optValue + searchString);
-            this.rowID = this.Rows.IndexOf(foundRows[0]) + 1;
+            this.matchrResult = foundRows.Length == 0;
+            if (this.matchrResult) return;
+            this.rowID = this.Rows.IndexOf(foundRows[0]);
         }
 
         public void seek(string optValue, string searchString, object op3, object op4, object op5, object op6, object op7, object op8, object op9, object op10, object op11, object op12, object op13, object op14)
