@@ -26,7 +26,7 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
             set
             {
                 this.valueRequired = value;
-                this.AllowDBNull = false;
+                this.AllowDBNull = !value;
             }
         }
 
