@@ -29,7 +29,7 @@ namespace DalteMex.DataLib
 				// same order.
 				foreach (DataRow row in AffectedRows)
 				{
-					if (!reader.Read())
+					if (!reader.Read() && !(reader.NextResult() && reader.Read()))
 					{
 						break;
 					}
