@@ -145,12 +145,14 @@ namespace DalteMex.DataLib.SqlClient
         public bool Prepared { get; set; }
 
         /// <summary>
-        /// Wraps an existing provider command; the parameter collection built by the constructor
-        /// still belongs to the SqlCommand created there.
+        /// Wraps an existing provider command; the parameter collection is rebuilt over the
+        /// wrapped command.
         /// </summary>
         public static implicit operator Command(DbCommand comm)
         {
-            return new Command { InternalCommand = comm };
+            var cmd = new Command { InternalCommand = comm };
+            cmd._parameterCol = new ParameterCollection(comm as System.Data.SqlClient.SqlCommand);
+            return cmd;
         }
 
     }
