@@ -61,9 +61,10 @@ namespace DalteMex.DataLib.SqlClient
                     case SqlDbType.Int:
                         currentValue = default(Int32); break;
                     case SqlDbType.Real:
-                    case SqlDbType.Float:
-                        // Float holds doubles, but the substitute is a zero Single.
                         currentValue = default(Single); break;
+                    case SqlDbType.Float:
+                        // Float holds doubles, so the substitute is a zero Double.
+                        currentValue = default(Double); break;
                     case SqlDbType.SmallInt:
                         currentValue = default(Int16); break;
                     case SqlDbType.Timestamp:
