@@ -21,9 +21,8 @@ namespace DalteMex.UI.Controls
                 }
                 else
                 {
-                    // With no selection the control itself is returned, not null or an empty
-                    // string.
-                    return this;
+                    // With no selection an empty string is returned.
+                    return string.Empty;
                 }
             }
             set
