@@ -22,9 +22,9 @@ namespace DalteMex.UI.Controls
         }
         public int FixedRows
         {
-            // Setting a value freezes only that one row index; earlier rows are not frozen by this
-            // setter, and there is no getter.
-            set { this.Rows[value].Frozen = true; }
+            // Setting a value freezes that many leading rows (the grid freezes every row above a
+            // frozen one), and there is no getter.
+            set { if (value > 0) this.Rows[value - 1].Frozen = true; }
         }
         public int LeftCol
         {
@@ -33,14 +33,14 @@ namespace DalteMex.UI.Controls
         }
         public int FixedCols
         {
-            // Freezes the column at the given index; the grid also freezes every column to its
-            // left when one is frozen.
-            set { this.Columns[value].Frozen = true; }
+            // Freezes that many leading columns by freezing the last of them; the grid also freezes
+            // every column to its left when one is frozen.
+            set { if (value > 0) this.Columns[value - 1].Frozen = true; }
         }
         public int TopRow
         {
-            // This freezes the given row rather than scrolling to it.
-            set { this.Rows[value].Frozen = true; }
+            // This scrolls so the given row is the first one displayed.
+            set { this.FirstDisplayedScrollingRowIndex = value; }
         }
         public int Cols
         {
@@ -66,8 +66,8 @@ namespace DalteMex.UI.Controls
 
         public string TextMatrix(int row, int col)
         {
-            // Throws when the cell has no value, since Value is null until something is stored.
-            return this.Rows[row].Cells[col].Value.ToString();
+            // Returns an empty string when the cell has no value, since Value is null until something is stored.
+            return Convert.ToString(this.Rows[row].Cells[col].Value);
         }
         public string get_TextMatrix(int row, int col)
         {
