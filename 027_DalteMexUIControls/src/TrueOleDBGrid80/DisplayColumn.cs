@@ -390,8 +390,8 @@ namespace DalteMex.UI.Controls.TrueOleDBGrid80
                         displayCol = tdbGrid.Splits[0].DisplayColumns[dataCol.Caption];
                     }
 
-                    // This cast throws unless the column's style is the Style subclass.
-                    return (Style)displayCol.Style;
+                    // Returns null unless the column's style is the Style subclass.
+                    return displayCol.Style as Style;
                 
             }
             set
