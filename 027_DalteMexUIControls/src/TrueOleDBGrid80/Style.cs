@@ -18,10 +18,16 @@ namespace DalteMex.UI.Controls.TrueOleDBGrid80
         {
             set
             {
-                // False does nothing, so an earlier Transparent fore colour stays.
+                // False does nothing, so a picture already made transparent stays so.
                 if (value == true)
                 {
-                    ForeColor = Color.Transparent; 
+                    Bitmap bmp = ForegroundImage as Bitmap;
+                    if (bmp != null)
+                    {
+                        Bitmap copy = new Bitmap(bmp);
+                        copy.MakeTransparent();
+                        ForegroundImage = copy;
+                    }
                 }
             }
         }
