@@ -190,18 +190,16 @@ namespace MigrationSupport.DataLib.SqlClient
         }
 
         /// <summary>
-        /// A null or empty string closes an open connection; in every other case a new Connection
-        /// replaces the current one and is opened.
+        /// A null or empty string closes an open connection; any other string makes a new
+        /// Connection that replaces the current one and is opened.
         /// </summary>
         public void InitializeConnection(string connectionString)
         {
-            // When no connection is open and the string is empty, the else branch still builds a
-            // Connection from the empty string.
             if (ActiveConnectionIsOpen && string.IsNullOrEmpty(connectionString))
             {
                 ActiveConnection.Close();
             }
-            else
+            else if (!string.IsNullOrEmpty(connectionString))
             {
                 ActiveConnection = new Connection(connectionString);
 
