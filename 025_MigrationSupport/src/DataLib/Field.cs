@@ -296,9 +296,7 @@ namespace MigrationSupport.DataLib
                 if (!Recordset.CurrentRow[Ordinal].Equals(val))
                 {
                     val = CleanValue(val);
-                    // Looks the target type up through the recordset's Fields collection by
-                    // ordinal, so that collection's indexing must line up with column ordinals.
-                    val = ConvertToType(val, Recordset.Fields[Ordinal].DataType);
+                    val = ConvertToType(val, DataType);
                     Recordset.CurrentRow.BeginEdit();
                     Recordset.CurrentRow[Ordinal] = val;
                     Recordset.CurrentRow.EndEdit();
