@@ -53,7 +53,7 @@ namespace MigrationSupport.DataLib
                     case DataRowState.Added:
 
                         // An added row is imported only once; HasRow keeps a second call from
-                        // copying it again.
+                        // importing it again, and its values are copied to the paired row.
                         if (!HasRow(row))
                         {
                             ParentTable.ImportRow(row);
@@ -65,6 +65,17 @@ namespace MigrationSupport.DataLib
                                 Child = row,
                                 Parent = ParentTable.Rows[ParentTable.Rows.Count - 1]
                             });
+                        }
+                        else
+                        {
+                            foreach (var pair in Rows)
+                            {
+                                if (pair.Child == row)
+                                {
+                                    pair.Parent.ItemArray = row.ItemArray;
+                                    break;
+                                }
+                            }
                         }
                         break;
                     case DataRowState.Deleted:
