@@ -334,10 +334,9 @@ namespace DalteMex.DataLib.SQLClinet.DAO
             // non-empty strings are appended.
             if (pwd.GetType() == typeof(string) && pwd.ToString().Length > 0)
             {
-                // The password text is appended as it stands, so it must carry its own ";" and
-                // keyword.
-                strOldSource += pwd?.ToString();
-                strNewSource += pwd?.ToString();
+                // The password text is appended after the Jet password keyword.
+                strOldSource += ";Jet OLEDB:Database Password=" + pwd?.ToString();
+                strNewSource += ";Jet OLEDB:Database Password=" + pwd?.ToString();
             }
 
             jet.CompactDatabase(strOldSource, strNewSource);
