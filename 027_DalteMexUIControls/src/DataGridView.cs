@@ -71,7 +71,7 @@ namespace DalteMex.UI.Controls
         }
         public string get_TextMatrix(int row, int col)
         {
-            return this.Rows[row].Cells[col].Value.ToString();
+            return Convert.ToString(this.Rows[row].Cells[col].Value);
         }
 
         public void set_ColAlignment(int col, int alignType)
