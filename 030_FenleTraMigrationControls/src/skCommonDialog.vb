@@ -879,6 +879,7 @@ Public Class skCommonDialog
                 Else
                     _fileName = _openDialog.FileName
                 End If
+                _fileTitle = System.IO.Path.GetFileName(_openDialog.FileName)
 
             ElseIf _cancelError Then
                 Err.Number = ErrorConstants.cdlCancel
@@ -923,6 +924,7 @@ Public Class skCommonDialog
             End With
             If _saveDialog.ShowDialog() = DialogResult.OK Then
                 _fileName = _saveDialog.FileName
+                _fileTitle = System.IO.Path.GetFileName(_saveDialog.FileName)
             ElseIf _cancelError Then
                 Err.Number = ErrorConstants.cdlCancel
             End If
