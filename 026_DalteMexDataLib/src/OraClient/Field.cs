@@ -61,8 +61,10 @@ namespace DalteMex.DataLib.OraClient
                         return 0;
 
                     case SqlDbType.Float:
+                        // Float holds doubles, so it gets a double zero, as ToSystemType maps it.
+                        return (double)0;
+
                     case SqlDbType.Real:
-                        // Float gets a float zero here, while ToSystemType maps Float to double.
                         return (float)0;
 
                     case SqlDbType.SmallInt:

@@ -43,8 +43,7 @@ namespace DalteMex.DataLib
                     return typeof(decimal);
 
                 case SqlDbType.Float:
-                    // Float is double here, while Field.GetValueOrDefault returns float zero for
-                    // it.
+                    // Float is double here, as Field.GetValueOrDefault returns double zero for it.
                     return typeof(double);
 
                 case SqlDbType.Int:
