@@ -1,5 +1,6 @@
 Imports System.IO
 Imports DalteMex.DataLib
+Imports Mono.Data.Sqlite
 
 Public Class DataLibTests
 
@@ -84,6 +85,66 @@ Public Class DataLibTests
         command.Parameters.Add(New Data.SqlClient.SqlParameter("@id", 1))
 
         Assert.Equal(1, providerCommand.Parameters.Count)
+    End Sub
+
+    ''' <summary>A SQL Server recordset whose statements run on SQLite, as there is no SQL Server here.</summary>
+    Private Class SqliteRecordset
+        Inherits SqlClient.Recordset
+
+        Public Overrides Function CreateParameterWithProviderDbType(parameterName As String, providerType As Integer, value As Object) As Common.DbParameter
+            Return New SqliteParameter(parameterName, value)
+        End Function
+    End Class
+
+    ''' <summary>Opens an in-memory SQLite database holding table Items (id is the key) with rows 1 bolt and 2 nut.</summary>
+    Private Shared Function OpenItemsDatabase() As SqliteConnection
+        Dim db As New SqliteConnection("Data Source=:memory:")
+        db.Open()
+        Query(db, "create table Items (id integer primary key, name text); insert into Items values (1, 'bolt'); insert into Items values (2, 'nut');")
+        Return db
+    End Function
+
+    ''' <summary>Opens Items as a recordset. SQLite reports the catalog main, which the statements
+    ''' would name in SQL Server's form [main]..[Items], so the catalog is cleared.</summary>
+    Private Shared Function OpenItems(db As SqliteConnection, cursorLocation As CursorLocationEnum, cursorType As CursorTypeEnum, lockType As LockTypeEnum) As SqliteRecordset
+        Dim rs As New SqliteRecordset With {.CursorLocation = cursorLocation}
+        rs.Open("select id, name from Items", db, cursorType, lockType)
+        rs.SchemaTable.Columns("BaseCatalogName").ReadOnly = False
+        For Each row As DataRow In rs.SchemaTable.Rows
+            row("BaseCatalogName") = DBNull.Value
+        Next
+        Return rs
+    End Function
+
+    Private Shared Function Query(db As SqliteConnection, sql As String) As Object
+        Using command As SqliteCommand = db.CreateCommand()
+            command.CommandText = sql
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub UpdateWithPessimisticLockingWritesTheEdit()
+        Using db As SqliteConnection = OpenItemsDatabase()
+            Dim rs As SqliteRecordset = OpenItems(db, CursorLocationEnum.adUseClient, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
+            rs("name").Value = "washer"
+
+            rs.Update()
+
+            Assert.Equal("washer", Query(db, "select name from Items where id = 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilteringAServerRecordsetAddsNoRowOnUpdateBatch()
+        Using db As SqliteConnection = OpenItemsDatabase()
+            Dim rs As SqliteRecordset = OpenItems(db, CursorLocationEnum.adUseServer, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockBatchOptimistic)
+            rs.Filter = "id > 0"
+
+            rs.UpdateBatch()
+
+            Assert.Equal(2L, Query(db, "select count(*) from Items"))
+        End Using
     End Sub
 
 End Class
