@@ -14,13 +14,13 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
         }
 
         /// <summary>
-        /// 记录指针位于最后一行记录时返回 True。否则返回 False
+        /// 记录指针越过最后一行记录时返回 True。否则返回 False
         /// </summary>
         public bool EOF
         {
             get
             {
-                if (this.rowID == this.Rows.Count - 1) return true;
+                if (this.rowID >= this.Rows.Count) return true;
                 return false;
             }
         }
