@@ -8,7 +8,7 @@ namespace DalteMex.DataLib
         #region public static methods
         
         /// <summary>
-        /// Maps common DbType values to CLR types. Any value not listed here, for example DateTime,
+        /// Maps common DbType values to CLR types. Any value not listed here, for example
         /// Guid or Byte, returns null, so callers must handle null.
         /// </summary>
         public static Type ToSystemType(this DbType dbType)
@@ -22,8 +22,8 @@ namespace DalteMex.DataLib
                     result = typeof(string);
                     break;
 
-                // Only DbType.Date maps to DateTime.
                 case DbType.Date:
+                case DbType.DateTime:
                     result = typeof(DateTime);
                     break;
 
