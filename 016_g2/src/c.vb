@@ -1,5 +1,5 @@
 ''' <summary>
-''' Event sink of the item controls that Load_Control_Sub (ModuB.9) builds at run time: each
+''' Event sink of the item controls that Load_Control_Sub (ModuB.Load_Control_Sub.vb) builds at run time: each
 ''' handler hands the event on to the editor form in br (E100F to E500F, F100F), to its
 ''' new<Control>_<Event> handler. A date picker's TextChanged goes to newDateTimePicker_ValueChanged.
 ''' </summary>
