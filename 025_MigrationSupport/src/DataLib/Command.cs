@@ -67,8 +67,7 @@ namespace MigrationSupport.DataLib
         /// </summary>
         public virtual IRecordset Execute(DbCommand cmd, ref int RecordsAffected, ExecuteOptionEnum Options)
         {
-            var result = _connection.Execute(cmd, ref RecordsAffected, Options);
-            return result;
+            return _connection.Execute(cmd, ref RecordsAffected, Options);
         }
 
         public virtual DbDataReader ExecuteReader()
@@ -85,8 +84,7 @@ namespace MigrationSupport.DataLib
 
         public virtual object ExecuteScalar()
         {
-            var result = _command.ExecuteScalar();
-            return result;
+            return _command.ExecuteScalar();
         }
 
         public virtual void Prepare()
@@ -134,8 +132,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.CommandText;
-                return result;
+                return _command.CommandText;
             }
             set
             {
@@ -173,8 +170,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.CommandTimeout;
-                return result;
+                return _command.CommandTimeout;
             }
             set
             {
@@ -186,8 +182,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.CommandType;
-                return result;
+                return _command.CommandType;
             }
             set
             {
@@ -199,8 +194,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.Connection;
-                return result;
+                return _command.Connection;
             }
             set
             {
@@ -212,8 +206,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = EnsureParameters();
-                return result;
+                return EnsureParameters();
             }
         }
 
@@ -221,8 +214,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.Transaction;
-                return result;
+                return _command.Transaction;
             }
             set
             {
@@ -250,8 +242,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = EnsureParameters();
-                return result;
+                return EnsureParameters();
             }
         }
 
@@ -259,8 +250,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.Transaction;
-                return result;
+                return _command.Transaction;
             }
             set
             {
@@ -272,8 +262,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                var result = _command.UpdatedRowSource;
-                return result;
+                return _command.UpdatedRowSource;
             }
             set
             {

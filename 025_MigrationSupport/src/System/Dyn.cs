@@ -161,14 +161,12 @@ namespace System
 
         public override bool TrySetIndex(SetIndexBinder binder, object[] indexes, object value)
         {
-            var result = base.TrySetIndex(binder, indexes, value);
-            return result;
+            return base.TrySetIndex(binder, indexes, value);
         }
 
         public override bool TrySetMember(SetMemberBinder binder, object value)
         {
-            var result = base.TrySetMember(binder, value);
-            return result;
+            return base.TrySetMember(binder, value);
         }
 
         public override bool TryUnaryOperation(UnaryOperationBinder binder, out object result)
