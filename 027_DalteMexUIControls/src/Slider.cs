@@ -56,19 +56,19 @@ namespace DalteMex.UI.Controls
         }
 
         /// <summary>
-        /// The getter returns the current position, and the setter widens Maximum by the given
-        /// amount; for example, Maximum 100 and LargeChange 10 give Maximum 110.
+        /// The getter and setter pass through to the LargeChange of the TrackBar, the number of
+        /// positions the slider moves on a large step.
         /// </summary>
         public int LargeChange
         {
             get
             {
-                return TrackBar1.Value;
+                return TrackBar1.LargeChange;
             }
 
             set
             {
-                TrackBar1.Maximum= TrackBar1.Maximum + value;
+                TrackBar1.LargeChange = value;
             }
         }
 
