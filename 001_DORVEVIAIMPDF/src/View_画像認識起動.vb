@@ -24,6 +24,7 @@ Public Class View_画像認識起動
     Dim _skFile As Common.SkFile.SkFile = New Common.SkFile.SkFile
     Dim _skDic As Common.Dictionary = New Common.Dictionary
     Dim _strTemp As String = IO.Path.Combine(IO.Path.GetTempPath(), "IMdata\")
+    Dim _intResolution As Integer = 300
 
     Public Sub New()
 
@@ -105,12 +106,13 @@ Public Class View_画像認識起動
             End If
 
             Dim intResolution As Integer = 400 '読み取り解像度
-            ' Only values from 100 to 499 are accepted. Any other non-empty value shows a message
-            ' and keeps 400.
+            ' Only values from 100 to 499 are accepted and used for the JPEG conversion. Any other
+            ' non-empty value shows a message and keeps the conversion's default of 300.
             If IsNumeric(_skData.PrmGet(str引数, "resolution")) AndAlso CInt(_skData.PrmGet(str引数, "resolution")) >= 100 AndAlso CInt(_skData.PrmGet(str引数, "resolution")) < 500 Then
                 intResolution = CInt(_skData.PrmGet(str引数, "resolution"))
+                _intResolution = intResolution
             ElseIf String.IsNullOrWhiteSpace(_skData.PrmGet(str引数, "resolution")) = False Then
-                System.Windows.MessageBox.Show("resolution(読取解像度)の指定が不正です。　100以上500未満の半角数字で指定してください。⇒[" & intResolution & "]")
+                System.Windows.MessageBox.Show("resolution(読取解像度)の指定が不正です。　100以上500未満の半角数字で指定してください。⇒[" & _skData.PrmGet(str引数, "resolution") & "]")
             End If
 
 
@@ -152,7 +154,7 @@ Public Class View_画像認識起動
             ' Every listed file is processed in turn. The exit code is 0 whatever each file's
             ' result was.
             If str起動モード <> "手動" Then
-                TabControl1.TabIndex = 0
+                TabControl1.SelectedIndex = 0
                 実行状況表示(0)
                 For Each 対象ファイル In arry対象ファイル
                     一括実行(str起動モード, str発注者, 対象ファイル, str作業フォルダ)
@@ -170,7 +172,7 @@ Public Class View_画像認識起動
             Me.ComboBox_発注者.Items.Add("エスティマ")
             Me.ComboBox_発注者.Items.Add("サイディーン")
 
-            TabControl1.TabIndex = 1
+            TabControl1.SelectedIndex = 1
 
         Catch ex As Exception
             System.Windows.MessageBox.Show(ex.ToString)
@@ -249,7 +251,7 @@ Public Class View_画像認識起動
             TextBox_実行中ファイル.Text = ""
 
             ' The folder is opened in Explorer only when it holds at least one file.
-            If (IO.Directory.GetFiles(str作業フォルダ, "*.*", IO.SearchOption.AllDirectories).Count > 0) Then
+            If IO.Directory.Exists(str作業フォルダ) AndAlso (IO.Directory.GetFiles(str作業フォルダ, "*.*", IO.SearchOption.AllDirectories).Count > 0) Then
                 Process.Start(str作業フォルダ)
             End If
 
@@ -310,7 +312,7 @@ Public Class View_画像認識起動
                 実行状況表示(1)
                 Dim View1 As New IMPDFConv.View_PDF_Jpeg変換
                 Dim 画像ファイル入力Folder = ""
-                View1.JPG変換(str発注者, 画像ファイル入力Folder, "", strPdfFilePath, 300)
+                View1.JPG変換(str発注者, 画像ファイル入力Folder, "", strPdfFilePath, _intResolution)
                 _myfilelog.AppendWithMemoryWorkingSet64("イメージ認識開始")
                 実行状況表示(2)
 
@@ -348,6 +350,8 @@ Public Class View_画像認識起動
             実行状況表示(0)
             Return True
         Catch ex As Exception
+            _myfilelog.Append(ex.Message, EventLogEntryType.Error, 0)
+            System.Windows.MessageBox.Show(ex.Message + "⇒" + strPdfFilePath)
             Return False
         Finally
             _myfilelog.AppendWithMemoryWorkingSet64("画像認識終了")
@@ -459,7 +463,7 @@ Public Class View_画像認識起動
         End Using
 
         ' A new selection replaces the list instead of adding to it.
-        If strFileName.Count <> 1 OrElse String.IsNullOrWhiteSpace(strFileName(0)) = False Then
+        If strFileName.Count > 0 AndAlso (strFileName.Count <> 1 OrElse String.IsNullOrWhiteSpace(strFileName(0)) = False) Then
             ListBox_対象ファイル.Items.Clear()
             For Each strFile In strFileName
                 ListBox_対象ファイル.Items.Add(strFile)
