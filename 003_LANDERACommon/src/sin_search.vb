@@ -41,7 +41,7 @@ Public Class sin_search
             End If
 
             Dim index_dir As New StringBuilder(探三郎indexPath)
-            Dim out As New StringBuilder(167772)
+            Dim out As New StringBuilder(300000)
 
             Call sin_search(strSearchWord, index_dir, 300000, out)
             If out.ToString.Length < 1 Then
@@ -284,14 +284,14 @@ Public Class sin_search
                                     If newRow.ファイル名.StartsWith("金抜_") Then
                                         existRow.url = newRow.url
 
-                                        If existRow.ページ番号 Is Nothing OrElse Not CType(existRow.ページ番号, String).Contains(intページnum & ",") Then
+                                        If existRow.ページ番号 Is Nothing OrElse Not ("," & CType(existRow.ページ番号, String)).Contains("," & intページnum & ",") Then
                                             existRow.ページ番号 &= intページnum & ","
 
                                         End If
                                     Else
                                         existRow.url_金入 = newRow.url_金入
 
-                                        If existRow.ページ番号_金入 Is Nothing OrElse Not CType(existRow.ページ番号_金入, String).Contains(intページnum & ",") Then
+                                        If existRow.ページ番号_金入 Is Nothing OrElse Not ("," & CType(existRow.ページ番号_金入, String)).Contains("," & intページnum & ",") Then
                                             existRow.ページ番号_金入 &= intページnum & ","
 
                                         End If
@@ -406,11 +406,11 @@ Public Class sin_search
 
     Private Function sin3rou_comによる検索(searchWord As String, 探三郎indexPath As String) As String
         Dim retStr As String = ""
+        Dim sResiltFileName = Now.ToString("yyyy-MM-dd-HH-mm-ss-") & Now.Millisecond
         Try
             Dim index_dir As New StringBuilder(探三郎indexPath)
 
             Dim sRet As New StringBuilder(1024 * 1024 * 32)
-            Dim sResiltFileName = Now.ToString("yyyy-MM-dd-HH-mm-ss-") & Now.Millisecond
             Dim wr As New IO.StreamWriter(探三郎indexPath & "sinput_" & sResiltFileName & ".dat", False, System.Text.Encoding.GetEncoding("shift_jis"))
             wr.Write(searchWord)
             wr.Close()
@@ -424,6 +424,11 @@ Public Class sin_search
             IO.File.Delete(探三郎indexPath & "sresult_" & sResiltFileName & ".dat")
 
         Catch ex As Exception
+            ' A listed folder without an index (a parent folder of split indexes, a missing _社内
+            ' index) gives no hits; the other folders are still searched.
+            If IO.File.Exists(探三郎indexPath & "sinput_" & sResiltFileName & ".dat") Then
+                IO.File.Delete(探三郎indexPath & "sinput_" & sResiltFileName & ".dat")
+            End If
         End Try
 
         Return retStr
@@ -563,7 +568,7 @@ Public Class sin_search
             Return True
 
         Catch ex As Exception
-            Return False
+            Throw
         End Try
 
     End Function
@@ -720,7 +725,7 @@ Public Class sin_search
             End If
             Return ""
         Catch ex As Exception
-            Return True
+            Return ex.Message
         End Try
     End Function
 
