@@ -13,11 +13,14 @@ Public Class DataManager
 
       '-- 出力先ファイルを準備
       Dim objFileStream As New System.IO.FileStream(strFileName, System.IO.FileMode.Create)
-      '-- データテーブルからXml形式でデータを出力
-      DataTable.WriteXml(objFileStream, XmlWriteMode.DiffGram)
-      '-- 後片付け
-      objFileStream.Close()
-      objFileStream = Nothing
+      Try
+        '-- データテーブルからXml形式でデータを出力
+        DataTable.WriteXml(objFileStream, XmlWriteMode.DiffGram)
+      Finally
+        '-- 後片付け
+        objFileStream.Close()
+        objFileStream = Nothing
+      End Try
 
       ' Never returns False; any failure is rethrown as ApplicationException.
       Return True
