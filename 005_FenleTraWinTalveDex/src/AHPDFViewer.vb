@@ -335,7 +335,7 @@ Partial Public Class AHPDFViewer
 
         End If
 
-        Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
+        Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
         _ViewModeChangeState = False
     End Sub
 
@@ -774,7 +774,7 @@ Partial Public Class AHPDFViewer
 
         If IsNumeric(strPageNo) Then
 
-            Dim intPageNo As Integer = CInt(strPageNo)
+            Dim intPageNo As Integer = CInt(Math.Max(Math.Min(CDbl(strPageNo), Integer.MaxValue), Integer.MinValue))
 
             If intPageNo > PDFPageViewCtrl1.PageCount Then
                 intPageNo = PDFPageViewCtrl1.PageCount
@@ -905,6 +905,12 @@ Partial Public Class AHPDFViewer
     Public Sub ShowPDF(ByVal strFilePath As String, ByVal intViewPageNumber As Integer, ByVal Keyword As String)
 
         Call ShowPDF(strFilePath, intViewPageNumber)
+
+        If intViewPageNumber > PDFPageViewCtrl1.PageCount Then
+            intViewPageNumber = PDFPageViewCtrl1.PageCount
+        ElseIf intViewPageNumber < 1 Then
+            intViewPageNumber = 1
+        End If
 
         If Not (String.IsNullOrWhiteSpace(Keyword)) Then
 
