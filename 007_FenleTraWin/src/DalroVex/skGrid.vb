@@ -68,8 +68,8 @@ Public Class skGrid
         Dim strRetuControl As String
         Dim strRetuProperty As String
 
-        ' These defaults carry across rows. RetuName, ControlName and Property are only
-        ' overwritten when not DBNull, so a NULL inherits the previous row's value.
+        ' These are the defaults. A NULL RetuName, ControlName or Property falls back to its
+        ' default for that row.
         strFieldName = ""
         strRetuName = ""
         strRetuControl = "Label"
@@ -83,9 +83,9 @@ Public Class skGrid
                 ' 現在のレコードの項目を整理
                 strFieldName = dr_RetuTeigi.Item("FieldName")
                 i_RetuNo = dr_RetuTeigi.Item("RetuNo")
-                If Not dr_RetuTeigi.Item("RetuName") Is System.DBNull.Value Then strRetuName = dr_RetuTeigi.Item("RetuName")
-                If Not dr_RetuTeigi.Item("ControlName") Is System.DBNull.Value Then strRetuControl = dr_RetuTeigi.Item("ControlName")
-                If Not dr_RetuTeigi.Item("Property") Is System.DBNull.Value Then strRetuProperty = dr_RetuTeigi.Item("Property")
+                If Not dr_RetuTeigi.Item("RetuName") Is System.DBNull.Value Then strRetuName = dr_RetuTeigi.Item("RetuName") Else strRetuName = ""
+                If Not dr_RetuTeigi.Item("ControlName") Is System.DBNull.Value Then strRetuControl = dr_RetuTeigi.Item("ControlName") Else strRetuControl = "Label"
+                If Not dr_RetuTeigi.Item("Property") Is System.DBNull.Value Then strRetuProperty = dr_RetuTeigi.Item("Property") Else strRetuProperty = ""
 
             Catch ex As Exception
                 Throw New ApplicationException(ex.Message)
@@ -385,9 +385,10 @@ Public Class skGrid
                             ' This uses the shared connection string from the most recent load
                             ' call, not a per-grid one. The overload taking strSqlConn sets it
                             ' first.
-                            ds_ComboList = ComboBoxItem_DataSetGet(strSqlDBConn, strTableName).Tables(strTableName)
+                            Dim ds_ComboSet As DataSet = ComboBoxItem_DataSetGet(strSqlDBConn, strTableName)
+                            If ds_ComboSet IsNot Nothing Then ds_ComboList = ds_ComboSet.Tables(strTableName)
                             If ds_ComboList Is Nothing Then
-                                Stop
+                                ' 一覧が取得できない場合は設定しない
                             Else
                                 .DataSource = ds_ComboList
                                 ' The lookup table must have a column with the grid's field name,
@@ -423,7 +424,7 @@ Public Class skGrid
                 Return RetuTeigiDataGridViewCheckBoxColumn(strFieldName, strRetuName, strRetuProperty)
 
             Case Else
-                Stop
+                Return DataGridViewColumn_Creat(strFieldName, strRetuName, "label", strRetuProperty)
         End Select
 
         Return dgvtc
@@ -542,10 +543,10 @@ Public Class skGrid
         Return ds_RetuTeigi
     End Function
     ''' <summary>
-    ''' The shared SqlDBConn field now refers to the caller's connection object.
+    ''' The shared SqlDBConn field gets its own connection built from the caller's connection string.
     ''' </summary>
     Public Shared Function GridRetuTeigi_Get(SqlDBConn1 As SqlClient.SqlConnection, ByRef strProjectID As String, ByRef strFileName As String, ByRef dgvGridID As DataGridView) As DataSet
-        SqlDBConn = SqlDBConn1
+        SqlDBConn = New SqlClient.SqlConnection(SqlDBConn1.ConnectionString)
         GridRetuTeigi_Get = GridRetuTeigi_Get(SqlDBConn1.ConnectionString, strProjectID, strFileName, dgvGridID)
     End Function
 End Class
