@@ -29,9 +29,9 @@ Public Class skTreeview
 
         For Each nod In NodX.Nodes
 
-            ' The key joins the parent part of FullPath with the node's Name. A repeated key makes
+            ' The key joins the top node's text with the Names of the nodes below it. A repeated key makes
             ' Add throw.
-            Dim fn As String = ParentPath(nod.FullPath) & "/" & nod.name
+            Dim fn As String = NamePath(nod)
             If nod.GetNodeCount(False) > 0 Then
                 dicTv.Add(fn, nod.Tag & ";フォルダー名=" & nod.text & ";最終階層=0")
                 GetAllNodes(nod, dicTv)
@@ -43,6 +43,16 @@ Public Class skTreeview
 
         Return
     End Sub
+
+    Private Function NamePath(nod As TreeNode) As String
+        Dim p As String = nod.Name
+        Dim n As TreeNode = nod.Parent
+        Do While n.Parent IsNot Nothing
+            p = n.Name & "/" & p
+            n = n.Parent
+        Loop
+        Return n.Text & "/" & p
+    End Function
 
     Public Function TVKensakuResult(tv As TreeNode, nodX As TreeNode, strKensakuMojiretu As String, ByRef dicKensakuresult As Dictionary(Of String, String), dicPrm As Dictionary(Of String, String)) As TreeNode
         ''検索キーに該当したdick返します。
