@@ -254,10 +254,12 @@ Public Class DAOAccess
                              , ByVal srcLocale As Object)
         ' Failures are logged and shown but not rethrown, so the caller gets no error.
         Try
+            If dstLocale Is Nothing Then dstLocale = Type.Missing
+            If dstOption Is Nothing Then dstOption = Type.Missing
             dao_en.CompactDatabase(file1 _
                                    , file2 _
-                                   , System.Reflection.Missing.Value _
-                                   , System.Reflection.Missing.Value _
+                                   , dstLocale _
+                                   , dstOption _
                                    , srcLocale)
         Catch ex As Exception
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
@@ -470,7 +472,7 @@ Public Class DAOAccess
     ''' <summary>
     ''' The slot must hold an open database; an empty slot throws NullReferenceException on
     ''' Recordsets, which is logged and rethrown. Recordsets are closed only when dao_recordset_name
-    ''' and dao_recordset_database hold an entry for them, and OpenRecordset does not add such
+    ''' and dao_recordset_database hold an entry for them; OpenRecordset adds such
     ''' entries.
     ''' </summary>
     Public Sub Close_Database(ByVal intDatabase As Integer)
@@ -649,11 +651,16 @@ Public Class DAOAccess
             Next
 
             'Table Description
-            dao_property = dao_db(intDataBase).TableDefs(strTable).CreateProperty("Description" _
-                                                       , DAO.DataTypeEnum.dbText _
-                                                       , dao_db(intFromDataBase).TableDefs(strFromTable).Properties("Description").Value _
-                                                       , Reflection.Missing.Value)
-            dao_db(intDataBase).TableDefs(strTable).Properties.Append(dao_property)
+            For Each dao_p01 In dao_db(intFromDataBase).TableDefs(strFromTable).Properties
+                If dao_p01.Name = "Description" Then
+                    dao_property = dao_db(intDataBase).TableDefs(strTable).CreateProperty("Description" _
+                                                               , DAO.DataTypeEnum.dbText _
+                                                               , dao_p01.Value _
+                                                               , Reflection.Missing.Value)
+                    dao_db(intDataBase).TableDefs(strTable).Properties.Append(dao_property)
+                    Exit For
+                End If
+            Next
             Return True
         Catch ex As Exception
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
@@ -1083,7 +1090,7 @@ Public Class DAOAccess
         Try
             If objType Is Nothing Then objType = Type.Missing
             If objValue Is Nothing Then objValue = Type.Missing
-            If objDDL Is Nothing Then objDDL = DAO.DataTypeEnum.dbText
+            If objDDL Is Nothing Then objDDL = Type.Missing
             '　引数のField名に対応するPropertyを作成しdao_propertyに設定
             dao_property = dao_db(intDatabase).TableDefs(strTable).CreateProperty(strProperty _
                                                        , objType _
@@ -1193,6 +1200,7 @@ Public Class DAOAccess
                                                   , Reflection.Missing.Value _
                                                   , Reflection.Missing.Value _
                                                     )
+            If Not daoRs.EOF Then daoRs.MoveLast()
             Dim re As Integer = daoRs.RecordCount
 
             daoRs.Close()
@@ -1250,6 +1258,7 @@ Public Class DAOAccess
             End If
 
             If objOptions Is Nothing Then objOptions = Type.Missing
+            If objLockEdit Is Nothing Then objLockEdit = Type.Missing
             If objLockEdit IsNot Nothing Then
                 ' Missing is tested first because comparing the Missing object with 0 in a
                 ' late-bound comparison would throw. A lock value of 0 is also sent as Missing.
@@ -1264,10 +1273,14 @@ Public Class DAOAccess
             ' that case the old recordset stays in the slot with an empty cache, which refills on
             ' the next read.
             removeDao_field構造体(intRecordset)
-            dao_rs(intRecordset) = dao_db(intDatabase).OpenRecordset(strRecordset _
+            Dim daoNewRs As DAO.Recordset = dao_db(intDatabase).OpenRecordset(strRecordset _
                                                             , objType _
                                                             , objOptions _
                                                             , objLockEdit)
+            Close_Recordset(intRecordset)
+            dao_rs(intRecordset) = daoNewRs
+            dao_recordset_database(intRecordset.ToString) = intDatabase.ToString
+            dao_recordset_name(intRecordset.ToString) = daoNewRs.Name
 
             Return True
         Catch ex As Exception
@@ -1318,12 +1331,13 @@ Public Class DAOAccess
             Return dao_rs(intRecordset).Index
         End Get
         Set(ByVal value As String)
-            ' Errors here are not rethrown. A message box shows the slot number and stack trace,
-            ' and the caller continues without knowing the index was not set.
+            ' A message box shows the slot number and stack trace, and the error is then
+            ' rethrown to the caller.
             Try
                 dao_rs(intRecordset).Index = value
             Catch ex As Exception
                 System.Windows.Forms.MessageBox.Show(intRecordset & " " & ex.StackTrace.ToString)
+                Throw
             End Try
         End Set
     End Property
@@ -1688,7 +1702,7 @@ Public Class DAOAccess
                                 , Optional ByVal blnForce As Boolean = False)
         Try
             Dim dtm開始 As DateTime = DateTime.Now
-            dao_rs(intRecordset).Update()
+            dao_rs(intRecordset).Update(intUpdateType, blnForce)
 
             ' Logged only after a successful Update, to the same file as Seek, with milliseconds,
             ' "Update", recordset name and index.

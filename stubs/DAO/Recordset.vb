@@ -206,8 +206,9 @@ Namespace DAO
             m_Adding = False
         End Sub
 
-        ''' <summary>Writes the new or edited record; an added record goes to the end, and the current record stays.</summary>
-        Public Sub Update()
+        ''' <summary>Writes the new or edited record; an added record goes to the end, and the current record stays.
+        ''' The file takes each write at once, so the update type and force change nothing here.</summary>
+        Public Sub Update(Optional ByVal UpdateType As Integer = 1, Optional ByVal Force As Boolean = False)
             If m_Buffer Is Nothing Then Throw New InvalidOperationException("Update or CancelUpdate without AddNew or Edit.")
             Dim columns As List(Of Integer) = Enumerable.Range(1, m_Names.Count - 1).ToList()
             Dim values As Object() = columns.Select(Function(i) m_Buffer(i)).ToArray()
