@@ -200,6 +200,10 @@ Partial Public Class Application
                 End If
 
                 If schtasks_exe実行("/query", strDomainName, strStartID, "") = True Then
+                    Dim tetMainte As TOKEN_ELEVATION_TYPE = GetTokenElevationType()
+                    If tetMainte <> TOKEN_ELEVATION_TYPE.TokenElevationTypeFull And tetMainte <> TOKEN_ELEVATION_TYPE.TokenElevationTypeDefault Then
+                        自分自身を管理者として実行して終了(If(blnMainteScheduleDelete, "/deletemainteschedule", "/setmainteschedule"), strDomainName)
+                    End If
                     schtasks_exe実行("/delete", strDomainName, strStartID, "")
 
                     '※「既に存在する場合（同名）」、以下のエラーメッセージが返る。同名の場合は、削除してから再度追加する処理に変更する必要がある。
