@@ -27,7 +27,7 @@ Partial Public Class Search_Window_OLD
         Try
             GcSpreadGrid1.Columns(2).MergePolicy = MergePolicy.Always
             Dim arr As New List(Of Row_PDFFile)
-            Using reader As XmlReader = XmlReader.Create("http://localhost:59732/WebService1.asmx/GetXmlDocument?searchWord=" & TextBox_SearchText.Text & "&haccyusya=" & ComboBox_発注者.SelectedItem.Content & "&単価適用日_開始=" & ComboBox_単価適用日_開始.SelectedValue & "&単価適用日_終了=" & ComboBox_単価適用日_終了.SelectedValue)
+            Using reader As XmlReader = XmlReader.Create("http://localhost:59732/WebService1.asmx/GetXmlDocument?searchWord=" & Uri.EscapeDataString(TextBox_SearchText.Text) & "&haccyusya=" & ComboBox_発注者.SelectedItem.Content & "&単価適用日_開始=" & ComboBox_単価適用日_開始.SelectedValue & "&単価適用日_終了=" & ComboBox_単価適用日_終了.SelectedValue)
                 reader.ReadToFollowing("PDFFile_Model")
                 Dim pdfFile As New Row_PDFFile
 
@@ -55,7 +55,7 @@ Partial Public Class Search_Window_OLD
                 End While
             End Using
 
-            arr.Remove(arr.Last)
+            If arr.Count > 0 Then arr.Remove(arr.Last)
             GcSpreadGrid1.ItemsSource = arr
             DataGrid1.ItemsSource = arr
 
@@ -90,6 +90,7 @@ Partial Public Class Search_Window_OLD
                                                  End Sub), DispatcherPriority.Loaded)
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
@@ -170,6 +171,7 @@ Partial Public Class Search_Window_OLD
             End Select
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
 
         End Try
     End Sub
