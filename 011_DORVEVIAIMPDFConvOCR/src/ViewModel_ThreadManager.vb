@@ -77,6 +77,7 @@ Public Class ViewModel_ThreadManager
             mode.italic = False
             mode.ruby = False
             mode.cancelLine = False
+            procMode = mode
 
             Dim H2_全帳票定義Class As New H2_全帳票定義Class
             Dim set帳票定義 As New set帳票定義
@@ -99,6 +100,10 @@ Public Class ViewModel_ThreadManager
             For Each file In files
                 Dim key = System.IO.Path.GetFileNameWithoutExtension(file)
                 Dim strTmp() = Split(key, "_Page")
+                ' Only images whose name part before the last "_Page" (the whole name where there
+                ' is none) equals the PDF's name belong to it; without a PDF every image is read.
+                Dim intPagePos As Integer = InStrRev(key, "_Page")
+                If fileName <> "" AndAlso If(intPagePos > 0, key.Substring(0, intPagePos - 1), key) <> fileName Then Continue For
                 ' Names without exactly one "_Page" part, or with a non-numeric page part, keep
                 ' their own name as the sort key.
                 If strTmp.Count = 2 AndAlso IsNumeric(strTmp(1)) Then
