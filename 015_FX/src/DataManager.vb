@@ -90,8 +90,8 @@ Public MustInherit Class DataManager
 
         Try
             ' FileMode.Open fails if the file does not exist, and this constructor asks for read
-            ' and write access.
-            Reader = New FileStream(strFile, FileMode.Open)
+            ' access only.
+            Reader = New FileStream(strFile, FileMode.Open, FileAccess.Read)
 
             Dim xmlReader As New XmlTextReader(Reader)
             ' With no resolver, external DTDs and entities named in the file are not fetched while
