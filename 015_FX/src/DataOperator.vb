@@ -289,6 +289,7 @@ Public MustInherit Class DataOperator
         ' This uses the same temporary-file round trip as XDocToXmlDoc, loading into an MSXML2
         ' DOMDocument.
         Dim rx As New MSXML2.DOMDocument
+        rx.async = False
 
         'XDocを一旦テンポラリfileに保存する
         Dim tempPath As String = ""

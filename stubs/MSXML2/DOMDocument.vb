@@ -7,6 +7,9 @@ Namespace MSXML2
 
         Private ReadOnly m_Document As New XmlDocument
 
+        ''' <summary>MSXML's asynchronous-load switch; this stand-in always loads before load returns.</summary>
+        Public Property async As Boolean = True
+
         ''' <summary>Loads the XML file; False, as MSXML answers, when it can't be read or parsed.</summary>
         Public Function load(ByVal xmlSource As Object) As Boolean
             Try
