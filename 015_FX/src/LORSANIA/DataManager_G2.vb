@@ -530,10 +530,12 @@ Public Class DataManager_G2
                             ' looked up by tab number. That lookup throws unless exactly one tab
                             ' row exists.
                             intGroupIDNow = TableTemplate_TabIDGet(tblt0010, intTabIDNow)
-                            strGroupMei = TableTemplate_TabMeiGet(tblt0010, intTabIDNow)
+                            strGroupMei = TableTemplate_TabMeiGet(tblt0010, intGroupIDNow)
                             TableTemplate_Group(tbl, drTab, intGroupIDNow, strGroupMei, tblt0010, strCurrentPath)
                         Else
                             'ファイル明細の場合
+                            strTabMei = sk_DB.DBStr(drTab("vch012"))
+                            intGroupParentID = TableTemplate_GroupIDGet(tblt0010, drTab.sin002, strTabMei)
                             TableTemplate_FileMeisaiAdd(tbl, drTab, intGroupParentID, strTabMei, strCurrentPath)
                         End If
                     End If
@@ -692,14 +694,14 @@ Public Class DataManager_G2
     End Function
 
     ''' <summary>
-    ''' Returns -1 when there is no match and throws when more than one row matches the tab number
-    ''' and group name.
+    ''' Returns -1 when there is no match and throws when more than one group row (sin003 = -1)
+    ''' matches the tab number and group name.
     ''' </summary>
     Protected Function TableTemplate_GroupIDGet(ByVal tbl_t0010 As DataSet_G2.t_0010DataTable, _
                                                ByVal sin020 As Short, ByVal strGroupMei As String) As Integer
         '該当の明細データを取得
         Dim intGroupID As Integer = -1
-        Dim rowsGroup = From r As DataSet_G2.t_0010Row In tbl_t0010 Where Not r.IsNull("sin002") AndAlso r("sin002") = sin020 AndAlso Not r.IsNull("vch010") AndAlso r("vch010") = strGroupMei
+        Dim rowsGroup = From r As DataSet_G2.t_0010Row In tbl_t0010 Where Not r.IsNull("sin002") AndAlso r("sin002") = sin020 AndAlso Not r.IsNull("sin003") AndAlso r("sin003") = -1 AndAlso Not r.IsNull("vch010") AndAlso r("vch010") = strGroupMei
 
         Try
             Select Case rowsGroup.Count
@@ -871,7 +873,7 @@ Public Class DataManager_G2
                 Case Else
                     '明細データ、文字情報以外のファイル
                     myFilelog.Append(
-                        String.Format("該当のテーブルNo:{0}は対応していません。(テーブルt_{0:0000}はTable_Cardのデータではありません", tableNo),
+                        String.Format("該当のテーブルNo:{0}は対応していません。(テーブルt_{0:0000}はTable_Cardのデータではありません", CInt(tableNo)),
                         EventLogEntryType.Warning, 1)
                     ' An unsupported table number is logged and still produces a card row, with an
                     ' empty value.
