@@ -90,6 +90,10 @@ Friend Class XmlConverter
                 Dim StrTableName As String = tableDefinition.Attribute("テーブル").Value
                 Try
                     dt = ds.Tables(StrTableName)
+                    If dt Is Nothing Then
+                        MsgBox("指定されたテーブル(" & StrTableName & ")が見当たりません")
+                        Return False
+                    End If
                 Catch ex As System.NullReferenceException
                     MsgBox("指定されたテーブル(" & StrTableName & ")が見当たりません")
                     Return False
@@ -100,7 +104,7 @@ Friend Class XmlConverter
                 Select Case tableDefinition.Descendants("出力名称").Select(Function(element) element).Count
                     Case 0
                         tableValid = False
-                    Case 2
+                    Case Is >= 2
                         MsgBox("テーブル（" & StrTableName & ")の出力名称の定義が複数あります。確認してください")
                 End Select
                 If tableValid Then
@@ -190,6 +194,7 @@ Friend Class XmlConverter
             MsgBox(ex.Message)
             result = False
         Catch ex As Exception
+            MsgBox(ex.Message)
             result = False
         End Try
 
