@@ -32,7 +32,7 @@ Public Class DataSelect_Base
            ofd.Title = "ファイルを開く"
 
            ' Falls back to C:\ when strIniDir is empty or Dir finds nothing there.
-           If strIniDir = "" Or Dir(strIniDir) = "" Then
+           If strIniDir = "" Or Dir(strIniDir, FileAttribute.Directory) = "" Then
                ofd.InitialDirectory = "C:\"
            Else
                ofd.InitialDirectory = strIniDir
