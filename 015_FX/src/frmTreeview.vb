@@ -120,6 +120,7 @@ Public Class frmTreeview
         GRVitemKensakuText.Text = "検索"
         ' ******************************************************************************************
         GRVitemKensakumenu.Text = "検索文字列"
+        GRVitemKensakumenu.Name = "検索文字列"
         ContextMenuStripGRVKensaku.Items.Add(GRVitemKensakuText)
         GRVitemKensakumenu.DropDown = ContextMenuStripGRVKensaku
         '   メニューストリップ
@@ -388,7 +389,7 @@ Public Class frmTreeview
 
             Case "グリッド明細"
                 Select Case strClickedMenuName.ToLower
-                    Case "コピー", "貼り付け", "切り取り", "削除", "明細表示"
+                    Case "コピー", "貼り付け", "切り取り", "削除", "明細表示", "検索文字列"
                     Case Else
                         '   誤項目選択時（同じ項目が２つある場合）
                         '   （ここにコードが来ることはないはず）
@@ -476,7 +477,7 @@ Public Class frmTreeview
                     If InStr(dt.Columns(strField).DataType.ToString, "String") Then
                         '   文字列の場合
                         row.item(strField) = ""
-                    ElseIf InStr(dt.Columns(strField).DataType.ToString, "Integer") Or _
+                    ElseIf InStr(dt.Columns(strField).DataType.ToString, "Int32") Or _
                         InStr(dt.Columns(strField).DataType.ToString, "Decimal") Or _
                         InStr(dt.Columns(strField).DataType.ToString, "Double") _
                         Then
