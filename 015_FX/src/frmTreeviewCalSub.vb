@@ -18,6 +18,8 @@ Public Class frmTreeviewCalSub
         End Get
     End Property
 
+    Private kaitenImage As Bitmap
+
     Private Sub Form_Load()
         cmbMode.Visible = False
 
@@ -218,16 +220,22 @@ Public Class frmTreeviewCalSub
         Dim imageMotomoto As Bitmap = New Bitmap(Picture2.Image)
         imageMotomoto.RotateFlip(System.Drawing.RotateFlipType.Rotate90FlipNone)
         PimageKakudai.Image = imageMotomoto
+        If kaitenImage IsNot Nothing Then kaitenImage.Dispose()
+        kaitenImage = imageMotomoto
     End Sub
 
     Private Sub btnKaiten180_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKaiten180.Click
         Dim imageMotomoto As Bitmap = New Bitmap(Picture2.Image)
         imageMotomoto.RotateFlip(System.Drawing.RotateFlipType.Rotate180FlipNone)
         PimageKakudai.Image = imageMotomoto
+        If kaitenImage IsNot Nothing Then kaitenImage.Dispose()
+        kaitenImage = imageMotomoto
     End Sub
     Private Sub btnKaiten270_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKaiten270.Click
         Dim imageMotomoto As Bitmap = New Bitmap(Picture2.Image)
         imageMotomoto.RotateFlip(System.Drawing.RotateFlipType.Rotate270FlipNone)
         PimageKakudai.Image = imageMotomoto
+        If kaitenImage IsNot Nothing Then kaitenImage.Dispose()
+        kaitenImage = imageMotomoto
     End Sub
 End Class
