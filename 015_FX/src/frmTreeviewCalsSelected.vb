@@ -31,7 +31,7 @@ Public Class frmTreeviewCalsSelected
         Call clsImg.GetImage_FX(skTVCC.m_dicImage)
     End Sub
     Public Sub setTreeviewSelectedNode(ByVal TV As TreeView)
-        If TV.Nodes(0) Is Nothing Then Exit Sub
+        If TV.Nodes.Count = 0 OrElse TV.Nodes(0) Is Nothing Then Exit Sub
 
         ' A node already in one tree cannot be added to another, so the hidden TreeView1 gets its
         ' own clone.
@@ -160,7 +160,7 @@ Public Class frmTreeviewCalsSelected
 
     Private Sub PText1_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
 
-        Debugger.Break()
+        If Debugger.IsAttached Then Debugger.Break()
 
         ' The last six characters of the control name are its number, converted implicitly to
         ' Integer; a name ending in "000012" gives 12, and a non-numeric ending throws on
@@ -174,7 +174,7 @@ Public Class frmTreeviewCalsSelected
     End Sub
     Private Sub Pbutton1_click(ByVal sender As Object, ByVal e As EventArgs)
 
-        Debugger.Break()
+        If Debugger.IsAttached Then Debugger.Break()
 
         Dim intNo As Integer = sender.name.Substring(Len(sender.name) - 6)
         Dim intCal As Integer = 0
@@ -186,7 +186,7 @@ Public Class frmTreeviewCalsSelected
 
     Private Sub PCheck1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
 
-        Debugger.Break()
+        If Debugger.IsAttached Then Debugger.Break()
 
         Dim intNo As Integer = sender.name.Substring(Len(sender.name) - 6)
         Dim intCal As Integer = 0
