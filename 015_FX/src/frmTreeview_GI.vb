@@ -84,10 +84,14 @@ Public Class frmTreeview_GI
         '
         'フォルダのみ表示
         Dim query = From row In m_dt Where row("T030_I000") = 0
-        ' CopyToDataTable throws InvalidOperationException when no row matches, so a dataset with
-        ' no folder rows fails here. From this line on, m_dt, the tree and the grid all use this
+        ' When no row matches, an empty table with the same columns is used instead.
+        ' From this line on, m_dt, the tree and the grid all use this
         ' filtered copy.
-        m_dt = query.CopyToDataTable
+        If query.Any() Then
+            m_dt = query.CopyToDataTable
+        Else
+            m_dt = m_dt.Clone()
+        End If
         'ADD END 2019/07/05
         '
         'ツリービュー画像リセット
@@ -238,14 +242,15 @@ Public Class frmTreeview_GI
             Exit Sub
         End If
         '
+        Dim selRow As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         'DataGrid 該当行の種類=0となっている時()
-        If dt.Rows(DataGridView1.CurrentRow.Index)("Kubun") = 0 OrElse dt.Rows(DataGridView1.CurrentRow.Index).IsNull("T030_L000") OrElse dt.Rows(DataGridView1.CurrentRow.Index)("T030_L000") <= 0 Then
+        If selRow("Kubun") = 0 OrElse selRow.IsNull("T030_L000") OrElse selRow("T030_L000") <= 0 Then
             MessageBox.Show("選択された行はフォルダ階層です。設計書を選択し直して下さい。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
         '
         'DataID取得
-        DataID = dt.Rows(DataGridView1.CurrentRow.Index)("T030_L000")
+        DataID = selRow("T030_L000")
         '
         'CancelプロパティをTrueに設定しウィンドウを閉じる。
         m_Cancel = True
