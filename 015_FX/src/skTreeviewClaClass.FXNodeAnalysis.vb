@@ -204,8 +204,14 @@ Partial Public Class skTreeviewClaClass
     ''' </summary>
     Private Sub Zumen_FX_XmlAnalysis(ByRef strElements As String, ByVal nodx As System.Xml.XmlNode, _
                                ByRef strNodePath As String)
-        Dim intRecCnt As Integer
+        ' The record counter is shared by every level of the walk and restarts only when the
+        ' outermost call begins.
+        Static intRecCnt As Integer
+        Static intDepth As Integer
         Dim common_TrimString As String
+        If intDepth = 0 Then intRecCnt = 0
+        intDepth += 1
+        Try
         If nodx.HasChildNodes Then
             nodx = nodx.FirstChild
             Do While IsNothing(nodx) = False
@@ -229,12 +235,16 @@ Partial Public Class skTreeviewClaClass
                         ' strNodePath is ByRef and shared by every level, so the name added above
                         ' is removed again after the recursive call.
                         strNodePath = skWinConTV.ParentPath(strNodePath)
-                        Exit Sub
+                        nodx = nodx.NextSibling
                     Case Else
                         Debugger.Break()
+                        nodx = nodx.NextSibling
                 End Select
             Loop
         End If
+        Finally
+            intDepth -= 1
+        End Try
     End Sub
     ''' <summary>
     ''' Drawing counterpart of Photo_FX_Node. The folder is the caller's strNodePath rather than one
@@ -388,8 +398,9 @@ Partial Public Class skTreeviewClaClass
         Dim drs_CP4 = ds.Table_Drawing.AsEnumerable() _
                       .Where(Function(row) row("parentID") = 1) _
                       .OrderBy(Function(row) row("ID1"))
-        ' CopyToDataTable throws InvalidOperationException when no drawing row has parentID 1.
-        Dim dvCP4 = drs_CP4.CopyToDataTable()
+        ' CopyToDataTable throws InvalidOperationException when no drawing row has parentID 1,
+        ' so an empty copy of the table's schema is used in that case.
+        Dim dvCP4 = If(drs_CP4.Any(), drs_CP4.CopyToDataTable(), ds.Table_Drawing.Clone())
         Call Zumen_FX_dt_Meisai_Analysis(ds.Table_Drawing, strElements, dvCP4, nFilePathDic, strNodePath)
 
         ' When nothing was collected, Split returns a single empty string, not an empty array.
