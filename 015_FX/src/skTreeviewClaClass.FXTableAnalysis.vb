@@ -217,8 +217,8 @@ Partial Public Class skTreeviewClaClass
 
         Dim dicZumen As New Dictionary(Of String, String)
         dicZumen.Add("FileName_Cal", strFileName_Cal)
-        ' This assumes at least one data row has added text. Substring needs a non-empty string.
-        If CStr(strElement.Substring(Len(strElement) - 1, 1)) = ";" Then
+        ' When no data row has added text, strElement stays empty and nothing is trimmed.
+        If strElement.Length > 0 AndAlso CStr(strElement.Substring(Len(strElement) - 1, 1)) = ";" Then
             strElement = strElement.Substring(0, Len(strElement) - 1)
         End If
         ' The trailing ";" is removed before PrmSet and added back afterwards, so the file fields
@@ -326,10 +326,11 @@ Partial Public Class skTreeviewClaClass
             Case Else
                 ' "工種区分予備" is six characters long, so any name that starts with it keeps its own
                 ' name as the key.
-                If row("dataName").ToString.Substring(0, 6).Trim.ToLower = "工種区分予備".Trim.ToLower Then
+                If Strings.Left(row("dataName").ToString, 6).Trim.ToLower = "工種区分予備".Trim.ToLower Then
                     strElement &= row("dataName").Trim.ToLower
                 Else
                     MessageBox.Show("予期しないノード" & row("dataName").Trim.ToLower & "があります")
+                    Exit Sub
                 End If
         End Select
         ' 参考図 and 写真ファイルパス add no key, so no value is written for them. Any name contained in this
@@ -366,6 +367,7 @@ Partial Public Class skTreeviewClaClass
                 Case "対応写真"
                 Case Else
                     MessageBox.Show("予期しないノード" & row("dataName").Trim.ToLower & "があります")
+                    Continue For
             End Select
             If InStr("参考図パス" & " " & "対応写真", row("dataName").Trim.ToLower) = 0 Then
                 strElement &= _
