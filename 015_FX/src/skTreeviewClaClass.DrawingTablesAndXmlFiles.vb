@@ -160,6 +160,7 @@ Partial Public Class skTreeviewClaClass
             Case Is = "パス" '2013/02/'16 追加  'ラスタは除く
             Case Else
                 MessageBox.Show("予期しないノード" & row("dataName").Trim.ToLower & "があります")
+                Exit Sub
 
         End Select
         ' The key goes on in the Select above and the "=value;" part is added here. ラスター and
@@ -490,7 +491,7 @@ Partial Public Class skTreeviewClaClass
         m_dicPointSize.Add(LCase("3s_panel1"), "height=130,width=140,Visible = True")
         m_dicPointSize.Add(LCase("3s_labelp"), "top=1,left=1,height=13,width=1,Visible = True")
 
-        m_dicPointSize.Add("9枚s", "intTate = 3,intYoko = 3,intSoeji = 1,intKaishi=1000,intyososu = 9")
+        m_dicPointSize.Add("9枚s", "intTate = 3,intYoko = 3,intSoeji = 2,intKaishi=1000,intyososu = 9")
         m_dicPointSize.Add(LCase("2s_text1"), "top=1,left=2,height=1,width=1,Visible = false")
         m_dicPointSize.Add(LCase("2s_button1"), "top=1,left=2,height=1,width=1,text="",Visible = false")
         m_dicPointSize.Add(LCase("2s_label1"), "top=80,left=2,height=30,width=150,Visible = True")
@@ -509,7 +510,7 @@ Partial Public Class skTreeviewClaClass
         m_dicPointSize.Add(LCase("1s_check1"), "top=115,left=44,height=20,width=40,Visible = false")
         m_dicPointSize.Add(LCase("1s_check2"), "top=115,left=86,height=20,width=40,Visible = True,Enabled=false")
         m_dicPointSize.Add(LCase("1s_picture1"), "top=5,left=5,height=80,width=125,Visible = True")
-        m_dicPointSize.Add(LCase("1s_panel1"), "height=130,width=140,Visible = True")
+        m_dicPointSize.Add(LCase("1s_panel1"), "height=140,width=140,Visible = True")
         m_dicPointSize.Add(LCase("1s_labelp"), "top=1,left=1,height=13,width=1,Visible = True")
 
         m_dicPointSize.Add("25枚s", "intTate = 5,intYoko = 5,intSoeji = 0,intKaishi=1000,intyososu = 25")
