@@ -101,7 +101,7 @@ Partial Public Class skTreeviewClaClass
                 newPictureBoxSet(CtlHairetu("Pimage1", intEqualpoint), intXOff, intYOff, SNW.intSoeji, strpCnt & "_picture1")
                 newpanelSet(CtlHairetu("PFrame1", intEqualpoint), intWA(SNW.intSoeji), intHA(SNW.intSoeji))
 
-                newLabelPSet(CtlHairetu("labelP", intEqualpoint), intYOff, SNW.intSoeji)
+                newLabelPSet(CtlHairetu("labelP", intEqualpoint), SNW.intTate, SNW.intSoeji)
 
             Next
         Next
@@ -396,9 +396,9 @@ Partial Public Class skTreeviewClaClass
             intTate = dalviLin.PrmGet(m_dicPointSize(strSNwind_strBunkatu), "inttate", ",")
             intKaishi = dalviLin.PrmGet(m_dicPointSize(strSNwind_strBunkatu), "intkaishi", ",")
         Else
-            intYoko = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu) & "s", "intYoko", ",")
-            intTate = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu) & "s", "inttate", ",")
-            intKaishi = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu) & "s", "intkaishi", ",")
+            intYoko = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu & "s"), "intYoko", ",")
+            intTate = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu & "s"), "inttate", ",")
+            intKaishi = dalviLin.PrmGet(m_dicPointSize(strSNwind_Selected_strBunkatu & "s"), "intkaishi", ",")
         End If
     End Sub
 
