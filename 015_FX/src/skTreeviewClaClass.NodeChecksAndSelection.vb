@@ -88,8 +88,9 @@ Partial Public Class skTreeviewClaClass
                 '管理ファイル内容読み込んでのファイルサイズ取得時
                 lngTmp = FileLen(strRootPath & Me.sankozuPath(dalviLin.PrmGet(CType(nodX.Tag, String), "filepath")))
 
-                If dicFlag.ContainsKey("filesize") = False Then dicFlag.Add("filesize", lngTmp) Else dicFlag("filesize") = lngTmp
-                skTreeviewClass.NodePrmSet(nodX, dicFlag)
+                Dim dicSize As New Dictionary(Of String, String)(dicFlag)
+                If dicSize.ContainsKey("filesize") = False Then dicSize.Add("filesize", lngTmp) Else dicSize("filesize") = lngTmp
+                skTreeviewClass.NodePrmSet(nodX, dicSize)
             ElseIf IsNumeric(lng) = True Then
                 lngTmp = CType(lng, Long)
             Else
@@ -138,8 +139,9 @@ Partial Public Class skTreeviewClaClass
         '表示範囲内チェック
         If nodX.Tag Is Nothing = False AndAlso dalviLin.PrmGet(CType(nodX.Tag, String), "ID") <> "" Then
             Dim strKey As String
-            ' For example, ID 42 gives "0000000042" followed by the full path.
-            strKey = CInt(dalviLin.PrmGet(CType(nodX.Tag, String), "ID")).ToString("0000000000") & nodX.FullPath
+            ' The same key as DataListAll stores: the full path followed by the ID as six digits,
+            ' for example "写真\A\柱000042".
+            strKey = nodX.FullPath & CInt(dalviLin.PrmGet(CType(nodX.Tag, String), "ID")).ToString("000000")
             '配列内に存在するか？
             If m_dicYosoKey.ContainsKey(strKey) = True Then
                 '存在すれば表示範囲内かチェック
@@ -204,6 +206,10 @@ Partial Public Class skTreeviewClaClass
                 If nod2.Checked = False Then
                     '親の子を巡回して一つでもチェック外れがあればオフEXITの後親はすべてオフ
                     nodX.Checked = False
+                    Dim dicOff As New Dictionary(Of String, String)(dicFlag)
+                    dicOff("check") = "0"
+                    NodeChckDisp(Vscroll, intYoko, intTate, nodX, dicOff)
+                    skTreeviewClass.NodePrmSet(nodX, dicOff)
                     Return
                 End If
             Next
@@ -301,9 +307,9 @@ Partial Public Class skTreeviewClaClass
         'データ表示
         DataListAll(tv, nodX, strParentOld, intImage, intYososu, intchildren, "", 0, dicPrm, flp, strYoso, dicYosoKey, snw, Vscroll, strRootPath)
         Debug.Print("yosuu=" & CStr(intYososu))
-        ' Listing stops once the count passes the cap, so only the first part of the hierarchy is
+        ' Listing stops once the count reaches the cap, so only the first part of the hierarchy is
         ' shown.
-        If intYososu > m_intYosoMax Then
+        If intYososu >= m_intYosoMax Then
             MsgBox("選択された階層に含まれる写真などの要素数が" _
                    & "[" & m_intYosoMax & "]" _
                    & "を超えています。より下位の階層を選択して分割して表示してください。")
@@ -386,7 +392,7 @@ Partial Public Class skTreeviewClaClass
 
                 Else
                     ' 選択された階層に含まれる写真などの要素数が設定した最大値[intYOSOMAX]を超えた時
-                    If intYososu > m_intYosoMax Then Exit Sub '2019/03/19
+                    If intYososu >= m_intYosoMax Then Exit Sub '2019/03/19
 
                     Dim sTmp1 As String
                     Dim i As Integer
@@ -418,13 +424,17 @@ Partial Public Class skTreeviewClaClass
                             ' next.
                             If intYososu Mod snw.intYoko > 0 Then
 
-                                For i = intYososu To intYososu + (snw.intYoko - (intYososu Mod snw.intYoko)) Step 1
+                                For i = intYososu To Math.Min(intYososu + (snw.intYoko - (intYososu Mod snw.intYoko)), m_intYosoMax - 1) Step 1
                                     For j = 0 To 5
                                         strYoso(i, j) = ""
                                     Next
                                 Next
                                 intImage += snw.intYoko - (intYososu Mod snw.intYoko)
                                 intYososu += snw.intYoko - (intYososu Mod snw.intYoko)
+                                If intYososu >= m_intYosoMax Then
+                                    intYososu = m_intYosoMax
+                                    Exit Sub
+                                End If
                             End If
                         End If
                         strParentOld = nodX.Parent.FullPath
