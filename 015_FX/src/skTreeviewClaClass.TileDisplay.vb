@@ -53,7 +53,7 @@ Partial Public Class skTreeviewClaClass
 
             ' Otherwise the heading shows only when it differs from the tile intYoko places
             ' earlier, so a folder heading is not repeated on every line.
-            If intImage \ snw.intTate = 0 Then '最上段ならば表示
+            If intImage \ snw.intYoko = 0 Then '最上段ならば表示
                 CtlHairetu("labelP", intNum).Visible = True
             ElseIf CtlHairetu("labelP", intNum).text <> CtlHairetu("labelP", intNum - snw.intYoko).text Then
                 CtlHairetu("labelP", intNum).Visible = True
@@ -142,7 +142,7 @@ Partial Public Class skTreeviewClaClass
         End If
         ' A single leading slash is dropped so the path joins onto strRootPath, but a "\\" network
         ' prefix is kept.
-        If (Replace(dd, "/", "\").Substring(0, 1) = "\") And (Replace(dd, "/", "\").Substring(0, 2) <> "\\") Then
+        If (Mid(Replace(dd, "/", "\"), 1, 1) = "\") And (Mid(Replace(dd, "/", "\"), 1, 2) <> "\\") Then
             dd = dd.Substring(1)
         End If
         If System.IO.File.Exists(strRootPath & dd) Then
@@ -152,13 +152,15 @@ Partial Public Class skTreeviewClaClass
                     CtlHairetu("PImage1", intNum).image = m_dicImage(strRootPath & dd)
                     CtlHairetu("PImage1", intNum).tag = strRootPath & dd
                 Else
-                    CtlHairetu("PImage1", intNum).Image = Bitmap.FromFile(strRootPath & dd)
+                    Using imgFile As System.Drawing.Image = Bitmap.FromFile(strRootPath & dd)
+                        CtlHairetu("PImage1", intNum).Image = New Bitmap(imgFile)
+                    End Using
                     CtlHairetu("PImage1", intNum).tag = strRootPath & dd
                     If CtlHairetu("PImage1", intNum).tag <> "" And CtlHairetu("PImage1", intNum).image IsNot Nothing Then
                         If m_dicImage.ContainsKey(CtlHairetu("PImage1", intNum).tag) = False Then
                             ' Only extensions listed in m_dicImage_syurui are cached; Substring(1)
                             ' drops the dot that GetExtension returns.
-                            If InStr(m_dicImage_syurui.ToLower, IO.Path.GetExtension(CtlHairetu("PImage1", intNum).tag).ToLower.Substring(1)) And m_dicImage_Max >= m_dicImage.Count Then
+                            If InStr(m_dicImage_syurui.ToLower, IO.Path.GetExtension(CtlHairetu("PImage1", intNum).tag).ToLower.Substring(1)) And m_dicImage_Max > m_dicImage.Count Then
                                 m_dicImage.Add(CtlHairetu("PImage1", intNum).tag, CtlHairetu("PImage1", intNum).image)
                             End If
                         End If
@@ -187,8 +189,9 @@ Partial Public Class skTreeviewClaClass
             If IsNumeric(strFilePath.Substring(Len(strFilePath) - 1, 1)) = True Then
                 strFilePath = Mid(strFilePath, 1, Len(strFilePath) - 1)
             Else
-                System.Diagnostics.Debugger.Break()
-                strFilePath = strFilePath + "XXX"
+                If System.Diagnostics.Debugger.IsAttached Then
+                    System.Diagnostics.Debugger.Break()
+                End If
             End If
         End If
         Return strFilePath
@@ -292,6 +295,8 @@ Partial Public Class skTreeviewClaClass
 
         CtlHairetu("PText1", intTo).text = CtlHairetu("PText1", intFrom).text
         CtlHairetu("PLabel1", intTo).text = CtlHairetu("PLabel1", intFrom).text
+        CtlHairetu("Plabel2", intTo).text = CtlHairetu("Plabel2", intFrom).text
+        CtlHairetu("Plabel2", intTo).Visible = CtlHairetu("Plabel2", intFrom).Visible
 
         CtlHairetu("PCheck1", intTo).checked = CtlHairetu("PCheck1", intFrom).checked
         CtlHairetu("PCheck2", intTo).checked = CtlHairetu("PCheck2", intFrom).checked
