@@ -54,6 +54,7 @@ Partial Public Class skTreeviewClaClass
             drHan = skWinConTV.getNodePosition(TV.Nodes.Item(0), strID)
             If drHan Is Nothing Then
                 MsgBox("システム異常　PCheck2_Click")
+                Exit Sub
             End If
 
             drHan.Checked = CtlHairetu("PCheck2", Index).checked
@@ -106,6 +107,7 @@ Partial Public Class skTreeviewClaClass
             drHan = skWinConTV.getNodePosition(TV.Nodes.Item(0), strID)
             If drHan Is Nothing Then
                 MsgBox("システム異常　setZokuseiItiran")
+                Exit Sub
             End If
 
             ' The list is cleared only when the row has an ID. An empty row leaves the previous
@@ -391,6 +393,7 @@ Public Class DataSelect_G2
                     ' Retry opens a fresh form that carries over the path and data set from the
                     ' one just closed.
                     Do
+                        If form IsNot Nothing Then form.Dispose()
                         form = Nothing
                         form = New FX.frmTreeview_G2
                         form.DataBasePath = str_DataBasePath
@@ -408,6 +411,7 @@ Public Class DataSelect_G2
                     str_DataBasePath = form.DataBasePath
                     strDataBasePath = str_DataBasePath
                     objDataSet_G2 = form.TreeDataSet
+                    form.Dispose()
                     form = Nothing
                 Else
                     lngCancel = -1
