@@ -341,6 +341,9 @@ Partial Public Class skTreeviewClaClass
         ' The path always has five levels. An empty level copies the one above it, and when both
         ' are empty the upper one is first set to 未設定. For example, 工事, "", "", 種別A, "" gives
         ' 工事/工事/工事/種別A/種別A.
+        If strKbnData(0) = "" Then
+            strKbnData(0) = "未設定"
+        End If
         strPath = strKbnData(0)
         For i As Integer = 1 To strKbnData.Count - 1
             If strKbnData(i) = "" Then
@@ -464,13 +467,13 @@ Photo_Retry:
                         ' same node would never end.
                         nodx = nodx.NextSibling
                         GoTo Photo_Retry
-                    ' After a nested level is parsed, Exit Sub leaves this level, so siblings
-                    ' after the nested 写真階層 are not read.
+                    ' After a nested level is parsed, reading goes on with the siblings
+                    ' after the nested 写真階層.
                     Case "写真階層"
                         Photo_FX_XmlAnalysis(strElements, nodx)
-                        Exit Sub
+                        nodx = nodx.NextSibling
                     Case Else
-                        Stop
+                        nodx = nodx.NextSibling
                 End Select
             Loop
         End If
