@@ -160,7 +160,7 @@ Public Class skTreeviewClass
 		Dim colType2 = GetType(String)
 		' An empty branch adds nothing, but its child nodes are still visited.
 		If dtDgv.Rows.Count > 0 Then
-			If strSeparateType <> "なし" Then
+			If strSeparateType <> "なし" AndAlso strSeparateType <> "" Then
 				For i As Integer = 0 To dt.Columns.Count - 1
 					currentCol = dt.Columns.Item(i)
 
@@ -319,7 +319,7 @@ Public Class skTreeviewClass
 
 			'TreeView表示用パス変換
 			If InStr(strDatA(2), "/") = 0 Then
-				strKeyEA = Split(strDatA(2), "/")
+				strKeyEA = Split((strDatA(2) & "/" & strDatA(0)), "/")
 			Else
 				' For example, parent path データ/A and key B give the segments データ, A, B.
 				strKeyEA = Split((strDatA(2) & "/" & strDatA(0)), "/")
@@ -405,9 +405,6 @@ Public Class skTreeviewClass
 		Dim strDickey As String = CStr(0)
 		Dim dicPrm As New Dictionary(Of String, String)
 
-
-		skFile.Textfile_Input("C:\fx\fx\サンプル\dic.txt", strDicheader)
-		strDic = Split(strDicheader, vbCrLf)
 
 		For index = 0 To strDic.Count - 1
 			If Trim(strDic(index)) <> "" Then
