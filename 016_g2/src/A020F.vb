@@ -83,7 +83,9 @@ Public NotInheritable Class A020F
             ' Only the data source part of the configured connection string is passed on.
             obj.DataSouce = objCnnString.DataSource
             'データ取得
-            obj.lngUID = CInt(InputBox("工事書類 Noを入力してください。", "No", "1"))
+            Dim intNo As Integer
+            If Integer.TryParse(InputBox("工事書類 Noを入力してください。", "No", "1"), intNo) = False Then Exit Sub
+            obj.lngUID = intNo
             obj.DataPath = "c:\テスト"
             If obj.Initialize = True Then
                 If obj.DataSelect(-1) = True Then
