@@ -110,7 +110,7 @@ Partial Module E000B
                                                         End If
                                                     Catch ex As Exception
                                                         GlobB.Log(1, ex.Message, EventLogEntryType.Error)
-                                                        E000PutDat = True
+                                                        E000PutDat = False
                                                         Exit Function
                                                     Finally
                                                         Rs.Close(Rs22(1))
