@@ -246,13 +246,17 @@ Partial Module E000B
                         Try
                             str001 = SQL_SELECT_FROM("t_" & VB6.Format(intTbl, "0000")) & _
                                      " WHERE tin000 = " & CShort(frm.intTool + bytFromID) & _
-                                     " AND int000 = " & frm.lngUID
+                                     " AND int000 = " & frm.lngUID & _
+                                     " ORDER BY int001"
 
                             If rsF.Open(My.Settings.ADODB_ConnectionClass, rs(1), str001, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) Then
                                 Try
                                     If rsF.MoveFirst(rs(1)) Then
+                                        ' Rows come grouped by int001, so each target line is
+                                        ' cleared once, before its first row is added.
+                                        bln001 = False
                                         Do Until rs(1).EOF
-                                            If bytFromID = 10 And int000 <> -1 Then
+                                            If bytFromID = 10 And int000 <> -1 And Not (bln001 And str002 = rs(1).Fields("int001").Value.ToString) Then
                                                 str001 = "DELETE FROM " & "t_" & VB6.Format(intTbl, "0000") & _
                                                          " WHERE tin000 = " & CByte(tin000 + bytToID) & _
                                                          " AND int000 = " & int000 & _
@@ -266,6 +270,8 @@ Partial Module E000B
                                                     E000Upd = False
                                                     Exit Function
                                                 End If
+                                                bln001 = True
+                                                str002 = rs(1).Fields("int001").Value.ToString
                                             End If
 
                                             If rsF.AddNew(rs(0)) Then
@@ -419,10 +425,9 @@ Partial Module E000B
                                             End If
                                         End If
 
-                                        ' This runs for every source line with sin002 = -1,
-                                        ' whether or not the line itself passed the check above
-                                        ' and was copied.
-                                        If rs(1).Fields("sin002").Value = -1 Then
+                                        ' This runs for every source line with sin002 = -1
+                                        ' that passed the check above and was copied.
+                                        If bln001 And rs(1).Fields("sin002").Value = -1 Then
                                             ' CInt fails on a null int001; the Catch below then
                                             ' logs it and returns False.
                                             lng001 = CInt(rs(1).Fields("int001").Value)
