@@ -66,6 +66,7 @@ Partial Module E000B
             While xlOUTBOOK.Worksheets.Count > 1
                 xlOUTSHEET = xlOUTBOOK.Worksheets(1)
                 xlOUTSHEET.Delete()
+                ModuB.MRComObject(xlOUTSHEET)
             End While
         End If
 
@@ -480,6 +481,7 @@ Partial Module E000B
                 If xlOUTBOOK.Worksheets.Count > 1 Then
                     xlOUTSHEET = xlOUTBOOK.Worksheets(xlOUTBOOK.Worksheets.Count)
                     xlOUTSHEET.Delete()
+                    ModuB.MRComObject(xlOUTSHEET)
                 End If
                 ' Excel 12 and later need file format 56 (xlExcel8) to write the .xls format that
                 ' the name temp.xls asks for. Older Excel uses -4143 (xlWorkbookNormal) for the
