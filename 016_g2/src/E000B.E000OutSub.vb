@@ -310,7 +310,7 @@ Partial Module E000B
                                                         E000OutSub = False
                                                         Exit Function
                                                     End If
-                                                Case 1, 11 To 19
+                                                Case 1, 10 To 19
                                                     If E300Out(Q000F, frm, objBook, tBookExcel, intMode, bytBunsyo, strException) Then
                                                     Else
                                                         E000OutSub = False
@@ -400,14 +400,14 @@ Partial Module E000B
                                             Exit Function
                                         Finally
                                             ' Cleanup in this mode closes and releases
-                                            ' frm.cBookExcel without saving.
-                                            If Not frm.cBookExcel Is Nothing Then
+                                            ' objBook without saving.
+                                            If Not objBook Is Nothing Then
                                                 Try
-                                                    frm.cBookExcel.Close(False)
+                                                    objBook.Close(False)
                                                 Catch ex As Exception
                                                     Log(20, ex.Message, EventLogEntryType.Error)
                                                 Finally
-                                                    MRComObject(frm.cBookExcel)
+                                                    MRComObject(objBook)
                                                 End Try
                                             End If
                                         End Try
