@@ -452,7 +452,7 @@ Partial Module E000B
                                                                             & " AND vch010 = '" & Replace(strTmp2, "'", "''") & "'"
 
                                                                         If cnn.Open(My.Settings.ADODB_ConnectionClass, rs(3), strTmp _
-                                                                        , ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1 _
+                                                                        , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1 _
                                                                         ) Then
                                                                             Try
                                                                                 If Not rs(3).BOF And Not rs(3).EOF Then
@@ -519,7 +519,7 @@ Partial Module E000B
                                                                                                 ' need no escaping.
                                                                                                 strTmp = "" _
                                                                                                     & SQL_SELECT_FROM("t_0010") _
-                                                                                                    & " WHERE tin000 = " & CStr(intTool) _
+                                                                                                    & " WHERE tin000 = " & CStr(CShort(intTool + bytToID)) _
                                                                                                     & " AND int000 = " & CStr(int000) _
                                                                                                     & " AND vch010 = '" & Replace(strTmp2, "'", "''") & CStr(intCount) & "'"
 
@@ -642,7 +642,7 @@ Partial Module E000B
                                                                                     ' checked.
                                                                                     strTmp = "" _
                                                                                         & SQL_SELECT_FROM("t_0010") _
-                                                                                        & " WHERE tin000 = " & CStr(intTool) _
+                                                                                        & " WHERE tin000 = " & CStr(CShort(intTool + bytToID)) _
                                                                                         & " AND int000 = " & CStr(int000) _
                                                                                         & " AND int001 = " & CStr(intRecordNumber)
 
