@@ -74,14 +74,14 @@ Partial Module E000B
                             For i As Integer = 0 To FilePath.Length - 1
                                 fi = New System.IO.FileInfo(FilePath(i))
 
-                                Select Case fi.Extension
+                                Select Case fi.Extension.ToLower()
                                     Case ".xls", ".xlsx"
                                         ' Excel below version 12 cannot open .xlsx, so such a file
                                         ' stops the whole call with a message naming it. Files
                                         ' added before it in the same call keep their rows.
                                         If Excel_Version >= 12 Then
                                         Else
-                                            If fi.Extension = ".xlsx" Then
+                                            If fi.Extension.ToLower() = ".xlsx" Then
                                                 strException = fi.Name & "　は種類が違います。"
                                                 Return False
                                             End If
@@ -136,7 +136,7 @@ Partial Module E000B
 
                                                 If Excel_Version >= 12 Then
                                                     'SaveAsする…
-                                                    If fi.Extension = ".xlsx" Then
+                                                    If fi.Extension.ToLower() = ".xlsx" Then
                                                         ' frm.strFile now names the converted copy, so the
                                                         ' binary loaded into t_0011 further down is the .xls
                                                         ' output rather than the .xlsx copy. This rename
@@ -685,18 +685,20 @@ Partial Module E000B
                                                                     j = -1      '仮登録ループから抜ける
                                                                 End If
                                                             Catch ex As Exception
-                                                                ' In this branch a failure returns False without
-                                                                ' logging and without setting strException, so the
-                                                                ' caller sees the value strException had before.
+                                                                ' A failure here is logged and returns False with
+                                                                ' its message in strException.
+                                                                Log(34, ex.Message, EventLogEntryType.Error)
+                                                                strException = ex.Message
                                                                 Return False
                                                             Finally
                                                                 .Close(adoRs(2))
                                                             End Try
                                                         Else
-                                                            ' If the lookup cannot be opened, the loop ends with
-                                                            ' j still positive. No t_0010 row is added for this
-                                                            ' file, and processing goes on to the binary step.
-                                                            Exit While
+                                                            ' If the lookup cannot be opened, the function
+                                                            ' returns False with the error in strException.
+                                                            Log(35, .Exception, EventLogEntryType.Warning)
+                                                            strException = .Exception
+                                                            Return False
                                                         End If
                                                     End While
 
@@ -746,10 +748,14 @@ Partial Module E000B
                                                             If .Update(adoRs(0)) Then 'Update
                                                                 '正常終了
                                                             Else
+                                                                Log(36, .Exception, EventLogEntryType.Warning)
+                                                                strException = .Exception
                                                                 .CancelUpdate(adoRs(0))
                                                                 Return False
                                                             End If
                                                         Else
+                                                            Log(37, .Exception, EventLogEntryType.Warning)
+                                                            strException = .Exception
                                                             Return False
                                                         End If
                                                     End If
@@ -795,18 +801,28 @@ Partial Module E000B
                                                         If .Update(adoRs(0)) Then 'Update
                                                             '正常終了
                                                         Else
+                                                            Log(38, .Exception, EventLogEntryType.Warning)
+                                                            strException = .Exception
                                                             .CancelUpdate(adoRs(0))
                                                             Return False
                                                         End If
                                                     Else
+                                                        Log(39, .Exception, EventLogEntryType.Warning)
+                                                        strException = .Exception
                                                         Return False
                                                     End If
                                                 End If
                                             Catch ex As Exception
+                                                Log(40, ex.Message, EventLogEntryType.Error)
+                                                strException = ex.Message
                                                 Return False
                                             Finally
                                                 .Close(adoRs(1))
                                             End Try
+                                        Else
+                                            Log(41, .Exception, EventLogEntryType.Warning)
+                                            strException = .Exception
+                                            Return False
                                         End If
 
                                         '画像/バイナリ
@@ -859,10 +875,16 @@ Partial Module E000B
                                                     End If
                                                 End If
                                             Catch ex As Exception
+                                                Log(42, ex.Message, EventLogEntryType.Error)
+                                                strException = ex.Message
                                                 Return False
                                             Finally
                                                 .Close(adoRs(1))
                                             End Try
+                                        Else
+                                            Log(43, .Exception, EventLogEntryType.Warning)
+                                            strException = .Exception
+                                            Return False
                                         End If
                                 End Select
                             Next
