@@ -17,6 +17,9 @@ Partial Module E000B
         Dim strKey As String
         Dim strSQL As String
         '入力画面上部をクリア
+        For intOld As Integer = frm.TabControl1.TabPages.Count - 1 To 0 Step -1
+            frm.TabControl1.TabPages(intOld).Dispose()
+        Next
         frm.TabControl1.TabPages.Clear()
         strSQL = SQL_SELECT_FROM("t_0010") _
                & " WHERE tin000 = " & CStr(frm.intTool + bytToID) _
@@ -147,7 +150,8 @@ Partial Module E000B
                                 strTabName = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\" & Manufacturer & "\" _
                                        & My.Application.Info.ProductName & System_Id & "\kind", strKey, Nothing)
                                 ' Len of Nothing is 0, so a missing value and an empty one both
-                                ' take the defaults, which are then written back. For intTool
+                                ' take the defaults, which are then written back when the user may
+                                ' write to that key. For intTool
                                 ' other than 0 and 1 no default name is assigned.
                                 If Len(strTabName) = 0 Then
                                     'ユーザ定義がなかったら
@@ -169,8 +173,14 @@ Partial Module E000B
                                             End Select
                                     End Select
                                     'レジストリに書き込む
-                                    My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\" & Manufacturer & "\" _
-                                       & My.Application.Info.ProductName & System_Id & "\kind", strKey, strTabName)
+                                    Try
+                                        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\Software\" & Manufacturer & "\" _
+                                           & My.Application.Info.ProductName & System_Id & "\kind", strKey, strTabName)
+                                    Catch exReg As UnauthorizedAccessException
+                                        'NOP
+                                    Catch exSec As System.Security.SecurityException
+                                        'NOP
+                                    End Try
                                 End If
                                 ' A "-" entry marks a slot that is defined but left empty. It is
                                 ' written back so the default is not applied again next time, then
