@@ -66,6 +66,7 @@ Partial Module E000B
                     stmFile = New ADODB.Stream
                     stmFile.Type = ADODB.StreamTypeEnum.adTypeBinary
                     stmFile.Open()
+                    Try
                     ' A missing temp.xls makes LoadFromFile throw, which ends in the Catch below.
                     stmFile.LoadFromFile(System.IO.Path.GetTempPath & _
                                 Manufacturer & "\" & _
@@ -74,7 +75,9 @@ Partial Module E000B
                     ' Read with no count returns the whole stream, so the entire file goes into
                     ' ima010.
                     rsArray(1).Fields("ima010").Value = stmFile.Read
-                    stmFile.Close()
+                    Finally
+                        stmFile.Close()
+                    End Try
                     stmFile = Nothing
 
                     If rsData.Update(rsArray(1)) = False Then
