@@ -264,6 +264,7 @@ Partial Friend Module E000B
                                                 Q000F.strMode = "E060"
                                                 Q000F.frm = frm
                                                 If Q000F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                                    Q000F.Dispose()
                                                     ' The dialog's result is copied from temp.xls under
                                                     ' the temp folder's Manufacturer\ProductName path.
                                                     ' An existing target file is overwritten.
@@ -273,6 +274,7 @@ Partial Friend Module E000B
                                                          "." & ExtName, True)
                                                     ListFlg = True
                                                 Else
+                                                    Q000F.Dispose()
                                                     strException = "作成を中止されました。"
                                                     PBar(4, 0, "")
                                                     PBar(4, 0, "")
