@@ -249,6 +249,9 @@ Partial Module E000B
                 End If
             Catch ex As Exception
                 Log(4, ex.Message, EventLogEntryType.Error)
+                If rs(0).EditMode = ADODB.EditModeEnum.adEditAdd Then
+                    cADO.CancelUpdate(rs(0))
+                End If
                 Return False
             Finally
                 ' Both Finally blocks run on every Return False inside, closing rs(1) before

@@ -45,6 +45,12 @@ Namespace ADODB
         adReadAll = -1
     End Enum
 
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
+    End Enum
+
     Public Enum SaveOptionsEnum
         adSaveCreateNotExist = 1
         adSaveCreateOverWrite = 2

@@ -31,6 +31,13 @@ Namespace ADODB
 
         Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
 
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                If m_Edit Is Nothing Then Return EditModeEnum.adEditNone
+                Return If(m_Adding, EditModeEnum.adEditAdd, EditModeEnum.adEditInProgress)
+            End Get
+        End Property
+
         Public ReadOnly Property Fields As New Fields(Me)
 
         ''' <summary>rs("name") is rs.Fields("name"), as in ADO.</summary>
