@@ -229,8 +229,8 @@ Partial Module E000B
                                 ' Greying applies only when the tab title carries a positive
                                 ' revision number. Without one, every row keeps a transparent
                                 ' background.
-                                If shtTmp > 0 And _
-                                    rsD(0).Fields("sin011").Value <> shtTmp Then
+                                If shtTmp > 0 AndAlso _
+                                    (IsDBNull(rsD(0).Fields("sin011").Value) OrElse rsD(0).Fields("sin011").Value <> shtTmp) Then
                                     tmpColor = Color.Silver
                                     ' This lets each sub-item keep its own back colour. The
                                     ' sub-items below are given tmpColor explicitly so the whole
@@ -264,7 +264,7 @@ Partial Module E000B
                                     strTmp = vbNullString
                                 End If '訴訟頁数
                                 itm.SubItems.Add(Microsoft.VisualBasic.Right("    " & strTmp, 4), System.Drawing.Color.Black, tmpColor, fntView)
-                                strTmp = rsD(0).Fields("vch011").Value
+                                strTmp = If(IsDBNull(rsD(0).Fields("vch011").Value), vbNullString, rsD(0).Fields("vch011").Value)
                                 itm.SubItems.Add(strTmp, System.Drawing.Color.Black, tmpColor, fntView)
                                 If Not IsDBNull(rsD(0).Fields("tex010").Value) Then
                                     strTmp = rsD(0).Fields("tex010").Value
