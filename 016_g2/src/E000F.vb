@@ -231,9 +231,16 @@ Friend Class E000F
                         strSnt = " AND sin003 <> -1"
                     Else
                         Dim LV1 As ListView = CType(SC.Panel1.Controls("GistView" & intTab.ToString), ListView)
-                        ' Single quotes in the focused gist text are doubled so the text can sit
-                        ' inside the SQL literal.
-                        strSnt = " AND sin003 <> -1 AND vch012 = '" & Replace(LV1.FocusedItem.Text, "'", "''") & "'"
+                        ' With no gist item focused yet, the selected one (whose lines the list
+                        ' shows) is taken.
+                        Dim Gist As ListViewItem = If(LV1.FocusedItem, If(LV1.SelectedItems.Count > 0, LV1.SelectedItems(0), Nothing))
+                        If Gist Is Nothing Then
+                            strSnt = " AND sin003 <> -1"
+                        Else
+                            ' Single quotes in the gist text are doubled so the text can sit
+                            ' inside the SQL literal.
+                            strSnt = " AND sin003 <> -1 AND vch012 = '" & Replace(Gist.Text, "'", "''") & "'"
+                        End If
                     End If
             End Select
             Dim blnTabPlan As Boolean
