@@ -19,7 +19,7 @@ Public Class E060F
     '------------------------------------------------------------------------------------------
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Set before Close so that E060B.E060Fun and the caller both see OK. If E060Fun cancels
-        ' the close, the value stays 0.
+        ' the close, FormClosing sets it back to -1.
         intCancel = 0
         Close()
     End Sub
@@ -50,6 +50,7 @@ Public Class E060F
         ' This runs for OK, Cancel and the close box alike. A True result from E060B.E060Fun keeps
         ' the dialog open, and the saved settings in FormClosed are then not written.
         e.Cancel = E060B.E060Fun(Me)
+        If e.Cancel Then intCancel = -1
     End Sub
     Private Sub E060F_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If My.Settings.E060F_WindowState = FormWindowState.Normal Then
