@@ -1411,6 +1411,7 @@ R0200:
 
         intTool = frm.intTool
         lngCur = frm.lngUID
+        E200Upd = True
 
         For intCon = 0 To frm.ControlArray_Count - 1
             frm.ControlArray_Get(intCon, CP)
