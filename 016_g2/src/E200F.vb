@@ -483,10 +483,10 @@ Friend Class E200F
     Private Sub TabControl2_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl2.MouseWheel
         With sender.TabPages(sender.SelectedIndex)
             ' AutoScrollPosition reads back negative offsets but is set with positive ones, so the
-            ' Y value is negated before adding the wheel delta. For example, scrolled 200 down
+            ' X and Y values are negated, and the wheel delta is applied to Y. For example, scrolled 200 down
             ' reads as -200; a wheel-up Delta of 120 gives 80, and a wheel-down Delta of -120
             ' gives 320.
-            .AutoScrollPosition = New System.Drawing.Point(.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
+            .AutoScrollPosition = New System.Drawing.Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
         End With
     End Sub
     Private Sub TabControl2_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl2.Selected
