@@ -103,7 +103,7 @@ Partial Module E300B
         '初期処理
         If lngRec Mod 100000 = 0 Then
             'デジタル項目の場合、補助科目テーブルを検索
-            For intCol = 0 To Frm_E300F.GridArray_Count - 1
+            For intCol = 0 To If(Frm_E300F Is Nothing, -1, Frm_E300F.GridArray_Count - 1)
                 Frm_E300F.GridArray_Get(intCol, 0, wHoji)
                 ' For a record number that is a multiple of 100000, a grid column is matched on
                 ' one of the nine numbers above it, so 200000 matches 201000 to 209000. The
@@ -120,7 +120,7 @@ Partial Module E300B
                 If intCol = -1 Then Exit For
             Next intCol
         Else
-            For intCol = 0 To Frm_E300F.GridArray_Count - 1
+            For intCol = 0 To If(Frm_E300F Is Nothing, -1, Frm_E300F.GridArray_Count - 1)
                 Frm_E300F.GridArray_Get(intCol, 0, wHoji)
                 If wHoji.bytKub = bytKub And _
                     wHoji.lngTbl = lngTbl And _
@@ -468,7 +468,7 @@ Partial Module E300B
                                                         ' never written and does not replace wVal, even when
                                                         ' it differs from wVal.
                                                         Select Case wVal2
-                                                            Case 0
+                                                            Case If(TypeOf wVal2 Is String AndAlso Not IsNumeric(wVal2), CObj("0"), CObj(0))
                                                             Case wVal
                                                             Case Else
                                                                 wSheetExcel.Cells(lngRow, lngCol).Value = wVal2
