@@ -382,14 +382,14 @@ Partial Module E300B
 
                                         End Select
 
-                                        If intGAId > 0 Then
-                                            recTBL.Close(aryrecTBL(2))
-                                        End If
                                     Catch ex As Exception
                                         Log(11, ex.Message, EventLogEntryType.Error)
 
                                         Return Nothing
                                     Finally
+                                        If intGAId > 0 Then
+                                            recTBL.Close(aryrecTBL(2))
+                                        End If
                                         recTBL.Close(aryrecTBL(0))
                                     End Try
                                 Else
@@ -434,8 +434,13 @@ Partial Module E300B
                                         If recTBL.Open(.ADODB_ConnectionClass, aryrecTBL(1), sTmp, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) Then
                                             Try
                                                 'データを復元
-                                                If OLE_Set(frm, tblcntl, wkFrm) Or OLE_Set(frm, tblcntl + 1, wkFrm) Then
+                                                If OLE_Set(frm, tblcntl, wkFrm) Then
                                                     intGAId = tblcntl
+                                                End If
+                                                If OLE_Set(frm, tblcntl + 1, wkFrm) And intGAId = 0 Then
+                                                    intGAId = tblcntl + 1
+                                                End If
+                                                If intGAId > 0 Then
 
                                                     tempTable = "t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")
                                                     sTmp = SQL_SELECT_FROM(tempTable) & _
@@ -742,6 +747,8 @@ Partial Module E300B
                                                                             Else
                                                                                 Log(29, recTBL.Exception, EventLogEntryType.Warning)
                                                                                 recTBL.CancelUpdate(aryrecTBL(0))
+
+                                                                                Return Nothing
                                                                             End If
 
                                                                         Else
