@@ -68,13 +68,16 @@ Partial Module E300B
                                                         intTbl = .Sheets(0).GetValue(CR.Row + intLoopRow, 4)
                                                         'copiando padre
                                                         If E300CopOle(frm, intInd, intTbl) Then
+                                                        Else
+                                                            Log(45, "E300CopOle", EventLogEntryType.Warning)
+                                                            Return False
                                                         End If
                                                         'copiando hijo
                                                         strQ = SQL_SELECT_FROM("t_" & VB6.Format(tpl.lngTbl, "0000")) + " WHERE tin000 = " & frm.intTool + 20 & " AND int000 = " & frm.lngUID _
                                                             & " AND tin001 = " & tpl.bytKub & " AND int001 = " & tpl.lngRec & " AND int002 = " & intTbl.ToString
                                                         ' The linked items were copied by E300CopOle just
-                                                        ' above, and its result is not checked, so the row
-                                                        ' is still copied when it returns False. In the
+                                                        ' above, and a False result from it ends the copy
+                                                        ' before this row is read. In the
                                                         ' WHERE, + binds tighter than &, so intTool is added
                                                         ' to 20 before the text is joined. For example,
                                                         ' intTool 3 gives tin000 = 23. Source rows are read
@@ -242,8 +245,11 @@ Partial Module E300B
                                                                                 intTblHijo = rst(4).Fields("int002").Value
                                                                                 ' intInd is even in this branch, so intInd + 1 is
                                                                                 ' the odd index that this function pairs with
-                                                                                ' FpSpread2. The result is not checked.
+                                                                                ' FpSpread2. A False result logs and ends the copy.
                                                                                 If E300CopOle(frm, intInd + 1, intTblHijo) Then
+                                                                                Else
+                                                                                    Log(46, "E300CopOle", EventLogEntryType.Warning)
+                                                                                    Return False
                                                                                 End If
                                                                                 'Hijo
                                                                                 strQ = SQL_SELECT_FROM("t_" & VB6.Format(tpl.lngTbl + 1, "0000")) + " WHERE tin000 = " & frm.intTool + 20 & " AND int000 = " & frm.lngUID _
