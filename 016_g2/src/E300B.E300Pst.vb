@@ -58,9 +58,10 @@ Partial Module E300B
                                                 frm.t_0040_int002_Count = frm.t_0040_int002_Count + 1
                                                 int002 = arr_varTbl(1).Fields("int002").Value
                                                 ' Attached files are copied before the row itself,
-                                                ' with the source int000 and int002. The row is
-                                                ' inserted whatever this call returns.
-                                                If E300PstOle(frm, intInd, int000, int002) Then
+                                                ' with the source int000 and int002. If this call
+                                                ' fails, the row is not inserted.
+                                                If Not E300PstOle(frm, intInd, int000, int002) Then
+                                                    Return False
 
                                                 End If
                                                 If rs.AddNew(arr_varTbl(0)) Then
