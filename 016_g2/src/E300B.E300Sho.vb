@@ -357,6 +357,10 @@ Partial Module E300B
                         Finally
                             ' A Return inside the Try still runs both Finally blocks, inner first,
                             ' so objUser(1) is closed before objUser(0).
+                            If objStream IsNot Nothing Then
+                                If objStream.State = ADODB.ObjectStateEnum.adStateOpen Then objStream.Close()
+                                objStream = Nothing
+                            End If
                             rtn.Close(objUser(1))
                         End Try
                     Else

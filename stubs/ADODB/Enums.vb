@@ -51,6 +51,11 @@ Namespace ADODB
         adEditAdd = 2
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     Public Enum SaveOptionsEnum
         adSaveCreateNotExist = 1
         adSaveCreateOverWrite = 2

@@ -18,6 +18,12 @@ Namespace ADODB
             m_Buffer = Nothing
         End Sub
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(m_Buffer Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
         Public Property Position As Integer
             Get
                 Return CInt(m_Buffer.Position)
