@@ -519,12 +519,12 @@ Line_Aine:
                                                     strMerge = .Cells(intRow, intCol).MergeArea.Address
                                                     fltSizeRow = 0
                                                     intInx = intRow
-                                                    ' This sums row heights from intRow upward while the
-                                                    ' cell stays in the same merge area. It stops at row
-                                                    ' 1 or at the first unmerged cell.
+                                                    ' This sums row heights from intRow downward while the
+                                                    ' cell stays in the same merge area. It stops at the
+                                                    ' first unmerged cell.
                                                     Do While wSheetExcel.Cells(intInx, intCol).MergeArea.Address = strMerge
                                                         fltSizeRow = fltSizeRow + wSheetExcel.Rows(intInx).RowHeight
-                                                        intInx = intInx - 1
+                                                        intInx = intInx + 1
                                                         If intInx = 0 Then
                                                             Exit Do
                                                         End If
