@@ -10,7 +10,7 @@ Partial Module E300B
     Public Function E300OutSet(ByRef Q000F As Q000F, ByRef frm As Object, ByRef wSheetExcel As Object, ByRef wRangeExcel As Object, ByRef AfterTable As DataTable, ByRef AutoTable As DataTable, ByRef TempTable As DataTable, ByRef bytKub As Byte, ByRef lngTbl As Integer, ByRef lngRec As Integer, ByRef lngFie As Integer, ByRef lngChkCol As Integer, ByRef lngChkRow As Integer, ByRef intPou As Short, ByRef lngDelNew As Integer, ByRef vntZen As Object, ByRef strException As String) As Boolean
 
         Dim W As Object
-        Dim W_size As Short
+        Dim W_size As Single
         Dim K1 As Integer
         Dim K2 As Integer
         Dim M As Integer
@@ -152,7 +152,7 @@ Partial Module E300B
                                     ' Uses the same ratio as the start position, so with the
                                     ' numbers above the text from character 60 onward is placed
                                     ' and fitted against the 409 point limit.
-                                    W = Mid$(vntZen, Int(Len(vntZen) * (W_RowHeight / (W_RowHeight + W_Height))))
+                                    W = Mid$(vntZen, Max(1, Int(Len(vntZen) * (W_RowHeight / (W_RowHeight + W_Height)))))
                                     wSheetExcel.Cells(lngChkRow, lngChkCol).Value = W
                                     wSheetExcel.Rows(lngChkRow).AutoFit
                                     W_CurRowHeight = wSheetExcel.Rows(lngChkRow).RowHeight
@@ -195,8 +195,9 @@ Partial Module E300B
 
                             ' The loop ends when the text fits, when PropertyArray(3) reaches 0,
                             ' or when the rows taken reach this row.
-                            Do While wSheetExcel.Rows(lngChkRow).RowHeight + W_RowHeight < W_CurRowHeight And PropertyArray(3).lngDat > 0 And lngChkRow < M2
+                            Do While wSheetExcel.Rows(lngChkRow).RowHeight + W_RowHeight < W_CurRowHeight And PropertyArray(3).lngDat > 0 And lngChkRow < M2 And W_AutoExcelVal > 0
 
+                                W_Height = W_AutoExcelVal
                                 If wSheetExcel.Rows(lngChkRow).RowHeight + W_Height <= 409 Then
                                     wSheetExcel.Rows(lngChkRow).RowHeight = wSheetExcel.Rows(lngChkRow).RowHeight + W_Height
                                 Else
@@ -279,7 +280,7 @@ Partial Module E300B
 
                     wSheetExcel.Columns(lngChkCol).ColumnWidth = wSheetExcel.Columns(lngChkCol).ColumnWidth + W_ColumnWidth
 
-                    wSheetExcel.Columns(PropertyArray(3)).ColumnWidth = 0
+                    wSheetExcel.Columns(lngChkCol + PropertyArray(4).lngDat).ColumnWidth = 0
 
             End Select
 
