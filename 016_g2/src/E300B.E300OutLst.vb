@@ -38,10 +38,16 @@ Partial Module E300B
                         ' The "Last" row gives the field key and the row to adjust. The "Rows" row
                         ' gives how many rows may be joined upward.
                         rowSel.Row.Delete()
-                    ElseIf rowSel.Row("strTxt") = "Rows" Then
+                        Exit For
+                    End If
+                Next
+                ' The "Rows" row is kept per block with field id 0 (E300OutSub), so it is matched on
+                ' the block's table and stays for the block's other fields.
+                lngRowSto = 0
+                For Each rowSel As DataRowView In TempTable.DefaultView
+                    If rowSel.Row("strTxt") = "Rows" AndAlso (lngFirMID = rowSel.Row("lngMID")) And (bytFirKub = rowSel.Row("bytKub")) And (lngFirTbl = rowSel.Row("lngTbl")) Then
                         'Predchádzajúci prvý riadok riadka na spojenie textu
                         lngRowSto = rowSel.Row("lngDat")
-                        rowSel.Row.Delete()
                     End If
                 Next
                 If lngFirCel > 0 Then 'Ak je potrebné upraviť 
@@ -147,7 +153,7 @@ Partial Module E300B
                                             ' upper rows get Left(Len * rowInt / (rowInt +
                                             ' rowHei)) + 1 characters: 300 characters with rowInt
                                             ' 30 and rowHei 20 give 181. The rest is taken from
-                                            ' character 180 on.
+                                            ' character 182 on.
                                             objSelTxt = Left(conSel, Int(Len(conSel) * (dblRowInt / (dblRowInt + dblRowHei))) + 1)
                                             wSheetExcel.Cells(lngFirCel, lngFirDat).Value = objSelTxt
                                             wSheetExcel.Rows(lngFirCel).AutoFit()
@@ -164,7 +170,7 @@ Partial Module E300B
                                                     Return False
                                                 End If
                                             End If
-                                            objSelTxt = Mid(conSel, Int(Len(conSel) * (dblRowInt / (dblRowInt + dblRowHei))))
+                                            objSelTxt = Mid(conSel, Int(Len(conSel) * (dblRowInt / (dblRowInt + dblRowHei))) + 2)
                                             wSheetExcel.Cells(lngFirCel, lngFirDat).Value = objSelTxt
                                             wSheetExcel.Rows(lngFirCel).AutoFit()
                                             dblRowFor = wSheetExcel.Rows(lngFirCel).RowHeight
@@ -188,16 +194,18 @@ Partial Module E300B
                                 End If
                                 ' The needed height is rounded up to a multiple of the step
                                 ' dblVelSiz: 130 with step 15 gives 135.
-                                If dblRowFor Mod dblVelSiz > 0 Then
-                                    dblRowFor = (dblRowFor \ dblVelSiz + 1) * dblVelSiz
-                                Else
-                                    dblRowFor = (dblRowFor \ dblVelSiz) * dblVelSiz
+                                If dblVelSiz > 0 Then
+                                    If dblRowFor Mod dblVelSiz > 0 Then
+                                        dblRowFor = (dblRowFor \ dblVelSiz + 1) * dblVelSiz
+                                    Else
+                                        dblRowFor = (dblRowFor \ dblVelSiz) * dblVelSiz
+                                    End If
+                                    ' The height is stepped down until it is below Excel's 409-point
+                                    ' row limit: 420 with step 15 ends at 405.
+                                    Do While dblRowFor >= 409
+                                        dblRowFor -= dblVelSiz
+                                    Loop
                                 End If
-                                ' The height is stepped down until it is below Excel's 409-point
-                                ' row limit: 420 with step 15 ends at 405.
-                                Do While dblRowFor >= 409
-                                    dblRowFor -= dblVelSiz
-                                Loop
                                 ' The original height, width, merge and font are restored before
                                 ' the join loop below reads the row height again.
                                 wSheetExcel.Rows(lngFirCel).RowHeight = dblRowHei
@@ -213,10 +221,11 @@ Partial Module E300B
                                     wSheetExcel.Cells(lngFirCel, lngFirDat).Font.Size = intRowSiz
                                 End If
                                 If (dblRowHei + dblRowInt) < dblRowFor Then
+                                    Dim dblRowNed As Single = dblRowFor
                                     dblRowFor = wSheetExcel.Rows(lngFirCel).RowHeight
                                     ' Rows are joined upward while the row budget lngRowSto
                                     ' allows. Each pass moves lngFirCel and lngRowSto one row up.
-                                    Do While (dblRowHei + dblRowInt) >= (dblRowFor)
+                                    Do While dblRowFor < dblRowNed
                                         If lngRowSto > 1 Then
                                             'Ak ide o poslednú spojitosť
                                             If intRowMer = 0 Then
