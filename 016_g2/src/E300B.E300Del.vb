@@ -69,7 +69,7 @@ Partial Module E300B
                             ' Other modes delete only the active row.
                             If Spd.Sheets(0).OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect Then
 
-                                For Each rng In Spd.Sheets(0).GetSelections()
+                                For Each rng In E300SelDesc(Spd.Sheets(0).GetSelections())
 
                                     For intRow = 0 To rng.RowCount - 1
 
@@ -152,7 +152,7 @@ Partial Module E300B
 
                             If Spd.Sheets(0).OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect Then
 
-                                For Each rng In Spd.Sheets(0).GetSelections()
+                                For Each rng In E300SelDesc(Spd.Sheets(0).GetSelections())
 
                                     For intRow = 0 To rng.RowCount - 1
 
@@ -546,6 +546,31 @@ Partial Module E300B
         ' This is also reached when OLE_Set returns False, so True does not mean any record was
         ' deleted.
         Return True
+
+    End Function
+
+    ''' <summary>
+    ''' Returns a copy of the selected ranges ordered from the highest row index down, so removing
+    ''' one range leaves the rows of the ranges still to come where they were.
+    ''' </summary>
+    Private Function E300SelDesc(ByVal rngs() As CellRange) As CellRange()
+
+        Dim arr() As CellRange = CType(rngs.Clone(), CellRange())
+        Dim i As Integer
+        Dim j As Integer
+        Dim tmp As CellRange
+
+        For i = 1 To arr.Length - 1
+            tmp = arr(i)
+            j = i - 1
+            Do While j >= 0 AndAlso arr(j).Row < tmp.Row
+                arr(j + 1) = arr(j)
+                j -= 1
+            Loop
+            arr(j + 1) = tmp
+        Next
+
+        Return arr
 
     End Function
 
