@@ -80,6 +80,7 @@ Partial Module E300B
                                 frm.tAppExcel.ActiveWorkbook.Save()
                             Catch ex As Exception
                                 Log(2, ex.Message, EventLogEntryType.Error)
+                                errFlag = False
                             End Try
                         End If
                         If IsNothing(frm.tBookExcel) = False Then           'シートオブジェクト
@@ -116,12 +117,12 @@ Partial Module E300B
                                 MRComID(frm.intID)
                             End Try
                         End If
-                        ' Each selected item clears errFlag and sets it again only on success.
+                        ' While the save has succeeded, each selected item clears errFlag and sets it again only on success.
                         ' With no item selected, the loop changes nothing and the step counts as
                         ' passed. Exit For stops at the first failed item.
                         For Each p_objItem In p_lsv.Items
                             '   指定がある場合
-                            If p_objItem.Selected = True Then
+                            If p_objItem.Selected = True AndAlso errFlag = True Then
                                 errFlag = False
 
                                 ' Mid drops the first character of the item name, e.g. "M123"
