@@ -24,7 +24,8 @@ Partial Module E400B
 
         Dim lngPageIndex As Integer
         Dim lngPage As Integer
-        Dim objDocument As Object
+        Dim objDocument As Object = Nothing
+        Dim objSelection As Object = Nothing
         Dim xlsbook As Object = Nothing
         Dim xlsobj As Object
         Dim wrk_sheets As Object
@@ -91,10 +92,13 @@ Partial Module E400B
                                     stream = New ADODB.Stream
                                     stream.Type = ADODB.StreamTypeEnum.adTypeBinary ' binary
                                     stream.Open()
-                                    stream.Write(.Fields("ima010").Value)
-                                    stream.SaveToFile(System.IO.Path.GetTempPath() + Manufacturer + "\" + My.Application.Info.ProductName + "\" + tempfile, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
-                                    stream.Close()
-                                    stream = Nothing
+                                    Try
+                                        stream.Write(.Fields("ima010").Value)
+                                        stream.SaveToFile(System.IO.Path.GetTempPath() + Manufacturer + "\" + My.Application.Info.ProductName + "\" + tempfile, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
+                                    Finally
+                                        stream.Close()
+                                        stream = Nothing
+                                    End Try
                                     Try
                                         xlsobj = CreateObject("Excel.Application")
                                         wrk_sheets = xlsobj.Workbooks
@@ -106,13 +110,14 @@ Partial Module E400B
                                                 ' drawings, so its top and height (or left and
                                                 ' width) give the lower-right extent of the content.
                                                 objDocument.Shapes.SelectAll()
+                                                objSelection = xlsobj.Selection
                                                 ' Excel reports these sizes in points. Multiplying
                                                 ' by 4/3 gives pixels at 96 DPI. For example, Top 30
                                                 ' and Height 120 give 40 + 160 = 200.
-                                                intHeight = (xlsobj.Selection.Top * (4 / 3) +
-                                                    xlsobj.Selection.Height * (4 / 3))
-                                                intWidth = (xlsobj.Selection.Left * (4 / 3) +
-                                                    xlsobj.Selection.Width * (4 / 3))
+                                                intHeight = (objSelection.Top * (4 / 3) +
+                                                    objSelection.Height * (4 / 3))
+                                                intWidth = (objSelection.Left * (4 / 3) +
+                                                    objSelection.Width * (4 / 3))
                                             End If
                                         End If
                                     Catch ex As Exception
@@ -121,6 +126,8 @@ Partial Module E400B
                                         ' Cleanup runs from the workbook out to the Excel
                                         ' application. Each object still goes to MRComObject even
                                         ' if its Close or Quit throws.
+                                        If Not objSelection Is Nothing Then MRComObject(objSelection)
+                                        If Not objDocument Is Nothing Then MRComObject(objDocument)
                                         If Not xlsbook Is Nothing Then
                                             Try
                                                 xlsbook.Close(False)
