@@ -461,6 +461,9 @@ Partial Module E400B
                         Finally
                             ' The inner Finally closes recordset 1 before the outer one closes
                             ' recordset 0, even when Return leaves the Try.
+                            If Not stmStreamX Is Nothing AndAlso stmStreamX.State = ADODB.ObjectStateEnum.adStateOpen Then
+                                stmStreamX.Close()
+                            End If
                             rstRecerd.Close(rstRecead(1))
                         End Try
                     Else
