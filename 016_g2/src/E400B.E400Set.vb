@@ -428,7 +428,7 @@ Partial Module E400B
                                     End If
                                     ' Or, not OrElse, so both OLE_Set calls always run. The viewer
                                     ' is set up if either slot succeeds.
-                                    If OLE_Set(frm, intGrid - 2, frmT41) Or OLE_Set(frm, intGrid - 1, Nothing) Then
+                                    If OLE_Set(frm, intGrid - 2, frmT41) Or OLE_Set(frm, intGrid - 1, frmT41) Then
                                       With frmT41._OLE_5
                                         .Titlebar = False
                                         .Toolbars = False
