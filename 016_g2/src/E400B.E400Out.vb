@@ -118,13 +118,13 @@ Partial Module E400B
                             ' "$B$2:$D$4" starts with "$B$2", while "$C$3" in the same area does
                             ' not.
                             If (Left(wSpCells.MergeArea.Address(), Len(wSpCells.Address())) = wSpCells.Address()) Then
-                                If (E400OutChk(Q000F, frm, wSheetTmp, wCell, wErrNo, strException) = False) Then
+                                If (E400OutChk(Q000F, frm, wSheetTmp, wSpCells, wErrNo, strException) = False) Then
                                     E400Out = False
                                     Exit Function
                                 End If
                             End If
 						Else
-							If (E400OutChk(Q000F, frm, wSheetTmp, wCell, wErrNo, strException) = False) Then
+							If (E400OutChk(Q000F, frm, wSheetTmp, wSpCells, wErrNo, strException) = False) Then
 								E400Out = False
 								Exit Function
 							End If
