@@ -502,7 +502,7 @@ Partial Module E400B
                                                 ' For a merged cell, the loop steps upward while the
                                                 ' cell above still belongs to the same merge area.
                                                 Do While wSheetExcel.Cells(lngRow, intCol).MergeArea.Address = strAdr
-                                                    sngHei = sngHei + wSheetExcel.Rows(intRow).RowHeight
+                                                    sngHei = sngHei + wSheetExcel.Rows(lngRow).RowHeight
                                                     lngRow = lngRow - 1
                                                     ' Row 1 is the top of the sheet. Stopping at 0 keeps
                                                     ' Cells from being asked for row 0.
@@ -873,7 +873,7 @@ Partial Module E400B
                                                 sngHei = 0
                                                 Dim lngRow As Integer = intRow
                                                 Do While wSheetExcel.Cells(lngRow, intCol).MergeArea.Address = strAdr
-                                                    sngHei = sngHei + wSheetExcel.Rows(intRow).RowHeight
+                                                    sngHei = sngHei + wSheetExcel.Rows(lngRow).RowHeight
                                                     lngRow = lngRow - 1
                                                     If lngRow = 0 Then Exit Do
                                                     If wSheetExcel.Cells(lngRow, intCol).MergeCells = False Then Exit Do
