@@ -89,6 +89,8 @@ Partial Module E400B
             Case 3
         End Select
 
+        If frmFrm Is Nothing Then Return True
+
         dblFie = lngFie \ 1000 + 1
         strFieldName = Choose(dblFie, "tin", "mon", "dat", "sin", "int", "ima", "vch", "tex", "rea") & VB6.Format(lngFie Mod 1000, "000")
 
