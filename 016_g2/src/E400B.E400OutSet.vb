@@ -171,7 +171,7 @@ Partial Module E400B
                             ' from the bottom of the block, so the block's total height stays the
                             ' same. The loop ends when the text fits, when 409 would be exceeded,
                             ' when P3 is 0, or when the bottom reaches the checked row.
-                            Do While wSheetExcel.Rows(lngChkRow).RowHeight + RowHadd < RowHout And PropertyArray(3).lngDat > 0 And lngChkRow < lngDst
+                            Do While wSheetExcel.Rows(lngChkRow).RowHeight + RowHadd < RowHout And PropertyArray(3).lngDat > 0 And lngChkRow < lngDst And RowHin > 0
                                 If wSheetExcel.Rows(lngChkRow).RowHeight + RowHin <= 409 Then
                                     wSheetExcel.Rows(lngChkRow).RowHeight = wSheetExcel.Rows(lngChkRow).RowHeight + RowHin    '   å¢—åˆ†è¡Œã®é«˜ã•æ›´æ–°
                                 Else
@@ -228,6 +228,7 @@ Partial Module E400B
                                     sRow1.Item("lngDat") = lngDst
                                     sRow1.EndEdit()
                                 End If
+                            End If
 
                                 ' A non-empty strRng means the cell was merged. The column width,
                                 ' the merge and the value are put back before the font is reset.
@@ -242,7 +243,6 @@ Partial Module E400B
                                 Else
                                     wSheetExcel.Cells(lngChkRow, lngChkCol).Font.Size = bytSiz
                                 End If
-                            End If
                         ElseIf Len(strRng) Then
                             wSheetExcel.Columns(lngChkCol).ColumnWidth = MaxWin
                             wSheetExcel.Cells(lngChkRow, lngChkCol).Value = ""
@@ -257,7 +257,7 @@ Partial Module E400B
                     ' Column lngChkCol absorbs the width of the column P4 places to its right.
                     MaxWin = wSheetExcel.Columns(lngChkCol + PropertyArray(4).lngDat).ColumnWidth
                     wSheetExcel.Columns(lngChkCol).ColumnWidth = wSheetExcel.Columns(lngChkCol).ColumnWidth + MaxWin
-                    wSheetExcel.Columns(PropertyArray(3)).ColumnWidth = 0
+                    wSheetExcel.Columns(lngChkCol + PropertyArray(4).lngDat).ColumnWidth = 0
             End Select
 
         Catch ex As Exception
