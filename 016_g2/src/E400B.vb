@@ -219,8 +219,8 @@ Partial Module E400B
             Case 2, 3
                 For Each item In lvw.Items
                     If item.Selected Then
-                        ' Here a failure does not leave the loop, so Ent ends with the result for
-                        ' the last selected item only.
+                        ' Here a failure also leaves the loop, so Ent ends True only when every
+                        ' selected item passed.
                         Ent = False
 
                         E400F.lngMID = Mid(item.Name, 2)
@@ -228,6 +228,8 @@ Partial Module E400B
                         'ワーク状態取得
                         If E900GetTmp(E400F) = True Then
                             Ent = True
+                        Else
+                            Exit For
                         End If
                     End If
                 Next
