@@ -417,8 +417,8 @@ Module E500B
                         End If
                     Next
                 End If
-            ' s reflects the last selected item, since earlier results are overwritten and
-            ' failures do not stop this loop.
+            ' s reflects the last selected item handled, since the first failure stops this
+            ' loop with s False.
             Case 2, 3
                 For Each objItem In wListView.Items
                     If objItem.Selected = True Then
@@ -426,6 +426,8 @@ Module E500B
                         E500F.lngMID = Mid(objItem.Name, 2)
                         If E900GetTmp(E500F) = True Then
                             s = True
+                        Else
+                            Exit For
                         End If
                     End If
                 Next
@@ -474,8 +476,9 @@ Module E500B
                                 Exit For
                             End If
                         Catch ex As System.Exception
-                            ' After an exception the loop moves on, with s False for this item.
+                            ' After an exception the loop stops, with s False for this item.
                             Log(9, ex.Message, EventLogEntryType.Error)
+                            Exit For
                         Finally
                             lng.Close(rst(0))
                         End Try
@@ -612,6 +615,9 @@ Module E500B
                         Catch ex As System.Exception
                             Log(1, ex.Message, EventLogEntryType.Error)
                             strException = ex.Message
+                            If stmTemp IsNot Nothing AndAlso stmTemp.State = ADODB.ObjectStateEnum.adStateOpen Then
+                                stmTemp.Close()
+                            End If
                             Return False
                         Finally
                             lng.Close(rst(1))
