@@ -252,6 +252,7 @@ Partial Friend Class E500F
 
     Public Sub newComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Ind As Integer = sender.tag
+        If sender.SelectedIndex < 0 Then Exit Sub
         Dim ci As ComboItem = sender.Items(sender.SelectedIndex)
         If blnShown Then
             ' The item's Number is reported, not its displayed text.
