@@ -105,7 +105,7 @@ Partial Friend Class E900F
             ' A saved location of (0,0) means none was saved. The default docks a 140-wide strip
             ' at the right edge, for example at X=1780 on a 1920-wide working area.
             If My.MySettings.Default.E900F_Location = New Point Then
-                Me.Location = New Point(SystemInformation.WorkingArea.Width - 140, 0)
+                Me.Location = New Point(SystemInformation.WorkingArea.Right - 140, SystemInformation.WorkingArea.Top)
                 Me.Size = New Size(140, SystemInformation.WorkingArea.Height)
             Else
                 If ModuB.Screen_Check(My.MySettings.Default.E900F_Location.X, My.MySettings.Default.E900F_Location.Y) Then
