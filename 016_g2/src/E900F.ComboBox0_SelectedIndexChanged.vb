@@ -406,11 +406,11 @@ Partial Friend Class E900F
                                         Try
                                             Call Master_Close_Object(obj.mAppExcel)
                                             obj.mAppExcel.Quit()
-                                            obj.mAppExcel = Nothing
                                         Catch exc As System.Exception
                                             Call Log(12, exc.Message, System.Diagnostics.EventLogEntryType.Error)
                                         Finally
                                             MRComObject(obj.mAppExcel)
+                                            obj.mAppExcel = Nothing
                                         End Try
                                     End If
 
