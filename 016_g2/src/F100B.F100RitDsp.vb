@@ -116,6 +116,7 @@ Partial Module F100B
             Log(2, ADODB_Prc.Exception, EventLogEntryType.Warning)
             Return False
         End If
+        Return True
     End Function
 
     ''' <summary>
