@@ -323,7 +323,7 @@ Partial Module F100B
                                                                             ' Values that match these cases leave the cell
                                                                             ' untouched; it is neither written, blanked nor
                                                                             ' passed to Out_null.
-                                                                            Case Is = 0
+                                                                            Case Is = If(IsNumeric(rsdTable(1).Fields(strDescItem).Value), CObj(0), CObj(""))
                                                                             Case Is = "", strBufFrmTxt
                                                                                 '暫定値を破棄
                                                                                 '> ==== 2003/11/11 Add Start ====
@@ -347,6 +347,7 @@ Partial Module F100B
                                                                                     End Select
                                                                                 End If
 
+                                                                                strBufFrmTxt = rsdTable(1).Fields(strDescItem).Value
                                                                         End Select
                                                                         '< ==== 2003/11/11 Add Start ====
 
