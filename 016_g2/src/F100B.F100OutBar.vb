@@ -303,7 +303,7 @@ Partial Module F100B
                                                                                                 lngBarX2 = wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap + lngBarEndGap).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap + lngBarEndGap).MergeArea.width
                                                                                                 intBarFil = 0
                                                                                             Else
-                                                                                                lngMonPadNum = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
+                                                                                                lngMonPadNum = Day(DateSerial(Year(datFin), Month(datFin) + 1, 0))
                                                                                                 lngBarEndGap = ((Year(datFin) - Year(datTopMon)) * 12 + (Month(datFin) - Month(datTopMon))) * PropertyArray(intBarCol + 2).lngDat
                                                                                                 ' End point is placed by day within the cell. A
                                                                                                 ' width of 60 over 30 days with day 15 lands 30
@@ -313,7 +313,7 @@ Partial Module F100B
                                                                                             End If
                                                                                         ElseIf datFin.Date > datBotMon.Date Then
                                                                                             '終了が印刷上限より大きい
-                                                                                            lngMonPadNum = Day(DateSerial(Year(datSta), Month(datSta) + 1, 0))
+                                                                                            lngMonPadNum = Day(DateSerial(Year(datBeg), Month(datBeg) + 1, 0))
                                                                                             lngBarStaGap = ((Year(datBeg) - Year(datTopMon)) * 12 + (Month(datBeg) - Month(datTopMon))) * PropertyArray(intBarCol + 2).lngDat
                                                                                             lngBarX1 = wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.width / lngMonPadNum * Day(datBeg.Date)
                                                                                             lngMonPadNum = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
