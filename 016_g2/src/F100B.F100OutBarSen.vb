@@ -161,7 +161,7 @@ Partial Module F100B
             lngFieN = PropertyArray(10).lngDat Mod 10000
 
             'SQL文の編集
-            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTblN, "0000")) & " WHERE tin000 = " & (lngTool + 20) & " AND int000 = " & lngUID & " AND tin001 = " & bytKub & " AND int001 = " & lngRecN
+            strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTblN, "0000")) & " WHERE tin000 = " & (lngTool + 20) & " AND int000 = " & lngUID & " AND tin001 = " & bytKubN & " AND int001 = " & lngRecN
 
             'レコードセットオープン
             If objADO.Open(My.Settings.ADODB_ConnectionClass, objQAD000(0), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
