@@ -642,9 +642,10 @@ Partial Module F100B
                                                                                                 End If
                                                                                         End Select
                                                                                     Else
-                                                                                        ' Records outside the window are still added to
-                                                                                        ' their month slot, but they are not written.
-                                                                                        If IsDBNull(rsRec(1).Fields(wFieNam).Value) = False Then
+                                                                                        ' Records outside the window are added to their
+                                                                                        ' month slot when the scanned period has one, but
+                                                                                        ' they are not written.
+                                                                                        If IsDBNull(rsRec(1).Fields(wFieNam).Value) = False And moveCou >= 0 And moveCou <= UBound(Q000A_QueryDate) Then
                                                                                             If IsNothing(Q000A_QueryDate(moveCou)) = False Then
                                                                                                 Q000A_QueryDate(moveCou) = Q000A_QueryDate(moveCou) + rsRec(1).Fields(wFieNam).Value
                                                                                             Else
@@ -812,7 +813,7 @@ Partial Module F100B
                                                                                                 End If
                                                                                         End Select
                                                                                     Else
-                                                                                        If IsDBNull(rsRec(1).Fields(wFieNam).Value) = False Then
+                                                                                        If IsDBNull(rsRec(1).Fields(wFieNam).Value) = False And moveCou >= 0 And moveCou <= UBound(Q000A_QueryDate) Then
                                                                                             If IsNothing(Q000A_QueryDate(moveCou)) = False Then
                                                                                                 Q000A_QueryDate(moveCou) = Q000A_QueryDate(moveCou) + rsRec(1).Fields(wFieNam).Value
                                                                                             Else
