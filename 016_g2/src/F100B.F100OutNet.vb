@@ -291,14 +291,14 @@ Partial Module F100B
                                                                                         sngRig = wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.width
                                                                                         intEndPox = 0
                                                                                     Else
-                                                                                        lngDays = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
+                                                                                        lngDays = Day(DateSerial(Year(datDat2), Month(datDat2) + 1, 0))
                                                                                         lngLen = ((Year(datDat2) - Year(datSt2)) * 12 + (Month(datDat2) - Month(datSt2))) * PropertyArray(intKIKAN_STA + 2).lngDat
                                                                                         sngRig = wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.width / lngDays * Day(datDat2)
                                                                                         intEndPox = -1
                                                                                     End If
                                                                                 ElseIf datDat2.Date > datEd2.Date Then
                                                                                     ''開始が期間内にあり、終了が期間終了位置よりも後ろ(右寄り)の場合
-                                                                                    lngDays = Day(DateSerial(Year(datSta), Month(datSta) + 1, 0))
+                                                                                    lngDays = Day(DateSerial(Year(datDat1), Month(datDat1) + 1, 0))
                                                                                     lngSta = ((Year(datDat1) - Year(datSt2)) * 12 + (Month(datDat1) - Month(datSt2))) * PropertyArray(intKIKAN_STA + 2).lngDat
                                                                                     sngLef = wSheetExcel.Cells(lngRow, lngCol + lngSta).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngSta).MergeArea.width / lngDays * Day(datDat1)
                                                                                     lngDays = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
@@ -308,10 +308,10 @@ Partial Module F100B
                                                                                     intEndPox = 0
                                                                                 Else
                                                                                     ''開始も終了も期間内にある場合
-                                                                                    lngDays = Day(DateSerial(Year(datSta), Month(datSta) + 1, 0))
+                                                                                    lngDays = Day(DateSerial(Year(datDat1), Month(datDat1) + 1, 0))
                                                                                     lngSta = ((Year(datDat1) - Year(datSt2)) * 12 + (Month(datDat1) - Month(datSt2))) * PropertyArray(intKIKAN_STA + 2).lngDat
                                                                                     sngLef = wSheetExcel.Cells(lngRow, lngCol + lngSta).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngSta).MergeArea.width / lngDays * Day(datDat1)
-                                                                                    lngDays = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
+                                                                                    lngDays = Day(DateSerial(Year(datDat2), Month(datDat2) + 1, 0))
                                                                                     lngLen = ((Year(datDat2) - Year(datDat1)) * 12 + (Month(datDat2) - Month(datDat1))) * PropertyArray(intKIKAN_STA + 2).lngDat
                                                                                     sngRig = wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngSta + lngLen).MergeArea.width / lngDays * Day(datDat2)
                                                                                     intStaPox = -1
