@@ -149,7 +149,7 @@ Partial Module F100B
                 strSQL = SQL_SELECT_FROM("t_" & VB6.Format(lngTbl, "0000")) & " WHERE tin000 = " & intTool + 20 & " AND int000 = " & lngUID & " AND tin001 = " & intMod & " AND dat000 = #" & VB6.Format(dteMON, "yyyy/mm/dd") & "#"
                 If rs.Open(My.Settings.ADODB_ConnectionClass, arsDAT(0), strSQL, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly, -1) Then
                     Try
-                        If arsDAT(0).BOF = False And arsDAT(0).EOF = False Then
+                        If arsDAT(0).BOF = False And arsDAT(0).EOF = False AndAlso Not IsDBNull(arsDAT(0).Fields("rea010").Value) Then
                             'DAY.
                             Select Case PropertyArray(1).lngDat
                                 Case 0
@@ -241,7 +241,7 @@ Partial Module F100B
                                                         ' and dteMON in January it gives 16, so the point
                                                         ' sits 16/sDAY0 of the way along the span.
                                                         sDAY = DateSerial(Year(dteMON), Month(dteMON) + 1, 0).ToOADate - dteDAT.ToOADate
-                                                        [sTOP] = wSheetExcel.Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top + sGetValue * (sDAY / sDAY0)
+                                                        [sTOP] = wSheetExcel.Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top + (wSheetExcel.Cells(lngRow + PropertyArray(3).lngDat - 1, lngCol).MergeArea.Top + wSheetExcel.Cells(lngRow + PropertyArray(3).lngDat - 1, lngCol).MergeArea.height - wSheetExcel.Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top) * (sDAY / sDAY0)
                                                     End If
                                             End Select
 
