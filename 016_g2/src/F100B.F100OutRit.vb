@@ -118,8 +118,8 @@ Partial Module F100B
                                         If Not IsDBNull(RecordSource(0).Fields(strFrm).Value) Then
                                             varDat = RecordSource(0).Fields(strFrm).Value
                                             Select Case varDat
-                                                Case 0
-                                                Case "", strBeforeData
+                                                Case If(IsNumeric(varDat), 0, strBeforeData)
+                                                Case If(TypeOf varDat Is String, "", strBeforeData), strBeforeData
                                                 Case Else
                                                     With wSheetExcel.Cells(lngRow, lngCol)
                                                         .Value = varDat
@@ -156,7 +156,7 @@ Partial Module F100B
                                             varDat = RecordSource(0).Fields(strFrm).Value
                                             If lngPreRow > 0 And lngPreCol > 0 Then
                                                 Select Case varDat
-                                                    Case "", strBeforeData
+                                                    Case If(TypeOf varDat Is String, "", strBeforeData), strBeforeData
                                                         wSheetExcel.Range(wSheetExcel.Cells(lngPreRow, lngPreCol), wSheetExcel.Cells(lngRow, lngCol)).Merge()
                                                     Case Else
                                                         With wSheetExcel.Cells(lngRow, lngCol)
