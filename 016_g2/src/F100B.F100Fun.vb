@@ -364,6 +364,7 @@ Partial Module F100B
                                 ' "Plan-5-7.xls".
                                 strFil = ValidFileName(strCap) & "-" & ADOS(1).Fields("int000").Value.ToString & "-" & ADOS(1).Fields("int001").Value.ToString & ".xls"
                                 Dim BStream As ADODB.Stream = New ADODB.Stream
+                                Try
                                 With BStream
                                     .Type = ADODB.StreamTypeEnum.adTypeBinary
                                     .Open()
@@ -375,6 +376,11 @@ Partial Module F100B
                                     .Close()
                                     BStream = Nothing
                                 End With
+                                Finally
+                                    If BStream IsNot Nothing AndAlso BStream.State = ADODB.ObjectStateEnum.adStateOpen Then
+                                        BStream.Close()
+                                    End If
+                                End Try
                                 frm.strFile = strFil
                                 Return True
                             Else
