@@ -140,13 +140,13 @@ Partial Module F100B
 													wSheetExcel.Shapes(lngPosId).Fill.Visible = MsoTriState.msoFalse
 													wSheetExcel.Shapes(lngPosId).TextFrame.AutoSize = True
 													wSheetExcel.Shapes(lngPosId).Left = sngX2 - wSheetExcel.Shapes(lngPosId).Width
-													wSheetExcel.Shapes(lngPosId).Top = sngY1 - sngGrd / 2 - wSheetExcel.Shapes(lngPosId).Height
+													wSheetExcel.Shapes(lngPosId).Top = sngY2 - sngGrd / 2 - wSheetExcel.Shapes(lngPosId).Height
 												Case 2
 													wSheetExcel.Shapes(lngPosId).Line.Visible = MsoTriState.msoTrue
 													wSheetExcel.Shapes(lngPosId).Fill.Visible = MsoTriState.msoFalse
 													wSheetExcel.Shapes(lngPosId).TextFrame.AutoSize = True
 													wSheetExcel.Shapes(lngPosId).Left = sngX2
-													wSheetExcel.Shapes(lngPosId).Top = sngY1 - sngGrd / 2 - wSheetExcel.Shapes(lngPosId).Height
+													wSheetExcel.Shapes(lngPosId).Top = sngY2 - sngGrd / 2 - wSheetExcel.Shapes(lngPosId).Height
 											End Select
 											wSheetExcel.Shapes(lngPosId).TextFrame.Characters.Font.Size = PropertyArray(68).lngDat
 										End If
