@@ -151,6 +151,7 @@ Partial Module F100B
                                                                             Case 0
                                                                                 If datTrans1.Date < datBaS.Date Then
                                                                                     intCelOfs = 0
+                                                                                    sngPos_0 = wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs).MergeArea.Left
                                                                                     ' intLef and intRig are False where the line is cut
                                                                                     ' at datBaS or datBaE, and True where it starts or
                                                                                     ' ends inside the base period.
@@ -286,13 +287,13 @@ Partial Module F100B
                                                                                 ' The position moves sinHan points for every
                                                                                 ' lngKouDay days, so sinHan 100, lngKouDay 10 and an
                                                                                 ' offset of 5 days give 50 points.
-                                                                                intCelOfs = CInt(DateDiff(DateInterval.Day, datTrans1, datBaS))
+                                                                                intCelOfs = CInt(DateDiff(DateInterval.Day, datBaS, datTrans1))
                                                                                 ' The anchor cell lies PropertyArray(9) - 1 columns
                                                                                 ' right of the range cell. Integer / yields a Double
                                                                                 ' here, so a lngKouDay of 0 gives an infinite or NaN
                                                                                 ' position instead of an error.
                                                                                 sngPos_0 = wSheetExcel.Cells(lngCelRow, lngCelCol + PropertyArray(lngColSta).lngDat - 1).MergeArea.Left + sinHan * (intCelOfs / lngKouDay)
-                                                                                intCelWid = CInt(DateDiff(DateInterval.Day, datTrans2, datTrans1) + 1)
+                                                                                intCelWid = CInt(DateDiff(DateInterval.Day, datTrans1, datTrans2) + 1)
                                                                                 sngPos_2 = wSheetExcel.Cells(lngCelRow, lngCelCol + PropertyArray(lngColSta).lngDat - 1).MergeArea.Left + sinHan * (intCelOfs / lngKouDay) + sinHan * (intCelWid / lngKouDay)
                                                                                 intLef = True
                                                                                 intRig = True
