@@ -304,6 +304,7 @@ Partial Module F100B
                                                 lngDatePsn = CInt(DateDiff(DateInterval.Day, frm.datSta, CDate(adoRs(0).Fields("dat010").Value))) '日付の差
                                                 lngAddXS = lngDatePsn * lngWidth
                                                 If lngDatePsn < 0 Then
+                                                    lngAddXS = 0
                                                     lngDatePsn = CInt(DateDiff(DateInterval.Day, CDate(adoRs(0).Fields("dat010").Value), CDate(adoRs(0).Fields("dat011").Value)) + lngDatePsn + 1)
                                                 Else
                                                     lngDatePsn = CInt(DateDiff(DateInterval.Day, CDate(adoRs(0).Fields("dat010").Value), CDate(adoRs(0).Fields("dat011").Value)) + 1)
@@ -340,6 +341,7 @@ Partial Module F100B
                                                 lngDatePsn = CInt(DateDiff(DateInterval.Day, frm.datSta, CDate(adoRs(0).Fields("dat010").Value)))              '日付の差
                                                 lngAddXS = lngDatePsn * lngWidth
                                                 If lngDatePsn < 0 Then
+                                                    lngAddXS = 0
                                                     lngDatePsn = CInt(DateDiff(DateInterval.Day, CDate(adoRs(0).Fields("dat010").Value), CDate(adoRs(0).Fields("dat011").Value)) + lngDatePsn + 1)
                                                 Else
                                                     lngDatePsn = CInt(DateDiff(DateInterval.Day, CDate(adoRs(0).Fields("dat010").Value), CDate(adoRs(0).Fields("dat011").Value)) + 1)
