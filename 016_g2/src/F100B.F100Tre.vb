@@ -34,7 +34,7 @@ Partial Module F100B
 
         ' ss chooses which t_0101 rows (tin001) supply the text and state. SelectedIndex is -1
         ' with nothing selected, and CByte of -1 throws OverflowException.
-        If Not frm.frmE900 Is Nothing Then
+        If Not frm.frmE900 Is Nothing AndAlso frm.frmE900.ComboBox1.SelectedIndex >= 0 Then
             ss = CByte(frm.frmE900.ComboBox1.SelectedIndex)
         Else
             ss = CByte(frm.intSta)
