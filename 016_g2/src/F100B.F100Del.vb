@@ -72,6 +72,8 @@ Partial Module F100B
 
         End If
 
+        Return True
+
     End Function
 
     ''' <summary>
