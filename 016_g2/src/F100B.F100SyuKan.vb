@@ -138,9 +138,8 @@ Partial Module F100B
 
                         ' This runs after int001 was negated, so the comparison uses the restored
                         ' positive number. Only flagged rows numbered up to lngMeiLas add to
-                        ' reaBlank, the total that the final correction brings to 100. With
-                        ' lngMeiLas of 10000 or less nothing is added and reaBlank stays 0.
-                        If lngMeiLas > 10000 And lngMeiLas >= ds(0).Fields("int001").Value Then
+                        ' reaBlank, the total that the final correction brings to 100.
+                        If lngMeiLas >= ds(0).Fields("int001").Value Then
                             If ds(0).Fields("sin010").Value = True Then
                                 If Not IsDBNull(ds(0).Fields("rea010").Value) Then
                                     reaBlank += ds(0).Fields("rea010").Value
@@ -328,14 +327,14 @@ Partial Module F100B
                                                     Try
                                                         If ds(2).BOF = False And ds(2).EOF = False Then
                                                             If lngSum > 0 Then
-                                                                ' The counted span is chosen by month number only,
-                                                                ' without the year. It is the whole period, the
+                                                                ' The counted span is chosen by year and month.
+                                                                ' It is the whole period, the
                                                                 ' start to the month end, the month start to the
                                                                 ' end, or the whole month. In DateSerial, day 0 of
                                                                 ' the following month is the last day of the current
                                                                 ' month.
-                                                                If Month(dat010) - Month(dat010Ori) = 0 Then
-                                                                    If Month(dat010) - Month(dat011Ori) = 0 Then
+                                                                If Year(dat010) = Year(dat010Ori) And Month(dat010) = Month(dat010Ori) Then
+                                                                    If Year(dat010) = Year(dat011Ori) And Month(dat010) = Month(dat011Ori) Then
                                                                         Select Case intRitKet
                                                                             Case Is = 0
                                                                                 ds(2).Fields("rea010").Value += Int(rea010 * (F100DayCou(frm, dat010Ori, dat011Ori) / lngSum) * 100 + 0.5) / 100
@@ -351,7 +350,7 @@ Partial Module F100B
                                                                         End Select
                                                                     End If
                                                                 Else
-                                                                    If Month(dat010) - Month(dat011Ori) = 0 Then
+                                                                    If Year(dat010) = Year(dat011Ori) And Month(dat010) = Month(dat011Ori) Then
                                                                         Select Case intRitKet
                                                                             Case Is = 0
                                                                                 ds(2).Fields("rea010").Value += Int(rea010 * (F100DayCou(frm, dat010, dat011Ori) / lngSum) * 100 + 0.5) / 100
