@@ -61,12 +61,14 @@ Partial Module F100B
                 & " AND int000 = " & lngUID & " AND tin001 = " & intSecTab
             If MyRecordset.Open(My.Settings.ADODB_ConnectionClass, arrRecordset(0), strSQL0, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic) Then
                 Try
-                    ' First and last rows are taken as earliest and latest dates, so rows must
-                    ' come back ordered by dat000.
+                    ' The earliest and latest dates of the rows kept are gathered in the loop
+                    ' below, whatever order the rows come back in.
                     If MyRecordset.MoveLast(arrRecordset(0)) Then
                         datLast = arrRecordset(0).Fields("dat000").Value
                         If MyRecordset.MoveFirst(arrRecordset(0)) Then
                             datFirst = arrRecordset(0).Fields("dat000").Value
+                            datFirst = DateTime.MaxValue
+                            datLast = DateTime.FromOADate(0)
 
                             Do While Not arrRecordset(0).BOF And Not arrRecordset(0).EOF
                                 ' Bounds are first-of-month dates, so a row dated after the 1st of
@@ -92,6 +94,8 @@ Partial Module F100B
                                         End If
                                     End With
                                 Else
+                                    If datFirst > arrRecordset(0).Fields("dat000").Value Then datFirst = arrRecordset(0).Fields("dat000").Value
+                                    If datLast < arrRecordset(0).Fields("dat000").Value Then datLast = arrRecordset(0).Fields("dat000").Value
                                     ' Zero rows are left untouched, so only null or nonzero values
                                     ' cause an update.
                                     If IsDBNull(arrRecordset(0).Fields("rea010").Value) Then
@@ -122,7 +126,7 @@ Partial Module F100B
                     ' Feb 1 and Mar 1 and stops at Apr 1. In December, Month + 1 = 13 rolls over
                     ' to January of the next year.
                     Do While nMissionData < DateSerial(Year(datTo), Month(datTo) + 1, 1)
-                        ' Uses bounds read before the deletions. Only months before the first or
+                        ' Uses bounds of the rows kept after the deletions. Only months before the first or
                         ' after the last stored row are added; gaps between them are not filled.
                         If nMissionData < datFirst Or nMissionData > datLast Then
                             If MyRecordset.AddNew(arrRecordset(0)) Then
