@@ -93,6 +93,7 @@ Partial Module F100B
             ' These are reset for each data type so that rates from one data type do not carry
             ' into the next.
             dbInRat = 0
+            decMon = 0
             intPRC = -1
             strSQL = "t_0100"
             strSQL = SQL_SELECT_FROM(strSQL)
@@ -393,7 +394,7 @@ Partial Module F100B
                             strSQL = strSQL & " AND tin001 = " & CInt(intTKI)
                             strSQL = strSQL & " AND int001 = " & CStr(intPRC)
 
-                            blnRTN = rsPD.Open(My.Settings.ADODB_ConnectionClass, rs(1), strSQL, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly, -1)
+                            blnRTN = rsPD.Open(My.Settings.ADODB_ConnectionClass, rs(1), strSQL, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic, -1)
                             If blnRTN Then
                                 Try
                                     If rs(1).BOF = False And rs(1).EOF = False Then
