@@ -157,7 +157,7 @@ Partial Module F100B
                             Next
                             rs(0).MoveNext() '次の例の取得
                         Else
-                            Exit Do
+                            F100DelSub = False : Exit Function
                         End If
                     Loop
                 End If
