@@ -214,6 +214,7 @@ Partial Module F100B
                                         If lngDateDiff < 0 Then
                                             ' When the task starts before datSta, those earlier
                                             ' days are subtracted from the width.
+                                            lngFromTop = 0
                                             lngDateDiff = CInt(DateDiff(DateInterval.Day, rsArray(0).Fields("dat010").Value, rsArray(0).Fields("dat011").Value) + 1 + lngDateDiff)
                                         Else
                                             ' The width counts both the start and end days: a task
@@ -262,6 +263,7 @@ Partial Module F100B
                                         lngFromTop = lngDateDiff * lngWidth
 
                                         If lngDateDiff < 0 Then
+                                            lngFromTop = 0
                                             lngDateDiff = CInt(DateDiff(DateInterval.Day, rsArray(0).Fields("dat010").Value, rsArray(0).Fields("dat011").Value) + 1 + lngDateDiff)
                                         Else
                                             lngDateDiff = CInt(DateDiff(DateInterval.Day, rsArray(0).Fields("dat010").Value, rsArray(0).Fields("dat011").Value) + 1)
@@ -361,6 +363,7 @@ Partial Module F100B
                                                                         lngFromTop = lngDateDiff * lngWidth
 
                                                                         If lngDateDiff < 0 Then
+                                                                            lngFromTop = 0
                                                                             lngDateDiff = CInt(DateDiff(DateInterval.Day, rsArray(2).Fields("dat011").Value, rsArray(0).Fields("dat010").Value) - 1 + lngDateDiff)
                                                                         Else
                                                                             ' The gap length is the number of whole days
@@ -582,5 +585,6 @@ Partial Module F100B
 
         Call ModuB.PBar(4, 0, "")
         Call ModuB.PBar(1, 0, "")
+        Return True
     End Function
 End Module
