@@ -508,7 +508,11 @@ Partial Module F100B
 							End If
 
 
-							lngDX11 = CInt((lngTage * lngColumnWidth) + (lngColumnWidth / 2))
+							If lngLine_RowIND = link_par.lngRow Then
+								lngDX11 = lngTage * lngColumnWidth
+							Else
+								lngDX11 = CInt((lngTage * lngColumnWidth) + (lngColumnWidth / 2))
+							End If
 
 							If lngDX11 = 0 Then
 								lngDX11 = -1
@@ -530,7 +534,11 @@ Partial Module F100B
 								lngY13 = CInt((lngLine_RowIND * lngRowHeight) + (lngRowHeight / 2))
 							End If
 
-							lngDY11 = CInt((Math.Abs(lngLine_RowIND - link_par.lngRow) * lngRowHeight) - (lngRowHeight / 2) + ((lngRowHeight / 5) * 1))
+							If lngLine_RowIND = link_par.lngRow Then
+								lngDY11 = 1
+							Else
+								lngDY11 = CInt((Math.Abs(lngLine_RowIND - link_par.lngRow) * lngRowHeight) - (lngRowHeight / 2) + ((lngRowHeight / 5) * 1))
+							End If
 							liny.SetBounds(lngX13, lngY13, 1, lngDY11)
 							'--------------------------------------
 							' Link LINE updaten nach Änderung von RechtsKlick
