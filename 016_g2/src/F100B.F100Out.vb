@@ -163,7 +163,7 @@ Partial Module F100B
                 End If
 
                 '当月分のデータがある時
-                If srtSheetMotoNo > 0 Or My.Settings.Q000F_CyuShi = False Then
+                If srtSheetMotoNo > 0 And My.Settings.Q000F_CyuShi = False Then
 
                     '出力シート関連の初期化
                     intFlgSame = 1
