@@ -240,6 +240,7 @@ Partial Module F100B
             ' the picked stage's existing data.
             frm.intKub = Code
         End If
+        Return True
 
     End Function
 
@@ -356,5 +357,6 @@ Partial Module F100B
         If lngRow < frm.FpSpread2.Sheets(0).RowCount Then
             frm.FpSpread2.Sheets(0).SetActiveCell(lngRow, lngCol)
         End If
+        Return True
     End Function
 End Module
