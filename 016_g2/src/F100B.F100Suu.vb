@@ -464,6 +464,8 @@ Partial Module F100B
         Dim intCol As Integer
         Dim range As FarPoint.Win.Spread.Model.CellRange
         Dim selections() As FarPoint.Win.Spread.Model.CellRange
+        Dim intDel As Integer
+        Dim blnOK As Boolean = True
 
         intTool = frm.intTool
         lngUID = frm.lngUID
@@ -477,26 +479,35 @@ Partial Module F100B
         'SpreadのoperationModeがExtendedSelectの場合
         If sp.Sheets(0).OperationMode = OperationMode.ExtendedSelect Then
             selections = sp.Sheets(0).GetSelections()
+            ' Ranges are handled from the lowest one upward so that removing rows does not shift
+            ' rows still to be handled.
+            Array.Sort(selections, New Comparison(Of FarPoint.Win.Spread.Model.CellRange)(Function(a, b) b.Row.CompareTo(a.Row)))
             For i = 0 To selections.Length - 1
                 range = selections(i)
                 ' The last grid row is never deleted.
                 If range.Row < sp.Sheets(0).RowCount - 1 Then
-                    ' frm.lngMID is overwritten here and keeps the last deleted value afterwards.
-                    frm.lngMID = sp.Sheets(0).GetValue(range.Row, 3)
-                    If F100Del(frm) Then
-                    Else
-                    End If
-                    ' The grid rows are removed whatever F100Del returns.
-                    sp.Sheets(0).RemoveRows(range.Row, range.RowCount)
+                    For intDel = range.Row + range.RowCount - 1 To range.Row Step -1
+                        If intDel < sp.Sheets(0).RowCount - 1 Then
+                            ' frm.lngMID is overwritten here and keeps the last deleted value afterwards.
+                            frm.lngMID = sp.Sheets(0).GetValue(intDel, 3)
+                            ' A grid row is removed only when F100Del succeeds.
+                            If F100Del(frm) Then
+                                sp.Sheets(0).RemoveRows(intDel, 1)
+                            Else
+                                blnOK = False
+                            End If
+                        End If
+                    Next
                 End If
             Next
         Else
             If intRow < sp.Sheets(0).RowCount - 1 Then
                 frm.lngMID = sp.Sheets(0).GetValue(intRow, 3)
                 If F100Del(frm) Then
+                    sp.Sheets(0).RemoveRows(intRow, 1)
                 Else
+                    blnOK = False
                 End If
-                sp.Sheets(0).RemoveRows(intRow, 1)
             End If
         End If
 
@@ -508,7 +519,7 @@ Partial Module F100B
 
         Call F100SyuFlg(frm, 1, 0)
 
-        Return True
+        Return blnOK
 
     End Function
 
