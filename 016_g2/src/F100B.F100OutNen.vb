@@ -192,7 +192,7 @@ Partial Module F100B
                                                 ' start, the box sits dbl * 15 / 31 past the first
                                                 ' column.
                                                 lngAdd = CInt(datDay1.ToOADate() - dlndatS.ToOADate())
-                                                lngTop = .Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Left _
+                                                lngTop = .Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top _
                                                        + dbl * (lngAdd / lngMaru)
                                             End If
                                             ' Right-aligns the box inside the cell.
