@@ -159,10 +159,14 @@ Partial Module F100B
                             End If
                             '-----------------------------------------------------------------
                         Next intWaf
-                        ' Day slots after the month's end get no value, and their columns are set
-                        ' to width 0. For a 31-day month this range is empty.
+                        ' Day slots after the month's end get no value, and their rows (vertical
+                        ' layout) or columns are set to size 0. For a 31-day month this range is empty.
                         For intWaf = Day(DateSerial(Year(datTyu), Month(datTyu) + 1, 0)) + 1 To 31
-                            wSheetExcel.Columns(lngCol + intWaf - 1).ColumnWidth = 0
+                            If PropertyArray(1).lngDat = 0 Then
+                                wSheetExcel.Rows(lngRow + intWaf - 1).RowHeight = 0
+                            Else
+                                wSheetExcel.Columns(lngCol + intWaf - 1).ColumnWidth = 0
+                            End If
                         Next intWaf
                         If PropertyArray(1).lngDat = 0 Then
                             ' Each month takes a fixed 31-slot block, so months line up whatever
