@@ -156,11 +156,15 @@ Partial Module F100B
                             End If
                         Next
 
-                        ' Day slots past the month end get zero width. For February 2023 (28
-                        ' days), that is columns lngCol+28 to lngCol+30.
+                        ' Day slots past the month end get zero height (row direction) or zero
+                        ' width. For February 2023 (28 days), that is slots +28 to +30.
                         For intW = Day(DateSerial(Year(datTmp), Month(datTmp) + 1, 0)) + 1 To 31
                             With wSheetExcel
-                                .Columns(lngCol + intW - 1).ColumnWidth = 0
+                                If PropertyArray(1).lngDat = 0 Then
+                                    .Rows(lngRow + intW - 1).RowHeight = 0
+                                Else
+                                    .Columns(lngCol + intW - 1).ColumnWidth = 0
+                                End If
                             End With
                         Next
                         If PropertyArray(1).lngDat = 0 Then
