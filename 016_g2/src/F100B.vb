@@ -248,8 +248,8 @@ Partial Module F100B
             Case 2, 3
 
                 ' Modes 2 and 3 skip the permission check and the row lookup, and show no message
-                ' on failure. There is no Exit For here, so rtn reflects only the last selected
-                ' item.
+                ' on failure. The loop stops at the first selected item that fails, so rtn is True
+                ' only if every selected item loaded.
                 For Each lv In objLv.Items
 
                     If lv.Selected Then
@@ -261,6 +261,8 @@ Partial Module F100B
 
                         If E900GetTmp(F100F) Then
                             rtn = True
+                        Else
+                            Exit For
                         End If
 
                     End If
