@@ -308,6 +308,7 @@ Partial Class F100F
         Dim intCtrlIndex As Integer
         Dim CI As ComboItem
         intCtrlIndex = sender.tag
+        If sender.SelectedIndex < 0 Then Exit Sub
         ' Every item must be a ComboItem. The chosen item's Number is sent, not its text.
         CI = sender.Items(sender.SelectedIndex)
         If blnShown = True Then Change(Me, intCtrlIndex, CI.Number)
