@@ -13,7 +13,7 @@ Partial Class F100F
             ' The getter reports AutoScrollPosition as negative offsets, but the setter takes
             ' positive ones, hence the sign flip. For example, Y = -200 with a wheel-up Delta of
             ' 120 gives 200 - 120 = 80.
-            .AutoScrollPosition = New System.Drawing.Point(.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
+            .AutoScrollPosition = New System.Drawing.Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
         End With
 
     End Sub
