@@ -9,6 +9,8 @@ Imports System.Globalization
 Partial Friend Class F100F
     Inherits System.Windows.Forms.Form
 
+    Private oldMouseRow As Integer
+
     '■ マウス位置にあるセルのToolTips
     Private Sub FpSpread4_MouseMove(ByVal sender As Object,
               ByVal e As MouseEventArgs
@@ -39,11 +41,11 @@ Partial Friend Class F100F
                     rngMouse = .GetCellFromPixel(0, 0, e.X, e.Y)
 
                     If rngMouse.Row <> -1 Then
-                        ' The tooltip is rebuilt only when the mouse enters a different column.
-                        ' Moving to another row within the same column keeps the old text. Leaving
-                        ' the cell area does not reset oldColumn.
-                        If rngMouse.Column <> oldColumn Then
+                        ' The tooltip is rebuilt only when the mouse enters a different cell.
+                        ' Leaving the cell area does not reset oldColumn.
+                        If rngMouse.Column <> oldColumn Or rngMouse.Row <> oldMouseRow Then
                             oldColumn = rngMouse.Column
+                            oldMouseRow = rngMouse.Row
                         Else
                             Return
                         End If
@@ -184,7 +186,7 @@ Partial Friend Class F100F
                             End If
 
                         ElseIf crgMouse.Column = .GetViewportRightColumn(0) Then
-                            If .GetViewportRightColumn(0) < .Sheets(0).ColumnCount Then
+                            If .GetViewportRightColumn(0) < .Sheets(0).ColumnCount - 1 Then
                                 .SetViewportLeftColumn(0, .GetViewportLeftColumn(0) + 1)
                             End If
                         End If
