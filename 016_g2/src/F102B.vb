@@ -152,8 +152,8 @@ Module F102B
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the dialog is cancelled with unsaved changes and the user answers No.
-    ''' Every other path returns the default False. The result of F102Put is not checked.
+    ''' Returns True when the dialog is cancelled with unsaved changes and the user answers No,
+    ''' or when saving the changes fails. Every other path returns the default False.
     ''' </summary>
     Function F102Fun(ByRef frm As F102F) As Boolean
         If frm.intCancel = 0 Then
@@ -161,7 +161,10 @@ Module F102B
             If frm.intChange = -1 Then
                 Call PBar(-1, 2, frm.Text & " 保存中")
                 Call PBar(4, 0, "")
-                Call F102Put(frm)
+                If F102Put(frm) = False Then
+                    Call PBar(1, 0, "")
+                    Return True
+                End If
                 Call PBar(4, 0, "")
                 Call PBar(1, 0, "")
             End If
@@ -204,6 +207,7 @@ Module F102B
         Wk_tin000 = frm.intTool
         Wk_int000 = frm.lngUID
         Wk_int001 = frm.lngMID
+        Wk_tin001 = frm.bytKub
 
         Dim cmb As FarPoint.Win.Spread.CellType.ComboBoxCellType
         Dim Col5 As FarPoint.Win.Spread.Column = frm.FpSpread4.Sheets(0).Columns(5)
@@ -213,8 +217,8 @@ Module F102B
         Dim aryItems As New ArrayList
         Dim aryItemData As New ArrayList
 
-        ' Wk_tin001 is still 0 at this point, both here and in the t_0101 query. It takes
-        ' frm.bytKub only after the dropdown is filled. The record itself is excluded by int001 <>
+        ' Wk_tin001 already holds frm.bytKub at this point, both here and in the t_0101 query.
+        ' The record itself is excluded by int001 <>
         ' lngMID, so it never appears as a choice.
         SQL = "" _
               & SQL_SELECT_FROM("t_0102") _
@@ -519,11 +523,13 @@ Module F102B
 
             If .Sheets(0).OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect Then
                 Dim rng As FarPoint.Win.Spread.Model.CellRange
-                For Each rng In .Sheets(0).GetSelections
+                Dim sels As FarPoint.Win.Spread.Model.CellRange() = .Sheets(0).GetSelections
+                Array.Sort(sels, Function(a As FarPoint.Win.Spread.Model.CellRange, b As FarPoint.Win.Spread.Model.CellRange) b.Row.CompareTo(a.Row))
+                For Each rng In sels
                     ' The last sheet row is the "*" entry row and must survive, so only selections
-                    ' starting above it are removed.
+                    ' starting above it are removed, bottom first, and each stops before it.
                     If rng.Row < (.Sheets(0).RowCount - 1) Then
-                        .Sheets(0).RemoveRows(rng.Row, rng.RowCount)
+                        .Sheets(0).RemoveRows(rng.Row, Math.Min(rng.RowCount, .Sheets(0).RowCount - 1 - rng.Row))
                     End If
                 Next
             Else
