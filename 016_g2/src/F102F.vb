@@ -152,7 +152,7 @@ Friend Class F102F
                                                                 FpSpread4.Sheets(0).Columns(intI).Width = CType(n4.InnerText, Integer)
                                                             Case "V"
                                                                 intI = CType(n4.Name.Substring(4), Integer)
-                                                                FpSpread4.Sheets(0).SetModelColumnForViewColumn(intI, CType(n4.InnerText, Integer))
+                                                                FpSpread4.Sheets(0).SetModelColumnForViewColumn(CType(n4.InnerText, Integer), intI)
                                                         End Select
                                                     Next n4
                                             End Select
