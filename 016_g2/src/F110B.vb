@@ -92,7 +92,7 @@ Module F110B
                 PBar(-1, 2, frm.Text & " 保存中")
                 PBar(4, 0, "")
 
-                F110Put(frm)
+                F110Fun = Not F110Put(frm)
 
                 PBar(4, 0, "")
                 PBar(1, 0, "")
