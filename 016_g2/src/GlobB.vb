@@ -27,16 +27,18 @@ Module GlobB
     '**************************************************
     Public Function Log(ByRef intNo As Integer, ByRef strLog As String, Optional ByRef intType As EventLogEntryType = EventLogEntryType.Error) As Boolean
         Try
-            Dim evl As New EventLog("Application", System.Environment.MachineName, My.Settings.project_id)
+            Using evl As New EventLog("Application", System.Environment.MachineName, My.Settings.project_id)
             ' StackFrame(1) is the routine that called Log, so entries carry the caller's name.
             ' intNo is also the event ID; values outside 0 to 65535 throw and return False.
             evl.WriteEntry(New StackFrame(1).GetMethod().Name + "_" + intNo.ToString + "_" + strLog, intType, intNo)
+            End Using
         Catch ex As System.ComponentModel.Win32Exception
             Return False
         Catch ex As Exception
             Return False
         End Try
         Console.WriteLine(New StackFrame(1).GetMethod().Name + "_" + intNo.ToString + "_" + strLog)
+        Return True
 
 
     End Function
