@@ -1298,13 +1298,13 @@ Module H000B
 
                     Catch ex As Exception
                         Log(14, ex.Message, EventLogEntryType.Error)
-                        Return True
+                        Return False
                     Finally
                         Rs.Close(rstTEMPL(1))
                     End Try
                 Else
                     Log(15, Rs.Exception(), EventLogEntryType.Warning)
-                    Return True
+                    Return False
                 End If
                 'テンプレート明細更新
                 strSQL = "SELECT int000, int001, tin001 FROM t_1021 WHERE tin000 = " & frm.intTool + 20 & " AND int000 = " & lng000.ToString & " AND (tin001 Is Null OR tin001 <> 2) " & " AND sin002 = " & frm.TabControl1.TabPages(frm.TabControl1.SelectedIndex).Tag & " ORDER BY int001"
