@@ -241,7 +241,7 @@ Friend Class H000F
                     ' blnSelect is True from Selecting until SelectedIndexChanged, so width
                     ' changes raised while switching tabs are not recorded as edits. Only user
                     ' resizes on a settled tab set intChange.
-                    If Not blnSelect Then
+                    If Not blnSelect AndAlso Not IsNothing(TDBGrid.SelectedNode) Then
                         If H000LVCCha(Me, 20, CInt(TDBGrid.SelectedNode.Name.Substring(1)), sender, -1, -1) Then
                             intChange = -1
                         End If
@@ -434,7 +434,7 @@ Friend Class H000F
                         End If
 
                         intChange = 0
-                        intLoc = -1
+                        intLoc = 0
                     End If
                     Command_Renamed(4).Visible = False
                     Command_Renamed(5).Visible = False
@@ -593,7 +593,7 @@ Friend Class H000F
     End Sub
 
     Private Sub VSIT_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VSIT.MouseDoubleClick
-        If intLoc = -1 Then
+        If intLoc = -1 AndAlso Not IsNothing(TDBGrid.SelectedNode) Then
             'クリックされたタブのタブ名を変える。
             Dim myTabPage As Object
 
