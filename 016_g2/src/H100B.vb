@@ -706,12 +706,14 @@ Module H100B
                                                                 ' A current numeric value of 0 matches any stored
                                                                 ' value. Otherwise both sides are compared as text,
                                                                 ' in the ToString form H100Get wrote.
+                                                                bolFnd = False
                                                                 If Adorc(1).Fields(strFie).Value = 0 Then
                                                                     bolFnd = True
                                                                 ElseIf Adorc(1).Fields(strFie).Value.ToString = strVal Then
                                                                     bolFnd = True
                                                                 End If
                                                             Case 6, 7 '' vch, tex
+                                                                bolFnd = False
                                                                 If Adorc(1).Fields(strFie).Value = strVal Then
                                                                     bolFnd = True
                                                                 End If
@@ -756,7 +758,7 @@ Module H100B
                                                                         ' in its band. With patterns of 1, 3 and 6 months, a
                                                                         ' current span of 4 months matches only the 6-month
                                                                         ' one.
-                                                                        If shtBfr < shtLst And shtNxt >= shtLst Then bolFnd = True
+                                                                        bolFnd = (shtBfr < shtLst And shtNxt >= shtLst)
                                                                 End Select
                                                         End Select
                                                     Else
