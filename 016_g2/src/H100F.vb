@@ -374,9 +374,9 @@ Friend Class H100F
     Private Sub TabControl2_MouseWheel(sender As Object, e As MouseEventArgs) Handles TabControl2.MouseWheel
         With sender.TabPages(sender.SelectedIndex)
             ' The AutoScrollPosition getter returns negative offsets, but the setter takes
-            ' positive ones, so Y is negated first. For example, scrolled 100 with wheel delta 120
+            ' positive ones, so X and Y are negated first. For example, scrolled 100 with wheel delta 120
             ' gives 100 - 120 = -20, which is clamped to the top. Delta -120 gives 220.
-            .AutoScrollPosition = New System.Drawing.Point(.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
+            .AutoScrollPosition = New System.Drawing.Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
         End With
     End Sub
 End Class
