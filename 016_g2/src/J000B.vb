@@ -284,8 +284,8 @@ Module J000B
         ' intCancel 0 takes the save path, and intChange -1 means there are unsaved edits.
         If frm.intCancel = 0 Then
             If frm.intChange = -1 Then
-                ' Each save step runs only if the one before it returned True. Only a failure of
-                ' O000PutKey shows a message and sets intCancel to -1.
+                ' Each save step runs only if the one before it returned True. A failure of any
+                ' step shows a message and sets intCancel to -1.
                 If O000PutKey(frm, 30, 10 + frm.bytFromID) Then
                     If O000DelKey(frm, 30, 0, -1) Then
                         PBar(4, 0, "")
@@ -295,16 +295,16 @@ Module J000B
                                 If O000Del(frm, 30) Then
                                     'マスタファイルを更新する
                                     O000PutMas(frm)
+                                    Exit Function
                                 End If
                             End If
                         End If
                     End If
-                Else
-                    Beep()
-                    MessageBox.Show("ﾃﾝﾌﾟﾚｰﾄを保存できませんでした。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    frm.intCancel = -1
-                    J000Fun = True
                 End If
+                Beep()
+                MessageBox.Show("ﾃﾝﾌﾟﾚｰﾄを保存できませんでした。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                frm.intCancel = -1
+                J000Fun = True
             Else
                 ' The total of 4 matches the four PBar(4) calls that follow.
                 PBar(-1, 4, frm.Text & " 終了中") : PBar(4, 0, "")
