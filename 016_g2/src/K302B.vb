@@ -767,7 +767,7 @@ Module K302B
                                 End Select
 
                             Case 11, 12 '数量単価金額、数量単金
-                                If K302_GIUpdSet(Hyofrm, intKub, intKei, intTool, lngUID, bytKub, lngTbl, lngRec, lngMax, lngKai, dblRit, curKin, kbn, strB01, strB02, strB03, kmk, kik, tan, curSuu, curTan, curKin) = True Then
+                                If K302_GIUpdSet(Hyofrm, intKub, intKei, intTool, lngUID, bytKub, lngTbl, lngRec, lngMax, lngKai, dblRit, curCyo, kbn, strB01, strB02, strB03, kmk, kik, tan, curSuu, curTan, curKin) = True Then
                                     '正常終了
                                 Else
                                     K302_GIUpd = False
