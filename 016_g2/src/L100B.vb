@@ -864,7 +864,7 @@ Module L100B
 													' depth.
 													lngKai = lngKai + 1
 													' Rows with 区分 "B" or "J", and "C" rows when intTok
-													' is 1, are flagged through L100_GIUpdSub, and their
+													' is nonzero, are flagged through L100_GIUpdSub, and their
 													' children are not read.
 													If strKbn = "B" Or strKbn = "J" Then
 														intKai = lngID
@@ -873,7 +873,7 @@ Module L100B
 															L100_GIUpd = False
 															Exit Function
 														End If
-													ElseIf intTok = 1 And strKbn = "C" Then
+													ElseIf intTok <> 0 And strKbn = "C" Then
 														intKai = lngID
 														If L100_GIUpdSub(frm, intKai) = True Then
 														Else
