@@ -71,9 +71,9 @@ AfterRecCount:
                                     ' unchanged.
                                     Select Case Left(FieldType, 3)
                                         Case "int" : RecA(1).Fields(FieldType).Value = CInt(Value)
-                                        Case "sin" : RecA(1).Fields(FieldType).Value = CSng(Value)
+                                        Case "sin" : RecA(1).Fields(FieldType).Value = CShort(Value)
                                         Case "mon" : RecA(1).Fields(FieldType).Value = CDec(Value)
-                                        Case "rea" : RecA(1).Fields(FieldType).Value = CShort(Value)
+                                        Case "rea" : RecA(1).Fields(FieldType).Value = CSng(Value)
                                         Case "tin" : RecA(1).Fields(FieldType).Value = CByte(Value)
                                         Case "vch", "tex" : RecA(1).Fields(FieldType).Value = Value
                                         Case "dat" : RecA(1).Fields(FieldType).Value = CDate(Value)
@@ -115,9 +115,9 @@ AfterRecCount:
                                     If Len(Value) Then
                                         Select Case Left(FieldType, 3)
                                             Case "int" : RecA(1).Fields(FieldType).Value = CInt(Value)
-                                            Case "sin" : RecA(1).Fields(FieldType).Value = CSng(Value)
+                                            Case "sin" : RecA(1).Fields(FieldType).Value = CShort(Value)
                                             Case "mon" : RecA(1).Fields(FieldType).Value = CDec(Value)
-                                            Case "rea" : RecA(1).Fields(FieldType).Value = CShort(Value)
+                                            Case "rea" : RecA(1).Fields(FieldType).Value = CSng(Value)
                                             Case "tin" : RecA(1).Fields(FieldType).Value = CByte(Value)
                                             Case "vch", "tex" : RecA(1).Fields(FieldType).Value = Value
                                             Case "dat" : RecA(1).Fields(FieldType).Value = CDate(Value)
