@@ -303,6 +303,7 @@ Partial Module M000B
             frm._TDBGrid_0.Sheets(0).SetConditionalFormat(j, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, nst, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (j + 1).ToString & " < " & frm.lngUser.ToString)
          Next j
       End If
+      M000Mei = True
    End Function
 
    Public Function M000Upd(ByRef frm As Object) As Boolean
