@@ -157,7 +157,7 @@ Friend Class M000F
                                                     ' The element name carries the model column index
                                                     ' and its text the view column that was written at
                                                     ' close.
-                                                    _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(intColumn, xmlNode3.InnerText)
+                                                    _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(CInt(xmlNode3.InnerText), intColumn)
                                             End Select
                                         Next xmlNode3
                                 End Select
@@ -309,8 +309,7 @@ Friend Class M000F
                     ' rows. Each later step runs only if the previous one returned True. The
                     ' unlock below runs regardless of their outcome.
                     If intChange = -1 Then
-                        TableAdapter_Update()
-                        If M000DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) Then
+                        If TableAdapter_Update() AndAlso M000DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) Then
                             If M000PutDat(Me, 20, 0, Me.bytKub, Me.lngTbl, Me.lngRec) Then
                                 If M000DelDat(Me, 20, Me.bytKub, Me.lngTbl, Me.lngRec) Then
                                     If S000Cls() Then
