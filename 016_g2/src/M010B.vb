@@ -873,6 +873,7 @@ Module M010B
                         .T_2011_TableAdapter.Update(.T_2011_DataSet.t_2011)
                         .T_2011_DataSet.t_2011.AcceptChanges()
                         Dim lngNo As Integer = 2
+                        Dim blnMark As Boolean = False
                         ' lngRowIndex is the active row of grid 0. When it is past the last row of
                         ' grid 0, or the column 2 cell of that row is empty, the grid is filled
                         ' with link value 0 and no '*' row is added.
@@ -891,6 +892,7 @@ Module M010B
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_1.Sheets(0).AddUnboundRows(._TDBGrid_1.Sheets(0).RowCount, 1)
+                                    blnMark = True
                                     ._TDBGrid_1.Sheets(0).SetRowLabel(._TDBGrid_1.Sheets(0).RowCount - 1, 0, "*")
                                 End If
                             End If
@@ -901,7 +903,7 @@ Module M010B
                             ._TDBGrid_1.Sheets(0).SetActiveCell(lngRow, lngClm)
                         End If
 
-                        If frm.intLoc = -1 Then
+                        If blnMark Then
                             For lngWorkRow = 0 To ._TDBGrid_1.Sheets(0).RowCount - 2
                                 ._TDBGrid_1.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_1.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
