@@ -578,8 +578,7 @@ Friend Class M010F
                     ' runs. Each step runs only if the previous one returned True.
                     If intLoc = -1 Then
                         If intChange = -1 Then
-                            Call TableAdapter_Update()
-                            If M010B.M010DelDat(Me, CType(0, Byte), bytKub, lngTbl, lngRec) Then
+                            If TableAdapter_Update() AndAlso M010B.M010DelDat(Me, CType(0, Byte), bytKub, lngTbl, lngRec) Then
                                 If M010B.M010PutDat(Me, CType(20, Byte), CType(0, Byte), bytKub, lngTbl, lngRec) Then
                                     If M010B.M010DelDat(Me, CType(20, Byte), bytKub, lngTbl, lngRec) Then
                                         If S000B.S000Cls = True Then
