@@ -636,6 +636,10 @@ Module M020B
                         End If
                     Catch ex As Exception
                         Call Log(5, ex.Message, EventLogEntryType.Error)
+                        If Not fs Is Nothing AndAlso fs.State = ADODB.ObjectStateEnum.adStateOpen Then
+                            fs.Close()
+                        End If
+                        fs = Nothing
                         frm.Label(5).Visible = True
                     Finally
                         rs.Close(rsArray(0))
