@@ -290,7 +290,7 @@ Friend Class M020F
                                                 _TDBGrid_0.Sheets(0).Columns(intIdx).Width = CInt(cSpread0.InnerText)
                                             ElseIf Kubun = "V" Then
                                                 Dim intIdx As Integer = cSpread0.Name.Substring(4)
-                                                _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(intIdx, cSpread0.InnerText)
+                                                _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(CInt(cSpread0.InnerText), intIdx)
                                             End If
                                         Next
                                     Case "Spread1"
@@ -301,7 +301,7 @@ Friend Class M020F
                                                 _TDBGrid_1.Sheets(0).Columns(intIdx).Width = CInt(cSpread1.InnerText)
                                             ElseIf Kubun = "V" Then
                                                 Dim intIdx As Integer = cSpread1.Name.Substring(4)
-                                                _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(intIdx, cSpread1.InnerText)
+                                                _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(CInt(cSpread1.InnerText), intIdx)
                                             End If
                                         Next
                                 End Select
@@ -678,8 +678,7 @@ Friend Class M020F
                     If Me.intLoc = -1 Then
                         If Me.intChange = -1 Then       'Ver.3.30 L000
                             ' Grid changes reach the database before the DelDat/PutDat calls.
-                            Call TableAdapter_Update()      'Ver.3.30 L000
-                            If M020DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
+                            If TableAdapter_Update() AndAlso M020DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then      'Ver.3.30 L000
                                 If M020PutDat(Me, 20, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                     If M020DelDat(Me, 20, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                         If S000Cls() Then
