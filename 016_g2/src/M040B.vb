@@ -1158,7 +1158,7 @@ Module M040B
                         Try
                             If (rclADODB(0).BOF = False) And (rclADODB(0).EOF = False) Then
                                 If lng002 < frm.lngUser Then
-                                    If (IsDBNull(rclADODB(0).Fields("tin001").Value) = True) Or _
+                                    If (IsDBNull(rclADODB(0).Fields("tin001").Value) = True) OrElse _
                                        (rclADODB(0).Fields("tin001").Value = 0) Then
                                         rclADODB(0).Fields("tin001").Value = 3
                                         If rs.Update(rclADODB(0)) = True Then
@@ -1387,7 +1387,7 @@ Module M040B
                         Try
                             If (rclADODB(0).BOF = False) And (rclADODB(0).EOF = False) Then
                                 If lng002_key < frm.lngUser Then
-                                    If (IsDBNull(rclADODB(0).Fields("tin001").Value) = True) Or _
+                                    If (IsDBNull(rclADODB(0).Fields("tin001").Value) = True) OrElse _
                                        (rclADODB(0).Fields("tin001").Value = 0) Then
                                         rclADODB(0).Fields("tin001").Value = 3
                                         If rs.Update(rclADODB(0)) = True Then
