@@ -167,6 +167,7 @@ Module M050B
                                 ' On refusal the function returns False; the Finally block still
                                 ' runs.
                                 M050Sho = False
+                                .Dispose()
                                 Exit Function
                             End If
                             .Show(My.Forms.N100F)
@@ -991,12 +992,12 @@ Module M050B
             ' is "C1 < 100".
             For k = 0 To frm._TDBGrid_0.Sheets(0).RowCount - 2
                 frm._TDBGrid_0.Sheets(0).SetConditionalFormat(k, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, _
-                                    style, ComparisonOperator.EqualTo, "C" & (k + 1).ToString & " < " & frm.lngUser.ToString)
+                                    style, ComparisonOperator.IsTrue, "C" & (k + 1).ToString & " < " & frm.lngUser.ToString)
             Next
         Else
             For k = 0 To frm._TDBGrid_0.Sheets(0).RowCount - 1
                 frm._TDBGrid_0.Sheets(0).SetConditionalFormat(k, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, _
-                                    style, ComparisonOperator.EqualTo, "C" & (k + 1).ToString & " < " & frm.lngUser.ToString)
+                                    style, ComparisonOperator.IsTrue, "C" & (k + 1).ToString & " < " & frm.lngUser.ToString)
             Next
         End If
 

@@ -4,7 +4,7 @@
 Namespace FarPoint.Win.Spread
 
     Public Enum OperationMode : Normal : [ReadOnly] : RowMode : SingleSelect : MultiSelect : ExtendedSelect : End Enum
-    Public Enum ComparisonOperator : EqualTo : NotEqualTo : GreaterThan : GreaterThanOrEqualTo : LessThan : LessThanOrEqualTo : Between : NotBetween : CustomFormula : End Enum
+    Public Enum ComparisonOperator : EqualTo : NotEqualTo : GreaterThan : GreaterThanOrEqualTo : LessThan : LessThanOrEqualTo : Between : NotBetween : CustomFormula : IsTrue : End Enum
     Public Enum CellHorizontalAlignment : General : Left : Center : Right : End Enum
     Public Enum CellVerticalAlignment : General : Top : Center : Bottom : End Enum
     Public Enum InputMapMode : WhenFocused : WhenAncestorOfFocused : WhenShapeHasFocus : End Enum
