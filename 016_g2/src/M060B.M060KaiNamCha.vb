@@ -131,10 +131,10 @@ Partial Module M060B
 					End Try
 				End With
 			Else
-				' An open failure ends the walk, but the function still reports success.
+				' An open failure ends the walk and the function reports failure.
 				lngReturn = 5
 				GlobB.Log(lngReturn, objRs.Exception)
-				lngPreSeqNo = 0
+				Exit Function
 			End If
 		Loop 
 		
