@@ -65,6 +65,7 @@ Partial Module M060B
                         ' count above 1 means at least one level was checked. Otherwise the
                         ' command acts on the selected node alone.
                         If nf And frm.CheckArray_Count > 1 Then
+                            intDo = frm.CheckArray(1)
                             ff = SQL_SELECT_FROM("t_2060") & " WHERE tin000 = " & CStr(frm.bytKub + 20) & " AND int000 = " & frm.lngRec & " AND int001 = " & intDo
                             If rs.Open(My.Settings.ADODB_ConnectionClass, Rst(0), ff, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                                 Try
@@ -210,7 +211,7 @@ Partial Module M060B
                                         ' Files whose lowercased path contains the application
                                         ' folder path are refused with the message at the end of
                                         ' this block.
-                                        If InStr(eFile, My.Application.Info.DirectoryPath.ToString) = 0 Then
+                                        If InStr(eFile, LCase(My.Application.Info.DirectoryPath.ToString)) = 0 Then
                                             ' Only the last four characters are compared.
                                             ' "book.xlsx" yields "xlsx" and is refused.
                                             ff = Right(eFile, 4)
