@@ -401,7 +401,7 @@ Partial Module M060B
                                     End If
                                 Else
                                     Log(5, rs.Exception, EventLogEntryType.Warning)
-                                    Return True
+                                    Return False
                                 End If
 
                             Catch ex As Exception
