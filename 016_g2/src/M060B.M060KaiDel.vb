@@ -127,9 +127,9 @@ Partial Module M060B
                         Return False
                     End If
 
-                    ' The parent's record is kept only when more than one child remains. With one
-                    ' or none left, it is flagged or deleted by the same lngUser rule as the item.
-                    If shtArr > 1 Then
+                    ' The parent's record is kept while any child remains. With none left, it is
+                    ' flagged or deleted by the same lngUser rule as the item.
+                    If shtArr > 0 Then
                     ElseIf int001 < frm.lngUser Then
                         '部店
                         log_f_SQL = SQL_SELECT_FROM("t_" & VB6.Format((lngTbl \ 10) * 10 + 5, "0000")) _
