@@ -96,10 +96,10 @@ Partial Module M060B
                                 Return False
                             End If
 
-                            ' When at most one such row remains, the record lng004 in the
+                            ' When no such row remains, the record lng004 in the
                             ' companion table is removed. It follows the same lngUser threshold:
                             ' below it the record is marked, otherwise it is deleted.
-                            If intCou <= 1 Then
+                            If intCou = 0 Then
                                 If lng004 < frm.lngUser Then
                                     ' The companion table keeps the tens and sets the units digit
                                     ' to 5, e.g. lngTbl 2061 -> t_2065 and 2068 -> t_2065.
