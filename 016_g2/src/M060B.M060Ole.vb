@@ -95,11 +95,13 @@ Partial Module M060B
 				' previous workbook, before they are replaced below.
 				If frm.intSheetChange = -1 Then
 					If Len(frm.strFile) > 0 Then
-						If M060OleUpd(frm, bytID, bytKub, lngTbl, lngRec, frm.lng004) Then
+						If Not M060OleUpd(frm, bytID, bytKub, lngTbl, lngRec, frm.lng004) Then
+							frm.blnClose = False
+							Return False
 						End If
 					End If
 				End If
-				' Cleared on every call, so the next call does not save the same edit again.
+				' Cleared unless the write-back fails, so the next call does not save the same edit again.
 				frm.intSheetChange = 0
 		End Select
 		frm.blnClose = False
