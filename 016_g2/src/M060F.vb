@@ -398,6 +398,7 @@ Friend Class M060F
         With TreeView.Item(Index).SelectedNode
             CancelEdit = M060KaiNamCha(Me, .Name, eLabel)
         End With
+        e.CancelEdit = CancelEdit
     End Sub
     ''' <summary>
     ''' intChange marks any change. intSheetChange is raised only in edit mode, and it alone decides
