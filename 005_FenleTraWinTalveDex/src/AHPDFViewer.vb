@@ -492,7 +492,7 @@ Partial Public Class AHPDFViewer
                 Me.RadioButtonFitPage.Checked = False
             End If
 
-            Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
+            Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
 
             _ViewModeChangeState = False
 
@@ -517,7 +517,7 @@ Partial Public Class AHPDFViewer
                 Me.RadioButtonFitWidth.Checked = False
             End If
 
-            Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
+            Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
 
             _ViewModeChangeState = False
 
@@ -875,9 +875,9 @@ Partial Public Class AHPDFViewer
                 LabelTotalPageCount.Text = CStr(PDFPageViewCtrl1.PageCount)
 
                 _ViewModeChangeState = True
-                ' ZoomRatio must be within 10 to 200 here, because NumericUpDown.Value throws
-                ' outside its range.
-                Me.NumericUpDownZoom.Value = CInt(PDFPageViewCtrl1.ZoomRatio)
+                ' A fitted zoom below 10 shows as 10, because NumericUpDown.Value throws outside its
+                ' range.
+                Me.NumericUpDownZoom.Value = CInt(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
                 _ViewModeChangeState = False
 
             End If
@@ -1243,7 +1243,7 @@ Partial Public Class AHPDFViewer
                 LabelTotalPageCount.Text = CStr(PDFPageViewCtrl1.PageCount)
 
                 _ViewModeChangeState = True
-                Me.NumericUpDownZoom.Value = CInt(PDFPageViewCtrl1.ZoomRatio)
+                Me.NumericUpDownZoom.Value = CInt(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
                 _ViewModeChangeState = False
 
             End If
