@@ -30,6 +30,20 @@ Public Class ModelTests
     End Sub
 
     <Fact>
+    Public Sub Xml_file_write_that_fails_leaves_the_file_free_for_the_next_write()
+        Dim dm As New DataManager()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        ' A table without a name can't be written, so the first write fails after opening the file.
+        Assert.Throws(Of ApplicationException)(Function() dm.DataTable_WriteXml_XmlFile(New DataTable(), file))
+
+        Dim dt As New DataTable("T")
+        dt.Columns.Add("ID", GetType(Integer))
+        dt.Rows.Add(1)
+        Assert.True(dm.DataTable_WriteXml_XmlFile(dt, file))
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
     Public Sub Tree_is_built_from_rows_and_found_with_its_path()
         Dim rows As New List(Of TreeView_Model) From {
             New TreeView_Model("H", "2", "1", 2, 0, False, "B", Nothing),
