@@ -65,4 +65,20 @@ Public Class WinTests
         Assert.Equal(200, splitter.SplitterDistance)
     End Sub
 
+    <Fact>
+    Public Sub Tree_search_finds_a_node_two_levels_down_whose_text_differs_from_its_name()
+        Dim tv As New TreeView
+        Dim root = tv.Nodes.Add("r", "全体")
+        Dim koji = root.Nodes.Add("k1", "工事")
+        Dim hoso = koji.Nodes.Add("h1", "舗装")
+        hoso.Tag = "名称=舗装"
+        koji.Tag = "名称=工事"
+        Dim result As New Dictionary(Of String, String)
+        Dim prm As New Dictionary(Of String, String) From {{"検索対象\名称", "対象"}}
+
+        Dim found = New DalroVex.skTreeview().TVKensakuResult(root, root, "舗装", result, prm)
+
+        Assert.Same(hoso, found)
+    End Sub
+
 End Class
