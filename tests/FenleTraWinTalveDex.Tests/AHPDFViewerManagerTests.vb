@@ -30,6 +30,26 @@ Public Class AHPDFViewerManagerTests
     End Sub
 
     <Fact>
+    Public Sub Shrinking_the_window_below_a_fitted_zoom_of_10_shows_zoom_10()
+        Dim manager As New AHPDFViewerManager
+        Dim strErr As String = ""
+        Assert.True(manager.ShowWebPDF(_pdf, 1, strErr))
+        Dim viewer = Windows.Forms.Application.OpenForms.OfType(Of AHPDFViewer).Single()
+        Try
+            Dim split = CType(viewer.Controls.Find("SplitContainerPDFViewer", True).Single(), Windows.Forms.SplitContainer)
+            Dim view = split.Panel2.Controls.OfType(Of AvsDotNetGuiCtl.PDFPageViewCtrl).Single()
+            ' The zoom the renderer fits the page to in a very small window.
+            view.ZoomRatio = 5
+
+            viewer.Size = New Size(viewer.Width - 100, viewer.Height - 100)
+
+            Assert.Equal(10D, CType(viewer.Controls.Find("NumericUpDownZoom", True).Single(), Windows.Forms.NumericUpDown).Value)
+        Finally
+            manager.Close(_pdf)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Page_count_and_sizes_come_from_the_PDF_and_a_missing_file_has_none()
         Dim manager As New AHPDFViewerManager
         Dim missing = Path.ChangeExtension(_pdf, ".missing.pdf")
