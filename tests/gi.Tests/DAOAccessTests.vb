@@ -62,4 +62,38 @@ Public Class DAOAccessTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ATableWithoutADescriptionIsCopied()
+        Dim access As New gi.DAOAccess
+        Dim file As String = NewDatabase(access)
+        Dim copy As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".mdb")
+        Try
+            access.CreateDatabase(1, 0, copy, ";LANGID=0x0411;CP=932;COUNTRY=0")
+            Assert.True(access.CreateTableDef_CopyFrom(1, "T_品目", 0, "T_品目"))
+            access.OpenRecordset(0, 1, "T_品目", DAO.RecordsetTypeEnum.dbOpenTable)
+            AddItem(access, "A01", 100)
+            Assert.Equal(1, access.Recordset_RecordCount(0))
+            access.Close_Workspace(0)
+        Finally
+            IO.File.Delete(file)
+            IO.File.Delete(copy)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReopeningASlotClosesTheRecordsetItHeld()
+        Dim access As New gi.DAOAccess
+        Dim file As String = NewDatabase(access)
+        Try
+            access.OpenRecordset(0, 0, "T_品目", DAO.RecordsetTypeEnum.dbOpenTable)
+            access.OpenRecordset(0, 0, "T_品目", DAO.RecordsetTypeEnum.dbOpenTable)
+            Assert.Equal(1, CInt(access.Database_Recordsets(0).Count))
+            access.Close_Database(0)
+            Assert.Null(access.Recordset_Name(0))
+            access.Close_Workspace(0)
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
 End Class
