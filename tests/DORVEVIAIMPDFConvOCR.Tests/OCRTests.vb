@@ -61,4 +61,15 @@ Public Class OCRTests
         Dim page2 = File.ReadAllLines(Path.Combine(_folder, "sum_page2.txt"), Text.Encoding.GetEncoding("shift_jis"))
         Assert.Contains(page2, Function(line) line.StartsWith("帳票名=広島県_工種別内訳;") AndAlso line.EndsWith(";text=1[カンマ]250;"))
     End Sub
+
+    <Fact>
+    Public Sub Run1_reads_only_the_page_images_of_the_given_PDF()
+        WritePage(Path.Combine(_folder, "est_page1.jpg"), ("工種別内訳書", 1200, 260, 64))
+        WritePage(Path.Combine(_folder, "est2_page1.jpg"), ("工種別内訳書", 1200, 260, 64))
+        Dim manager As New ViewModel_ThreadManager With {.runThreads = 1, .str発注者 = "広島県", .outputFolder = _folder}
+
+        manager.Run1(_folder, Path.Combine(_folder, "est.pdf"))
+
+        Assert.Equal({Path.Combine(_folder, "est_page1.jpg")}, manager.images)
+    End Sub
 End Class
