@@ -48,7 +48,7 @@ Public Class frmTreeview_G2
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub
-        Dim row As DataRow = m_dt.Rows(DataGridView1.CurrentRow.Index)
+        Dim row As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
         If row("Kubun") = 0 OrElse row.IsNull("t_0020_int000") Then
             MessageBox.Show("選択された行はフォルダ階層です。工事を選択し直して下さい。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
