@@ -65,6 +65,22 @@ Public Class FXTests
     End Sub
 
     <Fact>
+    Public Sub FrmTreeviewG2_OpensTheJobChosenInTheSortedGrid()
+        Dim ds As New FX.DataSet_G2
+        ds.Table_KaisouKihon.Rows.Add(1, 0, 0, 1, 0, "工事", DBNull.Value)
+        ds.Table_KaisouKihon.Rows.Add(2, 1, 1, 1, 1, "B", 43)
+        ds.Table_KaisouKihon.Rows.Add(3, 1, 1, 2, 1, "A", 42)
+        Using frm As New FX.frmTreeview_G2
+            frm.TreeDataSet = ds
+            frm.Show()
+            frm.DataGridView1.Sort(frm.DataGridView1.Columns("t_0020_int000"), System.ComponentModel.ListSortDirection.Ascending)
+            frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(1).Cells(0)
+            frm.btnOpen.PerformClick()
+            Assert.Equal(42, frm.DataID)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub XmlConverter_WritesThePickedPhotosAsK000BReadsThem()
         Dim ds As New FX.DataSet_FJ
         Dim dm As New FX.DataManager_FJ
