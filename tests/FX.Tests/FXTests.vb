@@ -81,6 +81,15 @@ Public Class FXTests
     End Sub
 
     <Fact>
+    Public Sub SkTreeviewClass_TreeViewMake_PutsTheCallersItemsUnderTheRoot()
+        Dim lines As String() = {"7,データ/B:FileName_Cal=b.jpg", ""}
+        FX.skTreeviewClass.strDicMake(lines)
+        Dim tv As New TreeView
+        FX.skTreeviewClass.TreeViewMake(tv, lines, "写真")
+        Assert.Equal(New String() {"B"}, tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub XmlConverter_WritesThePickedPhotosAsK000BReadsThem()
         Dim ds As New FX.DataSet_FJ
         Dim dm As New FX.DataManager_FJ
