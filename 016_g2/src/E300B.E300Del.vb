@@ -421,7 +421,7 @@ Partial Module E300B
 
                             If Spd.Sheets(0).OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect Then
 
-                                For Each rng In Spd.Sheets(0).GetSelections()
+                                For Each rng In E300SelDesc(Spd.Sheets(0).GetSelections())
 
                                     For intRow = 0 To rng.RowCount - 1
 
