@@ -781,14 +781,14 @@ Partial Module E300B
 
                                                 End Select
 
-                                                If intGAId > 0 Then
-                                                    recTBL.Close(aryrecTBL(2))
-                                                End If
                                             Catch ex As Exception
                                                 Log(33, ex.Message, EventLogEntryType.Error)
 
                                                 Return Nothing
                                             Finally
+                                                If intGAId > 0 Then
+                                                    recTBL.Close(aryrecTBL(2))
+                                                End If
                                                 recTBL.Close(aryrecTBL(1))
                                             End Try
                                         Else
