@@ -175,8 +175,8 @@ Partial Module E300B
                                                                         ' intInd + 1 is the odd grid index of the child
                                                                         ' table, so the attached files are looked up for the
                                                                         ' child row and not the head row.
-                                                                        If E300PstOle(frm, intInd + 1, int000, int002Sub) Then
-
+                                                                        If Not E300PstOle(frm, intInd + 1, int000, int002Sub) Then
+                                                                            Return False
                                                                         End If
                                                                         If rs.AddNew(arr_varTbl(2)) Then
                                                                             For Each objField In arr_varTbl(3).Fields
@@ -219,8 +219,8 @@ Partial Module E300B
                                                         ' The head row is written after all of its children,
                                                         ' so each head's inserts follow its children's
                                                         ' inserts.
-                                                        If E300PstOle(frm, intInd, int000, int002) Then
-
+                                                        If Not E300PstOle(frm, intInd, int000, int002) Then
+                                                            Return False
                                                         End If
                                                         If rs.AddNew(arr_varTbl(0)) Then
                                                             For Each objField In arr_varTbl(1).Fields
@@ -299,8 +299,8 @@ Partial Module E300B
                                                 ' copied under a head share one numbering.
                                                 frm.t_0051_int002_Count = frm.t_0051_int002_Count + 1
                                                 int002 = arr_varTbl(1).Fields("int002").Value
-                                                If E300PstOle(frm, intInd, int000, int002) Then
-
+                                                If Not E300PstOle(frm, intInd, int000, int002) Then
+                                                    Return False
                                                 End If
                                                 If rs.AddNew(arr_varTbl(0)) Then
                                                     For Each objField In arr_varTbl(1).Fields
