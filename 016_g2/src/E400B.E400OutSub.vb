@@ -499,14 +499,12 @@ Partial Module E400B
                                                 Dim strAdr As String = wSheetExcel.Cells(intRow, intCol).MergeArea.Address
                                                 sngHei = 0
                                                 Dim lngRow As Integer = intRow
-                                                ' For a merged cell, the loop steps upward while the
-                                                ' cell above still belongs to the same merge area.
+                                                ' For a merged cell, the loop steps downward from the
+                                                ' anchor, the top row of its merge area, while the
+                                                ' cell below still belongs to the same merge area.
                                                 Do While wSheetExcel.Cells(lngRow, intCol).MergeArea.Address = strAdr
                                                     sngHei = sngHei + wSheetExcel.Rows(lngRow).RowHeight
-                                                    lngRow = lngRow - 1
-                                                    ' Row 1 is the top of the sheet. Stopping at 0 keeps
-                                                    ' Cells from being asked for row 0.
-                                                    If lngRow = 0 Then Exit Do
+                                                    lngRow = lngRow + 1
                                                     If wSheetExcel.Cells(lngRow, intCol).MergeCells = False Then Exit Do
                                                 Loop
                                             Else
@@ -874,8 +872,7 @@ Partial Module E400B
                                                 Dim lngRow As Integer = intRow
                                                 Do While wSheetExcel.Cells(lngRow, intCol).MergeArea.Address = strAdr
                                                     sngHei = sngHei + wSheetExcel.Rows(lngRow).RowHeight
-                                                    lngRow = lngRow - 1
-                                                    If lngRow = 0 Then Exit Do
+                                                    lngRow = lngRow + 1
                                                     If wSheetExcel.Cells(lngRow, intCol).MergeCells = False Then Exit Do
                                                 Loop
                                             Else
