@@ -172,6 +172,7 @@ Partial Module E400B
                             ' same. The loop ends when the text fits, when 409 would be exceeded,
                             ' when P3 is 0, or when the bottom reaches the checked row.
                             Do While wSheetExcel.Rows(lngChkRow).RowHeight + RowHadd < RowHout And PropertyArray(3).lngDat > 0 And lngChkRow < lngDst And RowHin > 0
+                                RowHin = auR1
                                 If wSheetExcel.Rows(lngChkRow).RowHeight + RowHin <= 409 Then
                                     wSheetExcel.Rows(lngChkRow).RowHeight = wSheetExcel.Rows(lngChkRow).RowHeight + RowHin    '   å¢—åˆ†è¡Œã®é«˜ã•æ›´æ–°
                                 Else
