@@ -25,7 +25,7 @@ Partial Module E400B
         Dim lngCmtRow As Integer
         Dim auR2 As DataRow
         Dim vntCmt As Object
-        Dim bytSiz As Short
+        Dim bytSiz As Single
         Dim intCol As Integer
         Dim intRow As Integer
         Dim intCnt As Integer
