@@ -9,7 +9,8 @@ Partial Module E300B
         Dim datRow As System.Data.DataRow
         Dim lngFirDat, lngFirCel, lngRowCou, lngRowNum, lngColNum, lngRowSto, lngFirSiz As Integer
         Dim dblRowFor, dblRowHei, dblVelSiz, dblHelFor, dblRowInt, dblMerInt As Single
-        Dim intRowSiz, intRowMer As Short
+        Dim intRowSiz As Single
+        Dim intRowMer As Short
         Dim strSelTxt As String
         Dim objSelTxt As Object
 
