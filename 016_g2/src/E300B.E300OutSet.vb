@@ -150,9 +150,9 @@ Partial Module E300B
                                     End If
 
                                     ' Uses the same ratio as the start position, so with the
-                                    ' numbers above the text from character 60 onward is placed
+                                    ' numbers above the text from character 62 onward is placed
                                     ' and fitted against the 409 point limit.
-                                    W = Mid$(vntZen, Max(1, Int(Len(vntZen) * (W_RowHeight / (W_RowHeight + W_Height)))))
+                                    W = Mid$(vntZen, Int(Len(vntZen) * (W_RowHeight / (W_RowHeight + W_Height))) + 2)
                                     wSheetExcel.Cells(lngChkRow, lngChkCol).Value = W
                                     wSheetExcel.Rows(lngChkRow).AutoFit
                                     W_CurRowHeight = wSheetExcel.Rows(lngChkRow).RowHeight
