@@ -170,6 +170,8 @@ Partial Module E300B
                         'パラメータシートから作成
                         If E900GetTmp(E300F) = True Then
                             blnADO = True
+                        Else
+                            Exit For
                         End If
                     End If
                 Next
