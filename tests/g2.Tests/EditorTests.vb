@@ -121,6 +121,31 @@ Public Class EditorTests
         EditAndOutput(2, "E400", New E400F, Function(doc, f) E400Sho(f, doc, 1))
     End Sub
 
+    ''' <summary>
+    ''' A hierarchy table whose template ends in a continuation sheet ("+" name) with a commented cell: E400Out
+    ''' checks that sheet's comment cells before the output, and the output goes through.
+    ''' </summary>
+    <Fact>
+    Public Sub E400_HierarchyTable_OutputsTemplateWithContinuationSheet()
+        AddTextItem("旧工事")
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)")
+        Dim doc = DocumentWith("見積書", 2)
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook(New MemoryStream(Workbook("見積書")))
+        Dim sh = book.CreateSheet("+見積書")
+        Dim cm = sh.CreateDrawingPatriarch().CreateCellComment(New NPOI.HSSF.UserModel.HSSFClientAnchor(0, 0, 0, 0, 2, 1, 4, 4))
+        cm.String = New NPOI.HSSF.UserModel.HSSFRichTextString("1")
+        sh.CreateRow(1).CreateCell(1).CellComment = cm
+        Using ms As New MemoryStream
+            book.Write(ms)
+            Exec(ms.ToArray(), "UPDATE t_0011 SET ima010 = @ima WHERE tin000 = 11 AND int000 = 1 AND int001 = 5")
+        End Using
+        Dim frm As New E400F
+        Assert.True(E400Sho(frm, doc, 1))
+        Dim strEx As String = ""
+        Assert.True(E000Out(New Q000F With {.strMode = "E400", .frm = frm}, doc, 1, strEx), strEx)
+    End Sub
+
     ''' <summary>E500Sho also opens the template in Excel (E900F's combo); closing with OK saves the edited item.</summary>
     <Fact>
     Public Sub E500_Text_WritesEditedItemIntoTemplateWorkbookAndSavesIt()
