@@ -324,7 +324,7 @@ Partial Module F100B
                                                                             ' untouched; it is neither written, blanked nor
                                                                             ' passed to Out_null.
                                                                             Case Is = If(IsNumeric(rsdTable(1).Fields(strDescItem).Value), CObj(0), CObj(""))
-                                                                            Case Is = "", strBufFrmTxt
+                                                                            Case Is = If(TypeOf rsdTable(1).Fields(strDescItem).Value Is String, CObj(""), strBufFrmTxt), strBufFrmTxt
                                                                                 '暫定値を破棄
                                                                                 '> ==== 2003/11/11 Add Start ====
                                                                             Case Else
@@ -392,7 +392,7 @@ Partial Module F100B
                                                                         ' cell in this call can be merged into.
                                                                         If lngBufRow > 0 And lngBufCol > 0 Then
                                                                             Select Case rsdTable(1).Fields(strDescItem).Value
-                                                                                Case Is = "", strBufFrmTxt
+                                                                                Case Is = If(TypeOf rsdTable(1).Fields(strDescItem).Value Is String, CObj(""), strBufFrmTxt), strBufFrmTxt
                                                                                     ' The merge runs from the buffered cell to the
                                                                                     ' current one and the buffer is not moved. A run of
                                                                                     ' equal or empty values therefore keeps growing the
