@@ -170,7 +170,7 @@ Partial Module F100B
                                                                                         intRig = False
                                                                                     Else
                                                                                         'Out>BL<BR
-                                                                                        intCeltt = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
+                                                                                        intCeltt = Day(DateSerial(Year(datTrans2), Month(datTrans2) + 1, 0))
                                                                                         intCelWid = ((Year(datTrans2) - Year(datBaS)) * 12 + (Month(datTrans2) - Month(datBaS))) * PropertyArray(lngColSta + 2).lngDat
                                                                                         ' Only the width is scaled: Left + Width / days *
                                                                                         ' day. A 60 point cell, 30 days and day 15 give Left
@@ -180,12 +180,12 @@ Partial Module F100B
                                                                                     End If
                                                                                 ElseIf datTrans2.Date > datBaE.Date Then
                                                                                     'Out<BL>BR
-                                                                                    intCeltt = Day(DateSerial(Year(datSta), Month(datSta) + 1, 0))
+                                                                                    intCeltt = Day(DateSerial(Year(datTrans1), Month(datTrans1) + 1, 0))
                                                                                     ' The month offset counts across years. With datBaS
                                                                                     ' in November 2023 and datTrans1 in February 2024,
                                                                                     ' (1 * 12 + 2 - 11) = 3 months, times
                                                                                     ' PropertyArray(11) columns. The start is scaled by
-                                                                                    ' the day count of datSta's month.
+                                                                                    ' the day count of datTrans1's month.
                                                                                     intCelOfs = ((Year(datTrans1) - Year(datBaS)) * 12 + (Month(datTrans1) - Month(datBaS))) * PropertyArray(lngColSta + 2).lngDat
                                                                                     sngPos_0 = wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs).MergeArea.Left + wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs).MergeArea.width / intCeltt * Day(datTrans1)
                                                                                     ' DateSerial with day 0 gives the last day of the
@@ -202,10 +202,10 @@ Partial Module F100B
                                                                                     intRig = False
                                                                                 Else
                                                                                     'Out<BL<BR
-                                                                                    intCeltt = Day(DateSerial(Year(datSta), Month(datSta) + 1, 0))
+                                                                                    intCeltt = Day(DateSerial(Year(datTrans1), Month(datTrans1) + 1, 0))
                                                                                     intCelOfs = ((Year(datTrans1) - Year(datBaS)) * 12 + (Month(datTrans1) - Month(datBaS))) * PropertyArray(lngColSta + 2).lngDat
                                                                                     sngPos_0 = wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs).MergeArea.Left + wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs).MergeArea.width / intCeltt * Day(datTrans1)
-                                                                                    intCeltt = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
+                                                                                    intCeltt = Day(DateSerial(Year(datTrans2), Month(datTrans2) + 1, 0))
                                                                                     intCelWid = ((Year(datTrans2) - Year(datTrans1)) * 12 + (Month(datTrans2) - Month(datTrans1))) * PropertyArray(lngColSta + 2).lngDat
                                                                                     sngPos_2 = wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs + intCelWid).MergeArea.Left + wSheetExcel.Cells(lngCelRow, lngCelCol + intCelOfs + intCelWid).MergeArea.width / intCeltt * Day(datTrans2)
                                                                                     intLef = True
