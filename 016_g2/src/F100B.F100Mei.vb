@@ -430,6 +430,7 @@ Partial Module F100B
                                                                                         lngAddXS = lngDatePsn * lngWidth
 
                                                                                         If lngDatePsn < 0 Then
+                                                                                            lngAddXS = 0
                                                                                             ' adoRs(0) must stay on the current phase while
                                                                                             ' adoRs(1) and adoRs(2) are walked, because its
                                                                                             ' dat010 is read here and at 422 and 470.
