@@ -65,8 +65,8 @@ Partial Module F100B
         sngRows = frm.sngRow
 
         '適用DB取得
-        If frm.frmE900 IsNot Nothing Then
-            ' CByte throws on -1 (no item selected) or on anything above 255, and this call is
+        If frm.frmE900 IsNot Nothing AndAlso frm.frmE900.ComboBox1.SelectedIndex >= 0 Then
+            ' With no item selected (-1) the form's intSta is taken below, as CByte of -1 throws
             ' outside any Try.
             bytSubi = CByte(frm.frmE900.ComboBox1.SelectedIndex)
         Else

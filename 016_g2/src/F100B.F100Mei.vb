@@ -73,9 +73,9 @@ Partial Module F100B
 
         Call PBar(4, 0, "")
 
-        If frm.frmE900 IsNot Nothing Then
-            ' SelectedIndex -1 (no selection) or a value above 255 makes CByte throw. intRes then
-            ' filters tin001 in every detail query.
+        If frm.frmE900 IsNot Nothing AndAlso frm.frmE900.ComboBox1.SelectedIndex >= 0 Then
+            ' With no selection (-1) the form's intSta is taken below, as CByte of -1 throws.
+            ' intRes then filters tin001 in every detail query.
             intRes = CByte(frm.frmE900.ComboBox1.SelectedIndex)
         Else
             intRes = CByte(frm.intSta)
