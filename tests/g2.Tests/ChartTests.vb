@@ -172,4 +172,38 @@ Public Class ChartTests
         Assert.Equal("床掘完了後", rows.Rows(0)("vch010"))
     End Sub
 
+    ''' <summary>
+    ''' Bar 2 (床掘工) starts on 28 March, before the chart's first day (1 April), and ends on 8 April: redrawn (tree
+    ''' node T10, F100Mei), it starts at the chart's left edge and spans the eight visible days.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_BarStartingBeforeChart_StartsAtLeftEdge()
+        Dim frm = Chart()
+        EditorTests.Exec(Nothing, "UPDATE t_0102 SET dat010 = '2024-03-28 00:00:00' WHERE tin000 = 21 AND int000 = 1 AND int001 = 2")
+        Assert.True(F100Mei(frm, 0, "T10"))
+        Dim bar = frm.FpSpread4.Sheets(0).GetShape("Activity2")
+        Dim w = frm.FpSpread4.Sheets(0).GetColumnWidth(1)
+        Assert.Equal(0, bar.Left)
+        Assert.Equal(8 * w, bar.Width)
+    End Sub
+
+    ''' <summary>
+    ''' Bar 2 ends on 25 March, before the chart's first day; bar 1 follows it from 11 April: the link line starts at the
+    ''' chart's left edge and ends in the middle of bar 1's first day (where the line drops to its row), in the work-item view (F100Mei) and in the all-items view (F100All).
+    ''' </summary>
+    <Fact>
+    Public Sub F100_LinkFromBarBeforeChart_EndsAtItsSuccessor()
+        Dim frm = Chart()
+        EditorTests.Exec(Nothing, "UPDATE t_0102 SET dat010 = '2024-03-20 00:00:00', dat011 = '2024-03-25 00:00:00' WHERE tin000 = 21 AND int000 = 1 AND int001 = 2")
+        Dim w = frm.FpSpread4.Sheets(0).GetColumnWidth(1)
+        Assert.True(F100Mei(frm, 0, "T10"))
+        Dim line = frm.FpSpread4.Sheets(0).GetShape("EventX1")
+        Assert.Equal(0, line.Left)
+        Assert.Equal(10 * w + w / 2, line.Left + line.Width)
+        Assert.True(F100All(frm, 2))
+        line = frm.FpSpread4.Sheets(0).GetShape("EventX1")
+        Assert.Equal(0, line.Left)
+        Assert.Equal(10 * w + w / 2, line.Left + line.Width)
+    End Sub
+
 End Class
