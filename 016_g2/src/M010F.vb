@@ -188,7 +188,7 @@ Friend Class M010F
                                                     _TDBGrid_0.Sheets(0).Columns(index).Width = CInt(XN2.InnerText)
                                                 Case "V"
                                                     index = CInt(XN2.Name.Substring(4))
-                                                    _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(index, CInt(XN2.InnerText))
+                                                    _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(CInt(XN2.InnerText), index)
                                             End Select
                                         Next
                                     Case "Spread1"
@@ -199,7 +199,7 @@ Friend Class M010F
                                                     _TDBGrid_1.Sheets(0).Columns(index).Width = CInt(XN2.InnerText)
                                                 Case "V"
                                                     index = CInt(XN2.Name.Substring(4))
-                                                    _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(index, CInt(XN2.InnerText))
+                                                    _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(CInt(XN2.InnerText), index)
                                             End Select
                                         Next
                                     Case "Spread2"
@@ -210,7 +210,7 @@ Friend Class M010F
                                                     _TDBGrid_2.Sheets(0).Columns(index).Width = CInt(XN2.InnerText)
                                                 Case "V"
                                                     index = CInt(XN2.Name.Substring(4))
-                                                    _TDBGrid_2.Sheets(0).SetModelColumnForViewColumn(index, CInt(XN2.InnerText))
+                                                    _TDBGrid_2.Sheets(0).SetModelColumnForViewColumn(CInt(XN2.InnerText), index)
                                             End Select
                                         Next
                                     Case "Spread3"
@@ -221,7 +221,7 @@ Friend Class M010F
                                                     _TDBGrid_3.Sheets(0).Columns(index).Width = CInt(XN2.InnerText)
                                                 Case "V"
                                                     index = CInt(XN2.Name.Substring(4))
-                                                    _TDBGrid_3.Sheets(0).SetModelColumnForViewColumn(index, CInt(XN2.InnerText))
+                                                    _TDBGrid_3.Sheets(0).SetModelColumnForViewColumn(CInt(XN2.InnerText), index)
                                             End Select
                                         Next
                                 End Select
