@@ -296,11 +296,11 @@ Partial Module M000B
             ' Formula rows are 1-based, so sheet row j tests cell C(j+1). For example, row 0
             ' with lngUser 5 gives "C1 < 5", and the row turns light yellow when column C is
             ' below 5.
-            frm._TDBGrid_0.Sheets(0).SetConditionalFormat(j, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, nst, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (j + 1).ToString & " < " & frm.lngUser.ToString)
+            frm._TDBGrid_0.Sheets(0).SetConditionalFormat(j, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, nst, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (j + 1).ToString & " < " & frm.lngUser.ToString)
          Next j
       Else
          For j = 0 To frm._TDBGrid_0.Sheets(0).RowCount - 1
-            frm._TDBGrid_0.Sheets(0).SetConditionalFormat(j, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, nst, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (j + 1).ToString & " < " & frm.lngUser.ToString)
+            frm._TDBGrid_0.Sheets(0).SetConditionalFormat(j, 2, 1, frm._TDBGrid_0.Sheets(0).ColumnCount, nst, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (j + 1).ToString & " < " & frm.lngUser.ToString)
          Next j
       End If
       M000Mei = True
