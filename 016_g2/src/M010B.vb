@@ -853,11 +853,11 @@ Module M010B
                             ' one-based, so row 0 uses "C1". Example: row 4 with lngUser 12 builds
                             ' "C5 < 12". The style range is one row, from column 2 across
                             ' ColumnCount columns.
-                            ._TDBGrid_0.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_0.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                            ._TDBGrid_0.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_0.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                         Next
                     Else
                         For lngWorkRow = 0 To ._TDBGrid_0.Sheets(0).RowCount - 1
-                            ._TDBGrid_0.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_0.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                            ._TDBGrid_0.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_0.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                         Next
                     End If
                 End With
@@ -905,11 +905,11 @@ Module M010B
 
                         If blnMark Then
                             For lngWorkRow = 0 To ._TDBGrid_1.Sheets(0).RowCount - 2
-                                ._TDBGrid_1.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_1.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_1.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_1.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         Else
                             For lngWorkRow = 0 To ._TDBGrid_1.Sheets(0).RowCount - 1
-                                ._TDBGrid_1.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_1.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_1.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_1.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         End If
                     End With
@@ -951,11 +951,11 @@ Module M010B
 
                         If frm.intLoc = -1 Then
                             For lngWorkRow = 0 To ._TDBGrid_2.Sheets(0).RowCount - 2
-                                ._TDBGrid_2.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_2.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_2.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_2.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         Else
                             For lngWorkRow = 0 To ._TDBGrid_2.Sheets(0).RowCount - 1
-                                ._TDBGrid_2.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_2.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_2.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_2.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         End If
                     End With
@@ -996,11 +996,11 @@ Module M010B
 
                         If frm.intLoc = -1 Then
                             For lngWorkRow = 0 To ._TDBGrid_3.Sheets(0).RowCount - 2
-                                ._TDBGrid_3.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_3.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_3.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_3.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         Else
                             For lngWorkRow = 0 To ._TDBGrid_3.Sheets(0).RowCount - 1
-                                ._TDBGrid_3.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_3.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
+                                ._TDBGrid_3.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_3.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
                         End If
                     End With
