@@ -2134,11 +2134,11 @@ Module M040B
                         ' lngUser 1000 gives "C1 < 1000". With intLoc -1 the last row is skipped,
                         ' being the "*" entry row when one was added.
                         For lngJ = 0 To frm._TDBGrid_1.Sheets.Item(0).RowCount - 2
-                            frm._TDBGrid_1.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_1.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
+                            frm._TDBGrid_1.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_1.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
                         Next
                     Else
                         For lngJ = 0 To frm._TDBGrid_1.Sheets.Item(0).RowCount - 1
-                            frm._TDBGrid_1.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_1.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
+                            frm._TDBGrid_1.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_1.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
                         Next
                     End If
                 End If
@@ -2178,11 +2178,11 @@ Module M040B
                     End If
                     If frm.intLoc = -1 Then
                         For lngJ = 0 To frm._TDBGrid_2.Sheets.Item(0).RowCount - 2
-                            frm._TDBGrid_2.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_2.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
+                            frm._TDBGrid_2.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_2.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
                         Next
                     Else
                         For lngJ = 0 To frm._TDBGrid_2.Sheets.Item(0).RowCount - 1
-                            frm._TDBGrid_2.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_2.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.EqualTo, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
+                            frm._TDBGrid_2.Sheets.Item(0).SetConditionalFormat(lngJ, 2, 1, frm._TDBGrid_2.Sheets.Item(0).ColumnCount, stm, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" + (lngJ + 1).ToString + " < " + frm.lngUser.ToString)
                         Next
                     End If
                 End If
