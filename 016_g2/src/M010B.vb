@@ -924,6 +924,7 @@ Module M010B
                         .T_2012_TableAdapter.Update(.T_2012_DataSet.t_2012)
                         .T_2012_DataSet.t_2012.AcceptChanges()
                         Dim lngNo As Integer = 2
+                        Dim blnMark As Boolean = False
                         If lngRowIndex < ._TDBGrid_1.Sheets(0).RowCount Then
                             i = lngRowIndex
                         Else
@@ -939,6 +940,7 @@ Module M010B
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_2.Sheets(0).AddUnboundRows(._TDBGrid_2.Sheets(0).RowCount, 1)
+                                    blnMark = True
                                     ._TDBGrid_2.Sheets(0).SetRowLabel(._TDBGrid_2.Sheets(0).RowCount - 1, 0, "*")
                                 End If
                             End If
@@ -949,7 +951,7 @@ Module M010B
                         End If
 
 
-                        If frm.intLoc = -1 Then
+                        If blnMark Then
                             For lngWorkRow = 0 To ._TDBGrid_2.Sheets(0).RowCount - 2
                                 ._TDBGrid_2.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_2.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
@@ -970,6 +972,7 @@ Module M010B
                         .T_2013_TableAdapter.Update(.T_2013_DataSet.t_2013)
                         .T_2013_DataSet.t_2013.AcceptChanges()
                         Dim lngNo As Integer = 2
+                        Dim blnMark As Boolean = False
                         If lngRowIndex < ._TDBGrid_2.Sheets(0).RowCount Then
                             i = lngRowIndex
                         Else
@@ -985,6 +988,7 @@ Module M010B
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_3.Sheets(0).AddUnboundRows(._TDBGrid_3.Sheets(0).RowCount, 1)
+                                    blnMark = True
                                     ._TDBGrid_3.Sheets(0).SetRowLabel(._TDBGrid_3.Sheets(0).RowCount - 1, 0, "*")
                                 End If
                             End If
@@ -994,7 +998,7 @@ Module M010B
                             ._TDBGrid_3.Sheets(0).SetActiveCell(lngRow, lngClm)
                         End If
 
-                        If frm.intLoc = -1 Then
+                        If blnMark Then
                             For lngWorkRow = 0 To ._TDBGrid_3.Sheets(0).RowCount - 2
                                 ._TDBGrid_3.Sheets(0).SetConditionalFormat(lngWorkRow, 2, 1, ._TDBGrid_3.Sheets(0).ColumnCount, MyStyle, FarPoint.Win.Spread.ComparisonOperator.IsTrue, "C" & (lngWorkRow + 1).ToString & " < " & frm.lngUser.ToString)
                             Next
