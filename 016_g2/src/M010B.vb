@@ -189,12 +189,13 @@ Module M010B
                     Case 1
                         Form10.Option_Renamed(1).Checked = True
                         ' This is the same read-back as for a reused form. On refusal the new form
-                        ' is left unshown and the function returns False.
+                        ' is disposed unshown and the function returns False.
                         If Form10.Option_Renamed(1).Checked = False Then
                             Beep()
                             MessageBox.Show("他の機械で編集中です。実行できません。", "確認", _
                               MessageBoxButtons.OK, _
                               MessageBoxIcon.Warning)
+                            Form10.Dispose()
                             Exit Function
                         End If
                         Form10.Show(My.Forms.N100F)
