@@ -184,6 +184,7 @@ Module M020B
                             If .Option_Renamed(1).Checked = False Then
                                 Beep()
                                 MessageBox.Show("他の機械で編集中です。実行できません。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                .Dispose()
                             Else
                                 .Show(My.Forms.N100F)
                                 Call M020Mei(dfrm, 0, 20, bytKub, lngTbl, lngRec, 0)
