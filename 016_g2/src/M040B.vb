@@ -228,6 +228,7 @@ Module M040B
                         If frmNew.Option_Renamed(1).Checked = False Then
                             Beep()
                             MessageBox.Show("他の機械で編集中です。実行できません。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            frmNew.Dispose()
                         Else
                             frmNew.Show(My.Forms.N100F)                 ''表示
                             Call M040Tre(frmNew, 0, 20, "T0")
