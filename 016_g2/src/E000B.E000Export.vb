@@ -333,12 +333,14 @@ Partial Friend Module E000B
                                 Q000F.strMode = "E060"
                                 Q000F.frm = frm
                                 If Q000F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    Q000F.Dispose()
                                     System.IO.File.Copy(System.IO.Path.GetTempPath & _
                                     GlobB.Manufacturer & "\" & My.Application.Info.ProductName _
                                     & "\temp.xls", frm.strPath & PathName & "\" & ExFile &
                                     "." & ExtName, True)
                                     ListFlg = True
                                 Else
+                                    Q000F.Dispose()
                                     strException = "作成を中止されました。"
                                     PBar(4, 0, "")
                                     PBar(4, 0, "")
