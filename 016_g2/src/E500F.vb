@@ -576,10 +576,10 @@ Partial Friend Class E500F
 
     Private Sub TabControl2_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl2.MouseWheel
         With sender.TabPages(sender.SelectedIndex)
-            ' AutoScrollPosition reads back negative but must be set positive, so the Y value is
-            ' negated. For example, scrolled 300 down (Y = -300) with a wheel step of Delta = -120
+            ' AutoScrollPosition reads back negative but must be set positive, so the X and Y values
+            ' are negated. For example, scrolled 300 down (Y = -300) with a wheel step of Delta = -120
             ' gives 300 + 120 = 420.
-            .AutoScrollPosition = New Point(.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
+            .AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
         End With
     End Sub
 
