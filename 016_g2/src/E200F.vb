@@ -175,6 +175,7 @@ Friend Class E200F
     End Sub
     Public Sub newComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim index As Integer = sender.tag
+        If sender.SelectedIndex < 0 Then Exit Sub
         Dim Cmb As ComboItem = sender.Items(sender.SelectedIndex)
 
         If blnShown Then
