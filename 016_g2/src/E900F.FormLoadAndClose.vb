@@ -112,7 +112,7 @@ Partial Friend Class E900F
                     Me.Location = My.MySettings.Default.E900F_Location
                     Me.Size = My.MySettings.Default.E900F_Size
                 Else '上一次记忆的位置，屏保已经不存在,则归为默认值
-                    Me.Location = New Point(SystemInformation.WorkingArea.Width - 140, 0)
+                    Me.Location = New Point(SystemInformation.WorkingArea.Right - 140, SystemInformation.WorkingArea.Top)
                     Me.Size = New Size(140, SystemInformation.WorkingArea.Height)
                 End If
             End If
