@@ -173,6 +173,52 @@ Public Class EditorTests
         Assert.Equal(Today.ToLongDateString & frm.RadioButton2.Text, frm.strGroup)
     End Sub
 
+    ''' <summary>OK refused (その他 with no name), then キャンセル: the dialog closes as cancelled.</summary>
+    <Fact>
+    Public Sub E060_SubmissionPreparation_CancelAfterRefusedOK_ClosesAsCancelled()
+        Dim doc = DocumentWith("見積書", 0)
+        Dim frm As New E060F
+        AddHandler frm.Shown, Sub()
+                                  frm.RadioButton1.Checked = True
+                                  frm.TextBox1.Text = ""
+                                  frm.Button1.PerformClick()
+                              End Sub
+        Dim closed As Boolean
+        Dim steps = Threading.Tasks.Task.Run(
+            Sub()
+                G2Fixture.Answer("確認").Wait()
+                frm.Invoke(Sub() frm.Button2.PerformClick())
+                Threading.Thread.Sleep(1000)
+                closed = Not frm.Visible
+                If Not closed Then
+                    ' refused again: the box is answered and the dialog let go, so the test ends
+                    G2Fixture.Answer("確認").Wait()
+                    frm.Invoke(Sub()
+                                   frm.intChange = 0
+                                   frm.Close()
+                               End Sub)
+                End If
+            End Sub)
+        E060Sho(frm, doc, "提出準備")
+        steps.Wait()
+        Assert.True(closed)
+        Assert.Equal(-1, frm.intCancel)
+    End Sub
+
+    ''' <summary>E900F's 更新 on the card: the saved document's item (document 7) is copied in, and E200Upd says it succeeded.</summary>
+    <Fact>
+    Public Sub E200_UpdateFromSavedDocument_CopiesItemAndSucceeds()
+        AddTextItem("旧工事")
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)",
+             "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (1, 7, 1, 1, '保存工事')")
+        Dim doc = DocumentWith("見積書", 0)
+        Dim frm As New E200F
+        Assert.True(E200Sho(frm, doc, 1, 0))
+        Assert.True(E200Upd(frm, 7))
+        Assert.Equal("保存工事", frm.TabControl2.TabPages(0).Controls("imtext0").Text)
+    End Sub
+
     <Fact>
     Public Sub P000_OutputSettings_StoresChoiceInDocument()
         Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, sin001) VALUES (11, 1, 0, 0)")
