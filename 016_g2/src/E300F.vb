@@ -634,9 +634,9 @@ Friend Class E300F
 		'ｽｸﾛｰﾙ制限
 		With sender.TabPages(sender.SelectedIndex)
 			' The AutoScrollPosition getter returns negative offsets, but the setter takes
-			' positive ones. For example, with the page scrolled 100 down (getter Y = -100) and a
+			' positive ones, so X and Y are negated. For example, with the page scrolled 100 down (getter Y = -100) and a
 			' wheel Delta of -120, the new offset is 220.
-			.AutoScrollPosition = New Point(.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
+			.AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
 		End With
 	End Sub
 	Private Sub TabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl2.SelectedIndexChanged
