@@ -215,6 +215,7 @@ Friend Class E100F
 		Dim intInd As Integer
 		Dim struCMB As ComboItem
 		intInd = sender.tag
+		If sender.SelectedIndex < 0 Then Exit Sub
 		struCMB = sender.Items(sender.SelectedIndex)
 		''南    ＤＳに登録されている時、排他チェック対象外
 		If blnShown Then

@@ -247,6 +247,7 @@ Friend Class E300F
 		Dim intInd As Integer
 		Dim QP As ModuB.ComboItem
 		intInd = sender.tag
+		If sender.SelectedIndex < 0 Then Exit Sub
 		' Every item in these combo boxes must be a ModuB.ComboItem, or this conversion fails.
 		QP = sender.Items(sender.SelectedIndex)
 		If blnShown = True Then

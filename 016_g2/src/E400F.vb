@@ -246,6 +246,7 @@ Friend Class E400F
         Dim DCB As ComboItem
 
         Index = sender.tag
+        If sender.SelectedIndex < 0 Then Exit Sub
         DCB = sender.Items(sender.SelectedIndex)
         If blnShown = True Then
             Change(Me, Index, DCB.Number)

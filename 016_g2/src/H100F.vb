@@ -150,6 +150,7 @@ Friend Class H100F
         Dim sc01 As ComboItem
         intInd = sender.tag
 
+        If sender.SelectedIndex < 0 Then Exit Sub
         ' Every item in these combo boxes must be a ComboItem.
         sc01 = sender.Items(sender.SelectedIndex)
 
