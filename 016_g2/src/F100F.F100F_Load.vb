@@ -63,10 +63,10 @@ Partial Friend Class F100F
                             Dim intColumn As Integer = column2.Name.Substring(5)
                             FpSpread1.Sheets(0).Columns(intColumn).Width = CType(column2.InnerText, Integer)
                           Case "V"
-                            ' For order entries, the characters after the fourth are the view
-                            ' column and the inner text is the model column shown there.
+                            ' For order entries, the characters after the fourth are the model
+                            ' column and the inner text is the view column it is shown at.
                             Dim intColumn As Integer = column2.Name.Substring(4)
-                            FpSpread1.Sheets(0).SetModelColumnForViewColumn(intColumn, CType(column2.InnerText, Integer))
+                            FpSpread1.Sheets(0).SetModelColumnForViewColumn(CType(column2.InnerText, Integer), intColumn)
                         End Select
                       Next
                     Case "Spread2"
@@ -77,7 +77,7 @@ Partial Friend Class F100F
                             FpSpread2.Sheets(0).Columns(intColumn).Width = CType(column2.InnerText, Integer)
                           Case "V"
                             Dim intColumn As Integer = column2.Name.Substring(4)
-                            FpSpread2.Sheets(0).SetModelColumnForViewColumn(intColumn, CType(column2.InnerText, Integer))
+                            FpSpread2.Sheets(0).SetModelColumnForViewColumn(CType(column2.InnerText, Integer), intColumn)
                         End Select
                       Next
                     Case "Spread3"
@@ -88,7 +88,7 @@ Partial Friend Class F100F
                             FpSpread3.Sheets(0).Columns(intColumn).Width = CType(column2.InnerText, Integer)
                           Case "V"
                             Dim intColumn As Integer = column2.Name.Substring(4)
-                            FpSpread3.Sheets(0).SetModelColumnForViewColumn(intColumn, CType(column2.InnerText, Integer))
+                            FpSpread3.Sheets(0).SetModelColumnForViewColumn(CType(column2.InnerText, Integer), intColumn)
                         End Select
                       Next
                     Case "Spread5"
@@ -99,7 +99,7 @@ Partial Friend Class F100F
                             FpSpread5.Sheets(0).Columns(intColumn).Width = CType(column2.InnerText, Integer)
                           Case "V"
                             Dim intColumn As Integer = column2.Name.Substring(4)
-                            FpSpread5.Sheets(0).SetModelColumnForViewColumn(intColumn, CType(column2.InnerText, Integer))
+                            FpSpread5.Sheets(0).SetModelColumnForViewColumn(CType(column2.InnerText, Integer), intColumn)
                         End Select
                       Next
                   End Select
