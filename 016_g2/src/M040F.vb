@@ -291,7 +291,7 @@ Friend Class M040F
                                                 _TDBGrid_1.Sheets(0).Columns(intIdx).Width = CInt(cSpread0.InnerText)
                                             ElseIf Kubun = "V" Then
                                                 Dim intIdx As Integer = cSpread0.Name.Substring(4)
-                                                _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(intIdx, cSpread0.InnerText)
+                                                _TDBGrid_1.Sheets(0).SetModelColumnForViewColumn(CInt(cSpread0.InnerText), intIdx)
                                             End If
                                         Next
                                     Case "Spread1"
@@ -302,7 +302,7 @@ Friend Class M040F
                                                 _TDBGrid_2.Sheets(0).Columns(intIdx).Width = CInt(cSpread1.InnerText)
                                             ElseIf Kubun = "V" Then
                                                 Dim intIdx As Integer = cSpread1.Name.Substring(4)
-                                                _TDBGrid_2.Sheets(0).SetModelColumnForViewColumn(intIdx, cSpread1.InnerText)
+                                                _TDBGrid_2.Sheets(0).SetModelColumnForViewColumn(CInt(cSpread1.InnerText), intIdx)
                                             End If
                                         Next
                                 End Select
