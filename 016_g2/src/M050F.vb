@@ -257,7 +257,7 @@ Friend Class M050F
                                                 _TDBGrid_0.Sheets(0).Columns(intIdx).Width = CInt(cSpread0.InnerText)
                                             ElseIf Kubun = "V" Then
                                                 Dim intIdx As Integer = cSpread0.Name.Substring(4)
-                                                _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(intIdx, cSpread0.InnerText)
+                                                _TDBGrid_0.Sheets(0).SetModelColumnForViewColumn(CInt(cSpread0.InnerText), intIdx)
                                             End If
                                         Next
                                 End Select
