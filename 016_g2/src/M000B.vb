@@ -152,6 +152,7 @@ Partial Module M000B
                             Beep()
                             MessageBox.Show("他の機械で編集中です。実行できません。", "確認", MessageBoxButtons.OK,
                                             MessageBoxIcon.Warning)
+                            frmNew.Dispose()
                         Else
                             frmNew.Show(My.Forms.N100F)
                             M000Mei(frmNew, 0, 20, bytKub, lngTbl, lngRec)     '画面設定
