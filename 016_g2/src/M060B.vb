@@ -316,6 +316,7 @@ Partial Module M060B
                                             "確認", _
                                              MessageBoxButtons.OK, _
                                              MessageBoxIcon.Exclamation)
+                            frm060.Dispose()
 
                             '   使用中の場合
                         Else
