@@ -679,8 +679,7 @@ Friend Class M040F
                     If Me.intLoc = -1 Then
                         If Me.intChange = -1 Then       'Ver.3.30 L000
                             ' Grid changes reach the database before the DelDat/PutDat calls.
-                            Call TableAdapter_Update()      'Ver.3.30 L000
-                            If M040DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
+                            If TableAdapter_Update() AndAlso M040DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then      'Ver.3.30 L000
                                 If M040PutDat(Me, 20, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                     If M040DelDat(Me, 20, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                         If S000Cls() Then
