@@ -599,8 +599,7 @@ Friend Class M050F
                     If Me.intLoc = -1 Then
                         If Me.intChange = -1 Then       'Ver.3.30 L000
                             ' Grid changes reach the database before the DelDat/PutDat calls.
-                            Call TableAdapter_Update()      'Ver.3.30 L000
-                            If M050DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
+                            If TableAdapter_Update() AndAlso M050DelDat(Me, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then      'Ver.3.30 L000
                                 If M050PutDat(Me, 20, 0, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                     If M050DelDat(Me, 20, Me.bytKub, Me.lngTbl, Me.lngRec) = True Then
                                         If S000Cls() Then
