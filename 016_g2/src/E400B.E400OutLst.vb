@@ -210,8 +210,7 @@ Partial Module E400B
                                             ' The text is split in proportion to the merged height
                                             ' above this row. With 100 characters, 60 pt above and
                                             ' 40 pt in this row, the ratio is 0.6. The first part
-                                            ' is Left 61 and the rest is Mid from character 60, so
-                                            ' characters 60 and 61 are measured in both parts.
+                                            ' is Left 61 and the rest is Mid from character 62.
                                             varOutDat = Left(CStr(varOrgDat), CInt(Int(Len(varOrgDat) * (sngAutRowHei / (sngAutRowHei + curRowHeight))) + 1))
                                             wSheetExcel.Cells(lngRow, lngCol).Value = varOutDat
                                             wSheetExcel.Rows(lngRow).AutoFit()
@@ -224,7 +223,7 @@ Partial Module E400B
                                                 End If
                                             End If
 
-                                            varOutDat = Mid(CStr(varOrgDat), CInt(Int(Len(varOrgDat) * (sngAutRowHei / (sngAutRowHei + curRowHeight)))))
+                                            varOutDat = Mid(CStr(varOrgDat), CInt(Int(Len(varOrgDat) * (sngAutRowHei / (sngAutRowHei + curRowHeight)))) + 2)
                                             wSheetExcel.Cells(lngRow, lngCol).Value = varOutDat
                                             wSheetExcel.Rows(lngRow).AutoFit()
                                             fltRow = wSheetExcel.Rows(lngRow).RowHeight
