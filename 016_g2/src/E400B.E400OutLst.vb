@@ -22,7 +22,7 @@ Partial Module E400B
             Dim lngTbl As Integer
             Dim rowAutoFil As DataRow
             Dim strKey(6) As Object
-            Dim intSizFon As Short
+            Dim intSizFon As Single
             Dim bytRowFlg As Short
             Dim lngAutoCou As Integer
             Dim lngColWidth2 As Integer
@@ -271,8 +271,6 @@ Partial Module E400B
                                     wSheetExcel.Cells(lngRow, lngCol).Value = ""
                                     wSheetExcel.Range(strDiv).Merge(False)
                                     wSheetExcel.Cells(lngRow, lngCol).Value = varOrgDat
-                                    ' intSizFon is a Short, so a fractional size such as 10.5
-                                    ' comes back as 10.
                                     wSheetExcel.Cells(lngRow, lngCol).MergeArea.Font.Size = intSizFon
                                 Else
                                     wSheetExcel.Cells(lngRow, lngCol).Font.Size = intSizFon
