@@ -320,7 +320,7 @@ Public Class E410F
                                                         FpSpread1.Sheets(0).Columns(xdInd).Width = CInt(Column.InnerText)
                                                     Case "V"
                                                         Dim xdInd As Integer = CInt(Column.Name.Substring(4))
-                                                        FpSpread1.Sheets(0).SetModelColumnForViewColumn(xdInd, CInt(Column.InnerText))
+                                                        FpSpread1.Sheets(0).SetModelColumnForViewColumn(CInt(Column.InnerText), xdInd)
                                                 End Select
                                             Next
                                     End Select
