@@ -111,6 +111,7 @@ Err_:
         Dim _ExcelWorkbooks As Object = Nothing
         _ExcelWorkbook = Nothing
         Dim _ExcelWorksheet As Object = Nothing
+        Dim _ExcelSelection As Object = Nothing
         Dim lngHeight As Integer = 2000
         Dim lngWidth As Integer = 2000
 
@@ -153,10 +154,13 @@ Err_:
                         With objStm
                             .Type = ADODB.StreamTypeEnum.adTypeBinary
                             .Open()
-                            .Write(objRsCopyInto(0).Fields("ima010").Value)
-                            ' Overwrite mode replaces any earlier extract with the same name.
-                            .SaveToFile(System.IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFilename, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
-                            .Close()
+                            Try
+                                .Write(objRsCopyInto(0).Fields("ima010").Value)
+                                ' Overwrite mode replaces any earlier extract with the same name.
+                                .SaveToFile(System.IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFilename, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
+                            Finally
+                                .Close()
+                            End Try
                         End With
                         objStm = Nothing
                         Try
@@ -170,12 +174,13 @@ Err_:
                                     ' whole drawing. With no shapes, or if Excel fails, the 2000
                                     ' defaults are used.
                                     _ExcelWorksheet.Shapes.SelectAll()
+                                    _ExcelSelection = _ExcelApplication.Selection
                                     ' Excel reports shape positions in points. Multiplying by 4/3
                                     ' turns them into pixels at 96 DPI. For example, Top 30 and
                                     ' Height 150 give 40 + 200 = 240. The result is stored in an
                                     ' Integer, so fractions are rounded.
-                                    lngHeight = _ExcelApplication.Selection.Top * (4 / 3) + _ExcelApplication.Selection.Height * (4 / 3)
-                                    lngWidth = _ExcelApplication.Selection.Left * (4 / 3) + _ExcelApplication.Selection.Width * (4 / 3)
+                                    lngHeight = _ExcelSelection.Top * (4 / 3) + _ExcelSelection.Height * (4 / 3)
+                                    lngWidth = _ExcelSelection.Left * (4 / 3) + _ExcelSelection.Width * (4 / 3)
                                 End If
                             End If
                         Catch ex As Exception
@@ -184,6 +189,8 @@ Err_:
                             ' Each release has its own Try, so a failure in one still lets the
                             ' later ones run. Quit is called before the application object is
                             ' released.
+                            If _ExcelSelection IsNot Nothing Then MRComObject(_ExcelSelection)
+                            If _ExcelWorksheet IsNot Nothing Then MRComObject(_ExcelWorksheet)
                             If _ExcelWorkbook IsNot Nothing Then
                                 Try
                                     ' False closes the workbook without saving and without a
