@@ -74,6 +74,13 @@ Public Class View_エクセル変換実行
             '対象となるテキストファイルを取得する
             filenames = System.IO.Directory.GetFiles(OutputFolder, strPDF_FileName & "*.txt",
                                                       System.IO.SearchOption.TopDirectoryOnly)
+            ' Only texts whose name part before the last "_page" (the whole name where there is none)
+            ' equals the PDF's name belong to it; without a PDF every text is read.
+            filenames = filenames.Where(Function(f)
+                                            Dim key = IO.Path.GetFileNameWithoutExtension(f)
+                                            Dim intPagePos As Integer = InStrRev(key, "_page")
+                                            Return strPDF_FileName = "" OrElse If(intPagePos > 0, key.Substring(0, intPagePos - 1), key) = strPDF_FileName
+                                        End Function).ToArray
             For i = 0 To filenames.Length - 1
                 Dim str As String = filenames(i).Substring(filenames(i).LastIndexOf("_")).Replace("_page", "").Replace(".txt", "")
                 If filenames(i).LastIndexOf("_") > -1 AndAlso IsNumeric(str) Then
