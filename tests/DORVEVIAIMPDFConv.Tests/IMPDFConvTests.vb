@@ -65,4 +65,21 @@ Public Class IMPDFConvTests
         Assert.Contains("工種別内訳書", ReadText(Path.Combine(_folder, "est_テキスト.txt")))
         Assert.True(File.Exists(Path.Combine(_folder, "終了.inf")))
     End Sub
+
+    <Fact>
+    Public Sub エクセル書出実行_leaves_out_the_pages_of_another_PDF_whose_name_starts_alike()
+        Dim enc = Text.Encoding.GetEncoding("shift_jis")
+        Dim 帳票 = "帳票名=広島県_工種別内訳;定義区分=工種別内訳;"
+        File.WriteAllLines(Path.Combine(_folder, "est_page1.txt"), {
+            帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=広島県;"}, enc)
+        File.WriteAllLines(Path.Combine(_folder, "est2_page3.txt"), {
+            帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=岡山県;"}, enc)
+
+        Assert.True(New View_エクセル変換実行().エクセル書出実行(_folder, _folder, "広島県", "est", "", New List(Of H2_誤認識リスト), Path.Combine(_folder, "est.pdf")))
+
+        Using fs = File.OpenRead(Path.Combine(_folder, "estIM変換.xlsx"))
+            Dim book As New NPOI.XSSF.UserModel.XSSFWorkbook(fs)
+            Assert.Equal({"0000_0001"}, Enumerable.Range(0, book.NumberOfSheets).Select(Function(i) book.GetSheetName(i)).ToArray)
+        End Using
+    End Sub
 End Class
