@@ -116,8 +116,13 @@ Partial Module F100B
                                     '月末以降の列幅を0にする
                                     For intKur = VB.DateAndTime.Day(DateSerial(VB.DateAndTime.Year(datDay1), VB.DateAndTime.Month(datDay1) + 1, 0)) + 1 To 31
                                         ' Hides the day slots past month end. For example, in a
-                                        ' 30-day month only the 31st slot is set to width 0.
-                                        .Columns(lngCol + intKur - 1).ColumnWidth = 0
+                                        ' 30-day month only the 31st slot is set to size 0: its
+                                        ' row (direction 0) or its column.
+                                        If PropertyArray(1).lngDat = 0 Then
+                                            .Rows(lngRow + intKur - 1).RowHeight = 0
+                                        Else
+                                            .Columns(lngCol + intKur - 1).ColumnWidth = 0
+                                        End If
                                     Next
                                     Select Case PropertyArray(1).lngDat
                                         Case 0
