@@ -206,4 +206,68 @@ Public Class ChartTests
         Assert.Equal(10 * w + w / 2, line.Left + line.Width)
     End Sub
 
+    ''' <summary>
+    ''' The bar list (FpSpread2, grid 102's columns from s_0001) of 掘削工 with two more bars: its first two rows,
+    ''' selected as one range, are deleted (F100ProDel, as the list's 削除): both go from the list and from t_0102.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_BarList_DeletesEveryRowOfSelectedRange()
+        EditorTests.Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, vch010, vch020, tex010) VALUES " &
+                "(0, 102, 0, 0, 0, '', 'imnumber', ':col=0:width=0:'), (0, 102, 0, 0, 4000, '', 'imnumber', ':col=1:width=0:'), (0, 102, 0, 0, 1, '', 'imnumber', ':col=2:width=0:'), " &
+                "(0, 102, 0, 0, 4001, '', 'imnumber', ':col=3:width=0:'), (0, 102, 0, 0, 4002, '', 'imnumber', ':col=4:width=0:')",
+            "INSERT INTO t_0102 (tin000, int000, tin001, int001, int002, dat010, dat011) VALUES (11, 1, 0, 3, 10001, '2024-05-01 00:00:00', '2024-05-10 00:00:00'), (11, 1, 0, 4, 10001, '2024-05-20 00:00:00', '2024-05-31 00:00:00')")
+        Dim frm = Chart()
+        F100ProGet(frm, 1)
+        Dim sheet = frm.FpSpread2.Sheets(0)
+        Assert.Equal({1, 3, 4}, Enumerable.Range(0, sheet.RowCount - 1).Select(Function(r) CInt(sheet.GetValue(r, 3))).ToArray())
+        frm.intInd = 2
+        sheet.OperationMode = FarPoint.Win.Spread.OperationMode.ExtendedSelect
+        sheet.AddSelection(0, 0, 2, 1)
+        Assert.True(F100ProDel(frm))
+        Assert.Equal(2, sheet.RowCount)
+        Assert.Equal(4, CInt(sheet.GetValue(0, 3)))
+        Dim rows = G2Fixture.Rows("SELECT int001 FROM t_0102 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 0 AND int002 = 10001")
+        Assert.Equal({4}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The chart's tooltip (FpSpread4's MouseMove): on April 6 of 掘削工's row (no bar) it shows that day; one row
+    ''' down, the same column lies on 床掘工's bar (April 1 to 8), and the tooltip shows that bar's dates.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_ChartTooltip_FollowsTheRowUnderTheMouse()
+        Dim frm = Chart()
+        Dim spread = frm.FpSpread4
+        Dim move = Sub(row As Integer)
+                       Dim r = spread.GetCellRectangle(0, 0, row, 5)
+                       GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(spread, {New MouseEventArgs(MouseButtons.None, 0, r.X + 2, r.Y + 2, 0)})
+                   End Sub
+        Dim strF As String = "yyyy/MM/dd"
+        Global.g2.My.Settings.S100F_date_format = strF
+        move(1)
+        Assert.Equal(#4/6/2024#.ToString(strF), frm.ToolTip.GetToolTip(spread))
+        move(2)
+        Assert.Equal(#4/1/2024#.ToString(strF) & " - " & #4/8/2024#.ToString(strF), frm.ToolTip.GetToolTip(spread))
+    End Sub
+
+    ''' <summary>
+    ''' The holiday item (F100OutKyu, item -6) per day, laid out down the rows from B2, for April 2024: the days fill
+    ''' B2:B31, and the 31st slot's row (32) is hidden, not the column 31 to the right of B.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_HolidaysPerDayDownRows_HideTheUnusedDayRow()
+        Dim frm = Chart()
+        Dim sheet As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Worksheets(1)
+        ReDim PropertyArray(13)
+        PropertyArray(1).lngDat = 0     ' down the rows
+        PropertyArray(2).lngDat = 1
+        PropertyArray(3).lngDat = 1
+        PropertyArray(4).lngDat = 1
+        PropertyArray(6).lngDat = 1     ' a cell per day
+        Dim strEx As String = ""
+        Assert.True(F100OutKyu(Nothing, frm, sheet, Nothing, 0, 0, 0, 0, 0, #4/1/2024#, #4/30/2024#, 2, 2, 0, 0, strEx), strEx)
+        Assert.Equal(0.0, CDbl(sheet.Rows(32).RowHeight))
+        Assert.NotEqual(0.0, CDbl(sheet.Columns(32).ColumnWidth))
+    End Sub
+
 End Class
