@@ -53,8 +53,7 @@ Partial Module E400B
 
             Do While TempTable.Rows.Count > 0
 
-                ' Every "Last" and "Rows" entry read is deleted, but only the values from the last
-                ' "Last" row read are kept for this pass.
+                ' Each pass takes one "Last" row and deletes every row of that field.
                 For Each rowFirst In TempTable.DefaultView
                     If rowFirst.Row("strTxt") = "Last" Then
                         lngMID = rowFirst.Row("lngMID")
@@ -72,9 +71,15 @@ Partial Module E400B
 
                         lngRow = rowFirst.Row("lngDat")
                         rowFirst.Row.Delete()
-                    ElseIf rowFirst.Row("strTxt") = "Rows" Then
+                        Exit For
+                    End If
+                Next
+                ' The "Rows" row is kept per block with field id 0 (E400OutSub), so it is matched on
+                ' the block's table and stays for the block's other fields.
+                lngLinCou = 0
+                For Each rowFirst In TempTable.DefaultView
+                    If rowFirst.Row("strTxt") = "Rows" AndAlso lngMID = rowFirst.Row("lngMID") And bytKub = rowFirst.Row("bytKub") And lngTbl = rowFirst.Row("lngTbl") Then
                         lngLinCou = rowFirst.Row("lngDat")
-                        rowFirst.Row.Delete()
                     End If
                 Next
 
@@ -279,12 +284,13 @@ Partial Module E400B
                                 ' Rows are folded only when the snapped height needs more than
                                 ' this row plus the merged rows above it.
                                 If curRowHeight + sngAutRowHei < fltRow Then
+                                    Dim fltRowNed As Single = fltRow
                                     fltRow = wSheetExcel.Rows(lngRow).RowHeight
 
                                     ' Each pass folds one more row above into the cell, until
-                                    ' fltRow passes the available height. The loop also stops when
+                                    ' fltRow reaches the needed height. The loop also stops when
                                     ' only one line is left or when intTxtAut is already set.
-                                    Do While curRowHeight + sngAutRowHei >= fltRow
+                                    Do While fltRow < fltRowNed
                                         If lngLinCou > 1 Then
                                             If intTxtAut = 0 Then
                                                 strKey(0) = lngMID
