@@ -635,8 +635,8 @@ Friend Class E300F
 		'ｽｸﾛｰﾙ制限
 		With sender.TabPages(sender.SelectedIndex)
 			' The AutoScrollPosition getter returns negative offsets, but the setter takes
-			' positive ones, so X and Y are negated. For example, with the page scrolled 100 down (getter Y = -100) and a
-			' wheel Delta of -120, the new offset is 220.
+			' positive ones, so X and Y are negated. For example, with the page scrolled 100 down
+			' (getter Y = -100) and a wheel Delta of -120, the new offset is 220.
 			.AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
 		End With
 	End Sub

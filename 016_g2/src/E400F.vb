@@ -689,8 +689,8 @@ Friend Class E400F
     End Sub
     Private Sub TabControl2_MouseWheel(sender As Object, e As MouseEventArgs) Handles TabControl2.MouseWheel
         ' AutoScrollPosition reads back as negative offsets but must be set with positive ones,
-        ' hence the sign flip of X and Y. For example, Y -200 with a wheel delta of +120 sets 80, scrolling
-        ' up by 120 pixels.
+        ' hence the sign flip of X and Y. For example, Y -200 with a wheel delta of +120 sets 80,
+        ' scrolling up by 120 pixels.
         sender.TabPages(sender.SelectedIndex).AutoScrollPosition _
     = New System.Drawing.Point(-sender.TabPages(sender.SelectedIndex).AutoScrollPosition.X, -sender.TabPages(sender.SelectedIndex).AutoScrollPosition.Y - e.Delta)
     End Sub
