@@ -101,13 +101,13 @@ Partial Module ModuB
                                 ' case is the checked state.
                                 Select Case chkItem.Checked
                                     Case False
-                                        ' Xor toggles the item's bit, while Or below sets it.
-                                        rstTemp(0).Fields(strField).Value = rstTemp(0).Fields(strField).Value Xor 2 ^ chkItem.Number
+                                        ' And Not clears the item's bit, while Or below sets it.
+                                        rstTemp(0).Fields(strField).Value = rstTemp(0).Fields(strField).Value And Not 2 ^ chkItem.Number
                                     Case blnChecked
                                         rstTemp(0).Fields(strField).Value = rstTemp(0).Fields(strField).Value Or 2 ^ chkItem.Number
                                 End Select
                             Case "combo"
-                                If rstTemp(0).Fields(strField).Value = vntTxt Then
+                                If Not IsDBNull(rstTemp(0).Fields(strField).Value) AndAlso rstTemp(0).Fields(strField).Value = vntTxt Then
                                     intCommand = 0
                                 Else
                                     rstTemp(0).Fields(strField).Value = vntTxt
@@ -188,6 +188,7 @@ Partial Module ModuB
                     Return False
                 Finally
                     ' Runs on every exit from the Try, including the early Returns.
+                    If objStream IsNot Nothing AndAlso objStream.State = ADODB.ObjectStateEnum.adStateOpen Then objStream.Close()
                     objRecordset.Close(rstTemp(0))
                 End Try
             Else
