@@ -114,7 +114,7 @@ Partial Module ModuB
                                     While Not objRst(0).EOF = True
                                         ' Null values add no entry.
                                         If IsDBNull(objRst(0).Fields(strRes).Value) = False Then
-                                            lst_lstg2.Add(objRst(0).Fields(strRes).Value)
+                                            lst_lstg2.Add(CStr(objRst(0).Fields(strRes).Value))
                                         End If
                                         objRst(0).MoveNext()
                                     End While
