@@ -185,7 +185,7 @@ Partial Module ModuB
             ' set line color
             Select Case PropertyArray(10).lngDat
                 Case 0, 1, 2
-                    objShape.Line.BackColor.RGB = PropertyArray(14).lngDat
+                    objShape.Line.ForeColor.RGB = PropertyArray(14).lngDat
                 Case 3, 4
                     objShape.Line.ForeColor.RGB = PropertyArray(14).lngDat
             End Select
