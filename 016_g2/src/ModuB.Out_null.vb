@@ -39,15 +39,8 @@ Partial Module ModuB
                 Dim mVbeBorder As Integer? = PropertyArray(10).lngDat
 
                 If mVbeBorder = 0 OrElse mVbeBorder = 1 Then
-                    ' Modes 0, 1 and 3 apply the vertical inset a second time. For Top 10, Height
-                    ' 20 and inset 2, the first pass gives Top 12, Height 16, and this one gives
-                    ' Top 14, Height 12.
-                    mSngOrigY = mSngOrigY + PropertyArray(11).lngDat
-                    If mSngHeight - PropertyArray(11).lngDat * 2 < mVgaDistance Then
-                        mSngHeight = 0
-                    Else
-                        mSngHeight = mSngHeight - PropertyArray(11).lngDat * 2
-                    End If
+                    ' Modes 0 and 1 keep the vertical inset from the first pass and add only the
+                    ' horizontal inset here.
                     mSngOrigX = mSngOrigX + PropertyArray(11).lngDat
                     If mSngWidth - PropertyArray(11).lngDat * 2 < mVgaDistance Then
                         mSngWidth = 0
@@ -165,7 +158,7 @@ Partial Module ModuB
                     End Select
                     .Line.Weight = PropertyArray(17).lngDat
                     .Line.Visible = Microsoft.Office.Core.MsoTriState.msoTrue
-                    .Line.BackColor.RGB = PropertyArray(14).lngDat
+                    .Line.ForeColor.RGB = PropertyArray(14).lngDat
                 End With
             End If
         Catch ex As Exception
