@@ -206,12 +206,12 @@ Partial Module ModuB
             .AllowSomePages = True
             .ShowHelp = True
 
+            .Document = prtDoc
+
             .PrinterSettings.PrinterName = Printer_Name
             .PrinterSettings.FromPage = intFrPg
             .PrinterSettings.ToPage = intToPg
             .PrinterSettings.Copies = intCopy
-
-            .Document = prtDoc
             Try
                 If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' Results are read back from prtDoc, whose settings the dialog edits through
