@@ -31,8 +31,10 @@ Partial Module ModuB
                 Select Case intOptionOld
                     Case 0
                         ' Substring(5) strips the five-character "(編集中)" prefix that case 1 adds,
-                        ' so it assumes the title currently starts with it.
-                        w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text = w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text.Substring(5)
+                        ' only when the title currently starts with it.
+                        If w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text.StartsWith("(編集中)") Then
+                            w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text = w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text.Substring(5)
+                        End If
                     Case 1
                         w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text = "(編集中)" & w.VSIF(0).TabPages(w.VSIF(0).SelectedIndex).Text
 
