@@ -349,7 +349,7 @@ Partial Module ModuB
             Case Is = 3 'Web-Page
                 System.Diagnostics.Process.Start(My.Settings.S100F_Web_URL)
             Case Is = 10 'ｵﾝﾗｲﾝﾍﾙﾌﾟ
-                Help.ShowHelp(g2.N100F.menuStrip, helpPath, CType(Integer.MinValue, HelpNavigator), "01導入編/013起動/dn03startm.htm")
+                Help.ShowHelp(g2.N100F.menuStrip, helpPath, HelpNavigator.Topic, "01導入編/013起動/dn03startm.htm")
             Case Is = 60 'My-Page
                 ' An empty My-Page setting skips the call entirely.
                 If My.Settings.S100F_MyPage_URL.Length > 0 Then
