@@ -15,6 +15,7 @@ Partial Module ModuB
 		Dim i As Integer
 
 		Excel = CreateObject("Excel.Application")
+		Try
 		xlBooks = Excel.Workbooks
 
 		xlBook = xlBooks.Open(System.IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
@@ -49,6 +50,7 @@ Partial Module ModuB
 		End If
 		'Excel アプリケーションの DisplayAlerts プロパティの値を元に戻す
 		xlBook.Application.DisplayAlerts = DispAlerts
+		Finally
 
 		' Each close step has its own Try, logged as 1, 2 or 3, so a failure does not skip the
 		' later steps.
@@ -80,6 +82,7 @@ Partial Module ModuB
 				MRComObject(Excel)
 			End Try
 		End If
+		End Try
 	End Sub
 
     Public Function OLE_Msg() As String
