@@ -55,6 +55,7 @@ Partial Module ModuB
                     Change(frm, intInd)
                 End If
             End If
+            xBook.Dispose()
         End If
         Return True
     End Function
