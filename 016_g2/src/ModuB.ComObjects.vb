@@ -153,11 +153,13 @@ Partial Module ModuB
         Dim objApplication As Object = Nothing
         Dim objWorkbooks As Object = Nothing
         Dim objWorkBook As Object = Nothing
+        Dim objWorksheets As Object = Nothing
         Dim objWorksheet As Object = Nothing
+        Dim objShapes As Object = Nothing
         Dim objSelection As Object = Nothing
         Dim objStream As Object = Nothing
         Dim objData As System.Windows.Forms.IDataObject
-        Dim objImage As System.Drawing.Image
+        Dim objImage As System.Drawing.Image = Nothing
         Try
             ' The old picture is deleted first, so the check at the end only reports a picture
             ' made by this call.
@@ -169,9 +171,11 @@ Partial Module ModuB
             objWorkBook = objWorkbooks.Open(System.IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile & ".xls")
             ' Only the first worksheet that has shapes is exported. Worksheets without shapes give
             ' no picture and a False result.
-            For Each objWorksheet In objWorkBook.Worksheets
-                If objWorksheet.Shapes.Count > 0 Then
-                    objWorksheet.Shapes.SelectAll()
+            objWorksheets = objWorkBook.Worksheets
+            For Each objWorksheet In objWorksheets
+                objShapes = objWorksheet.Shapes
+                If objShapes.Count > 0 Then
+                    objShapes.SelectAll()
                     objSelection = objApplication.Selection
                     ' The picture goes through the Windows clipboard and replaces whatever was on
                     ' it.
@@ -182,11 +186,18 @@ Partial Module ModuB
                     objImage.Save(System.IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
                     Exit For
                 End If
+                MRComObject(objShapes)
+                MRComObject(objWorksheet)
             Next
         Catch exc As Exception
             GlobB.Log(1, exc.Message, System.Diagnostics.EventLogEntryType.Error)
             Return False
         Finally
+            If objImage IsNot Nothing Then objImage.Dispose()
+            MRComObject(objSelection)
+            MRComObject(objShapes)
+            MRComObject(objWorksheet)
+            MRComObject(objWorksheets)
             ' Close without saving, then Workbooks, then Quit. Each object is released even when
             ' its Close or Quit fails, and this runs after the Catch has already returned False.
             If objWorkBook IsNot Nothing Then
