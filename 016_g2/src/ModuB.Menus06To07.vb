@@ -233,6 +233,7 @@ Partial Module ModuB
 
                         Dim dlg2 As New calender_setting_form
                         dlg2.ShowDialog()
+                        dlg2.Dispose()
 
                         If My.Forms.N100F.MdiChildren.Count = 0 Then
                             ' Here Tag is 0 rather than a form handle.
