@@ -77,9 +77,9 @@ Partial Module ModuB
         '
         For Each RANGE_ITEM In wSheet.Range("A1").SpecialCells(11)
             If RANGE_ITEM.MergeCells = True Then
-                ' A merged cell counts only when its address is the start of its merge area, which
-                ' is the top-left cell of the merge.
-                If Left(RANGE_ITEM.MergeArea.Address, Len(RANGE_ITEM.Address)) = RANGE_ITEM.Address Then
+                ' A merged cell counts when its address is the start of its merge area, which
+                ' is the top-left cell of the merge, or when no cell has been counted yet.
+                If Left(RANGE_ITEM.MergeArea.Address, Len(RANGE_ITEM.Address)) = RANGE_ITEM.Address Or lngTOP = 0 Then
                     If lngTOP < RANGE_ITEM.Row Then
                         lngTOP = RANGE_ITEM.Row
                     End If
@@ -291,12 +291,18 @@ Partial Module ModuB
         Dim objSpread As New FarPoint.Win.Spread.FpSpread
         Dim objCell As FarPoint.Win.Spread.CellType.NumberCellType
 
+        If NumUD.Controls.ContainsKey("ssNum") Then
+            Dim objOld As FarPoint.Win.Spread.FpSpread = NumUD.Controls("ssNum")
+            RemoveHandler objOld.Change, AddressOf objSpread_Change
+            NumUD.Controls.Remove(objOld)
+            objOld.Dispose()
+        End If
         objSpread.Name = "ssNum"
         objSpread.Location = New System.Drawing.Point(0, 0)
         objSpread.Size = New System.Drawing.Size(0, 0)
         objSpread.Sheets.Add(New FarPoint.Win.Spread.SheetView("sheet"))
-        ' The sheet has zero size and becomes a child of the up-down control. A new one is added
-        ' on every call.
+        ' The sheet has zero size and becomes a child of the up-down control, replacing the one
+        ' added by an earlier call.
         NumUD.Controls.Add(objSpread)
 
         AddHandler objSpread.Change, AddressOf objSpread_Change
@@ -325,6 +331,12 @@ Partial Module ModuB
         Dim objSpread As New FarPoint.Win.Spread.FpSpread
         Dim objCell As FarPoint.Win.Spread.CellType.DateTimeCellType
 
+        If DatTP.Controls.ContainsKey("ssDat") Then
+            Dim objOld As FarPoint.Win.Spread.FpSpread = DatTP.Controls("ssDat")
+            RemoveHandler objOld.Change, AddressOf objSpread_Change
+            DatTP.Controls.Remove(objOld)
+            objOld.Dispose()
+        End If
         objSpread.Name = "ssDat"
         objSpread.Location = New System.Drawing.Point(0, 0)
         objSpread.Size = New System.Drawing.Size(0, 0)
