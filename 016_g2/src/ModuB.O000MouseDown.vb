@@ -106,7 +106,7 @@ Partial Module ModuB
         End If
     End Function
 
-    Friend Function O000MouseDownGotFocus(ByRef frm As Object, ByRef intInd As Short, ByVal sngx As Single, ByVal sngy As Single, Optional ByRef lngLeft As Integer = 0, Optional ByRef lngTop As Integer = 0) As Boolean
+    Friend Function O000MouseDownGotFocus(ByRef frm As Object, ByRef intInd As Short, ByVal sngx As Single, ByVal sngy As Single, Optional ByRef lngLeft As Integer = Integer.MinValue, Optional ByRef lngTop As Integer = Integer.MinValue) As Boolean
         Dim i, intTab As Short
         Dim TmpItem As TmpItem_Parameter = Nothing
         For i = 0 To frm.TmpItemArray_Count - 1
@@ -122,9 +122,9 @@ Partial Module ModuB
                     TmpItem.lngTop = .Top
                     TmpItem.lngWidth = .Width
                     TmpItem.lngHeight = .Height
-                    ' Zero for both means no reference position was passed, so the anchor is taken
+                    ' Integer.MinValue for both means no reference position was passed, so the anchor is taken
                     ' from this label's own position.
-                    If lngLeft = 0 And lngTop = 0 Then
+                    If lngLeft = Integer.MinValue And lngTop = Integer.MinValue Then
                         TmpItem.X = .Left + sngx
                         TmpItem.Y = .Top + sngy
                     Else
