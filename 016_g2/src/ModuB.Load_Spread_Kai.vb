@@ -280,7 +280,7 @@ Partial Module ModuB
                                                             Case "mon"
                                                                 Rs(1).Fields(strFld).Value = CDec(Par_Gri.strTxt)
                                                             Case "rea"
-                                                                Rs(1).Fields(strFld).Value = CShort(Par_Gri.strTxt)
+                                                                Rs(1).Fields(strFld).Value = CSng(Par_Gri.strTxt)
                                                             Case "tin"
                                                                 Rs(1).Fields(strFld).Value = CByte(Par_Gri.strTxt)
                                                             Case "vch", "tex"
@@ -339,7 +339,7 @@ Partial Module ModuB
                                                                 Case "mon"
                                                                     Rs(1).Fields(strFld).Value = CDec(Par_Gri.strTxt)
                                                                 Case "rea"
-                                                                    Rs(1).Fields(strFld).Value = CShort(Par_Gri.strTxt)
+                                                                    Rs(1).Fields(strFld).Value = CSng(Par_Gri.strTxt)
                                                                 Case "tin"
                                                                     Rs(1).Fields(strFld).Value = CByte(Par_Gri.strTxt)
                                                                 Case "vch", "tex"
