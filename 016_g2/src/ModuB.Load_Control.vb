@@ -559,18 +559,18 @@ Partial Module ModuB
 
                                                                                     ' Each conversion throws when strVal does not fit
                                                                                     ' the column type. "int" accepts Integer range only,
-                                                                                    ' "rea" only -32768 to 32767, and "tin" only 0 to
+                                                                                    ' "sin" only -32768 to 32767, and "tin" only 0 to
                                                                                     ' 255. The exception is logged as error 14 and the
                                                                                     ' whole load stops.
                                                                                     Select Case Left(strModFie, 3)
                                                                                         Case "int"
                                                                                             rstT(3).Fields(strModFie).Value = CInt(strVal)
                                                                                         Case "sin"
-                                                                                            rstT(3).Fields(strModFie).Value = CSng(strVal)
+                                                                                            rstT(3).Fields(strModFie).Value = CShort(strVal)
                                                                                         Case "mon"
                                                                                             rstT(3).Fields(strModFie).Value = CDec(strVal)
                                                                                         Case "rea"
-                                                                                            rstT(3).Fields(strModFie).Value = CShort(strVal)
+                                                                                            rstT(3).Fields(strModFie).Value = CSng(strVal)
                                                                                         Case "tin"
                                                                                             rstT(3).Fields(strModFie).Value = CByte(strVal)
                                                                                         Case "vch", "tex"
@@ -631,11 +631,11 @@ Partial Module ModuB
                                                                                             Case "int"
                                                                                                 rstT(3).Fields(strModFie).Value = CInt(strVal)
                                                                                             Case "sin"
-                                                                                                rstT(3).Fields(strModFie).Value = CSng(strVal)
+                                                                                                rstT(3).Fields(strModFie).Value = CShort(strVal)
                                                                                             Case "mon"
                                                                                                 rstT(3).Fields(strModFie).Value = CDec(strVal)
                                                                                             Case "rea"
-                                                                                                rstT(3).Fields(strModFie).Value = CShort(strVal)
+                                                                                                rstT(3).Fields(strModFie).Value = CSng(strVal)
                                                                                             Case "tin"
                                                                                                 rstT(3).Fields(strModFie).Value = CByte(strVal)
                                                                                             Case "vch", "tex"
@@ -1000,7 +1000,7 @@ Partial Module ModuB
                                                                     intPos = intPos \ 1000
                                                                     strModFie = Choose(((intPos \ 1000) + 1), "tin", "mon", "dat", "sin", "int", "ima", "vch", "tex", "rea") & VB6.Format(intPos Mod 1000, "000")
 
-                                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(Con_Set.lngTbl, "0000")) & " WHERE tin000 = " & intTool + 4 & " AND int000 = " & lngUID & " AND tin001 = " & Con_Set.bytKub & " AND int001 = " & (Con_Set.lngRec \ 1000) * 1000 & " AND int002 = " & CInt(strTmp)
+                                                                    strSQL = SQL_SELECT_FROM("t_" & VB6.Format(Con_Set.lngTbl, "0000")) & " WHERE tin000 = " & intTool + 20 & " AND int000 = " & lngUID & " AND tin001 = " & Con_Set.bytKub & " AND int001 = " & (Con_Set.lngRec \ 1000) * 1000 & " AND int002 = " & CInt(strTmp)
                                                                     'Retrieve record
                                                                     If rstX.Open(My.Settings.ADODB_ConnectionClass, rstT(3), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) Then
 
@@ -1014,11 +1014,11 @@ Partial Module ModuB
                                                                                         Case "int"
                                                                                             rstT(3).Fields(strModFie).Value = CInt(strVal)
                                                                                         Case "sin"
-                                                                                            rstT(3).Fields(strModFie).Value = CSng(strVal)
+                                                                                            rstT(3).Fields(strModFie).Value = CShort(strVal)
                                                                                         Case "mon"
                                                                                             rstT(3).Fields(strModFie).Value = CDec(strVal)
                                                                                         Case "rea"
-                                                                                            rstT(3).Fields(strModFie).Value = CShort(strVal)
+                                                                                            rstT(3).Fields(strModFie).Value = CSng(strVal)
                                                                                         Case "tin"
                                                                                             rstT(3).Fields(strModFie).Value = CByte(strVal)
                                                                                         Case "vch", "tex"
@@ -1070,11 +1070,11 @@ Partial Module ModuB
                                                                                             Case "int"
                                                                                                 rstT(3).Fields(strModFie).Value = CInt(strVal)
                                                                                             Case "sin"
-                                                                                                rstT(3).Fields(strModFie).Value = CSng(strVal)
+                                                                                                rstT(3).Fields(strModFie).Value = CShort(strVal)
                                                                                             Case "mon"
                                                                                                 rstT(3).Fields(strModFie).Value = CDec(strVal)
                                                                                             Case "rea"
-                                                                                                rstT(3).Fields(strModFie).Value = CShort(strVal)
+                                                                                                rstT(3).Fields(strModFie).Value = CSng(strVal)
                                                                                             Case "tin"
                                                                                                 rstT(3).Fields(strModFie).Value = CByte(strVal)
                                                                                             Case "vch", "tex"
