@@ -851,6 +851,7 @@ Module N100B
 									If smbs = "-" Then
 										smbs = ""
 									End If
+									smb = ""
 									If Len(smbs) Then
 										' t_0036 is tried with tin000 = intTool + 20, then + 10,
 										' then + 0, and the first match wins. Val takes the
