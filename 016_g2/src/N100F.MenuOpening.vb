@@ -39,8 +39,9 @@ Partial Class N100F
         Select Case sForm
             Case "N100F"
             Case "E000F"
-                ' E000F state is read from ActiveMdiChild, not from the form found by the scan.
-                f = ActiveMdiChild
+                ' E000F state is read from the active child when it is an E000F (the form a click acts on),
+                ' else from the open form named E000F.
+                f = If(ActiveMdiChild IsNot Nothing AndAlso ActiveMdiChild.Name = sForm, ActiveMdiChild, My.Application.OpenForms(sForm))
                 Dim iInd As Int16
                 iInd = f.VSIT(0).SelectedIndex
                 ' Controls are found by the selected tab index. For example, index 2 gives
@@ -50,7 +51,7 @@ Partial Class N100F
                 iView = p.View
                 m02m0220.Checked = Not (sp.Panel1Collapsed)
             Case "O000F"
-                f = ActiveMdiChild
+                f = If(ActiveMdiChild IsNot Nothing AndAlso ActiveMdiChild.Name = sForm, ActiveMdiChild, My.Application.OpenForms(sForm))
                 iView = f.ListView(0).View
             ' These forms, N100F alone, and a visible M form all leave iView at 0, so the first
             ' view item shows checked.
