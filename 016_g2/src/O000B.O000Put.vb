@@ -66,17 +66,20 @@ Partial Friend Module O000B
                                 D(0).Fields("tin000").Value = frm.intTool + bytToID
 
                                 Dim S As New ADODB.Stream
-                                S.Type = ADODB.StreamTypeEnum.adTypeBinary
-                                S.Open()
-                                ' The file is read from the temporary folder, under the
-                                ' manufacturer and product name subfolders. It must exist there
-                                ' before this call.
-                                S.LoadFromFile(IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
-                                ' Replaces the copied ima010 with the file's bytes, so the new row
-                                ' holds the current file, not the source row's.
-                                D(0).Fields("ima010").Value = S.Read()
-                                S.Close()
-                                S = Nothing
+                                Try
+                                    S.Type = ADODB.StreamTypeEnum.adTypeBinary
+                                    S.Open()
+                                    ' The file is read from the temporary folder, under the
+                                    ' manufacturer and product name subfolders. It must exist there
+                                    ' before this call.
+                                    S.LoadFromFile(IO.Path.GetTempPath & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
+                                    ' Replaces the copied ima010 with the file's bytes, so the new row
+                                    ' holds the current file, not the source row's.
+                                    D(0).Fields("ima010").Value = S.Read()
+                                Finally
+                                    If S.State = ADODB.ObjectStateEnum.adStateOpen Then S.Close()
+                                    S = Nothing
+                                End Try
 
                                 If Not Rs.Update(D(0)) Then
                                     Log(1, Rs.Exception, EventLogEntryType.Warning)
