@@ -213,6 +213,8 @@ Partial Module O000B
                 End Select
         End Select
 
+        O000PutMas = True
+
     End Function
 
     '共通処理 2011/02/15
@@ -249,11 +251,11 @@ Partial Module O000B
                 Select Case My.Settings.Q000F_Action
                     Case Is = 6 'Yes
                         For int010 = 0 To 1
-                            ' Unlike the existence check, tin010 is not part of this filter. Every
-                            ' row with this int010 under the current tin000 is rewritten.
+                            ' As in the existence check, tin010 is part of this filter. Every
+                            ' row with this tin010 and int010 under the current tin000 is rewritten.
                             strSQL = ModuB.SQL_SELECT_FROM("t_1021") &
                                     " WHERE tin000 = " & int010 &
-                                    "" &
+                                    " AND tin010 = " & intTool &
                                     " AND int010 = " & lngMID &
                                     " ORDER BY int001"
 
