@@ -44,11 +44,31 @@ Partial Module O000B
         End If
 
         xlsApp = CreateObject("Excel.Application")
-        xlsWork = xlsApp.Workbooks
-        xlsBook = xlsWork.Open(System.IO.Path.GetTempPath & Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
+        Try
+            xlsWork = xlsApp.Workbooks
+            xlsBook = xlsWork.Open(System.IO.Path.GetTempPath & Manufacturer & "\" & My.Application.Info.ProductName & "\" & frm.strFile)
+        Catch Exp As Exception
+            If xlsWork IsNot Nothing Then MRComObject(xlsWork)
+            Try
+                xlsApp.Quit()
+            Catch Exp2 As Exception
+                Log(3, Exp2.Message, EventLogEntryType.Error)
+            Finally
+                MRComObject(xlsApp)
+            End Try
+            Throw
+        End Try
         ' When the template cannot be opened, the form's own Excel objects are closed and
         ' released.
         If xlsBook Is Nothing Then
+            Try
+                xlsApp.Quit()
+            Catch Exp As Exception
+                Log(3, Exp.Message, EventLogEntryType.Error)
+            Finally
+                MRComObject(xlsWork)
+                MRComObject(xlsApp)
+            End Try
             Beep()
             MessageBox.Show("ﾃﾝﾌﾟﾚｰﾄがありませんでした。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Information)
             frm.intChange = True
@@ -83,6 +103,7 @@ Partial Module O000B
                 End Try
             End If
         Else
+            Try
             xlsBook.Windows(1).Visible = True
             ' The previous DisplayAlerts value is kept so it can be restored after saving. With
             ' alerts off, Save and Close do not stop for prompts.
@@ -124,6 +145,7 @@ Partial Module O000B
                 xlsBook.Sheets(s1 + 1).Range("A1").Select()
             Next
             xlsBook.Save()
+            Finally
             xlsBook.Application.DisplayAlerts = DISPLAY_ALERTS
             If xlsBook Is Nothing Then
             Else
@@ -155,6 +177,7 @@ Partial Module O000B
                     MRComObject(xlsApp)
                 End Try
             End If
+            End Try
             If T100Upd(frm, strAlter) = True Then
                 ' The item labels are removed before the item array is cleared, because afterwards
                 ' their tab and index are lost.
