@@ -30,6 +30,7 @@ Partial Module O000B
         Dim strSQL As String
         Dim strCnt As String
         Dim strSQL1 As String = ""
+        Dim strKeep As String = ""
 
         Dim strLog1 As String
 
@@ -70,10 +71,10 @@ Partial Module O000B
         Do Until Len(strSQL) <= 0
 
             If Not IsNumeric(strSQL) Then
-                ' The comment keeps only the text not yet split off. Delete is reached only when
-                ' nothing remains, so the loop ends before the comment is used again.
-                If Len(strCnt) <> 0 Then
-                    wRangeExcel.Comment.Text(strCnt)
+                ' The comment keeps the numbers already kept and the text not yet split off. Delete
+                ' is reached only when nothing remains, so the loop ends before the comment is used again.
+                If Len(strKeep & strCnt) <> 0 Then
+                    wRangeExcel.Comment.Text(O000RepCmt(strKeep, strCnt))
                 Else
                     wRangeExcel.Comment.Delete()
                 End If
@@ -146,8 +147,8 @@ Partial Module O000B
                                                 Return False
                                             End If
 
-                                            If Len(strCnt) <> 0 Then
-                                                wRangeExcel.Comment.Text(strCnt)
+                                            If Len(strKeep & strCnt) <> 0 Then
+                                                wRangeExcel.Comment.Text(O000RepCmt(strKeep, strCnt))
                                             Else
                                                 wRangeExcel.Comment.Delete()
                                             End If
@@ -179,8 +180,8 @@ Partial Module O000B
                                             Return False
                                         End If
 
-                                        If Len(strCnt) <> 0 Then
-                                            wRangeExcel.Comment.Text(strCnt)
+                                        If Len(strKeep & strCnt) <> 0 Then
+                                            wRangeExcel.Comment.Text(O000RepCmt(strKeep, strCnt))
                                         Else
                                             wRangeExcel.Comment.Delete()
                                         End If
@@ -202,6 +203,7 @@ Partial Module O000B
                             End If
 
                             If n > -1 Then
+                                strKeep = O000RepCmt(strKeep, strSQL)
 
                                 ' When intIci is -1 the rows are still rebuilt, but n is passed to
                                 ' T100New as -1.
@@ -380,8 +382,8 @@ Partial Module O000B
                         Else
                             ' Here the t_0012/t_1012 record is missing, so only the comment is
                             ' trimmed and no setting rows are deleted.
-                            If Len(strCnt) <> 0 Then
-                                wRangeExcel.Comment.Text(strCnt)
+                            If Len(strKeep & strCnt) <> 0 Then
+                                wRangeExcel.Comment.Text(O000RepCmt(strKeep, strCnt))
                             Else
                                 wRangeExcel.Comment.Delete()
                             End If
@@ -416,6 +418,13 @@ Partial Module O000B
         ' This is reached only when every token was handled without a database failure.
         Return True
 
+    End Function
+
+    Private Function O000RepCmt(ByVal strKeep As String, ByVal strCnt As String) As String
+        If Len(strKeep) <> 0 And Len(strCnt) <> 0 Then
+            Return strKeep & ":" & strCnt
+        End If
+        Return strKeep & strCnt
     End Function
 
 End Module
