@@ -116,7 +116,8 @@ Partial Module O000B
                                             Case 0
                                             Case 1, 2
                                                 strSQL = SQL_SELECT_FROM("s_0001") & _
-                                                    " WHERE int000 = " & intBLK & _
+                                                    " WHERE tin000 = " & bytTIN & _
+                                                    " AND int000 = " & intBLK & _
                                                     " AND int001 = " & intROU & _
                                                     " AND int002 = -1"
                                                 ' rsTmp(2) serves both nested queries; it is closed
