@@ -40,6 +40,7 @@ Partial Module O000B
             shoTab = typTmpItmPar_New.intTab
             lbl = frm.TabControl2.TabPages(shoTab).Controls("newLabel" & typTmpItmPar_New.intInd.ToString())
             frm.TabControl2.TabPages(shoTab).Controls.Remove(lbl)
+            If lbl IsNot Nothing Then lbl.Dispose()
          End If
       Next
 
