@@ -41,10 +41,10 @@ Partial Module O000B
                     Return False
                 Else
                     Try
-                        ' The main record is added only when t_1011 already holds at least one
+                        ' The main record is added only when the source slot has a t_1011
                         ' row. Otherwise this step adds nothing and the detail tables are still
                         ' copied.
-                        If Not rsT(0).BOF And Not rsT(0).EOF Then
+                        If Not rsT(1).BOF And Not rsT(1).EOF Then
                             If rs.AddNew(rsT(0)) Then
                                 For Each fld In rsT(1).Fields
                                     ' Copies every column by name, so the target table must have
