@@ -113,6 +113,7 @@ Partial Module O000B
                     Log(1, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlSheet)
+                    xlSheet = Nothing
                 End Try
             End If
 
@@ -123,6 +124,7 @@ Partial Module O000B
                     Log(2, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlBook)
+                    xlBook = Nothing
                 End Try
             End If
 
@@ -135,6 +137,7 @@ Partial Module O000B
                     Log(3, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlApp)
+                    xlApp = Nothing
                 End Try
             End If
 
@@ -162,12 +165,33 @@ Partial Module O000B
             With frm.TabControl2.TabPages(intTabPg)
                 .AutoScroll = True
                 .AutoScrollPosition = New System.Drawing.Point(0, 0)
-                .AutoScrollMinSize = New System.Drawing.Size(CInt(dblWidth), CInt(dblHeight))
+                .AutoScrollMinSize = New System.Drawing.Size(CInt(dblHeight), CInt(dblWidth))
             End With
             O000Tmp = True
 
         Catch ex As Exception
             Log(4, ex.Message, EventLogEntryType.Error)
+            If Not xlSheet Is Nothing Then
+                Try
+                    xlSheet.Close(False)
+                Catch
+                End Try
+                MRComObject(xlSheet)
+            End If
+            If Not xlBook Is Nothing Then
+                Try
+                    xlBook.Close()
+                Catch
+                End Try
+                MRComObject(xlBook)
+            End If
+            If Not xlApp Is Nothing Then
+                Try
+                    xlApp.Quit()
+                Catch
+                End Try
+                MRComObject(xlApp)
+            End If
             O000Tmp = False
         End Try
 
