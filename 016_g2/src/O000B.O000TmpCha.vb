@@ -109,7 +109,7 @@ Partial Module O000B
     ''' nothing is written and the result is still True.
     ''' </summary>
     Function O000TmpUpd(ByRef frm As Object) As Boolean
-        Dim objStm As Stream
+        Dim objStm As Stream = Nothing
         Dim rsT_1011(1) As ADODB.Recordset
         Dim objT_1011 As New g2.ADODB_Processing.Recordset
 
@@ -142,6 +142,9 @@ Partial Module O000B
             Finally
                 ' The recordset is closed on every path, including the early returns.
                 objT_1011.Close(rsT_1011(1))
+                If Not objStm Is Nothing AndAlso objStm.State = ObjectStateEnum.adStateOpen Then
+                    objStm.Close()
+                End If
             End Try
         Else
             Log(3, objT_1011.Exception, EventLogEntryType.Warning)
