@@ -166,11 +166,28 @@ Partial Module O000B
                                                 Finally
 
                                                     MRComObject(xlBook)
+                                                    xlBook = Nothing
                                                 End Try
                                             End If
                                         Catch ex As Exception
 
                                             Log(2, ex.Message, EventLogEntryType.Error)
+
+                                            If Not xlBook Is Nothing Then
+
+                                                Try
+
+                                                    xlBook.Close(False)
+
+                                                Catch ex2 As Exception
+
+                                                    Log(1, ex2.Message, EventLogEntryType.Error)
+                                                Finally
+
+                                                    MRComObject(xlBook)
+                                                    xlBook = Nothing
+                                                End Try
+                                            End If
 
                                             strException = ex.Message
                                             Return False
@@ -399,9 +416,10 @@ Partial Module O000B
 
             Log(17, con.Exception, EventLogEntryType.Warning)
             strException = con.Exception & "他の機械で編集中です。"
+            Return False
         End If
 
-        ' This is also reached when the lock could not be taken or released. In those cases
+        ' This is also reached when the lock could not be released. In that case
         ' strException holds the reason.
         Return True
     End Function
