@@ -106,6 +106,7 @@ Partial Module O000B
                     Log(1, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(bookIn)
+                    bookIn = Nothing
                 End Try
             End If
             If oBooks IsNot Nothing Then
@@ -115,6 +116,7 @@ Partial Module O000B
                     Log(2, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(oBooks)
+                    oBooks = Nothing
                 End Try
             End If
             If app IsNot Nothing Then
@@ -124,11 +126,27 @@ Partial Module O000B
                     Log(3, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(app)
+                    app = Nothing
                 End Try
             End If
         Catch ex As Exception
             ' Any failure while opening or walking the workbook makes the function return False.
             Log(4, ex.Message, EventLogEntryType.Error)
+            If bookIn IsNot Nothing Then
+                Try
+                    bookIn.Close(False)
+                Catch
+                End Try
+                MRComObject(bookIn)
+            End If
+            If oBooks IsNot Nothing Then MRComObject(oBooks)
+            If app IsNot Nothing Then
+                Try
+                    app.Quit()
+                Catch
+                End Try
+                MRComObject(app)
+            End If
             blnRet = False
             GoTo Ehandle
         End Try
