@@ -115,6 +115,7 @@ Partial Module O000B
                         Call Log(5, ex.Message, EventLogEntryType.Error)
                         Return False
                     Finally
+                        If stm IsNot Nothing AndAlso stm.State = ObjectStateEnum.adStateOpen Then stm.Close()
                         rs.Close(rsSrc(1))
                     End Try
                 Else
