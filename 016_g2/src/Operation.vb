@@ -178,7 +178,7 @@ Public Class Operation
         ' taken, the Finally below releases it on every path, including the returns and the
         ' rethrow.
         If Data.Lock(My.Settings.ADODB_ConnectionClass, "t_0020", intTool, m_lngUID) Then
-            Dim frm As T500F
+            Dim frm As T500F = Nothing
             Try
                 frm = New T500F
                 frm.Icon = My.Resources.ico1001
@@ -187,7 +187,7 @@ Public Class Operation
                 frm.intTool = intTool
                 frm.lngUID = m_lngUID
                 ' An empty path leaves the form's own path unchanged.
-                If m_DataPath.Length > 0 Then
+                If Not String.IsNullOrEmpty(m_DataPath) Then
                     frm.strPath = m_DataPath
                 End If
 
@@ -240,19 +240,25 @@ Public Class Operation
                     If frm.intCancel = 0 Then
                         m_DataPath = frm.strPath
                         m_SelectedID = frm.SelectedID
+                        frm.Dispose()
                         frm = Nothing
                         Return True
                     End If
+                    frm.Dispose()
                     frm = Nothing
                     Return False
                 End If
                 frm.Close()
+                frm.Dispose()
                 frm = Nothing
                 Return False
             Catch ex As Exception
                 Log(1, ex.Message, EventLogEntryType.Error)
                 Throw
             Finally
+                If frm IsNot Nothing Then
+                    frm.Dispose()
+                End If
                 If Not Data.UnLock(My.Settings.ADODB_ConnectionClass, "t_0020", intTool, m_lngUID) Then
                     Log(2, Data.Exception, EventLogEntryType.Warning)
                 End If
