@@ -225,6 +225,7 @@ Public Class P200F
         ' True keeps the dialog open, so the user can correct the folder or back out of
         ' cancelling.
         e.Cancel = P200Fun(Me)
+        If e.Cancel = True Then intCancel = -1
 
     End Sub
 
