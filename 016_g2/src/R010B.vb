@@ -85,8 +85,8 @@ Module R010B
 
     End Sub
     ''' <summary>
-    ''' Returns True only when the user cancels with unsaved changes and then answers No. Every
-    ''' other path ends without Return and yields False.
+    ''' Returns True when the user cancels with unsaved changes and then answers No, or when
+    ''' saving the changes fails. Every other path ends without Return and yields False.
     ''' </summary>
     Function R010Fun(ByRef frm As R010F) As Boolean
 
@@ -97,9 +97,14 @@ Module R010B
                 'データに変更があった時
                 Call PBar(-1, 2, frm.Text & " 保存中")
                 Call PBar(4, 0, "")
-                Call R010Put(frm)
+                Dim blnSaved As Boolean = R010Put(frm)
                 Call PBar(4, 0, "")
                 Call PBar(1, 0, "")
+                If Not blnSaved Then
+                    MessageBox.Show("変更内容の保存に失敗しました。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    frm.intCancel = -1
+                    Return True
+                End If
             End If
         Else
             'ｷｬﾝｾﾙの時
@@ -1094,7 +1099,7 @@ Module R010B
                             'ラベル番号
                             sng2 = Choose(sng3, 9, 10, 11)
                             '本体１の配置
-                            Call R010CmbNum(frm, i, sng1, sng2, NumV(sng1), CmbF(sng1))
+                            Call R010CmbNum(frm, i, sng1, sng2, NumV(sng1), NumF(sng1))
                         Next
                     End If
 
