@@ -729,7 +729,7 @@ Friend Class R010F
     Public Sub newSSNum_Change(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs)
         ' The result is read from cell (0,0) of the first sheet. The designer range of these
         ' inputs is 0 to 99999, and NumericUpDown.Value throws for anything outside its range.
-        NumUD.Value = sender.Sheets(0).GetValue(0, 0)
+        NumUD.Value = Math.Min(NumUD.Maximum, Math.Max(NumUD.Minimum, CDec(sender.Sheets(0).GetValue(0, 0))))
         ' The Spread control is removed from NumUD's own Controls, so it must have been added
         ' there.
         NumUD.Controls.Remove(sender)
