@@ -98,7 +98,9 @@ Friend Class R050F
             My.Settings.R050F_Location = Me.Location
             My.Settings.R050F_Size = Me.Size
         End If
-        My.Settings.R050F_WindowState = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then
+            My.Settings.R050F_WindowState = Me.WindowState
+        End If
         My.Settings.Save()
     End Sub
 
