@@ -368,10 +368,11 @@ Module R104B
         If IsNothing(frm.TabArray(intPoint + 17).lngDat) = False Then
             i = frm.TabArray(intPoint + 17).lngDat
             frm._ImNumber_17.Value = i
-        Else
-            ' Unlike the other number fields, a missing spacing value checks the box. R104PutTab
-            ' then stores whatever number the field holds.
             frm.CheckBox17.Checked = True
+        Else
+            ' Like the other number fields, a missing spacing value clears the box. R104PutTab
+            ' then leaves the value missing.
+            frm.CheckBox17.Checked = False
         End If
         ' 刻み
         If IsNothing(frm.TabArray(intPoint + 18).lngDat) = False Then
