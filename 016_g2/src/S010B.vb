@@ -20,7 +20,11 @@ Module S010B
         Call PBar(4, 0, "")
 
         'メイン処理
-        Call S010Get(S010F)
+        If Not S010Get(S010F) Then
+            Call PBar(1, 0, "")
+            S010F.intCancel = -1
+            Exit Sub
+        End If
         Call PBar(4, 0, "")
 
         'プログレスバー解除
@@ -137,12 +141,14 @@ Module S010B
             '
         Next
         '
+        Return True
 
     End Function
 
     ''' <summary>
-    ''' Returns True only when OK was pressed with no box ticked, which cancels the close. Every
-    ''' other path falls through to False.
+    ''' Returns True only when OK was pressed with no box ticked, which cancels the close and puts
+    ''' the dialog back to cancel, so that Cancel then ends it. Every other path falls through to
+    ''' False.
     ''' </summary>
     Public Function S010Fun(ByRef frm As S010F) As Boolean
         '
@@ -162,6 +168,7 @@ Module S010B
             '
             For i = 0 To LoadArray.Count - 1
                 ctlCheck = CType(frm.Controls.Item(i.ToString), System.Windows.Forms.CheckBox)
+                If ctlCheck Is Nothing Then Continue For
                 ' CInt(True) is -1 and CInt(False) is 0, so ticked items end up as -1.
                 LoadArray(i).lngFie = CInt(ctlCheck.Checked)
                 If ctlCheck.Checked = True Then
@@ -180,6 +187,7 @@ Module S010B
                     MessageBoxButtons.OK, _
                     MessageBoxIcon.Information)
                 'フォーム・アンロード中止
+                frm.intCancel = -1
                 Return True
             End If
             '
