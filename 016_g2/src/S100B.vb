@@ -476,6 +476,7 @@ Module S100B
                                             My.Settings.Q000F_CyuShi = True                                                  '//20120329
                                             Return False
                                         Finally
+                                            If AdoSt IsNot Nothing AndAlso AdoSt.State = ADODB.ObjectStateEnum.adStateOpen Then AdoSt.Close()
                                             AdoRs.Close(AdoRsc(1))
                                         End Try
                                     Else
@@ -716,7 +717,7 @@ Module S100B
 
                                 If Data_Class.Lock(My.Settings.ADODB_ConnectionClass, "t_0020", wTblN, wTblS) = True Then
 
-                                    strUpd = (AdoRsc(0).Fields("vch010").Value)
+                                    strUpd = If(IsDBNull(AdoRsc(0).Fields("vch010").Value), "", AdoRsc(0).Fields("vch010").Value)
                                     Q000F.VSE(0).Text = strUpd & " 更新中"
 
                                     For k As Short = 0 To 24                             '//20120330
