@@ -406,7 +406,7 @@ Partial Module T000B
             Catch excpError As Exception
                 Call Log(14, excpError.Message, EventLogEntryType.Error)
             Finally
-                If udtTool.UnLock(adoCon_Temp, strSourceTable, intTool) Then
+                If udtTool.UnLock(adoCon_Temp, strSourceTable, CShort(frm.intTool)) Then
                 Else
                     Call Log(15, udtTool.Exception, EventLogEntryType.Warning)
                 End If
