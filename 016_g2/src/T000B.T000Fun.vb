@@ -164,7 +164,7 @@ Partial Module T000B
 
         If frm.intCancel = 0 Then
             ' -1 is the VB value of True.
-            If frm.intChange = -1 Then    '条件通りならば
+            If frm.intChange = -1 Or frm.intMode = 10 Or frm.intMode = 11 Then    '条件通りならば
                 Select Case frm.intMode
                     Case 0  '順送り
                         If T000Opn(frm) = False Then
@@ -325,6 +325,12 @@ Partial Module T000B
                     MessageBox.Show("ファイルが選択されていません。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return False
                 Case Is > 1
+                    If ComL.UnLock(My.Settings.ADODB_ConnectionClass, strTbl, CInt(intTool), lngUID) = False Then
+                        Dim iEvent_id As Integer = 1
+                        Dim sMsg As String = ComL.Exception
+                        Dim eEvent_type As EventLogEntryType = EventLogEntryType.Warning
+                        GlobB.Log(iEvent_id, sMsg, eEvent_type)
+                    End If
                     Beep()
                     MessageBox.Show("１つずつ開いてください。" & vbCr & vbCr &
                                     "複数を開くには、１つを開いた後に、再度別のファイルを開いてください。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Warning)
