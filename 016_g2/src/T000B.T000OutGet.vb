@@ -48,6 +48,9 @@ Partial Module T000B
                 strException = ex.Message
                 Return False
             Finally
+                If sad IsNot Nothing AndAlso sad.State = ADODB.ObjectStateEnum.adStateOpen Then
+                    sad.Close()
+                End If
                 rtn.Close(RS(0))
             End Try
         Else
