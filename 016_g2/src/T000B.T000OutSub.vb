@@ -227,27 +227,37 @@ Partial Module T000B
                         ' this code.
                         If ModuB.PropertyArray(6).lngDat \ 1000 And (ModuB.PropertyArray(3).lngDat > 0) Then
 
-                            Dim drA As DataRow = AutoTable.NewRow
-                            drA("lngMID") = 0
-                            drA("bytKub") = Kub
-                            drA("lngTbl") = Tbl
-                            drA("lngRec") = Rec
-                            drA("lngFie") = 0
-                            drA("strTx0") = "Size"
-                            drA("strTx1") = "New"
-                            drA("lngDat") = NewSize
-                            AutoTable.Rows.Add(drA)
+                            tempArray(0) = 0 : tempArray(1) = Kub : tempArray(2) = Tbl : tempArray(3) = Rec
+                            tempArray(4) = 0 : tempArray(5) = "Size" : tempArray(6) = "New"
+                            Dim drA As DataRow = AutoTable.Rows.Find(tempArray)
+                            If drA IsNot Nothing Then
+                                drA("lngDat") = NewSize
+                            Else
+                                drA = AutoTable.NewRow
+                                drA("lngMID") = 0
+                                drA("bytKub") = Kub
+                                drA("lngTbl") = Tbl
+                                drA("lngRec") = Rec
+                                drA("lngFie") = 0
+                                drA("strTx0") = "Size"
+                                drA("strTx1") = "New"
+                                drA("lngDat") = NewSize
+                                AutoTable.Rows.Add(drA)
+                            End If
 
-                            Dim drT As DataRow = TempTable.NewRow
-                            drT("lngMID") = 0
-                            drT("bytKub") = Kub
-                            drT("lngTbl") = Tbl
-                            drT("lngRec") = Rec
-                            drT("lngFie") = 0
-                            drT("strTxt") = "Rows"
+                            Dim drT As DataRow = TempTable.Rows.Find(New Object() {0, Kub, Tbl, Rec, 0, "Rows"})
+                            If drT Is Nothing Then
+                                drT = TempTable.NewRow
+                                drT("lngMID") = 0
+                                drT("bytKub") = Kub
+                                drT("lngTbl") = Tbl
+                                drT("lngRec") = Rec
+                                drT("lngFie") = 0
+                                drT("strTxt") = "Rows"
+                                TempTable.Rows.Add(drT)
+                            End If
                             ' The inclusive row count. For example, rows 5 to 9 give 5.
                             drT("lngDat") = ModuB.PropertyArray(3).lngDat - ModuB.PropertyArray(2).lngDat + 1
-                            TempTable.Rows.Add(drT)
                         End If
                     Case Else
                 End Select
