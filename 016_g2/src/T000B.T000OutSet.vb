@@ -112,6 +112,7 @@ Partial Module T000B
                             End If
                             .Rows(lngChkRow).RowHeight = sngHig1
                             If (sngHig1 + sngHig < sngTmp) Then
+                                sngAdd = .StandardHeight
                                 sngHig1 = sngAdd
                                 ' With Row 10, values 5 and 2, and a step of 3 rows, this gives 10
                                 ' + 9 + 2 = 21.
@@ -188,7 +189,7 @@ Partial Module T000B
                         sngHig2 = .Columns(lngChkCol + PropertyArray(4).lngDat).ColumnWidth
                         .Columns(lngChkCol).ColumnWidth = .Columns(lngChkCol).ColumnWidth + sngHig2
                         ' A width of 0 hides the column.
-                        .Columns(PropertyArray(3)).ColumnWidth = 0
+                        .Columns(lngChkCol + PropertyArray(4).lngDat).ColumnWidth = 0
                     End With
             End Select
 
