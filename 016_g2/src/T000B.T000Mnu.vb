@@ -361,6 +361,7 @@ Partial Module T000B
                             .CheckFileExists = True
                             .CheckPathExists = True
                             .ReadOnlyChecked = True
+                            Dim blnTrans As Boolean = False
                             Try
                                 If .ShowDialog() = DialogResult.OK Then
                                     Dim fli As System.IO.FileInfo
@@ -372,8 +373,10 @@ Partial Module T000B
                                     ' only when O000Ins returns True, so one bad file adds none of
                                     ' them.
                                     My.Settings.ADODB_ConnectionClass.BeginTrans()
+                                    blnTrans = True
                                     If O000B.O000Ins(CType(frm, T000F), .FileNames, strMsg) Then
                                         My.Settings.ADODB_ConnectionClass.CommitTrans()
+                                        blnTrans = False
                                         ' On success the list is rebuilt from the node that is
                                         ' selected now.
                                         frm.ListView(0).Items.Clear()
@@ -382,6 +385,7 @@ Partial Module T000B
                                                         MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Else
                                         My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                                        blnTrans = False
                                         Beep()
                                         MessageBox.Show(strMsg & "　ユーザーファイルを追加できませんでした。", "確認",
                                                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -394,6 +398,10 @@ Partial Module T000B
                                 Beep()
                                 MessageBox.Show(ex.Message & "　ユーザーファイルを追加できません。", "確認",
                                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                If blnTrans Then
+                                    blnTrans = False
+                                    My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                                End If
                             Finally
                             End Try
                         End With
