@@ -18,6 +18,7 @@ Partial Module T000B
         Dim strSQL As String
         Dim strTableName As String = ""
         Dim strTable As String = ""
+        Dim blnRet As Boolean = True
 
         Dim treeview1 As TreeView = frm.TreeView(0)
         lst = frm.ListView(0)
@@ -74,14 +75,14 @@ Partial Module T000B
                     If Not cnRS(0).BOF And Not cnRS(0).EOF Then
                         If T000Get(frm, 0, My.Settings.Work_ID, intTool, frm.lngUID) Then
                         Else
-                            Return False
+                            blnRet = False
                         End If
                     Else
-                        Return False
+                        blnRet = False
                     End If
                 Catch ex As Exception
                     Call Log(1, ex.Message, EventLogEntryType.Error)
-                    Return True
+                    blnRet = False
                 Finally
                     rs.Close(cnRS(0))
                 End Try
@@ -89,7 +90,7 @@ Partial Module T000B
                 Call Log(2, rs.Exception, EventLogEntryType.Warning)
                 Beep()
                 MessageBox.Show("他で開かれています。", "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Return False
+                blnRet = False
             End If
 
             '///////////////////////////テーブルロック解除処理
@@ -110,7 +111,7 @@ Partial Module T000B
             Return False
         End If
 
-        Return True
+        Return blnRet
 
     End Function
 
