@@ -469,7 +469,7 @@ Partial Module T000B
                                                                  " AND vch010 = '" & Replace(fldV, "'", "''") & m & "'"
 
 
-                                                        If rs.Open(My.Settings.ADODB_ConnectionClass, rsA(2), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly) Then
+                                                        If rs.Open(cnTmp, rsA(2), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly) Then
                                                             Try
                                                                 ' A row found means the candidate name is taken, so
                                                                 ' the next number is tried.
@@ -487,7 +487,7 @@ Partial Module T000B
                                                             End Try
                                                         Else
                                                             Log(32, rs.Exception, EventLogEntryType.Warning)
-                                                            Exit While
+                                                            Return False
                                                         End If
                                                     End While
 
