@@ -131,6 +131,7 @@ Retry:
                                     End If
                                 Else
                                     Log(2, adoRecordset.Exception, EventLogEntryType.Warning)
+                                    Return False
                                 End If
 
                             Catch ex As Exception
@@ -368,7 +369,7 @@ Retry:
 
                 Catch ex As Exception
                     Log(1, ex.Message, EventLogEntryType.Error)
-                    Return True
+                    Return False
                 Finally
                     adoRecordset.Close(adoRS(0))
                 End Try
