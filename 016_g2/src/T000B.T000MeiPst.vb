@@ -193,6 +193,8 @@ Partial Module T000B
                 Call Log(9, oTool.Exception, EventLogEntryType.Warning)
             End If
         End Try
+
+        Return True
     End Function
 
     Public Function T000KaiDel(ByRef frm As Object) As Boolean
