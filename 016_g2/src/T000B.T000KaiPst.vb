@@ -92,7 +92,7 @@ Partial Module T000B
                                                 intNo_Past = aryTable(2).Fields("int000").Value
                                             End If
                                             ' 工順レコード取得
-                                            aryField = New String() {"SELECT int002,vch010 FROM ", Lock_Table_Name, " WHERE tin000 = ", intTool_Past, " AND int001 = ", intDetail_Copy, " ORDER BY int002"}
+                                            aryField = New String() {"SELECT int002,vch010 FROM ", Lock_Table_Name, " WHERE tin000 = ", intTool_Past, " AND int001 = ", intNo_Copy, " ORDER BY int002"}
                                             sqlSel = String.Concat(aryField)
                                             If Rs.Open(cnData, aryTable(3), sqlSel, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockReadOnly, -1) Then
                                                 Try
@@ -334,7 +334,7 @@ Partial Module T000B
                 T000PBar(f, 4, 0, "")
                 T000PBar(f, 1, 0, "")
                 '------------------------------------------
-                If cTool.UnLock(My.Settings.ADODB_ConnectionClass, Lock_Table_Name, intTool_Past) = False Then
+                If cTool.UnLock(cnData, Lock_Table_Name, intTool_Past) = False Then
                     g2.GlobB.Log(21, cTool.Exception, EventLogEntryType.Warning)
                 End If
             End Try
