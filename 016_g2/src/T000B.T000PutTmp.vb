@@ -436,7 +436,7 @@ Partial Module T000B
                     ' This runs only after all four copies have succeeded. An earlier Return False
                     ' skips it, so the template working data stays and the save can be tried
                     ' again. VB6.Format pads the counter, for example 1010 gives "t_1010".
-                    For int011 = 1010 To 1012           ':１５が必要だが・・・
+                    For int011 = 1010 To 1013           ':１５が必要だが・・・
                         cmmADO.CommandType = 1
                         ' Only rows of this template (tin000 = 0, int000 = int010) are removed.
                         ' Other int010 values stay.
@@ -473,7 +473,7 @@ Partial Module T000B
 
                 T000PBar(frm, 4, 0, "")
                 Try
-                    For int011 = 1010 To 1012           ':１５が必要だが・・・
+                    For int011 = 1010 To 1013           ':１５が必要だが・・・
                         cmmADO.CommandType = 1
                         ' The same delete as the end of the Yes branch, done here without any copy
                         ' first.
