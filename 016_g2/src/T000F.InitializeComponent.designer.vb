@@ -915,7 +915,7 @@ Partial Class T000F
         'm00m0002
         '
         Me.m00m0002.Name = "m00m0002"
-        Me.m00m0002.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.m00m0002.ShortcutKeys = System.Windows.Forms.Keys.None
         Me.m00m0002.Size = New System.Drawing.Size(172, 22)
         Me.m00m0002.Text = "閉じる"
         Me.m00m0002.ToolTipText = "作業中の文書を閉じます。"
@@ -963,7 +963,7 @@ Partial Class T000F
         'm00m0030
         '
         Me.m00m0030.Name = "m00m0030"
-        Me.m00m0030.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.m00m0030.ShortcutKeys = System.Windows.Forms.Keys.None
         Me.m00m0030.Size = New System.Drawing.Size(172, 22)
         Me.m00m0030.Text = "終了"
         '
