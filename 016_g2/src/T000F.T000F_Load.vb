@@ -343,8 +343,8 @@ Partial Friend Class T000F
     Private Sub ListView_BeforeLabelEdit(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.LabelEditEventArgs) Handles ListView.BeforeLabelEdit
         ' When intData is 1 and N100F is in mode 2, items whose name has "0" as its second
         ' character cannot be renamed. CInt throws if that character is not a digit.
-        If intData = 1 And N100F.intMode = 2 _
-        And CInt(Mid(eventSender.FocusedItem.Name, 2, 1)) = 0 Then
+        If intData = 1 AndAlso N100F.intMode = 2 _
+        AndAlso CInt(Mid(eventSender.FocusedItem.Name, 2, 1)) = 0 Then
             Beep()
             eventArgs.CancelEdit = True
         End If
