@@ -158,7 +158,7 @@ Partial Module T100B
                             Else
                                 If clsADORc.AddNew(adoRss(1)) = True Then
                                     adoRss(1).Fields("vch000").Value = System.Environment.MachineName
-                                    adoRss(1).Fields("tin000").Value = CShort(Mid(strKey, 2, 1))
+                                    adoRss(1).Fields("tin000").Value = 0
                                     adoRss(1).Fields("int000").Value = -1
                                     adoRss(1).Fields("sin010").Value = CShort(Mid(strKey, 2, 1))
                                     adoRss(1).Fields("int010").Value = CInt(Mid(strKey, 3))
@@ -346,7 +346,7 @@ Partial Module T100B
                                             ' In Like, the characters ?, # and [ in the search
                                             ' text act as pattern characters, not literal ones.
                                             ' The surrounding * makes this a contains-test.
-                                            If strFind Like "*" & strKeyC & "*" Then
+                                            If T100Like(strFind, "*" & strKeyC & "*") Then
                                                 intNo += 1
                                                 Item = New System.Windows.Forms.ListViewItem
                                                 Item.Name = strName
@@ -479,5 +479,12 @@ Partial Module T100B
                 Return True
             End If
         Next
+    End Function
+    Private Function T100Like(ByVal strText As String, ByVal strPattern As String) As Boolean
+        Try
+            Return strText Like strPattern
+        Catch ex As ArgumentException
+            Return False
+        End Try
     End Function
 End Module
