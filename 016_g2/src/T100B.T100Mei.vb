@@ -210,7 +210,7 @@ Partial Module T100B
                                                         strMei(8) = ""
                                                         strMei(9) = ""
                                                     Case Else
-                                                        For intYX As Integer = 1 To lngP.Count
+                                                        For intYX As Integer = 1 To lngP.Count - 1
                                                             Dim int010 As Integer = lngP(intYX)
                                                             Select Case intYX
                                                                 Case 1
@@ -234,12 +234,13 @@ Partial Module T100B
                                             Else
                                                 Log(3, cRec.Exception, EventLogEntryType.Warning)
                                                 cRec.CancelUpdate(ADODB_rec(0))
+                                                Continue For
                                             End If
                                         Else
                                             Log(4, cRec.Exception, EventLogEntryType.Warning)
                                         End If
                                         ' Columns 1 and 10 are filled and the list item is added
-                                        ' even when AddNew or Update failed. The list can then
+                                        ' even when AddNew failed. The list can then
                                         ' show an item that has no saved row.
                                         Select Case frm.frm.Name
                                             Case "J000F"
