@@ -292,7 +292,7 @@ Partial Module T100B
 
                                                     For Each ExcelWSheet In ExcelWSht.Range("A1").SpecialCells(-4144)
                                                         If ExcelWSheet.MergeCells = True Then
-                                                            If Left(ExcelWSheet.MergeArea.Address, Len("$A$" & VB6.Format(intCT_wk(sin014)))) = "$A$" & VB6.Format(intCT_wk(sin014)) Then '***2005.01.13
+                                                            If Left(ExcelWSheet.MergeArea.Address, Len("$A$" & VB6.Format(intCT_wk(sin014)) & ":")) = "$A$" & VB6.Format(intCT_wk(sin014)) & ":" Then '***2005.01.13
                                                                 intCT_wk(sin014) = intCT_wk(sin014) + 1 '***2005.01.13
 
                                                                 flg = 0
@@ -329,10 +329,18 @@ Partial Module T100B
                                                     ' with values at A5 and A6 becomes 7. The first
                                                     ' blank row at or below the candidate then fixes the
                                                     ' candidate.
-                                                    For Each ExcelWSheet In ExcelWSht.Range("A:A").SpecialCells(2, 23)
+                                                    Dim rngConst As Object = Nothing
+                                                    Try
+                                                        rngConst = ExcelWSht.Range("A:A").SpecialCells(2, 23)
+                                                    Catch exNone As Exception
+                                                        rngConst = Nothing
+                                                    End Try
+                                                    If Not rngConst Is Nothing Then
+                                                    For Each ExcelWSheet In rngConst
                                                         If ExcelWSheet.MergeCells = True Then
+                                                            ' A merged area is compared by its first row. For a single cell,
                                                             ' Substring(3) strips "$A$", so "$A$12" becomes 12.
-                                                            If CLng(ExcelWSheet.MergeArea.Address.Substring(3)) = intCT_wk(sin014) Then
+                                                            If ExcelWSheet.MergeArea.Row = intCT_wk(sin014) Then
                                                                 intCT_wk(sin014) = intCT_wk(sin014) + 1
                                                             End If
                                                         Else
@@ -341,9 +349,17 @@ Partial Module T100B
                                                             End If
                                                         End If
                                                     Next ExcelWSheet
-                                                    For Each ExcelWSheet In ExcelWSht.Range("A:A").SpecialCells(-4123, 23)
+                                                    End If
+                                                    Dim rngFormula As Object = Nothing
+                                                    Try
+                                                        rngFormula = ExcelWSht.Range("A:A").SpecialCells(-4123, 23)
+                                                    Catch exNone As Exception
+                                                        rngFormula = Nothing
+                                                    End Try
+                                                    If Not rngFormula Is Nothing Then
+                                                    For Each ExcelWSheet In rngFormula
                                                         If ExcelWSheet.MergeCells = True Then
-                                                            If CLng(ExcelWSheet.MergeArea.Address.Substring(3)) = intCT_wk(sin014) Then
+                                                            If ExcelWSheet.MergeArea.Row = intCT_wk(sin014) Then
                                                                 intCT_wk(sin014) = intCT_wk(sin014) + 1
                                                             End If
                                                         Else
@@ -352,16 +368,17 @@ Partial Module T100B
                                                             End If
                                                         End If
                                                     Next ExcelWSheet
+                                                    End If
                                                     For Each ExcelWSheet In ExcelWSht.Range("A:A").SpecialCells(4)
                                                         If ExcelWSheet.MergeCells = True Then
-                                                            If CLng(ExcelWSheet.MergeArea.Address.Substring(3)) > intCT_wk(sin014) Then
-                                                                Do While CLng(ExcelWSheet.MergeArea.Address.Substring(3)) > intCT_wk(sin014)
+                                                            If ExcelWSheet.MergeArea.Row > intCT_wk(sin014) Then
+                                                                Do While ExcelWSheet.MergeArea.Row > intCT_wk(sin014)
                                                                     intCT_wk(sin014) = intCT_wk(sin014) + 1
                                                                 Loop
                                                                 Exit For
                                                             End If
 
-                                                            If CLng(ExcelWSheet.MergeArea.Address.Substring(3)) = intCT_wk(sin014) Then
+                                                            If ExcelWSheet.MergeArea.Row = intCT_wk(sin014) Then
                                                                 Exit For
                                                             End If
                                                         Else
