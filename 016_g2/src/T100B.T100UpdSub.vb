@@ -401,12 +401,12 @@ Partial Friend Module T100B
                                                             Select Case frm.Name
                                                                 Case "J000F"
                                                                     ' The comment becomes the new key followed by the
-                                                                    ' remaining text, joined by ";" rather than ":". For
+                                                                    ' remaining text, joined by ":". For
                                                                     ' example, new key 40 and remainder "15:x" give
-                                                                    ' "40;15:x".
-                                                                    wRangeExcel.Comment.Text(CStr(frm.t_0012_int002_Count) & ";" & strCom)
+                                                                    ' "40:15:x".
+                                                                    wRangeExcel.Comment.Text(CStr(frm.t_0012_int002_Count) & ":" & strCom)
                                                                 Case "O000F"
-                                                                    wRangeExcel.Comment.Text(CStr(frm.t_1012_int001_Count) & ";" & strCom)
+                                                                    wRangeExcel.Comment.Text(CStr(frm.t_1012_int001_Count) & ":" & strCom)
                                                             End Select
                                                         Else
                                                             Select Case frm.Name
