@@ -1330,7 +1330,7 @@ Partial Module T100B
                                 strLog = strLog & strAdd
                                 ' The log text is assembled from Choose, so a new flag element
                                 ' needs a matching label added at the same position in the list.
-                                strLog = strLog & "項目プロパティの［" & Choose(intLoop1 + 1, "作業日数", "最早結合時刻", "最遅結合時刻", "全余裕", "自由余裕", "作業名", "イベント番号") & "を出力する］の値が不正だったため、" & "出力する" & "に設定しました。" & vbCr & vbCr
+                                strLog = strLog & "項目プロパティの［" & Choose(intLoop1 + 1, "作業名", "作業日数", "最早結合時刻", "最遅結合時刻", "全余裕", "自由余裕", "イベント番号") & "を出力する］の値が不正だったため、" & "出力する" & "に設定しました。" & vbCr & vbCr
                                 PropertyArray(Element) = -1
                                 T100New = True
                         End Select
