@@ -599,9 +599,11 @@ Friend Class T100F
                     ' ListView(0) is reattached to the tree tab's right pane before the list is
                     ' reloaded for the selected node.
                     Me.ListView.Item(0).Parent = Me.SplitContainer2.Panel2
-                    Call T100Tre(Me, 0, Me.TreeView.Item(0).SelectedNode.Name)
-                    Me.ListView.Item(0).Items.Clear()
-                    Call T100Lst(Me, 0, Me.TreeView.Item(0).SelectedNode.Name)
+                    If Not Me.TreeView.Item(0).SelectedNode Is Nothing Then
+                        Call T100Tre(Me, 0, Me.TreeView.Item(0).SelectedNode.Name)
+                        Me.ListView.Item(0).Items.Clear()
+                        Call T100Lst(Me, 0, Me.TreeView.Item(0).SelectedNode.Name)
+                    End If
 				Case 1		'項目検索
                     ' The search tab opens G000F through G000Sho with this form as the caller.
                     Dim Form As New G000F
