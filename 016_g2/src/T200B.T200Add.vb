@@ -206,6 +206,9 @@ Partial Module T200B
             Log(10, ex.Message, EventLogEntryType.Error)
             Return False
         Finally
+            ' Releases both catalog connections on every exit path as well.
+            cat0.ActiveConnection = Nothing
+            cat1.ActiveConnection = Nothing
         End Try
 
         Return True
