@@ -314,6 +314,7 @@ Partial Module T200B
                         Beep()
                         MessageBox.Show("他の機械で編集中です。実行できません。",
                                         "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        Return False
                     End If
                     '------------------------------------------------------------------
                     'インポート
