@@ -98,6 +98,13 @@ Partial Module T200B
             Return False
         End If
 
+        Select Case intData
+            Case 0
+                strTbl = "t_0000"
+            Case 1
+                strTbl = "t_1000"
+        End Select
+
         objCmd.CommandType = ADODB.CommandTypeEnum.adCmdText
         ' This is reached only after every child group and detail returned True, because any
         ' failure above returns before it.
