@@ -87,8 +87,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -139,8 +141,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -186,8 +190,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -233,8 +239,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -280,8 +288,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -329,8 +339,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -376,8 +388,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -425,8 +439,10 @@ Partial Module T200B
 
                                 '."Q000F"
                                 If F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                    F.Dispose()
                                     F = Nothing
                                 Else
+                                    F.Dispose()
                                     F = Nothing
                                     Return False
                                 End If
@@ -597,8 +613,10 @@ Partial Module T200B
 
                 '."Q000F"
                 If F2000F.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    F2000F.Dispose()
                     F2000F = Nothing
                 Else
+                    F2000F.Dispose()
                     F2000F = Nothing
                     Return False
                 End If
