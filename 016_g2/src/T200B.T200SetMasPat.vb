@@ -133,8 +133,10 @@ Partial Module T200B
 
         ' Returns True only when the dialog ends with OK; any other result returns False.
         If Q000F.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Q000F.Dispose()
             Q000F = Nothing
         Else
+            Q000F.Dispose()
             Q000F = Nothing
             Return False
         End If
