@@ -225,7 +225,7 @@ Partial Module T200B
     ''' True.
     ''' </summary>
     Public Function T200Ins(ByRef intMode As Short, ByRef intTool As Short, ByRef intData As Short) As Boolean
-        Dim strTxt As String = ""
+        Static strTxt As String = ""
         Dim strMsg As String = ""
 
         If T200Tmp(0) = False Then Return False
