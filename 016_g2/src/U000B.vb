@@ -184,12 +184,15 @@ Friend Module U000B
                     ' is logged as an error.
                     Dim strFile As String = lngUID.ToString & "-0.xls"
                     Dim stmB As New ADODB.Stream
-                    stmB.Type = ADODB.StreamTypeEnum.adTypeBinary
-                    stmB.Open()
-                    stmB.LoadFromFile(IO.Path.GetTempPath() & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile)
-                    rs(0).Fields("ima010").Value = stmB.Read()
-                    stmB.Close()
-                    stmB = Nothing
+                    Try
+                        stmB.Type = ADODB.StreamTypeEnum.adTypeBinary
+                        stmB.Open()
+                        stmB.LoadFromFile(IO.Path.GetTempPath() & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile)
+                        rs(0).Fields("ima010").Value = stmB.Read()
+                    Finally
+                        If stmB.State = ADODB.ObjectStateEnum.adStateOpen Then stmB.Close()
+                        stmB = Nothing
+                    End Try
 
                     If clsR.Update(rs(0)) Then
                         ' strFile is set only after the row holding the workbook has been stored.
@@ -321,14 +324,17 @@ Friend Module U000B
                                     Dim strFile As String = lngT00.ToString & "-0.xls"
                                     '
                                     Dim stmB As New ADODB.Stream
-                                    stmB.Type = ADODB.StreamTypeEnum.adTypeBinary
-                                    stmB.Open()
-                                    stmB.Write(rs(1).Fields("ima010").Value)
-                                    ' The copied workbook is written to the same temporary folder
-                                    ' under the new key, replacing any file of that name.
-                                    stmB.SaveToFile(IO.Path.GetTempPath() & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
-                                    stmB.Close()
-                                    stmB = Nothing
+                                    Try
+                                        stmB.Type = ADODB.StreamTypeEnum.adTypeBinary
+                                        stmB.Open()
+                                        stmB.Write(rs(1).Fields("ima010").Value)
+                                        ' The copied workbook is written to the same temporary folder
+                                        ' under the new key, replacing any file of that name.
+                                        stmB.SaveToFile(IO.Path.GetTempPath() & GlobB.Manufacturer & "\" & My.Application.Info.ProductName & "\" & strFile, ADODB.SaveOptionsEnum.adSaveCreateOverWrite)
+                                    Finally
+                                        If stmB.State = ADODB.ObjectStateEnum.adStateOpen Then stmB.Close()
+                                        stmB = Nothing
+                                    End Try
                                     frm.strFile = strFile
                                 Else
                                     Call GlobB.Log(1, clsR.Exception, EventLogEntryType.Warning)
