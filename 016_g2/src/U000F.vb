@@ -78,7 +78,7 @@ Friend Class U000F
       My.Settings.U000F_Location = Me.Location
       My.Settings.U000F_Size = Me.Size
     End If
-    My.Settings.U000F_WindowState = Me.WindowState
+    If Me.WindowState <> FormWindowState.Minimized Then My.Settings.U000F_WindowState = Me.WindowState
     My.Settings.Save()
   End Sub
 
