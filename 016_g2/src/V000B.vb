@@ -147,7 +147,11 @@ Module V000B
 
                             If frm.frm.Name = "E000F" Then
 
-                                frm.DateTimePicker1.Value = CDate(rsLst(0).Fields("dat010").Value)
+                                If Not IsDBNull(rsLst(0).Fields("dat010").Value) Then
+
+                                    frm.DateTimePicker1.Value = CDate(rsLst(0).Fields("dat010").Value)
+
+                                End If
 
                                 '*******************************************************************************
                                 '日付設定
