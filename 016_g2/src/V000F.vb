@@ -160,9 +160,10 @@ Public Class V000F
     '
     Public Sub newSSNum_Change(ByVal sender As Object, ByVal e As FarPoint.Win.Spread.ChangeEventArgs)
         '
-        NumUD.Value = sender.Sheets(0).GetValue(0, 0)
-        ' Reached only after the value is written. A value outside 0 to 9999 throws first, and the
-        ' sheet stays in place.
+        Dim wValue As Decimal = sender.Sheets(0).GetValue(0, 0)
+        NumUD.Value = Math.Min(Math.Max(wValue, NumUD.Minimum), NumUD.Maximum)
+        ' Reached only after the value is written. A value outside the spin box range is brought
+        ' to its nearest limit first, so the sheet is removed.
         Me.NumUD.Controls.Remove(sender)
 
     End Sub
