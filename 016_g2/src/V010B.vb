@@ -33,20 +33,24 @@ Module V010B
                 End Select
                 '-----------------------------------------------------------------------------------
                 PBar(4)
-                V010Get(V010F)                                           '読込処理
+                If V010Get(V010F) = False Then                           '読込処理
+                    V010F.intCancel = -1
+                    PBar(1)
+                    Exit Sub
+                End If
             Case 1                                      '   新規作成の場合
                 V010F.Text = V010F.Text & "新規作成"
                 V010F.imText(0).Text = Today.ToLongDateString & "新規グループ"  '   本日の日付を取得
                 V010F.RadioButton1.Checked = True
 
-                ' Each tab page must hold a control named SplitContainer plus its index, for
-                ' example SplitContainer2 on tab 2. Otherwise spc is Nothing and reading its Tag
-                ' throws.
+                ' On E000F each tab page holds a control named SplitContainer plus its index, for
+                ' example SplitContainer2 on tab 2. On H000F there is none, spc is Nothing and
+                ' the controls below stay visible.
                 intTab = frm.VSIT(0).SelectedIndex                      '   選択中のＶSITインデックスを取得
                 spc = frm.TabControl1.TabPages(intTab).Controls("SplitContainer" & intTab.ToString)
                 ' Unless the selected tab's SplitContainer has Tag 1, these labels, the three
                 ' combo boxes, Panel1 and the date picker are hidden.
-                If spc.Tag <> 1 Then
+                If spc IsNot Nothing AndAlso spc.Tag <> 1 Then
                     V010F.Label2.Visible = False
                     V010F.Label3.Visible = False
                     V010F.Label4.Visible = False
@@ -225,6 +229,7 @@ Module V010B
                                 ' characters makes Substring throw, which the Catch logs before
                                 ' returning False.
                                 frm.DateTimePicker1.CustomFormat = Jpd.ToString("gg yy", jpn) & My.Settings.S100F_date_format.Substring(5)
+                                AddHandler frm.DateTimePicker1.ValueChanged, AddressOf V010DateFormat
                             Else
                                 frm.DateTimePicker1.CustomFormat = My.Settings.S100F_date_format
                             End If
@@ -269,7 +274,7 @@ Module V010B
     '===============================================================================================
     Public Function V010Put(ByRef frm As V010F) As Boolean
         ' Saves the dialog to the selected group's row, then renames the affiliation of its items.
-        ' Returns False on the first failure, after logging it.
+        ' Returns False on the first failure, after logging it, or when the row is no longer found.
         Dim adp As New ADODB_Processing.Recordset
         Dim RS(0) As ADODB.Recordset
         Dim str001 As String = ""
@@ -341,6 +346,8 @@ Module V010B
                                 adp.CancelUpdate(RS(0))
                                 Return False
                             End If
+                        Else
+                            Return False
                         End If
                     Catch ex As Exception
                         Log(2, ex.Message, EventLogEntryType.Error)
@@ -406,4 +413,10 @@ Module V010B
 
         Return True
     End Function
+    Private Sub V010DateFormat(ByVal sender As Object, ByVal e As EventArgs)
+        Dim dtp As DateTimePicker = DirectCast(sender, DateTimePicker)
+        Dim jpn As New System.Globalization.CultureInfo("ja-JP")
+        jpn.DateTimeFormat.Calendar = New System.Globalization.JapaneseCalendar
+        dtp.CustomFormat = dtp.Value.ToString("gg yy", jpn) & My.Settings.S100F_date_format.Substring(5)
+    End Sub
 End Module
