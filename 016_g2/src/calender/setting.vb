@@ -58,15 +58,15 @@ Public Class setting
         For Each s_strFlag In dicFlag.Keys
             Dim blnFound As Boolean = False
             For i = 0 To UBound(strPrmRets)
-                If strPrmRets(i) <> "" Then
+                If strPrmRets(i) <> "" AndAlso InStr(strPrmRets(i), "=") > 0 Then
                     strCompareFlag = Mid(strPrmRets(i), 1, InStr(strPrmRets(i), "=") - 1)
                     strCompareFlag = LCase(Trim(strCompareFlag))
-                    ' Only a lowercase dictionary key can match, because the stored key is
-                    ' lowercased and trimmed before comparing; the rewritten entry keeps the
-                    ' stored key's own spelling.
-                    If s_strFlag = strCompareFlag Then
+                    ' Both the stored key and the dictionary key are lowercased and trimmed
+                    ' before comparing; the rewritten entry keeps the stored key's own
+                    ' spelling.
+                    If LCase(Trim(s_strFlag)) = strCompareFlag Then
                         strPrmRets(i) = Mid(strPrmRets(i), 1, InStr(strPrmRets(i), "=") - 1) & _
-                            "=" & dicFlag(strCompareFlag)
+                            "=" & dicFlag(s_strFlag)
                         blnFound = True
                         Exit For
                     End If
