@@ -133,6 +133,13 @@ Public Class b
 
         Try
 
+            If Not IsEnabled Then
+
+                Close()
+                Return
+
+            End If
+
             ' Timer is seconds since midnight. A start of 3600.1234 and an end of 3600.2500 log
             ' "0.1266秒".
             Dim sngTimer As Double = Timer
