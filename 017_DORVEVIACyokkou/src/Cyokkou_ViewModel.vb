@@ -982,7 +982,7 @@ Inherits ViewModel_Cyokkou
                             End If
                         Case mT040DataTable.C010_数量Column.ColumnName
                             Dim objT000T040 = (From c In Me._lstT000_T040 Where c.T040_L000_設計書No = drT040.L000_設計書No AndAlso c.T040_L001_積算No = drT040.L001_積算No AndAlso
-                         c.T040_L002_階層ID = drT040.L002_階層ID).First
+                         c.T040_L002_階層ID = drT040.L002_階層ID).FirstOrDefault
                             If objT000T040 IsNot Nothing Then
                                 objT000T040.T040_C010_数量 = drT040.C010_数量
                             End If
@@ -1036,6 +1036,7 @@ Inherits ViewModel_Cyokkou
                             '"S030_..."->"S030"
                             strHead4 = colEvent.ColumnName.Substring(0, 4)
                             '親の値と比較
+                            intL000 = drT040.L001_積算No
                             intL001 = drT040.L002_階層ID
                             strIndex = String.Concat(intL000.ToString(New String("0"c, 10)), vbCr, intL001.ToString(New String("0"c, 10)))
                             ' Both map lookups throw KeyNotFoundException when the key is absent.
