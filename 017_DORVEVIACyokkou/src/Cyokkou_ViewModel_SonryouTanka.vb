@@ -145,10 +145,11 @@ Public Class Cyokkou_ViewModel_SonryouTanka
                 End If
             End If
             ' The standard table is consulted only when the user table gave nothing, so user rows
-            ' take precedence. If a user period matched but no formula row did, dtmStart/dtmEnd
-            ' now hold that user period rather than dtmNendo.
+            ' take precedence. dtmStart/dtmEnd are reset to dtmNendo before the standard lookup.
             If blnData = False Then
                 Dim dr2 As DataSet_Hyoujyun.T128Row = Nothing
+                dtmStart = dtmNendo
+                dtmEnd = dtmNendo
 
                 If _dmHyoujyun.GetRow_T128_L000_UNDER_D000_ORVER_D001(_dsHyoujyun, dr2,
                                 0, dtmStart, dtmEnd) Then
