@@ -143,6 +143,7 @@ Public Class Cyokkou_ViewModel_Tani
                 ' The wrapper is matched by L000_ID. If none matches, r410 is Nothing and the
                 ' assignment throws into the Catch, where it is only logged.
                 Dim r410 As Model.Row_T410 = _lstT410.Find(Function(a) a.L000_ID = dr.L000_ID)
+                If dc.ColumnName = dt.L000_IDColumn.ColumnName Then r410 = _lstT410.Find(Function(a) a.L000_ID.Equals(dr(dc, DataRowVersion.Current)))
                 Select Case dc.ColumnName
                     Case dt.B000_制御Column.ColumnName
                         r410.B000_制御 = dr.B000_制御
@@ -168,9 +169,10 @@ Public Class Cyokkou_ViewModel_Tani
             ' Skipped while _blnT410_Action is True, so table-driven updates are not written back.
             If _blnT410_Action = False Then
                 Dim r410 As Model.Row_T410 = TryCast(sender, Model.Row_T410)
-                ' The row is found by primary key. A wrapper whose ID has no row gives Nothing,
-                ' and the write lands in the Catch.
+                ' The row is found by primary key, or for an ID edit by the row whose ID no wrapper
+                ' holds. A wrapper whose ID has no row gives Nothing, and the write lands in the Catch.
                 Dim dr As DataSet_Sonota.T410Row = _dsSonota.T410.FindByL000_ID(r410.L000_ID.Value)
+                If e.PropertyName = "L000_ID" Then dr = _dsSonota.T410.FirstOrDefault(Function(x) x.RowState <> DataRowState.Deleted AndAlso Not _lstT410.Exists(Function(a) a.L000_ID = x.L000_ID))
                 Select Case e.PropertyName
                     Case "B000_制御"
                         dr.B000_制御 = r410.B000_制御.Value
