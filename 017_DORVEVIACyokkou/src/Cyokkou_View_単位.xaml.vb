@@ -190,6 +190,7 @@ Public Class Cyokkou_View_単位
 
 
         Catch ex As Exception
+            _Cyokkou_ViewModel_Tani._blnT410_Action = False
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
