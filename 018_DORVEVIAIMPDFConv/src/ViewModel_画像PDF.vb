@@ -120,8 +120,8 @@ Public Class ViewModel_画像PDF
 
         Catch ex As Exception
             _myfilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Error, 0)
-            ' On failure the full page image is returned instead of a crop.
-            Return Image1
+            ' On failure a copy of the full page image is returned instead of a crop.
+            Return New System.Drawing.Bitmap(Image1)
 
         End Try
 
@@ -394,7 +394,7 @@ Public Class ViewModel_画像PDF
             Case "コード", "確認", ""
                 ' 済 means the adopted text differs from the first OCR reading after trimming and
                 ' expanding [改行]. Any other 区分 yields "".
-                If _skData.skReplace(rec.認識文字列１.Trim(), "[改行]", vbCrLf).Trim = _skData.skReplace(rec.採用文字列.Trim(), "[改行]", vbCrLf).Trim Then
+                If _skData.skReplace(rec.認識文字列１.Trim(), "[改行]", vbCrLf).Trim = _skData.skReplace(If(rec.採用文字列, "").Trim(), "[改行]", vbCrLf).Trim Then
                     str訂正 = "未"
                 Else
                     str訂正 = "済"
@@ -439,7 +439,7 @@ Public Class ViewModel_画像PDF
                                     ) As Boolean
         Try
             str採用文字列 = _skData.KeywordHenkanToKey(str採用文字列)
-            Dim sheet117 As New Microsoft.Office.Interop.Excel.Worksheet
+            Dim sheet117 As Microsoft.Office.Interop.Excel.Worksheet = Nothing
 
             For Each tsheet As Object In workBook1.Sheets
                 ' Only sheet names with exactly one "_" followed by a number are matched. That
@@ -486,7 +486,7 @@ Public Class ViewModel_画像PDF
         Catch ex2 As Exception
             MessageBox.Show(ex2.ToString)
             _myfilelog.Append(ex2.Message, System.Diagnostics.EventLogEntryType.Error, 0)
-            Return True
+            Return False
         End Try
     End Function
 
