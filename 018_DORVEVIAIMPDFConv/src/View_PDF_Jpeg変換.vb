@@ -109,6 +109,7 @@ Public Class View_PDF_Jpeg変換
 
     Public Function JPG変換_アンテナ(strFileName As String, OutputFolder As String, resolusion As Integer) As Boolean
 
+        Dim SK As TalveDex = Nothing
         Try
             Dim vm As New ViewModel_画像PDF
 
@@ -116,7 +117,7 @@ Public Class View_PDF_Jpeg変換
 
             Dim jpegFilePath As String = OutputFolder
 
-            Dim SK As New TalveDex
+            SK = New TalveDex
             Dim PageWidth = SK.GetPageSizeAll(pdfFileName)
             Dim pageCount As Integer = SK.GetPageCount(pdfFileName)
 
@@ -127,18 +128,20 @@ Public Class View_PDF_Jpeg変換
             If SK.ToJpegFromPDF(pdfFileName, jpegFilePath, resolusion) = False Then
                 MessageBox.Show("Jpeg変換に失敗しました。終了します。")
                 ' The process exits with code 1 only when Application終了 returns True; otherwise
-                ' the method goes on and returns True.
+                ' the method returns False.
                 If vm.Application終了(OutputFolder) Then
                     Environment.Exit(1)
                 End If
+                Return False
             End If
 
-            ' 後処理
-            SK.Dispose()
             Return True
         Catch ex As Exception
             ' Exceptions end here as False instead of reaching JPG変換.
             Return False
+        Finally
+            ' 後処理
+            If SK IsNot Nothing Then SK.Dispose()
         End Try
 
     End Function
