@@ -274,7 +274,7 @@ Partial Public Class Kiniri_ViewModel
                         Else
                             .名称 = row_U000_U040.U040_A011_名称
                         End If
-                        If String.IsNullOrWhiteSpace(.規格) Then
+                        If String.IsNullOrWhiteSpace(row_U000_U040.U040_A012_規格) Then
                             .規格 = skData.KeywordHenkanToKey(skData.PrmGet(row_U000_U040.U040_M032_M_予備1, "A012"))
                         Else
                             .規格 = row_U000_U040.U040_A012_規格
@@ -319,7 +319,7 @@ Partial Public Class Kiniri_ViewModel
                             .名称 = row_U000_U040.U040_A011_名称
                         End If
 
-                        If String.IsNullOrWhiteSpace(row_U000_U040.U040_A011_名称) Then
+                        If String.IsNullOrWhiteSpace(row_U000_U040.U040_A012_規格) Then
                             .規格 = skData.KeywordHenkanToKey(skData.PrmGet(row_U000_U040.U040_M032_M_予備1, "A012"))
                         Else
                             .規格 = row_U000_U040.U040_A012_規格
