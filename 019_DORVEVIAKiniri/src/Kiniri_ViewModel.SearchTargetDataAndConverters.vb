@@ -112,7 +112,9 @@ Partial Public Class Kiniri_ViewModel
             Return True
         Catch exx As Exception
 
-            ' Any exception returns False here without a message or log entry.
+            ' Any exception is logged to the event log and the file log, and reported as False.
+            Me.myEventlog.WriteEntry(exx.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
+            Me.myFilelog.Append(exx.Message, EventLogEntryType.Warning, 1)
             Return False
         End Try
     End Function
