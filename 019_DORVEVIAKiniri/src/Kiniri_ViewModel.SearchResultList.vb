@@ -46,7 +46,7 @@ Partial Public Class Kiniri_ViewModel
                 '2020.03.25 追加
                 Dim lstWork As New List(Of KensakuTaisyoMeisai_Model)
                 For Each rec As KensakuTaisyoMeisai_Model In lstTankahyoItiran
-                    If rec.A001.Substring(0, 3) = "B3K" Then lstWork.Add(rec)
+                    If rec.A001 IsNot Nothing AndAlso rec.A001.StartsWith("B3K") Then lstWork.Add(rec)
                 Next
                 ' Only the local reference is replaced. The caller's list keeps all of its
                 ' entries.
@@ -157,7 +157,7 @@ Partial Public Class Kiniri_ViewModel
 
 
                     '規格の無い項目で、自動計上項目リストに無いものは自動計上しない。
-                    If String.IsNullOrWhiteSpace(strWork_A012) Then
+                    If int戻り = 0 AndAlso String.IsNullOrWhiteSpace(strWork_A012) Then
                         Dim s As String() = Split(strKikaku, "|")
                         int戻り = 1
                         For Each strKikakuAuto In s
@@ -187,7 +187,7 @@ Partial Public Class Kiniri_ViewModel
                         For Each str条件結合 In s_strJyoken
                             ' The test looks for the keyword inside the pdf条件 of the M900
                             ' parameters, not inside the entry's own text.
-                            If StrConv(str明細条件.Trim, vbWide).Contains(StrConv(str条件結合.Trim, vbWide)) Then
+                            If String.IsNullOrWhiteSpace(str条件結合) = False AndAlso StrConv(str明細条件.Trim, vbWide).Contains(StrConv(str条件結合.Trim, vbWide)) Then
                                 int戻り = 1
                                 Exit For
                             End If
@@ -372,9 +372,8 @@ Partial Public Class Kiniri_ViewModel
             If String.IsNullOrWhiteSpace(strJogaiMeisyo) = False Then
                 Dim s As String() = Split(strJogaiMeisyo, "|")
                 For Each str As String In s
-                    ' An empty token, for example from a trailing or doubled |, is contained
-                    ' in every name, so it excludes all of them.
-                    If strMeisyo.Contains(str) Then
+                    ' An empty token, for example from a trailing or doubled |, is skipped.
+                    If String.IsNullOrEmpty(str) = False AndAlso strMeisyo.Contains(str) Then
                         int = 1
                         If String.IsNullOrWhiteSpace(str処理内容) = False Then str処理内容 += ";"
                         str処理内容 += "除外名称チェック=" & "[" & strMeisyo & "]は、自動計上をしないリストに含まれるため自動計上しません。除外するリスト⇒" & strJogaiMeisyo
@@ -497,10 +496,10 @@ Partial Public Class Kiniri_ViewModel
             If LCase(strCodeDoitu) = LCase("True") Or "ACEI".Contains(lstTankahyoItiran(intReckey).区分) Then
                 Return True
             Else
-                ' The key mirrors the one in Make_dicA004, but the fallback code here is A001,
-                ' while Make_dicA004 falls back to ユーザーID.
+                ' The key mirrors the one in Make_dicA004, including the fallback to
+                ' ユーザーID.
                 Dim str条件コード As String = skData.PrmGet(lstTankahyoItiran(intReckey).予備2, "ｺｰﾄﾞ_編集")
-                If str条件コード = "" Then str条件コード = lstTankahyoItiran(intReckey).A001
+                If str条件コード = "" Then str条件コード = lstTankahyoItiran(intReckey).ユーザーID
                 Dim str名称 As String = str条件コード & vbTab & lstTankahyoItiran(intReckey).名称
                 If dicA004.ContainsKey(str名称) Then
                     Dim a2() As String = Split(dicA004(str名称), ",")
