@@ -122,7 +122,11 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
             ' Dates that fail IsDate are left unset rather than passed on.
             If IsDate(skDic.ValueGet(dic設定, "開始年月日", "")) Then row_Select_検索キーワード.開始年月日 = skDic.ValueGet(dic設定, "開始年月日", "")
             If IsDate(skDic.ValueGet(dic設定, "終了年月日", "")) Then row_Select_検索キーワード.終了年月日 = skDic.ValueGet(dic設定, "終了年月日", "")
-            row_Select_検索キーワード.最大検索結果件数 = skDic.ValueGet(dic設定, "最大件数", "")
+            If IsNumeric(skDic.ValueGet(dic設定, "最大件数", "")) Then
+                row_Select_検索キーワード.最大検索結果件数 = skDic.ValueGet(dic設定, "最大件数", "")
+            Else
+                row_Select_検索キーワード.最大検索結果件数 = 0
+            End If
             ' A limit of 0 means 200 hits for the search itself. This is separate from the 500
             ' default used when the hits are filtered below.
             If row_Select_検索キーワード.最大検索結果件数 = 0 Then row_Select_検索キーワード.最大検索結果件数 = 200
@@ -149,7 +153,7 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
                 End If
             End If
             Dim lngMaxKensu As Integer = 500
-            If IsNumeric(dic設定("最大件数")) Then lngMaxKensu = dic設定("最大件数")
+            If IsNumeric(skDic.ValueGet(dic設定, "最大件数", "")) Then lngMaxKensu = skDic.ValueGet(dic設定, "最大件数", "")
             lstTankahyoItiran = ViewModel_Kensaku1.絞込_全設計書_同名チェック(strMode, lstTankahyoItiran, dic設定)
             ' The count grows only when a record is kept, so skipped records do not use up the
             ' limit of lngMaxKensu.
@@ -352,7 +356,6 @@ Partial Public Class Kiniri_ViewModel : Implements IDisposable
                 ' code.
                 If pRec.ポイント >= 3000 AndAlso pRec.A001.StartsWith("D09") Then
                     pRec.A001 = pRec.A010
-                    pRec.予備2 &= " 階層=" & skData.PrmGet(pRec.M900, "階層")
                     lstCopy歩掛_基礎単価_絞込後.Add(pRec)
                 End If
             Next
