@@ -174,8 +174,8 @@ Partial Public Class Kiniri_ViewModel
                 ' to the basic-price branch, which also does nothing for them.
                 Case "東京都", "広島県", "神奈川県"
 
-                    Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
                     Dim lst検索対象 As List(Of 検索対象) = 二分探索_T156(pdfコード, dicパラメータセンタ_優先順)
+                    Dim dic階層 = TryCast(Application.Current.Properties("T156_単価表_明細_dic階層"), Dictionary(Of Integer, String))
 
                     lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
                     lstTankahyoItiran = ViewModel_Kensaku1.絞込_同一コード_同名チェック(lstTankahyoItiran, dic設定)
@@ -267,8 +267,8 @@ Partial Public Class Kiniri_ViewModel
                 Select Case dic設定("発注者")
                     Case "東京都", "広島県", "神奈川県"
 
-                        Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
                         Dim lst検索対象 As List(Of 検索対象) = 二分探索_T116(pdfコード, dicパラメータセンタ_優先順)
+                        Dim dic階層 = TryCast(Application.Current.Properties("T116_基礎単価_明細_dic階層"), Dictionary(Of Integer, String))
 
                         lstTankahyoItiran = ViewModel_Kensaku1.lst検索対象_to_lstKensakuTaisyoMeisai_階層変換対応版(lst検索対象, dic階層)
                         lstTankahyoItiran = ViewModel_Kensaku1.絞込_同一コード_同名チェック(lstTankahyoItiran, dic設定)
