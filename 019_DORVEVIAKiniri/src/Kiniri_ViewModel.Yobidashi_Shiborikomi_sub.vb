@@ -172,7 +172,7 @@ Partial Public Class Kiniri_ViewModel
                         If lst抽出.Count = 2 Then
                             For Each rec In lst抽出
                                 If rec.A001.Length > 3 Then
-                                    If str掘進管径 <> rec.A001.Substring(4) Then
+                                    If str掘進管径 <> "" AndAlso str掘進管径 <> rec.A001.Substring(4) Then
                                         b同一 = False
                                         Exit For
                                     Else
@@ -430,10 +430,10 @@ Partial Public Class Kiniri_ViewModel
                     ' Attribute names are read from the first entry of the list and used to parse
                     ' every entry.
                     Dim strKey() As String = skData.ParameterCenter属性名配列(arr(0))
-                    For Each strRec In arr
-                        Dim str値() As String = skData.ParameterCenter値取出(strRec, strKey)
+                    For Each strEntry As String In arr
+                        Dim str値() As String = skData.ParameterCenter値取出(strEntry, strKey)
                         If skData.ParameterCenter値取出_有効範囲判定(CStr(dic設定("歩掛年月")), str値) Then
-                            If skData.ParameterCenter値取出(strRec, strKey, "コード").Trim = lst抽出(0).A001.Trim Then
+                            If skData.ParameterCenter値取出(strEntry, strKey, "コード").Trim = lst抽出(0).A001.Trim Then
                                 bExist = True
                                 Exit For
                             End If
@@ -769,7 +769,7 @@ Partial Public Class Kiniri_ViewModel
                                 skDic.ValueSet(dic優先順位総数, rec歩掛優先順位検索.A001, "")
                             Next
                             For Each rec歩掛検索総数 In lst総数
-                                If Not dic優先順位総数.ContainsKey(rec歩掛検索総数.A001) Then
+                                If Not dic優先順位総数.ContainsKey(rec歩掛検索総数.A010) Then
                                     Dim rec優先順位總数 As New KensakuTaisyoMeisai_Model
                                     rec優先順位總数.A001 = rec歩掛検索総数.A010
                                     rec優先順位總数.ユーザーID = rec歩掛検索総数.A010
