@@ -112,6 +112,8 @@ Partial Public Class Kiniri_ViewModel
 
                         If Not r030.IsA032_路線名Null Then
                             str路線名 = r030.A032_路線名
+                        Else
+                            str路線名 = ""
                         End If
                         Dim pdfパス As String = Global_Variable.Data_Path & "PDF\"
 
@@ -289,7 +291,7 @@ Partial Public Class Kiniri_ViewModel
 
                             Dim strDate As String = lstU000_U040(L001).U040_A016_明細備考
                             strDate = skData.skReplace(strDate, "強制登録", "")
-                            If IsDate(lstU000_U040(L001).U040_A016_明細備考) Then
+                            If IsDate(strDate) Then
                                 明細 = skData.PrmSet(明細, "明細備考=" & strDate)
                             End If
 
@@ -311,7 +313,7 @@ Partial Public Class Kiniri_ViewModel
                             ' or J. Only the first row matching the parent number is checked.
                             For Each row As DalvoNor.Model.Row_U000_U040 In lstU000_U040
                                 If row.U000_L002_設計書階層カウントNo = row110.U000_L004_設計書階層親No Then
-                                    If "BJ".Contains(row.U040_A006_区分) Then
+                                    If Not String.IsNullOrEmpty(row.U040_A006_区分) AndAlso "BJ".Contains(row.U040_A006_区分) Then
                                         intflg = 1
                                     End If
                                     Exit For
