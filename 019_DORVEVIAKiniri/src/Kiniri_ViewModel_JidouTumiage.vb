@@ -74,11 +74,11 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         ' Splitting CRLF text on CR leaves an LF at the start of each following
                         ' line, and Trim removes it so the fixed offsets count from the real text.
-                        ' Emptiness is tested before Trim, though, so a line holding only
-                        ' whitespace or a lone LF reaches Substring as an empty string.
+                        ' Emptiness is tested on the trimmed text, so a line holding only
+                        ' whitespace or a lone LF is skipped.
                         strLine = strLine.Trim
                         ' same 複数行複写 start
                         If String.IsNullOrEmpty(str条件戻り) = True Then
@@ -136,7 +136,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         strLine = strLine.Trim
                         ' same 複数行複写 start
                         If String.IsNullOrEmpty(str条件戻り) = True Then
@@ -189,7 +189,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         strLine = strLine.Trim()
                         ' Lines containing "代価表の" are not cut by position. Instead, the first two
                         ' words separated by half-width spaces become the name and value, and the
@@ -530,7 +530,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         strLine = strLine.Trim()
                         ' The first four characters are the item name. A trimmed line shorter than
                         ' four characters makes Substring throw, and the method then logs and
@@ -966,10 +966,9 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strSysFind() As String = str条件2Find.Split(vbTab)
                 If UBound(strSysFind) = 1 Then
                     If strSysFind(1) = "-" Then
-                        ' Names already emitted are kept as one concatenated string, so this is a
-                        ' substring test. Once "AB" has been added, a later "-" row named "A" or
-                        ' "B" is skipped as well.
-                        If str項目名之.IndexOf(strSysFind(0)) < 0 Then
+                        ' Names already emitted are kept as one concatenated string, each name
+                        ' enclosed in tabs, so only a whole earlier name counts as already added.
+                        If str項目名之.IndexOf(vbTab & strSysFind(0) & vbTab) < 0 Then
                             bln同一項目名有り = False
                             Dim strRows() As String = str条件.Split(vbCr)
                             For Each strRow As String In strRows
@@ -983,7 +982,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                                 End If
                             Next
                             If bln同一項目名有り = False Then
-                                str項目名之 = str項目名之 & strSysFind(0)
+                                str項目名之 = str項目名之 & vbTab & strSysFind(0) & vbTab
                                 If String.IsNullOrEmpty(str判定戻り) = True Then
                                     str判定戻り = strSysFind(0) & vbTab & strSysFind(1)
                                 Else
