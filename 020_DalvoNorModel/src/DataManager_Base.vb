@@ -80,6 +80,8 @@ Public Class DataManager_Base
 
         Catch ex As Exception
             Throw New ApplicationException(ex.Message)
+        Finally
+            dbConnection.Close()
         End Try
 
     End Function
@@ -114,6 +116,8 @@ Public Class DataManager_Base
 
         Catch ex As Exception
             Throw New ApplicationException(ex.Message)
+        Finally
+            dbConnection.Close()
         End Try
 
     End Function
