@@ -11,20 +11,23 @@ Partial Public Class DataManager_Gakusyu
         Dim conn As New OleDbConnection
         conn.ConnectionString = _strConnectionString
         Try
-            Dim cmd As New OleDbCommand
-            cmd.Connection = conn
-            ' This deletes in the database directly; T304 rows already loaded into a dataset stay
-            ' there.
-            cmd.CommandText = " DELETE FROM T304 WHERE L000=" & L000 & " AND L001=" & L001
+            Using cmd As New OleDbCommand
+                cmd.Connection = conn
+                ' This deletes in the database directly; T304 rows already loaded into a dataset stay
+                ' there.
+                cmd.CommandText = " DELETE FROM T304 WHERE L000=" & L000 & " AND L001=" & L001
 
-            conn.Open()
-            cmd.ExecuteNonQuery()
-            conn.Close()
-            Return True
+                conn.Open()
+                cmd.ExecuteNonQuery()
+                conn.Close()
+                Return True
+            End Using
         Catch ex As Exception
             ' Only the message is kept, so callers get True or an ApplicationException, never
             ' False.
             Throw New ApplicationException(ex.Message)
+        Finally
+            conn.Dispose()
         End Try
     End Function
 
@@ -128,7 +131,8 @@ Partial Public Class DataManager_Gakusyu
         Try
             If ds_Gakusyu.T330 Is Nothing Then Return False
             Dim rows = From a In ds_Gakusyu.T330 Where
-                                                        a.L000_領域区分 = L000 And a.A000_Form = A000 And a.I000_Index = I000 And a.A001_KeyName = A001
+                                                        Not a.RowState = DataRowState.Deleted AndAlso
+                                                        a.L000_領域区分 = L000 AndAlso a.A000_Form = A000 AndAlso a.I000_Index = I000 AndAlso a.A001_KeyName = A001
 
             If rows.Count > 0 Then
                 ' When several rows match, the first in table order is returned; when none match,
