@@ -9,8 +9,10 @@ Partial Public Class DataManager_Hyoujyun
     ''' exception raised. Rows read before an error stay in lst.
     ''' </summary>
     Public Function T116_接続型_Structure_L000_L004(ByVal L000 As Integer, ByVal L004 As Integer, ByRef lst As List(Of KensakuTaisyoMeisai_Model_Structure)) As Boolean
+        Dim cn As New SqlConnection
+        Dim cm As New SqlCommand
+        Dim dr As SqlDataReader = Nothing
         Try
-            Dim cn As New SqlConnection
 
             ' This method builds its own connection string instead of using _strConnectionString
             ' like every other method here. Changes to the shared connection setting therefore do
@@ -18,14 +20,13 @@ Partial Public Class DataManager_Hyoujyun
             cn.ConnectionString = "Data Source=localhost;Data Source=.\SQLExpress;Initial Catalog=ct標準;" &
 "User ID=sa;Password=<password>;"
 
-            Dim cm As New SqlCommand
             cn.Open()
             cm.Connection = cn
             ' L000 and L004 are Integers, so they are written into the SQL text as plain digits,
             ' for example "L000=12 AND L004=3".
             cm.CommandText = "SELECT * FROM T116 " &
 " WHERE     L000=" & L000 & "      AND  L004=" & L004 & "      AND  M900 IS NOT NULL   " 'Structureにある項目のみSELECTする
-            Dim dr = cm.ExecuteReader
+            dr = cm.ExecuteReader
             While dr.Read
                 Dim Kensaku As KensakuTaisyoMeisai_Model_Structure
                 Kensaku = New KensakuTaisyoMeisai_Model_Structure
@@ -53,6 +54,10 @@ Partial Public Class DataManager_Hyoujyun
             ' Unlike the other methods in this class, failure here is reported only by the return
             ' value. The exception and its message are dropped, so callers must check for False.
             Return False
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cm.Dispose()
+            cn.Close()
         End Try
     End Function
     ''' <summary>
