@@ -381,9 +381,9 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T182 Is Nothing Then Return False
             ' ToArray takes a snapshot of the matches before deleting. Deleting an Added row
             ' removes it from the table, which would break enumeration of the live query. Rows
-            ' already marked Deleted are not filtered out, and reading their L000 throws, which
-            ' reaches the caller as ApplicationException.
-            Dim rows = ds_Hyoujyun.T182.Where(Function(c) c.L000_設計書No = L000).ToArray
+            ' already marked Deleted are skipped, because reading their L000 would throw
+            ' DeletedRowInaccessibleException.
+            Dim rows = ds_Hyoujyun.T182.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = L000).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
                     If rows(i) Is Nothing = False Then
@@ -404,7 +404,7 @@ Partial Public Class DataManager_Hyoujyun
             If ds_Hyoujyun.T182 Is Nothing Then Return False
             ' Both bounds are inclusive: 3 and 5 deletes design numbers 3, 4 and 5. If UNDER_L000
             ' is greater than ORVER_L000, nothing matches and the result is False.
-            Dim rows = ds_Hyoujyun.T182.Where(Function(c) c.L000_設計書No >= UNDER_L000 AndAlso c.L000_設計書No <= ORVER_L000).ToArray
+            Dim rows = ds_Hyoujyun.T182.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No >= UNDER_L000 AndAlso c.L000_設計書No <= ORVER_L000).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
                     If rows(i) Is Nothing = False Then
