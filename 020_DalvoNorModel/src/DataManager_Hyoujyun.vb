@@ -150,11 +150,11 @@ Partial Public Class DataManager_Hyoujyun
         Dim oleCn As New System.Data.OleDb.OleDbConnection
         oleCn.ConnectionString = Me._strConnectionString
         Try
-            Dim strWheres As String = " WHERE (" & SQL文_WHERE_AND_OR動的組み立て("A011", lstKeyWord) & ")" _
-                               & " OR (" & SQL文_WHERE_AND_OR動的組み立て("A012", lstKeyWord) & ")"
+            Dim strWheres As String = " WHERE ((" & SQL文_WHERE_AND_OR動的組み立て("A011", lstKeyWord) & ")" _
+                               & " OR (" & SQL文_WHERE_AND_OR動的組み立て("A012", lstKeyWord) & "))"
 
             '最後に有効日チェックを入れておく
-            strWheres &= " AND D000 >= ? AND D001 <= ?"
+            strWheres &= " AND D000 <= ? AND D001 >= ?"
 
             Dim cmd As New OleDb.OleDbCommand
             cmd.Connection = oleCn
@@ -191,6 +191,7 @@ Partial Public Class DataManager_Hyoujyun
             bln = True
 
         Catch ex As Exception
+            oleCn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
         Return bln
@@ -293,7 +294,6 @@ Partial Public Class DataManager_Hyoujyun
                            & " UNION " _
                            & " SELECT D000 FROM T154 " _
                            & " WHERE D000 > " & strMax日 _
-                           & " ORDER BY D000 " _
                            & " UNION " _
                            & " SELECT D000 FROM T164 " _
                            & " WHERE D000 > " & strMax日 _
@@ -352,6 +352,7 @@ Partial Public Class DataManager_Hyoujyun
 
             bln = True
         Catch ex As Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
         Return bln
@@ -383,6 +384,7 @@ Partial Public Class DataManager_Hyoujyun
 
             bln = True
         Catch ex As Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
         Return bln
@@ -496,6 +498,7 @@ Partial Public Class DataManager_Hyoujyun
 
             bln = True
         Catch ex As Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
         Return bln
