@@ -59,6 +59,7 @@ Partial Public Class DataManager_Sagyo
                         If progressCount Mod 1000 = 0 Then
                             RaiseEvent Update_ProgressChanged(CInt((progressCount / ds_Sagyo.U040.Count) * 100))
                         End If
+                        If datarow.RowState = DataRowState.Deleted Then Continue For
                         dr = CType(datarow, DataSet_Sagyo.U040Row)
                         ' The changed-rows copy serves only as a filter: a row is written only
                         ' when its three-part key is found there. Find needs the primary key of
@@ -392,11 +393,10 @@ Partial Public Class DataManager_Sagyo
             '        L000 = 設計書No
             If ds_Sagyo.U030 Is Nothing Then Return False
 
-            ' The query is deferred and runs again for each lst(pos), so the rows it sees depend
-            ' on the deletes already done in this loop.
-            Dim lst = From _row In ds_Sagyo.U030 Where
+            ' ToList takes a snapshot before any row is deleted.
+            Dim lst = (From _row In ds_Sagyo.U030 Where
                         _row.L000_設計書No = L000
-                            Select _row
+                            Select _row).ToList
             If lst.Count > 0 Then '削除するデーターがある
                 For pos As Integer = 0 To lst.Count - 1
                     If lst(pos) IsNot Nothing Then
