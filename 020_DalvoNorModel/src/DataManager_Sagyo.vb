@@ -43,6 +43,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             ' Only the message is carried over; the original exception type and stack trace are
             ' not attached.
             Throw New ApplicationException(ex.Message)
@@ -69,6 +70,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
     End Function
@@ -93,6 +95,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
     End Function
@@ -116,6 +119,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
     End Function
@@ -139,6 +143,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
     End Function
@@ -163,6 +168,7 @@ Partial Public Class DataManager_Sagyo
             conn.Close()
             Return True
         Catch ex As System.Exception
+            conn.Close()
             Throw New ApplicationException(ex.Message)
         End Try
     End Function
