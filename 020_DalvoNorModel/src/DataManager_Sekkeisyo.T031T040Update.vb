@@ -469,10 +469,10 @@ Partial Public Class DataManager_Sekkeisyo
                     '2.2.6.コネクション　Close()
                     O_CON.Close()
 
-                    ' The caller gets a stack trace text as the message, and the original
-                    ' message is not carried. The transaction and connection are already ended
+                    ' The caller gets the original message, and the original stack trace is
+                    ' not carried. The transaction and connection are already ended
                     ' before the throw.
-                    Throw New ApplicationException(ex.StackTrace.ToString())
+                    Throw New ApplicationException(ex.Message)
                 End Try
 
             End If
@@ -481,8 +481,8 @@ Partial Public Class DataManager_Sekkeisyo
 
         Catch ex As Exception
             ' This handler also catches the exception thrown by the inner handler. In that
-            ' case the message holds the stack trace of that rethrow.
-            Throw New ApplicationException(ex.StackTrace.ToString())
+            ' case the message is the one carried by that rethrow.
+            Throw New ApplicationException(ex.Message)
         End Try
 
     End Function
