@@ -56,6 +56,7 @@ Partial Public Class DataManager_Sekkeisyo
                 ' in the change set are written. Find needs a primary key on T040 made from these
                 ' three columns.
                 For Each dr As DataRow In ds_Sekkeisyo.T040.Rows
+                    If dr.RowState = DataRowState.Deleted Then Continue For
                     intCou += 1
                     ' Progress is raised only every 1000 rows. For example, with 2500 rows it
                     ' reports 40 and 80, and no event is raised for the final 500.
@@ -103,12 +104,12 @@ Partial Public Class DataManager_Sekkeisyo
                 tn.Rollback()
                 ' DBを切断
                 cn.Close()
-                Throw New System.ApplicationException(ex.StackTrace.ToString)
+                Throw New System.ApplicationException(ex.Message, ex)
             End Try
 
             Return True
         Catch ex As Exception
-            Throw New System.ApplicationException(ex.StackTrace.ToString)
+            Throw New System.ApplicationException(ex.Message, ex)
         End Try
     End Function
     ''' <summary>
