@@ -271,7 +271,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function AddNew_T031_L000_L001(ByVal ds_設計書 As DataSet_Sekkeisyo, ByVal L000 As Integer, ByVal L001 As Integer) As Boolean
         Try
             If ds_設計書.T031 Is Nothing Then Return False
-            Dim selected_rows = From row In ds_設計書.T031 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001
+            Dim selected_rows = From row In ds_設計書.T031 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001
             If selected_rows.Count > 0 Then Return False
 
             Dim row_New As DataSet_Sekkeisyo.T031Row = ds_設計書.T031.NewRow
