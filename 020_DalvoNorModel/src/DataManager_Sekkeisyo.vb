@@ -49,6 +49,7 @@ Partial Public Class DataManager_Sekkeisyo
         Catch ex As Exception
             ' Only the message is carried over, so the original exception type and stack trace are
             ' not kept as an inner exception.
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
