@@ -119,7 +119,7 @@ Public Class DataManager_Sonota
     Public Function T400_Fill_接続型_DatasetRow(ds_Sonota As DataSet_Sonota) As Boolean
         '2つのTableAdapterは接続方法が異なる
         Try
-            Dim cn As New OleDb.OleDbConnection  'Fillは明示的にOpen
+            Using cn As New OleDb.OleDbConnection  'Fillは明示的にOpen
             cn.ConnectionString = _strConnectionString
             Dim cmd As New OleDb.OleDbCommand '=new Da...TableAdapterは内部Connection使うのでだめだった
             cn.Open()
@@ -127,7 +127,7 @@ Public Class DataManager_Sonota
             cmd.CommandText = "SELECT * FROM T400"
 
             'For Strutured
-            Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            Using dr As OleDb.OleDbDataReader = cmd.ExecuteReader
             While dr.Read()
 
                 Dim t400row As DataSet_Sonota.T400Row = ds_Sonota.T400.NewRow 'DataRowの方ができない。
@@ -142,8 +142,10 @@ Public Class DataManager_Sonota
                 ds_Sonota.T400.AddT400Row(t400row)
 
             End While
+            End Using
             cn.Close()
             Return True 'Fillは明示的にClose
+            End Using
         Catch ex As Exception
             Return False
         End Try
@@ -306,9 +308,8 @@ Public Class DataManager_Sonota
             For Each t430 As DataSet_Sonota.T430Row In t430s.ToList
                 lst_T430.Add(t430)
             Next
-            ' This is True whenever the list is non-empty, so rows the caller already had in the
-            ' list count as a match even when this call adds nothing.
-            If lst_T430.Count > 0 Then
+            ' This is True only when this call found at least one matching row.
+            If q.Count > 0 Then
                 Return True
             Else
                 Return False
