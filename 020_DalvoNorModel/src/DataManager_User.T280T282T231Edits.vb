@@ -1,6 +1,7 @@
 Option Compare Text
 
 Imports System.ComponentModel.DataAnnotations
+Imports System.Data
 Imports FenleTra
 Imports FenleTra.WebCom
 Imports FenleTra.DocSty
@@ -421,7 +422,8 @@ Partial Public Class DataManager_User
             ' stay in it, marked Deleted, until T282_Update or AcceptChanges.
             Delete_T282_L000(ds_User, ToL000)
             Dim query = (From row In ds_User.T282
-                         Where row.L000_設計書No = FromL000
+                         Where row.RowState <> DataRowState.Deleted AndAlso
+                               row.L000_設計書No = FromL000
                          Select row).ToList
             If query.Count > 0 Then
                 For Each rowFrom In query
