@@ -733,6 +733,7 @@ Partial Public Class DataManager_User
         Try
             Dim daT254 As New T254TableAdapter
             daT254.Connection.ConnectionString = Me._strConnectionString
+            daT254.ClearBeforeFill = ClearBeforeFill
 
             daT254.FillBy_L000_A000(ds_User.T254, L000, A000)
 
