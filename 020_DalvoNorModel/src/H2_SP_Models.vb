@@ -51,7 +51,7 @@ Public Class H2_SP_Models
         strPrm = sm.PrmSet(strPrm, "C011=" & strTanka, ControlChars.Tab)
         strPrm = sm.PrmSet(strPrm, "C012=" & strKingaku, ControlChars.Tab)
         ' C013 is always forced to 1, whatever it held before.
-        strPrm = sm.PrmSet(strPrm, "C013=1")
+        strPrm = sm.PrmSet(strPrm, "C013=1", ControlChars.Tab)
         ' C014 changes only for numeric input; otherwise the previous C014 stays as it was.
         If IsNumeric(strC014) Then
             strPrm = sm.PrmSet(strPrm, "C014=" & strC014, ControlChars.Tab)
@@ -458,7 +458,7 @@ Public Class H2_SP_Models
             ' A short record is padded to 201 slots so the fixed-position reads below do not
             ' run past the end. The added slots are Nothing, which Trim and string
             ' concatenation turn into empty text.
-            If stArrayData.Count < 137 Then
+            If stArrayData.Count < 142 Then
                 ReDim Preserve stArrayData(200)
             End If
             ' Field map read in order: 0 code, 1 branch, 2 name, 3 unit, 4-18 J names, 19-33 J
