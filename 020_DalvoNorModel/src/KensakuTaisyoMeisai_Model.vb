@@ -5,8 +5,8 @@
 Public Class KensakuTaisyoMeisai_Model
     ''' <summary>
     ''' Leaves every field without an initialiser at Nothing (strings) or zero/Date.MinValue.
-    ''' 区分Image calls Trim on 区分, and for some values uses I020 and A001, so those must be assigned
-    ''' before the icon is read.
+    ''' 区分Image calls Trim on 区分, and for some values uses I020 and A001, so 区分 and I020 must be
+    ''' assigned before the icon is read.
     ''' </summary>
     Public Sub New()
 
@@ -656,7 +656,7 @@ Public Class KensakuTaisyoMeisai_Model
                 ' For D and E the I020 text becomes part of the name. I020 must be set here,
                 ' because ToString is called on it.
                 Return _区分 & _I020.ToString & "_32px"
-            ElseIf _区分.Trim = "B" AndAlso LCase(_A001.Substring(0, 2)) = LCase("B3") Then
+            ElseIf _区分.Trim = "B" AndAlso LCase(Microsoft.VisualBasic.Left(_A001, 2)) = LCase("B3") Then
                 Return _区分 & "S_32px"
             Else
                 ' This case covers every other non-blank 区分, including "B" rows whose A001 does
