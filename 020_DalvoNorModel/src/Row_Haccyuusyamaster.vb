@@ -3217,7 +3217,7 @@ Public Class row_HaccyuusyaMaster
         row.Kaisou_ID = KeihiKubunKaisouID
         row.HyoujyunUser = KeihiKubunHyoujyunUser
         row.ID = KeihiKubunID
-        row.Rule = KeisanSetteiRule
+        row.Rule = KeihiKubunRule
         row.Comments = Comments_KeisanSettei
         Return row
 
