@@ -83,8 +83,8 @@ Public Class Row_工事情報
         Set(ByVal Value As String)
             Me._工事情報_座標 = Value
 
-            ' Raises "座標", which matches neither the property name nor its ShortName "座標文字列".
-            NotifyPropertyChanged("座標")
+            ' Raises the ShortName "座標文字列", not the property name.
+            NotifyPropertyChanged("座標文字列")
 
         End Set
     End Property
