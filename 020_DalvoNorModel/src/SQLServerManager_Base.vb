@@ -76,6 +76,7 @@ Public MustInherit Class SQLServerManager_Base
         Else
             Me.sqlTransaction.Commit()
             Me.sqlTransaction.Dispose()
+            Me.sqlTransaction = Nothing
             Return True
         End If
     End Function
@@ -86,6 +87,7 @@ Public MustInherit Class SQLServerManager_Base
         Else
             Me.sqlTransaction.Rollback()
             Me.sqlTransaction.Dispose()
+            Me.sqlTransaction = Nothing
             Return True
         End If
     End Function
