@@ -95,6 +95,7 @@ Partial Public Class SQLServerManager_Hyoujyun
         Try
             ' Versions are in the fixed order T114, T128, T154, T164. Versions 3, 5, 2, 7 give
             ' "歩掛年月日=3,5,2,7", and a user version becomes a fifth item.
+            getSqlConnection()
             M900_inp = "歩掛年月日=" & Me.get_テーブルバージョン番号("T114") & "," & Me.get_テーブルバージョン番号("T128") & "," & Me.get_テーブルバージョン番号("T154") & "," & Me.get_テーブルバージョン番号("T164")
             If String.IsNullOrWhiteSpace(Userテーブルバージョン) = False Then
                 M900_inp = M900_inp & "," & Userテーブルバージョン
