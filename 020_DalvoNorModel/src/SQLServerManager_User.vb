@@ -18,10 +18,10 @@ Public Class SQLServerManager_User
         Try
 
             getSqlConnection()
-            Dim cmd As SqlClient.SqlCommand = CreateCommand()
+            Using cmd As SqlClient.SqlCommand = CreateCommand()
             cmd.CommandText = " SELECT DISTINCT D000 FROM T264 " &
                 " ORDER BY D000 "
-            Dim dr As SqlDataReader = cmd.ExecuteReader
+            Using dr As SqlDataReader = cmd.ExecuteReader
             While dr.Read = True
                 If IsDate(dr("D000")) Then
                     If lst歩掛年月日.Contains(dr("D000")) = False Then
@@ -31,7 +31,9 @@ Public Class SQLServerManager_User
 
             End While
             dr.Close()
+            End Using
             cmd.Dispose()
+            End Using
             Return True
         Catch ex As Exception
             Throw New ApplicationException(ex.Message)
