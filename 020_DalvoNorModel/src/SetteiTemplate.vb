@@ -216,13 +216,14 @@ Public Class SetteiTemplate
             If String.IsNullOrWhiteSpace(DataVersion) OrElse DataVersion Like "########" = False Then
                 ' 設定要求側にDataVerの記述がない場合は、初期値を設定
                 If String.IsNullOrEmpty(strSetteiValue) Then    ' 値が空の場合にのみ処理する
-                    ' Checkbox defaults are stored as "1" or "0". Boolean.TryParse accepts only
-                    ' "True" or "False", so an 初期値 of "1" gives "0".
+                    ' Checkbox defaults are stored as "1" or "0". "True" or "False" are also
+                    ' accepted, and an 初期値 of "1" gives "1".
                     If Me.設定Type = "checkbox" Then
                         Dim blnIsChecked As Boolean
                         If Boolean.TryParse(Me.初期値, blnIsChecked) = False Then   ' 値の変換チェック
                             blnIsChecked = False                                    ' 変換に失敗した場合にはFalse値を返す
                         End If
+                        If Me.初期値 = "1" Then blnIsChecked = True
                         If blnIsChecked = True Then
                             GetDataVersionChecked設定値 = "1"
                         Else
@@ -241,6 +242,7 @@ Public Class SetteiTemplate
                         If Boolean.TryParse(Me.初期値, blnIsChecked) = False Then   ' 値の変換チェック
                             blnIsChecked = False                                    ' 変換に失敗した場合にはFalse値を返す
                         End If
+                        If Me.初期値 = "1" Then blnIsChecked = True
                         If blnIsChecked = True Then
                             GetDataVersionChecked設定値 = "1"
                         Else
