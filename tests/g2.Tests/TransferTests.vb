@@ -86,6 +86,20 @@ Public Class TransferTests
         Assert.Equal("見積書", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0010 WHERE tin000 = 1 AND int000 = " & CInt(doc("int000"))).Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' Before an import over folder 1 (工事書類ﾃﾞｰﾀ) of the database, T200SetKaiDel clears what lies under it: its
+    ''' subfolder 5 goes; the document kept directly in folder 1 is left for the caller, which removes it with its parts.
+    ''' </summary>
+    <Fact>
+    Public Sub T200_ClearFolder_DeletesItsSubfoldersAndKeepsItsDocuments()
+        EditorTests.Exec(Nothing, "INSERT INTO t_0000 (tin000, int000, int001, int002, vch010) VALUES (1, 5, 1, 1, '見積関係')",
+                         "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001, vch010) VALUES (1, 7, 0, 1, 0, '見積')")
+        Dim cn As ADODB.Connection = Global.g2.My.Settings.ADODB_ConnectionClass
+        Assert.True(T200SetKaiDel(Nothing, cn, cn, CShort(1), CShort(1), CShort(0), CShort(0), 1))
+        Assert.Equal(0, CInt(G2Fixture.Rows("SELECT COUNT(*) FROM t_0000 WHERE tin000 = 1 AND int000 = 5").Rows(0)(0)))
+        Assert.Equal(1, CInt(G2Fixture.Rows("SELECT COUNT(*) FROM t_0020 WHERE tin000 = 1 AND int000 = 7").Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub Q010_CancelWhileCounting_StopsTheUpdateAndKeepsTheNumbers()
         ' templates 5 and 6 checked; the user presses ｷｬﾝｾﾙ while the first is counted
