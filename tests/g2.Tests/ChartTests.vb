@@ -107,6 +107,19 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' The template tree (T1..) remembers the group last chosen on this machine in one s_0009 row (tin000 0, int000 -1),
+    ''' the row T100F's start reads to select it again: choosing group 2, then group 3 leaves that one row on group 3.
+    ''' </summary>
+    <Fact>
+    Public Sub T100_ChosenGroup_RememberedInTheRowTheStartReads()
+        T100TreGak(Nothing, "T12", CShort(2))
+        T100TreGak(Nothing, "T13", CShort(2))
+        Dim rows = G2Fixture.Rows("SELECT sin010, int010 FROM s_0009 WHERE tin000 = 0 AND int000 = -1 AND vch000 = '" & Environment.MachineName & "'")
+        Assert.Equal(1, rows.Rows.Count)
+        Assert.Equal({1, 3}, {CInt(rows.Rows(0)("sin010")), CInt(rows.Rows(0)("int010"))})
+    End Sub
+
+    ''' <summary>
     ''' The chart's small dialogs, each closed with OK as the user does: F110F (rate decimals) stores its choice in the
     ''' chart's settings row (t_0101 int001 -1), F103F (quantity update) and F104F (copy settings) their check boxes.
     ''' </summary>
