@@ -969,11 +969,10 @@ Inherits ViewModel_Cyokkou
                 Case Else
                     Select Case colEvent.ColumnName
                         Case mT040DataTable.A014_単位Column.ColumnName
-                            ' Each list row mirrors one T040 row. First throws when the row has no
-                            ' list entry, and the exception ends the handler before any
-                            ' recalculation.
+                            ' Each list row mirrors one T040 row. A row with no list entry gives
+                            ' Nothing, and only the list update is skipped.
                             Dim objT000T040 = (From c In Me._lstT000_T040 Where c.T040_L000_設計書No = drT040.L000_設計書No AndAlso c.T040_L001_積算No = drT040.L001_積算No AndAlso
-                               c.T040_L002_階層ID = drT040.L002_階層ID).First
+                               c.T040_L002_階層ID = drT040.L002_階層ID).FirstOrDefault
                             If objT000T040 IsNot Nothing Then
                                 ' Setting the list property raises PropertyChanged.
                                 ' row_T000_T040_PropertyChanged writes it back only while
@@ -993,7 +992,7 @@ Inherits ViewModel_Cyokkou
                             End If
                         Case mT040DataTable.C011_単価_単位当り_I055で計上の場合は_C051PlusC052PlusC053_になるColumn.ColumnName
                             Dim objT000T040 = (From c In Me._lstT000_T040 Where c.T040_L000_設計書No = drT040.L000_設計書No AndAlso c.T040_L001_積算No = drT040.L001_積算No AndAlso
-                         c.T040_L002_階層ID = drT040.L002_階層ID).First
+                         c.T040_L002_階層ID = drT040.L002_階層ID).FirstOrDefault
                             If objT000T040 IsNot Nothing Then
                                 objT000T040.T040_C011_単価_単位当り_I055で計上の場合は_C051PlusC052PlusC053_になる = drT040.C011_単価_単位当り_I055で計上の場合は_C051PlusC052PlusC053_になる
                             End If
@@ -1005,7 +1004,7 @@ Inherits ViewModel_Cyokkou
                         ' for rows that have a T000 entry.
                         Case mT040DataTable.C012_金額Column.ColumnName
                             Dim objT000T040 = (From c In Me._lstT000_T040 Where c.T040_L000_設計書No = drT040.L000_設計書No AndAlso c.T040_L001_積算No = drT040.L001_積算No AndAlso
-                         c.T040_L002_階層ID = drT040.L002_階層ID).First
+                         c.T040_L002_階層ID = drT040.L002_階層ID).FirstOrDefault
                             If objT000T040 IsNot Nothing Then
                                 objT000T040.T040_C012_金額 = drT040.C012_金額
                             End If
@@ -1016,7 +1015,7 @@ Inherits ViewModel_Cyokkou
                                 strIndex = String.Concat(strIndex, vbCr, drT040.L002_階層ID.ToString(New String("0"c, 10)))
                                 'DataSet Find T000
                                 If Me._dicL004_T000_L001_L002.ContainsKey(strIndex) AndAlso
-                                    Me.Calc_Goukei_Kingaku(intL000, Me._dicL004_T000_L001_L002(strIndex)) = True Then
+                                    Me.Calc_Goukei_Kingaku(drT040.L001_積算No, Me._dicL004_T000_L001_L002(strIndex)) = True Then
                                 End If
                             End If
                         Case mT040DataTable.C013_表題数量_経費明細_最低制限価格_調整率Column.ColumnName
