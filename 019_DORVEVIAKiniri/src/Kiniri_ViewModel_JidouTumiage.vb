@@ -287,7 +287,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         strLine = strLine.Trim()
                         If strLine.IndexOf("=") >= 0 Then
                             ' The line is split at the first "=" only, with both sides trimmed. "A
@@ -361,7 +361,7 @@ Public Class Kiniri_ViewModel_JidouTumiage
                 Dim strLines() As String = str条件.Split(vbCr)
 
                 For Each strLine As String In strLines
-                    If String.IsNullOrEmpty(strLine) = False Then
+                    If String.IsNullOrEmpty(strLine.Trim()) = False Then
                         strLine = strLine.Trim()
                         If strLine.IndexOf("=") >= 0 Then
                             str項目名 = ""
