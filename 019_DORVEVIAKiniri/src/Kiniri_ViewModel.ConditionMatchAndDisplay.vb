@@ -253,9 +253,10 @@ Partial Public Class Kiniri_ViewModel
                 If (L000_設計書No = row_U000_U040.U000_L000_設計書No) AndAlso
                     (L001 = row_U000_U040.U000_L001_設計書階層積算No) AndAlso
                     (L002 = row_U000_U040.U000_L002_設計書階層カウントNo) Then
-                    ' String.Contains is true for "D", "E", "DE" and also an empty 区分. This
-                    ' returns True without opening the window. The Finally block still runs.
-                    If ("DE".Contains(row_U000_U040.U040_A006_区分)) Then
+                    ' String.Contains is true for "D", "E" and "DE"; an empty 区分 is not taken
+                    ' for them. This returns True without opening the window. The Finally block
+                    ' still runs.
+                    If Not String.IsNullOrEmpty(row_U000_U040.U040_A006_区分) AndAlso ("DE".Contains(row_U000_U040.U040_A006_区分)) Then
 
                         System.Windows.MessageBox.Show("(特殊)基礎単価は表示できません")
                         KiniriSyosai_Disp = True
