@@ -82,4 +82,46 @@ Public Class IMPDFConvTests
             Assert.Equal({"0000_0001"}, Enumerable.Range(0, book.NumberOfSheets).Select(Function(i) book.GetSheetName(i)).ToArray)
         End Using
     End Sub
+
+    ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面) with its columns, and a page image est_page1.jpg.</summary>
+    Private Function 誤認識Grid(ByRef image As String) As Windows.Forms.DataGridView
+        image = Path.Combine(_folder, "est_page1.jpg")
+        Using page As New Drawing.Bitmap(400, 300)
+            page.Save(image, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim grid As New Windows.Forms.DataGridView With {.AllowUserToAddRows = False}
+        For Each name In {"PageNo", "Level", "定義区分", "項目名", "画像", "採用文字列", "chk訂正", "訂正", "認識文字列１", "認識文字列２"}
+            Dim col As Windows.Forms.DataGridViewColumn
+            Select Case name
+                Case "画像" : col = New Windows.Forms.DataGridViewImageColumn
+                Case "chk訂正" : col = New Windows.Forms.DataGridViewCheckBoxColumn
+                Case Else : col = New Windows.Forms.DataGridViewTextBoxColumn
+            End Select
+            col.Name = name
+            grid.Columns.Add(col)
+        Next
+        Return grid
+    End Function
+
+    <Fact>
+    Public Sub DagridView_データ読込_loads_a_line_that_has_no_adopted_text()
+        Dim image As String = Nothing
+        Dim rec As New H2_誤認識リスト With {.帳票名 = "広島県_工種別内訳", .PageNo = 1, .区分 = "コード", .項目名 = "費目", .定義区分 = "工種別内訳",
+            .認識文字列１ = "道路改良", .座標 = New H2_座標Class With {.x = 10, .x1 = 230, .y = 10, .y1 = 120}}
+        Using grid = 誤認識Grid(image)
+            Assert.True(New ViewModel_画像PDF().DagridView_データ読込(New List(Of H2_誤認識リスト) From {rec}, grid, image))
+            Assert.Equal(1, grid.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DagridView_データ読込_keeps_a_usable_image_for_a_line_whose_box_has_no_width()
+        Dim image As String = Nothing
+        Dim rec As New H2_誤認識リスト With {.帳票名 = "広島県_工種別内訳", .PageNo = 1, .区分 = "コード", .項目名 = "費目", .定義区分 = "工種別内訳",
+            .認識文字列１ = "道路改良", .採用文字列 = "道路改良", .座標 = New H2_座標Class With {.x = 10, .x1 = 10, .y = 10, .y1 = 120}}
+        Using grid = 誤認識Grid(image)
+            Assert.True(New ViewModel_画像PDF().DagridView_データ読込(New List(Of H2_誤認識リスト) From {rec}, grid, image))
+            Assert.Equal(New Drawing.Size(400, 300), DirectCast(grid("画像", 0).Value, Drawing.Image).Size)
+        End Using
+    End Sub
 End Class
