@@ -110,7 +110,7 @@ Partial Public Class DataManager_Gakusyu
             ' Rows already marked deleted are skipped, since their fields can no longer be read.
             Dim rows = (From a In ds_Gakusyu.T330 Where
                                                         Not a.RowState = DataRowState.Deleted AndAlso
-                                                        a.L000_領域区分 = L000 And a.A000_Form = A000 And a.I000_Index = I000 And a.A001_KeyName = A001
+                                                        a.L000_領域区分 = L000 AndAlso a.A000_Form = A000 AndAlso a.I000_Index = I000 AndAlso a.A001_KeyName = A001
                                                         ).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
