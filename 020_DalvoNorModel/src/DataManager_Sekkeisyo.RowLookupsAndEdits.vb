@@ -292,7 +292,7 @@ Partial Public Class DataManager_Sekkeisyo
             If ds_設計書.T000 Is Nothing Then Return False
             ' The matches are copied to a list before deleting. Deleting a newly added row removes
             ' it from the table at once, which would break a live enumeration of that table.
-            Dim lstRows = (From row In ds_設計書.T000 Where row.L000_設計書No = L000 AndAlso row.L001_設計書階層積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T000 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_設計書階層積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -312,7 +312,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function Delete_T040_L000_L001(ByVal ds_設計書 As DataSet_Sekkeisyo, ByVal L000 As Integer, ByVal L001 As Integer) As Boolean
         Try
             If ds_設計書.T040 Is Nothing Then Return False
-            Dim lstRows = (From row In ds_設計書.T040 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T040 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -330,7 +330,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function Delete_T041_L000_L001(ByVal ds_設計書 As DataSet_Sekkeisyo, ByVal L000 As Integer, ByVal L001 As Integer) As Boolean
         Try
             If ds_設計書.T041 Is Nothing Then Return False
-            Dim lstRows = (From row In ds_設計書.T041 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T041 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -348,7 +348,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function Delete_T042_L000_L001(ByVal ds_設計書 As DataSet_Sekkeisyo, ByVal L000 As Integer, ByVal L001 As Integer) As Boolean
         Try
             If ds_設計書.T042 Is Nothing Then Return False
-            Dim lstRows = (From row In ds_設計書.T042 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T042 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -366,7 +366,7 @@ Partial Public Class DataManager_Sekkeisyo
     Public Function Delete_T043_L000_L001(ByVal ds_設計書 As DataSet_Sekkeisyo, ByVal L000 As Integer, ByVal L001 As Integer) As Boolean
         Try
             If ds_設計書.T043 Is Nothing Then Return False
-            Dim lstRows = (From row In ds_設計書.T043 Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+            Dim lstRows = (From row In ds_設計書.T043 Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
             If lstRows.Count > 0 Then
                 For i = 0 To lstRows.Count - 1
                     If lstRows(i) IsNot Nothing Then lstRows(i).Delete()
@@ -386,7 +386,7 @@ Partial Public Class DataManager_Sekkeisyo
         Try
             If ds_Sekkeisyo.T031 Is Nothing Then Return False
             Dim selected_rows = (From row In ds_Sekkeisyo.T031
-                Where row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
+                Where row.RowState <> System.Data.DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso row.L001_積算No = L001).ToList
             If selected_rows.Count > 0 Then
                 For i = 0 To selected_rows.Count - 1
                     If selected_rows(i) IsNot Nothing Then
