@@ -74,6 +74,7 @@ Partial Public Class DataManager_Sekkeisyo
             sqlConnection.Close()
             Return True
         Catch ex As Exception
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
@@ -94,6 +95,7 @@ Partial Public Class DataManager_Sekkeisyo
             sqlConnection.Close()
             Return True
         Catch ex As Exception
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
@@ -114,6 +116,7 @@ Partial Public Class DataManager_Sekkeisyo
             sqlConnection.Close()
             Return True
         Catch ex As Exception
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
@@ -134,6 +137,7 @@ Partial Public Class DataManager_Sekkeisyo
             sqlConnection.Close()
             Return True
         Catch ex As Exception
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
@@ -159,6 +163,7 @@ Partial Public Class DataManager_Sekkeisyo
             sqlConnection.Close()
             Return True
         Catch ex As Exception
+            sqlConnection.Dispose()
             Throw New System.ApplicationException(ex.Message)
         End Try
 
@@ -250,6 +255,7 @@ Partial Public Class DataManager_Sekkeisyo
 
                 Return cnt
             Catch ex As Exception
+                sqlConnection.Dispose()
                 Throw New System.ApplicationException(ex.Message)
             End Try
         Catch ex As Exception
@@ -273,6 +279,7 @@ Partial Public Class DataManager_Sekkeisyo
 
                 Return cnt
             Catch ex As Exception
+                sqlConnection.Dispose()
                 Throw New System.ApplicationException(ex.Message)
             End Try
         Catch ex As Exception
@@ -294,6 +301,7 @@ Partial Public Class DataManager_Sekkeisyo
 
                 Return cnt
             Catch ex As Exception
+                sqlConnection.Dispose()
                 Throw New System.ApplicationException(ex.Message)
             End Try
         Catch ex As Exception
@@ -315,6 +323,7 @@ Partial Public Class DataManager_Sekkeisyo
 
                 Return cnt
             Catch ex As Exception
+                sqlConnection.Dispose()
                 Throw New System.ApplicationException(ex.Message)
             End Try
         Catch ex As Exception
