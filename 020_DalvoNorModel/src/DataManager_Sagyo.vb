@@ -263,6 +263,7 @@ Partial Public Class DataManager_Sagyo
                 conn.Close()
                 Return lngRecordCount
             Catch ex As System.Exception
+                conn.Close()
                 Throw New ApplicationException(ex.Message)
             End Try
 
@@ -290,6 +291,7 @@ Partial Public Class DataManager_Sagyo
                 conn.Close()
                 Return lngRecordCount
             Catch ex As System.Exception
+                conn.Close()
                 Throw New ApplicationException(ex.Message)
             End Try
 
@@ -316,6 +318,7 @@ Partial Public Class DataManager_Sagyo
                 conn.Close()
                 Return lngRecordCount
             Catch ex As System.Exception
+                conn.Close()
                 Throw New ApplicationException(ex.Message)
             End Try
 
@@ -342,6 +345,7 @@ Partial Public Class DataManager_Sagyo
                 conn.Close()
                 Return lngRecordCount
             Catch ex As System.Exception
+                conn.Close()
                 Throw New ApplicationException(ex.Message)
             End Try
 
