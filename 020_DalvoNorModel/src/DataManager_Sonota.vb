@@ -86,7 +86,7 @@ Public Class DataManager_Sonota
     Public Function T400_Fill_接続型_Structure(ds_Sonota As DataSet_Sonota) As Boolean
         '2つのTableAdapterは接続方法が異なる
         Try
-            Dim cn As New OleDb.OleDbConnection  'Fillは明示的にOpen
+            Using cn As New OleDb.OleDbConnection  'Fillは明示的にOpen
             cn.ConnectionString = _strConnectionString
             cn.Open()
             Dim cmd As New OleDb.OleDbCommand '=new Da...TableAdapterは内部Connection使うのでだめだった
@@ -95,7 +95,7 @@ Public Class DataManager_Sonota
 
             'For Structure
             Dim str_lst_400 As New List(Of T400Structure)
-            Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            Using dr As OleDb.OleDbDataReader = cmd.ExecuteReader
             While dr.Read()
 
                 Dim T400 As New T400Structure
@@ -107,8 +107,10 @@ Public Class DataManager_Sonota
                 T400.M900 = IsNull(dr("M900"))
                 str_lst_400.Add(T400)
             End While
+            End Using
             cn.Close()
             Return True 'Fillは明示的にClose
+            End Using
         Catch ex As Exception
             ' Unlike the adapter methods, this variant reports any error as False instead of
             ' throwing.
