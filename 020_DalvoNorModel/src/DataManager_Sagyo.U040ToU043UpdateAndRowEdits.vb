@@ -99,9 +99,9 @@ Partial Public Class DataManager_Sagyo
                 Catch ex As Exception
                     Transaction.Rollback()
                     KeihiConnection.Close()
-                    ' The outer handler catches this again and wraps it once more, so the caller
-                    ' receives a stack trace as the message rather than the first error text.
-                    Throw New System.ApplicationException(ex.StackTrace.ToString)
+                    ' The outer handler catches this again and wraps it once more, keeping the first
+                    ' error text as the message.
+                    Throw New System.ApplicationException(ex.Message, ex)
                 End Try
 
             End If
@@ -110,7 +110,7 @@ Partial Public Class DataManager_Sagyo
             ' The method never returns False; a failure always throws.
             Return True
         Catch ex As Exception
-            Throw New System.ApplicationException(ex.StackTrace.ToString)
+            Throw New System.ApplicationException(ex.Message, ex)
         End Try
 
     End Function
