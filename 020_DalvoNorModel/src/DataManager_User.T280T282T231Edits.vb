@@ -462,7 +462,7 @@ Partial Public Class DataManager_User
         Try
             If ds_User.T282 Is Nothing Then Return False
             Dim rows = (From row In ds_User.T282
-                        Where row.L000_設計書No = L000).ToArray
+                        Where row.RowState <> DataRowState.Deleted AndAlso row.L000_設計書No = L000).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
                     If rows(i) IsNot Nothing Then
@@ -484,7 +484,7 @@ Partial Public Class DataManager_User
         Try
             If ds_User.T282 Is Nothing Then Return False
             Dim rows = (From row In ds_User.T282
-                        Where row.L000_設計書No < UNDER_L000 AndAlso
+                        Where row.RowState <> DataRowState.Deleted AndAlso row.L000_設計書No < UNDER_L000 AndAlso
                                                row.L000_設計書No >= ORVER_L000).ToArray
             If rows.Count > 0 Then
                 For i As Integer = 0 To rows.Count - 1
