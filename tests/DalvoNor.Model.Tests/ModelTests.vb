@@ -225,4 +225,41 @@ Public Class DataManagerTests
         Assert.Equal({9, 6}, {added.L001_カウントNo, added.L003_行})
     End Sub
 
+    <Fact>
+    Public Sub Sekkeisyo_T031_SectionsRemovedBeforeSavingLetOthersBeAddedAndRemoved()
+        Dim ds As New DataSet_Sekkeisyo
+        For Each l001 In {1, 2}
+            Dim r = ds.T031.NewT031Row
+            r.L000_設計書No = 1 : r.L001_積算No = l001
+            ds.T031.AddT031Row(r)
+        Next
+        ds.AcceptChanges()
+        Dim dm As New DataManager_Sekkeisyo("")
+
+        Assert.True(dm.Delete_T031_L000_L001(ds, 1, 1))
+        Assert.True(dm.AddNew_T031_L000_L001(ds, 1, 3))
+        Assert.False(dm.AddNew_T031_L000_L001(ds, 1, 3))
+        Assert.True(dm.Delete_T031_L000_L001(ds, 1, 2))
+        Assert.Equal({3}, ds.T031.Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) r.L001_積算No).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub Gakusyu_T330_RowsMarkedDeletedAreSkippedByLookupAndDelete()
+        Dim ds As New DataSet_Gakusyu
+        For Each k In {"住所", "TEL"}
+            Dim r = ds.T330.NewT330Row
+            r.L000_領域区分 = 2 : r.A000_Form = "INI" : r.I000_Index = -1 : r.A001_KeyName = k : r.M010_値 = k & "値"
+            ds.T330.AddT330Row(r)
+        Next
+        ds.AcceptChanges()
+        Dim dm As New DataManager_Gakusyu("")
+
+        Assert.True(dm.Delete_T330_L000_A000_I000_A001(ds, 2, "INI", -1, "住所"))
+        Dim found As DataSet_Gakusyu.T330Row = Nothing
+        Assert.True(dm.GetRow_T330_L000_A000_I000_A001(ds, found, 2, "INI", -1, "TEL"))
+        Assert.Equal("TEL値", found.M010_値)
+        Assert.False(dm.GetRow_T330_L000_A000_I000_A001(ds, found, 2, "INI", -1, "住所"))
+        Assert.True(dm.Delete_T330_L000_A000_I000_A001(ds, 2, "INI", -1, "TEL"))
+    End Sub
+
 End Class
