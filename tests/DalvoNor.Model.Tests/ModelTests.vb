@@ -162,6 +162,34 @@ Public Class CodeListTests
 End Class
 
 ''' <summary>
+''' 施工パッケージのコード一覧と仕様レコードの読み取り（022 の検索・Jacic 変換が使う）
+''' </summary>
+Public Class SPModelTests
+
+    <Fact>
+    Public Sub 施工パッケージ一覧_409_SaboAndBoringEntriesAreCodeNameUnitWithoutBlanks()
+        Dim entries = New Data_単価表リスト().SekoPItiran_409パッケージ_令和2年4月基準単価(New Dictionary(Of String, Object)).Substring(1).Split(";"c)
+        Assert.Contains("B3K00008-330100-00,掘削（砂防）（ＩＣＴ）,m3", entries)
+        Assert.Contains("B3K40009-340130-00,SP ボーリング仮設機材,回", entries)
+        Assert.Contains("B3K40009-340140-00,SP 足場（地表）,空m3", entries)
+        Assert.All(entries, Sub(e) Assert.All(e.Split(","c), Sub(f) Assert.Equal(f.Trim, f)))
+    End Sub
+
+    <Fact>
+    Public Sub Get_SP_keisu_ReadsARecordThatEndsAfterRem1()
+        ' 140 fields: code, branch, name, unit, ..., the SP names up to field 137, then Flag and Rem1
+        Dim fields = Enumerable.Range(0, 140).Select(Function(i) "f" & i).ToArray
+        fields(0) = "B3K00001-210100-00" : fields(2) = "掘削" : fields(3) = "m3"
+
+        Dim r = New H2_SP_Models().Get_SP_keisu(String.Join(ControlChars.Tab, fields))
+
+        Assert.NotNull(r)
+        Assert.Equal({"B3K00001-210100-00", "掘削", "m3", "f138", "f139", ""}, {r.C_code, r.C_Name, r.C_Tani, r.Flag, r.Rem1, r.Itiran})
+    End Sub
+
+End Class
+
+''' <summary>
 ''' DataManager の DataSet 上の仕事（OleDb を使わない部分）
 ''' </summary>
 Public Class DataManagerTests
