@@ -2114,7 +2114,7 @@ Public Class row_HaccyuusyaMaster
     Public Property CodeFormatRule As String
 
     ''' <summary>
-    ''' Comments_KeisanSettei goes into get計算設定 and also into get経費区分.
+    ''' Comments_KeisanSettei goes into get計算設定.
     ''' </summary>
     Public Property Comments_KeisanSettei As String
 
@@ -3218,7 +3218,7 @@ Public Class row_HaccyuusyaMaster
         row.HyoujyunUser = KeihiKubunHyoujyunUser
         row.ID = KeihiKubunID
         row.Rule = KeihiKubunRule
-        row.Comments = Comments_KeisanSettei
+        row.Comments = Comments_KeihiKubun
         Return row
 
     End Function
