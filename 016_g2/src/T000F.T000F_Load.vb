@@ -400,7 +400,12 @@ Partial Friend Class T000F
             ' The insert runs in one transaction, so a failure part-way through rolls back every
             ' file added by this drop.
             My.Settings.ADODB_ConnectionClass.BeginTrans()
-            booRet = O000B.O000Ins(Me, strFil, strMsg)
+            Try
+                booRet = O000B.O000Ins(Me, strFil, strMsg)
+            Catch
+                My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                Throw
+            End Try
             If booRet Then
                 My.Settings.ADODB_ConnectionClass.CommitTrans()
                 Me.ListView.Item(0).Items.Clear()
