@@ -314,9 +314,9 @@ Friend Class T200F
     End Sub
 
     Private Sub ListView_BeforeLabelEdit(ByVal eventsender As System.Object, ByVal eventArgs As System.Windows.Forms.LabelEditEventArgs) Handles ListView.BeforeLabelEdit
-        ' And evaluates every operand, so on every rename the focused item's name needs a digit as
-        ' its second character.
-        If intData = 1 And N100F.intMode = 2 And CInt(Mid(eventsender.FocusedItem.Name, 2, 1)) = 0 Then      '   項目かつ移動の場合かつフォルダの場合
+        ' The focused item's name is read only when intData is 1 and N100F is in mode 2; its second
+        ' character must then be a digit.
+        If intData = 1 AndAlso N100F.intMode = 2 AndAlso CInt(Mid(eventsender.FocusedItem.Name, 2, 1)) = 0 Then      '   項目かつ移動の場合かつフォルダの場合
             Beep()
             eventArgs.CancelEdit = True
         End If
