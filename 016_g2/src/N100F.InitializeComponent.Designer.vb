@@ -598,7 +598,7 @@ Partial Class N100F
 		'm00m0030
 		'
 		Me.m00m0030.Name = "m00m0030"
-		Me.m00m0030.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+		Me.m00m0030.ShortcutKeys = System.Windows.Forms.Keys.None
 		Me.m00m0030.Size = New System.Drawing.Size(219, 22)
 		Me.m00m0030.Text = "終了"
 		'
