@@ -206,6 +206,7 @@ Partial Module O000B
                                         t = TmpItem_Parameter.intTab
                                         Dim prtM As Windows.Forms.Label = frm.TabControl2.TabPages(t).Controls("newLabel" & TmpItem_Parameter.intInd.ToString)
                                         frm.TabControl2.TabPages(t).Controls.Remove(prtM)
+                                        If prtM IsNot Nothing Then prtM.Dispose()
                                     End If
                                 Next
                                 frm.TmpItemArray_ReDim(0)

@@ -513,6 +513,7 @@ Partial Module O000B
                                             intI = tmpItem_Parameter.intTab
                                             Dim newLabel As Label = CType(frm.TabControl2.TabPages(intI).Controls("newLabel" + tmpItem_Parameter.intInd.ToString()), Label)
                                             frm.TabControl2.TabPages(intI).Controls.Remove(newLabel)
+                                            If newLabel IsNot Nothing Then newLabel.Dispose()
                                         End If
                                     Next
                                     frm.TmpItemArray_ReDim(0)

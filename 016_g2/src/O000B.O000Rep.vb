@@ -187,6 +187,7 @@ Partial Module O000B
                         intTmpInd = T.intTab
                         objLabel = frm.TabControl2.TabPages(intTmpInd).Controls("newLabel" & T.intInd.ToString)
                         Call frm.TabControl2.TabPages(intTmpInd).Controls.Remove(objLabel)
+                        If objLabel IsNot Nothing Then objLabel.Dispose()
                     End If
                 Next i
                 Call frm.TmpItemArray_ReDim(0)
