@@ -187,6 +187,7 @@ Partial Module O000B
                                     Return False
                                 Finally
                                     ' Runs on every path, including each Return False above.
+                                    If stm IsNot Nothing AndAlso stm.State = ADODB.ObjectStateEnum.adStateOpen Then stm.Close()
                                     rs.Close(rsA(0))
                                 End Try
                             Else
