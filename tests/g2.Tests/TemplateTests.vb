@@ -84,6 +84,41 @@ Public Class TemplateTests
         Assert.Equal(3, CInt(rows.Rows(0)("int013")))
     End Sub
 
+    ''' <summary>O000Rep's check of one commented cell (item 1 of the working template, then a bad entry): the comment keeps item 1.</summary>
+    <Fact>
+    Public Sub O000RepSub_DropsTheBadEntryAndKeepsTheItemBeforeIt()
+        Dim frm = WorkTemplate()
+        EditorTests.Exec(Nothing,
+            "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, int003, vch010, vch020) VALUES (0, 1, 0, 1, 1, 0, '工事名', 'imtext')",
+            "INSERT INTO t_1012 (tin000, int000, sin000, int001, int002, int005, tin010, tin020, sin010, sin011, sin020, sin021, sin023, int010, int011, int012, int013, int020, int021, int022, int023, vch010, vch022) " &
+            "VALUES (30, " & frm.lngUID & ", 0, 1, 0, 0, 0, 1, 1, 0, 0, 0, 11, 1, 1, 1, 1, 10, 10, 100, 20, '工事名', 'MS Gothic')")
+        Dim sheet As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Worksheets(1)
+        Dim cell As Object = sheet.Range("B2")
+        cell.AddComment("1:X")
+        Dim strLog As String = ""
+        Assert.True(O000RepSub(frm, 0S, sheet, cell, strLog))
+        Assert.NotNull(cell.Comment)
+        Assert.Equal("1", CStr(cell.Comment.Text()))
+        Assert.Contains("削除しました", strLog)
+    End Sub
+
+    ''' <summary>
+    ''' O000PutMasSub replacing the patterns of standard template 5 by user template 9 (Yes to its question): the
+    ''' pattern row of user template 5 stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub O000PutMasSub_MovesOnlyThePatternsOfTheTemplateItReplaces()
+        EditorTests.Exec(Nothing,
+            "INSERT INTO t_1021 (tin000, int000, tin001, int001, tin010, int010) VALUES (0, 1, 0, 1, 0, 5)",
+            "INSERT INTO t_1021 (tin000, int000, tin001, int001, tin010, int010) VALUES (0, 1, 0, 2, 1, 5)")
+        Dim yes = G2Fixture.Answer("確認", DialogResult.Yes)
+        Assert.True(O000PutMasSub(Nothing, -1S, 0S, 5, CByte(1), 9))
+        Assert.NotNull(yes.Result)
+        Dim rows = G2Fixture.Rows("SELECT int001, tin010, int010 FROM t_1021 ORDER BY int001")
+        Assert.Equal({1, 9}, {CInt(rows.Rows(0)("tin010")), CInt(rows.Rows(0)("int010"))})
+        Assert.Equal({1, 5}, {CInt(rows.Rows(1)("tin010")), CInt(rows.Rows(1)("int010"))})
+    End Sub
+
     ''' <summary>H100F's narrowing of a new document: entries whose condition (tex011) does not match the document's values go.</summary>
     <Fact>
     Public Sub H100Upd_DropsEntriesWhoseConditionDoesNotMatch()
