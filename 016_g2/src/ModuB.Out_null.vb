@@ -66,13 +66,6 @@ Partial Module ModuB
                     If mSngWidth > 0 Then
                         mSngWidth = mSngWidth / 2
                     End If
-
-                    mSngOrigY = mSngOrigY + PropertyArray(11).lngDat
-                    If mSngHeight - PropertyArray(11).lngDat * 2 < mVgaDistance Then
-                        mSngHeight = 0
-                    Else
-                        mSngHeight = mSngHeight - PropertyArray(11).lngDat * 2
-                    End If
                 ElseIf mVbeBorder = 4 OrElse mVbeBorder = 6 Then
                     mSngOrigX = mSngOrigX + PropertyArray(11).lngDat
                     If mSngWidth - PropertyArray(11).lngDat * 2 < mVgaDistance Then
