@@ -187,6 +187,7 @@ Partial Module ModuB
                     Exit Function
                 End If
             End If
+            f.Dispose()
             f = Nothing
         End If
 

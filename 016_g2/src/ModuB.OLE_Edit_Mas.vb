@@ -163,6 +163,7 @@ Partial Module ModuB
                         GlobB.Log(9, rcdList.Exception(), EventLogEntryType.Warning)
                     End If
                 End If
+                obj_Form4.Dispose()
             End If
         End If
     End Function
