@@ -289,4 +289,58 @@ Public Class EditorTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' An item kept in row 1 of the grouped table t_0050 (record 1001), whose row the document does not hold yet,
+    ''' while its row 2 is stored: opening the editor seeds the group's rows from s_0001 (row 2 takes the real 2.5 in
+    ''' rea010), updating the stored row in place, and then loads the item.
+    ''' </summary>
+    <Fact>
+    Public Sub E100_GroupedTableItem_SeedsTheStoredRowInPlace()
+        Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, vch020) VALUES (1, 50, 1001, 6010, 0, '名称', 'imtext')",
+             "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, tex010) VALUES (1, 50, 1000, 8010000, 0, '2.5', ':row=2:')",
+             "INSERT INTO t_0012 (tin000, int000, int001, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (1, 0, 1, 1, 1, 50, 1001, 6010, 1, 0, 0, 0, '名称', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0050 (tin000, int000, tin001, int001, int002, vch010) VALUES (11, 1, 1, 1000, 2, '既存')")
+        Dim doc = Document()
+        Dim frm As New E100F
+        Assert.True(E100Sho(frm, doc, 1))
+        Dim row2 = G2Fixture.Rows("SELECT rea010, vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 1 AND int001 = 1000 AND int002 = 2")
+        Assert.Equal(1, row2.Rows.Count)
+        Assert.Equal(2.5, CDbl(row2.Rows(0)(0)))
+        Assert.Equal("既存", CStr(row2.Rows(0)(1)))
+    End Sub
+
+    ''' <summary>A combo item (choices A, B, C) on a field that holds no value yet: choosing B stores its number, 2.</summary>
+    <Fact>
+    Public Sub E100_ComboOnEmptyField_SavesTheChoice()
+        Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, vch020, tex010) VALUES (1, 34, 1, 4010, 0, '区分', 'combo', ':value=A;B;C;:')",
+             "INSERT INTO t_0012 (tin000, int000, int001, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (1, 0, 1, 1, 1, 34, 1, 4010, 1, 0, 0, 0, '区分', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             "INSERT INTO t_0034 (tin000, int000, tin001, int001) VALUES (11, 1, 1, 1)")
+        Dim doc = Document()
+        Dim frm As New E100F
+        Assert.True(E100Sho(frm, doc, 1))
+        Dim cbo = frm.TabControl2.TabPages(0).Controls.OfType(Of ComboBox)().Single()
+        cbo.SelectedIndex = 2
+        Assert.Equal(2, CInt(G2Fixture.Rows("SELECT int010 FROM t_0034 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 1 AND int001 = 1").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
+    ''' The extent of a template sheet (Get_VisibleArea, as O000Tmp measures it) whose last cell, C3, lies inside the
+    ''' merged box B2:C3: the same as before the cells were merged.
+    ''' </summary>
+    <Fact>
+    Public Sub Get_VisibleArea_LastCellInMergedBox_MeasuresToTheBoxEdge()
+        Dim book As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add()
+        Dim sheet As Object = book.Worksheets(1)
+        sheet.Range("C1").Value = "様式"
+        sheet.Range("B2").Value = "工事名"
+        sheet.Range("A3").Value = "備考"
+        Dim lngVer, lngHor, lngMerVer, lngMerHor As Integer
+        Get_VisibleArea(book, 1, lngVer, lngHor)
+        sheet.Range("B2:C3").Merge()
+        Get_VisibleArea(book, 1, lngMerVer, lngMerHor)
+        Assert.True(lngVer > 0 AndAlso lngHor > 0)
+        Assert.Equal(lngVer, lngMerVer)
+        Assert.Equal(lngHor, lngMerHor)
+    End Sub
+
 End Class
