@@ -76,7 +76,7 @@ Friend Class R003F
             My.Settings.R003F_Location = Me.Location
             My.Settings.R003F_Size = Me.Size
         End If
-        My.Settings.R003F_WindowState = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.R003F_WindowState = Me.WindowState
         My.Settings.Save()
     End Sub
 

@@ -133,7 +133,7 @@ Partial Friend Class T000F
             My.Settings.T000F_Size = Me.Size
         End If
 
-        My.Settings.T000F_WindowState = Me.WindowState
+        If Me.WindowState <> FormWindowState.Minimized Then My.Settings.T000F_WindowState = Me.WindowState
         My.Settings.T000F_ComboBox1 = Me.ComboBox1.SelectedIndex
         My.Settings.T000F_ComboBox2 = Me.ComboBox2.SelectedIndex
 
