@@ -59,6 +59,26 @@ Public Class SystemTests
     End Sub
 
     <Fact>
+    Public Sub MasterList_WithNoMasters_OkSaysNothingIsTickedAndCancelThenCloses()
+        Dim frm As New S010F
+        S010Get(frm)
+        frm.intCancel = 0 ' OK
+        Dim none = G2Fixture.Answer("確認")
+        Assert.True(S010Fun(frm))
+        Assert.NotNull(none.Result)
+        Assert.False(S010Fun(frm)) ' Cancel
+    End Sub
+
+    <Fact>
+    Public Sub EnvironmentSettings_ListUpdate_GoesOverADocumentWithoutAName()
+        EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001) VALUES (1, 1, 0, 1, 0)")
+        Dim frm As New S100F
+        S100Ini(frm)
+        Assert.True(S100Dat(New Q000F, frm))
+        Assert.Equal(0, G2Fixture.Rows("SELECT * FROM t_0020 WHERE vchlock IS NOT NULL").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Compact_WithoutTheJetEngine_ReportsAndReopensTheDatabase()
         Dim box = G2Fixture.Answer("確認")
         Assert.False(S000CompactDatabase(New S000F))
