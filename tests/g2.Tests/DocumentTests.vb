@@ -18,6 +18,35 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub T000_ChooseTwoDocuments_AsksForOneAndLeavesNoneLocked()
+        EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001, vch010) VALUES (1, 1, 0, 1, 0, '見積')",
+                         "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001, vch010) VALUES (1, 2, 0, 1, 0, '請求')")
+        ' the main window's first Shown says that the licence check gave no user type
+        Dim box = If(Global.g2.My.MyProject.Forms.N100F.IsHandleCreated, Nothing, G2Fixture.Answer("確認"))
+        Dim one As Threading.Tasks.Task(Of String) = Nothing
+        Dim chosen = G2Fixture.OnForm("書類を選択",
+            Sub(f)
+                Dim frm = CType(f, T000F)
+                Try
+                    frm.TreeView(0).SelectedNode = frm.TreeView(0).Nodes.Find("T11", True).Single()
+                    For Each it As ListViewItem In frm.ListView(0).Items : it.Selected = True : Next
+                    Assert.Equal(2, frm.ListView(0).SelectedItems.Count)
+                    one = G2Fixture.Answer("確認")
+                    frm.Command_Renamed(0).PerformClick()
+                Finally
+                    frm.Command_Renamed(1).PerformClick()
+                End Try
+            End Sub)
+        Dim t000 As New T000F
+        T000Sho(t000, 2, 0, 1, 0)
+        box?.Wait()
+        Assert.NotNull(chosen.Result)
+        Assert.NotNull(one.Result)
+        Assert.Equal(-1, CInt(t000.intCancel))
+        Assert.Equal(0, G2Fixture.Rows("SELECT * FROM t_0020 WHERE vchlock IS NOT NULL").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub E000_SaveDocument_CopiesTheWorkAreaToTheSavedDocument()
         ' document 1 saved before (tin000 1) and open in the work area (tin000 11)
         EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001, vch010) VALUES (1, 1, 0, 0, 0, '見積')",
