@@ -167,6 +167,7 @@ Partial Friend Module E000B
                     strException = ex.Message
                     Return False
                 Finally
+                    If adoSt IsNot Nothing AndAlso adoSt.State = ADODB.ObjectStateEnum.adStateOpen Then adoSt.Close()
                     .Close(adoRs(0))
                 End Try
             Else
