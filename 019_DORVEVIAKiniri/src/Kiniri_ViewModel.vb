@@ -6,8 +6,8 @@ Imports System.Windows
 Partial Public Class Kiniri_ViewModel
     Implements IDisposable
 
-    Dim myEventlog As FenleTra.Common.SkLog.SKEventLog
-    Dim myFilelog As FenleTra.Common.SkLog.SKFileLog
+    Dim myEventlog As FenleTra.Common.SkLog.SKEventLog = TryCast(Application.Current.Properties("eventlog"), FenleTra.Common.SkLog.SKEventLog)
+    Dim myFilelog As FenleTra.Common.SkLog.SKFileLog = TryCast(Application.Current.Properties("filelog"), FenleTra.Common.SkLog.SKFileLog)
 
     Private Global_Variable As DalvoNor.Model.Global_Variable
     Dim skData As FenleTra.Common.ObraNex.DalviLin
