@@ -657,7 +657,6 @@ Partial Public Class set帳票定義
             座標 = New H2_座標Class
             座標 = set座標(2727, 2784, 404, 446)
             帳票判定.座標 = 座標
-            帳票定義.lst帳票判定 = New List(Of H2_帳票判定Class)
             帳票定義.lst帳票判定.Add(帳票判定)
 
             '---表---
