@@ -215,7 +215,7 @@ Partial Public Class set帳票定義
             lst列.名称 = "単価"
             lst列.タイトル名 = "単　価"
             lst列.row = 2
-            lst列.col = 4
+            lst列.col = 2
             lst列.col_出力 = 4
             lst列.改行 = "削除"
             lst列.先頭空白文字数判定 = 0
