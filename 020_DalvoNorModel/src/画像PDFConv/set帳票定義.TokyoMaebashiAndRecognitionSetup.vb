@@ -737,10 +737,10 @@ Partial Public Class set帳票定義
 
                     Dim str先頭 As String = ""
                     If str検索位置 > -1 Then
-                        str先頭 = str認識文字列.Substring(0, str検索位置)
+                        str先頭 = str認識文字列.Substring(0, 元位置取得(str認識文字列, str検索位置))
                     End If
 
-                    str認識文字列 = str先頭 & str書込後分割(0) & str認識文字列.Substring(str検索位置 + H2_誤認識辞書.Key.Length)
+                    str認識文字列 = str先頭 & str書込後分割(0) & str認識文字列.Substring(元位置取得(str認識文字列, str検索位置 + H2_誤認識辞書.Key.Length))
                     str書換前 = StrConv(StrConv(str認識文字列, vbWide), vbUpperCase)
                     int無限ループ防止 = int無限ループ防止 + 1
 
@@ -754,6 +754,20 @@ Partial Public Class set帳票定義
         Catch ex As Exception
             Throw ex
         End Try
+    End Function
+
+    ''' <summary>
+    ''' Maps a position in the widened, uppercased copy back to a position in the original text.
+    ''' </summary>
+    Private Function 元位置取得(ByVal str元 As String, ByVal int変換後位置 As Integer) As Integer
+        Dim int位置 As Integer = 0
+        For i As Integer = 0 To str元.Length
+            If StrConv(StrConv(str元.Substring(0, i), vbWide), vbUpperCase).Length > int変換後位置 Then
+                Exit For
+            End If
+            int位置 = i
+        Next
+        Return int位置
     End Function
 
     ''' <summary>
