@@ -52,9 +52,9 @@ Public Class row_KeisanSettei_HasuSyori
                 End Select
             End If
         Next
-        ' Header fields are set only when the list has any row. An empty list leaves them and
-        ' 名称 as Nothing.
-        Dim designListItem = lstKeisanSettei.FirstOrDefault
+        ' Header fields are set only when the list has a row for this target. Otherwise they and
+        ' 名称 stay Nothing.
+        Dim designListItem = lstKeisanSettei.FirstOrDefault(Function(r) KeisanSetteiTaisyoMei = r.端数処理設定対象名)
         If designListItem IsNot Nothing Then
             Me.名称 = KeisanSetteiTaisyoMei
             Me.区分 = designListItem.区分
