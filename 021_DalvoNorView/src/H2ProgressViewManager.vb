@@ -417,6 +417,8 @@ Public Class H2ProgressViewManager
             flInfoFile.Delete()
         End If
 
+        _view = Nothing
+
     End Sub
 
     ''' <summary>
