@@ -13,10 +13,10 @@ Partial Public Class MainWindow
 
 		' InitializeComponent() 呼び出しの後で初期化を追加します。
 		Dim comLine As String = Environment.CommandLine
-		' Only the second space-separated token is checked; the animation opens only when it
+		' Only the first argument after the program path is checked; the animation opens only when it
 		' contains 画像認識.
-		If Split(Environment.CommandLine, " ").Count > 1 Then
-			If Split(Environment.CommandLine, " ")(1).Contains("画像認識") Then
+		If Environment.GetCommandLineArgs().Length > 1 Then
+			If Environment.GetCommandLineArgs()(1).Contains("画像認識") Then
 				Dim pAni As View_ProgressAnime_画像認識 = New View_ProgressAnime_画像認識
 				pAni.Show()
 			End If
