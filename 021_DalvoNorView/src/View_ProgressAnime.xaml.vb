@@ -233,12 +233,11 @@ Public Class View_ProgressAnime
             ' The last check time becomes the file's write time, not Now, so the next write
             ' must carry a strictly newer timestamp, and the 300-second timeout counts from
             ' the last real write.
-            _dtChecked前回 = updatetime
-
             Using sr As System.IO.StreamReader = f.OpenText()
                 strText = sr.ReadToEnd()
                 sr.Close()
             End Using
+            If String.IsNullOrEmpty(strText) = False Then _dtChecked前回 = updatetime
             f = Nothing
             Dim strData As New FenleTra.Common.ObraNex.DalviLin
             Dim state As String = strData.PrmGet(strText, "Text")
@@ -307,12 +306,12 @@ Public Class View_ProgressAnime
             Dim x As Double
             Dim y As Double
             Dim sr = System.Windows.Forms.Screen.GetWorkingArea(New System.Drawing.Point(Me.Left, Me.Top))
-            ' The window is lifted 300 units above centre, then clamped to 0 rather than to
-            ' the working area's origin.
+            ' The window is lifted 300 units above centre, then clamped to the working
+            ' area's origin.
             y = sr.Y + (sr.Height - Me.Height) / 2 - 300
             x = sr.X + (sr.Width - Me.Width) / 2
-            If x < 0 Then x = 0
-            If y < 0 Then y = 0
+            If x < sr.X Then x = sr.X
+            If y < sr.Y Then y = sr.Y
             Me.Left = x
             Me.Top = y
 
