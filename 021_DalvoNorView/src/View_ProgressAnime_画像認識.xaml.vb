@@ -95,11 +95,12 @@ Public Class View_ProgressAnime_画像認識
             Else
                 strCommandIn1 = strCommandLine_w
             End If
-            ' Close does not leave this method. The remaining checks and the timer start still
-            ' run after any of these Close calls.
+            ' Each failed check closes the window and leaves this method, so no further check or
+            ' timer start runs on the closed window.
             If _skData.PrmGet(strCommandIn1, "mode") <> "画像認識" Then
                 MessageBox.Show("モードが正しくない")
                 Me.Close()
+                Return
             End If
             If String.IsNullOrWhiteSpace(_skData.PrmGet(strCommandIn1, "tempfolder")) Then
                 _strTempFolder = System.IO.Path.GetTempPath & "IMdata\"
@@ -109,10 +110,12 @@ Public Class View_ProgressAnime_画像認識
             If System.IO.Directory.Exists(_strTempFolder) = False Then
                 MessageBox.Show("tempフォルダーが無い⇒" & _strTempFolder)
                 Me.Close()
+                Return
             End If
             If System.IO.File.Exists(System.IO.Path.Combine(_strTempFolder, "開始.inf")) = False Then
                 MessageBox.Show("開始.infが無い⇒" & _strTempFolder)
                 Me.Close()
+                Return
             End If
             ' A leftover 終了.inf is removed before the timer starts; otherwise the first tick
             ' would close the window at once.
@@ -152,8 +155,10 @@ Public Class View_ProgressAnime_画像認識
             ' Minutes is the minute part of the elapsed span. At 31 min elapsed it is 31 and
             ' the window closes.
             If stime_progressTimeSpan.Minutes > 30 Then
+                Me.dispatcherTimer.Stop()
                 Me.Close()
                 Application.Current.Shutdown()
+                Return
             End If
 
             Dim strファイルs() As String = {} ' .jpg
