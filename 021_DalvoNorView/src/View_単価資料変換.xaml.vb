@@ -18,6 +18,7 @@ Public Class View_単価資料変換
 	Public Property strMode As String
 	Public Property dic設定 As New Dictionary(Of String, Object)
 	Dim bln_ListView_対象ファイル_F As Boolean = False
+	Private str出力ファイルパス As String = ""
 
 	Private Class listClass
 		Public Property ファイルパス As String
@@ -105,16 +106,21 @@ Public Class View_単価資料変換
 
 		Dim dtm = DateTime.Now
 		Dim strWork As String = ""
+		Dim bln失敗あり As Boolean = False
+		If DataGrid_対象ファイル.ItemsSource Is Nothing Then Exit Sub
 		For Each li In DataGrid_対象ファイル.ItemsSource
-			If Not String.IsNullOrWhiteSpace(strWork) Then strWork &= ControlChars.NewLine
-			strWork &= Path.ChangeExtension(li.ファイルパス, "txt")
-			基礎単価改訂(li.ファイルパス)
+			If 基礎単価改訂(li.ファイルパス) Then
+				If Not String.IsNullOrWhiteSpace(strWork) Then strWork &= ControlChars.NewLine
+				strWork &= str出力ファイルパス
+			Else
+				bln失敗あり = True
+			End If
 		Next
 
-		System.Windows.Forms.MessageBox.Show("データの作成が完了しました。" & ControlChars.NewLine &
+		System.Windows.Forms.MessageBox.Show(If(bln失敗あり, "データの作成に失敗したファイルがあります。", "データの作成が完了しました。") & ControlChars.NewLine &
 										"開始:" & dtm.ToString & ControlChars.NewLine &
 										"終了:" & DateTime.Now & ControlChars.NewLine &
-										skData.PrmGet(strWork, "ファイルパス", ControlChars.NewLine))
+										strWork)
 
 	End Sub
 	Private Sub Button_Cancel_Click(sender As Object, e As RoutedEventArgs)
@@ -192,6 +198,7 @@ Public Class View_単価資料変換
 		End If
 		If Not IsNumeric(skData.PrmGet(str基礎単価変換定義, "データ行罫線数", ControlChars.NewLine)) Then
 			エラーメッセージ &= ControlChars.NewLine & "データ行罫線数番号が正しくありません。⇒" & skData.PrmGet(str基礎単価変換定義, "データ行罫線数", ControlChars.NewLine)
+			チェックOK = False
 		End If
 		If Not IsNumeric(skData.PrmGet(str基礎単価変換定義, "開始シート", ControlChars.NewLine)) Then
 			エラーメッセージ &= ControlChars.NewLine & "開始シート番号が正しくありません。⇒" & skData.PrmGet(str基礎単価変換定義, "開始シート", ControlChars.NewLine)
@@ -242,8 +249,6 @@ Public Class View_単価資料変換
 		Dim comMershal As New FenleTra.Common.Runtime.Mershal
 		Dim clsExcel As New FenleTra.Common.SkExcel
 
-		ExcelBook = ExcelAPP.Workbooks.Open(ファイルパス)
-
 		'//============================================================
 		'// 変換定義から罫線がタイトルに関するもの・年月に関するもの・備考に関するものは
 		'// そのほかの項目に比べて 数が少ないので辞書に格納する。
@@ -261,6 +266,8 @@ Public Class View_単価資料変換
 		End If
 
 		Try
+			ExcelBook = ExcelAPP.Workbooks.Open(ファイルパス)
+
 			'//============================================================
 			'//// シートをめぐる（開始～終了）
 			'//============================================================
@@ -589,12 +596,14 @@ Public Class View_単価資料変換
 			Next
 
 			sw.Close()
+			str出力ファイルパス = ファイルパス_csv
 
 			' With alerts off, Close does not prompt, and changes to the workbook are not
 			' saved.
 			ExcelAPP.DisplayAlerts = False
 			ExcelBook.Close
 			ExcelAPP.DisplayAlerts = True
+			ExcelAPP.Quit()
 
 			comMershal.ReleaseComObject(oExcelRange)
 			comMershal.ReleaseComObject(ExcelBook)
@@ -604,6 +613,15 @@ Public Class View_単価資料変換
 
 		Catch ex As Exception
 			System.Windows.Forms.MessageBox.Show(ex.StackTrace)
+			Try
+				ExcelAPP.DisplayAlerts = False
+				If Not IsNothing(ExcelBook) Then ExcelBook.Close(False)
+			Catch
+			End Try
+			Try
+				ExcelAPP.Quit()
+			Catch
+			End Try
 			Return False
 		Finally
 			If Not IsNothing(oExcelRange) Then
