@@ -92,8 +92,8 @@ Partial Public Class View_誤認識辞書保守
         ss定義()
 
         色指定()
-        ' This runs after Loaded returns, once the dispatcher is idle. The steps below this block
-        ' therefore run before ItemsSource is set.
+        ' This runs after Loaded returns, once the dispatcher is idle. The focus steps at the end
+        ' of this block therefore run after ItemsSource is set.
         Me.Dispatcher.BeginInvoke(New Action(
         Sub()
             If Not String.IsNullOrWhiteSpace(str置換元) AndAlso Not String.IsNullOrWhiteSpace(str置換先) Then
@@ -127,16 +127,16 @@ Partial Public Class View_誤認識辞書保守
             '誤認識辞書をDatagridにセット
             GcSpreadGrid_置換辞書保守.ItemsSource = list誤認識辞書
             GcSpreadGrid_置換辞書保守.RefreshCellValue()
+
+            Dim intIndex = GcSpreadGrid_置換辞書保守.RowCount
+
+            'フォーカスを表示中の最後の行へ
+            GcSpreadGrid_置換辞書保守.Focus()
+            GcSpreadGrid_置換辞書保守.ShowRow(intIndex - 1, VerticalPosition.Nearest)  '設定
+            GcSpreadGrid_置換辞書保守.ActiveCellPosition = New GrapeCity.Windows.SpreadGrid.CellPosition(intIndex - 1, 0)
+            GcSpreadGrid_置換辞書保守.BeginEdit()  'F2編集モード
+            GcSpreadGrid_置換辞書保守.Select(New GrapeCity.Windows.SpreadGrid.CellRange(intIndex - 1, 0, 1, 1), GrapeCity.Windows.SpreadGrid.SelectionType.Add)
         End Sub), DispatcherPriority.SystemIdle)
-
-        Dim intIndex = GcSpreadGrid_置換辞書保守.RowCount
-
-        'フォーカスを表示中の最後の行へ
-        GcSpreadGrid_置換辞書保守.Focus()
-        GcSpreadGrid_置換辞書保守.ShowRow(intIndex - 1, VerticalPosition.Nearest)  '設定
-        GcSpreadGrid_置換辞書保守.ActiveCellPosition = New GrapeCity.Windows.SpreadGrid.CellPosition(intIndex - 1, 0)
-        GcSpreadGrid_置換辞書保守.BeginEdit()  'F2編集モード
-        GcSpreadGrid_置換辞書保守.Select(New GrapeCity.Windows.SpreadGrid.CellRange(intIndex - 1, 0, 1, 1), GrapeCity.Windows.SpreadGrid.SelectionType.Add)
     End Sub
 
     Private Sub ss定義()
@@ -346,7 +346,7 @@ Partial Public Class View_誤認識辞書保守
                     End If
                 Else
                     ' This rebuilds the "replacement[:]condition" form that the loader splits.
-                    strValue = itmx.Cells(1).value.trim & "[:]" & itmx.Cells(2).Value.trim
+                    strValue = CStr(itmx.Cells(1).Value) & "[:]" & itmx.Cells(2).Value.trim
                 End If
                 ' The first occurrence of a key wins. Later duplicates are reported and left out,
                 ' and the save continues.
@@ -392,6 +392,9 @@ Partial Public Class View_誤認識辞書保守
                     ' A blank replacement keeps the window open so the row can be filled in.
                     e.Cancel = True
                 End If
+            Else
+                MessageBox.Show("編集データの保存に失敗しました")
+                e.Cancel = True
             End If
         ElseIf intResult = MessageBoxResult.No Then
             _blnCloseF = True
@@ -545,7 +548,9 @@ Partial Public Class View_誤認識辞書保守
                 GcSpreadGrid_置換辞書保守.ActiveCellPosition = New GrapeCity.Windows.SpreadGrid.CellPosition(GcSpreadGrid_置換辞書保守.ActiveRowIndex + 1, 0)
             End If
 
-            GcSpreadGrid_置換辞書保守.ActiveCell.Value = ""
+            If String.IsNullOrWhiteSpace(CStr(GcSpreadGrid_置換辞書保守.ActiveCell.Value)) Then
+                GcSpreadGrid_置換辞書保守.ActiveCell.Value = ""
+            End If
         Else
             ' In the key column, Enter moves right to the replacement cell.
             GcSpreadGrid_置換辞書保守.ActiveCellPosition = New GrapeCity.Windows.SpreadGrid.CellPosition(GcSpreadGrid_置換辞書保守.ActiveRowIndex, GcSpreadGrid_置換辞書保守.ActiveColumnIndex + 1)
