@@ -33,6 +33,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 			' The new name goes into M900_M_予備2 under the key 名称_編集.
 			dr.M900_M_予備2 = s.PrmSet(dr.M900_M_予備2, "名称_編集=" & row複数設計書.工事費名)
 		End If
+		Return True
 	End Function
 #End Region
 #Region "再計算フラグ"		'2019/02/09
