@@ -204,7 +204,7 @@ Public Class Keisansettei
                     Case 121
                         端数処理(sxt, CV.NullValue(RowU031.I013_明細_共通仮設費_内訳表_含右大_N階層_端数処理))
                     Case 122
-                        RowU031値(sxt, CV.NullValue(RowU031.I011_明細_直工_内訳表_含右大_階層_端数処理))
+                        RowU031値(sxt, CV.NullValue(RowU031.L011_明細_共通仮設費_内訳表_含右大_N階層_階層数))
                     Case 123
                         RowU031値(sxt, CV.NullValue(RowU031.I017_明細_共通仮設費_内訳表_左大_N階層_丸め桁))
                     Case 124
@@ -389,7 +389,7 @@ Public Class Keisansettei
         Try
             Dim CV As New FenleTra.Common.Convert.Convert
             For L As Integer = 100 To 120 - 1
-                If Len(CV.NullValue(RowU031(Format("M" & Format("00", L) & "_基礎単価" & Format("00", (L - 99)) & "位", "")))) = 0 Then
+                If Len(CV.NullValue(RowU031(Format("M" & Format(L, "00") & "_基礎単価" & Format((L - 99), "00") & "位", "")))) = 0 Then
                     sxt = sxt & Space(4)
                 End If
             Next
@@ -406,7 +406,7 @@ Public Class Keisansettei
         Try
             Dim CV As New FenleTra.Common.Convert.Convert
             For L As Integer = 150 To 160 - 1
-                If Len(CV.NullValue(RowU031(Format("M" & Format("00", L) & "_損料単価" & Format("00", (L - 149)) & "位", "")))) = 0 Then
+                If Len(CV.NullValue(RowU031(Format("M" & Format(L, "00") & "_損料単価" & Format((L - 149), "00") & "位", "")))) = 0 Then
                     sxt = sxt & Space(4)
                 End If
             Next
@@ -436,9 +436,9 @@ Public Class Keisansettei
             Else
                 sxt = ""
             End If
-            Return False
-        Catch ex As Exception
             Return True
+        Catch ex As Exception
+            Return False
         End Try
     End Function
     ''' <summary>
