@@ -478,6 +478,7 @@ Public Class Kihon_ViewModel_単価詳細設定
           End If
         End If
       Next
+      Return True
 
     Catch ex As Exception
     End Try
@@ -678,6 +679,7 @@ Public Class Kihon_ViewModel_単価詳細設定
           発注者マスターの適用年月日ルール = "[単価適用日]と同年同月、ない場合は直近月"
         End If
       End If
+      Dim int単価適用年月_元 As Integer = コンボで選択された単価適用年月
       Select Case 発注者マスターの適用年月日ルール
         Case ""
           ' With no rule, the orderer's base table is used. If it is absent, only a 設定しない row
@@ -1165,6 +1167,7 @@ Public Class Kihon_ViewModel_単価詳細設定
                 Select Case 単価適用年月_datetime.Month
                   Case 3 To 4
                     str採用月 = "10"
+                    str採用年 = CStr(単価適用年月_datetime.AddYears(-1).Year)
                   Case 5 To 10
                     str採用月 = "04"
                   Case 11 To 12
@@ -1178,6 +1181,7 @@ Public Class Kihon_ViewModel_単価詳細設定
                 Select Case 単価適用年月_datetime.Month
                   Case 3 To 4
                     str採用月 = "11"
+                    str採用年 = CStr(単価適用年月_datetime.AddYears(-1).Year)
                   Case 5 To 10
                     str採用月 = "04"
                   Case 11 To 12
@@ -1331,9 +1335,11 @@ Public Class Kihon_ViewModel_単価詳細設定
             End Select
             ' The year and month strings are joined into one yyyyMM number, e.g. "2023" and "01"
             ' give 202301.
-            Dim qlst単価名地区 As IEnumerable(Of Row_TankaName) = From a In qlst単価名 Where a.TableName_年月 = CInt(str採用年 & str採用月)
-            地区の絞込(qlst単価名地区, 発注者マスターの基準優先順, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の地区, コンボで選択されている地区ID)
-            lst単価名 = qlst単価名地区.ToList
+            If str採用月 <> "" Then
+              Dim qlst単価名地区 As IEnumerable(Of Row_TankaName) = From a In qlst単価名 Where a.TableName_年月 = CInt(str採用年 & str採用月)
+              地区の絞込(qlst単価名地区, 発注者マスターの基準優先順, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の地区, コンボで選択されている地区ID)
+              lst単価名 = qlst単価名地区.ToList
+            End If
           End If
         Case "最新単価"
           Dim qlst最新単価 As IEnumerable(Of Row_TankaName) = qlst単価名
@@ -1389,7 +1395,7 @@ Public Class Kihon_ViewModel_単価詳細設定
           ' The retry passes the new label as 採用_元, which matches none of the fallback cases, so
           ' the recursion goes at most one level deep. It searches every _lstTankaName row of
           ' the same kind, not just the rows passed in.
-          lst単価名 = Rule_KisoTanka_適用年月_地区_To_LinQ((From a In _lstTankaName Where a.TankaSyuruiNo = intTankaSyuruiNo And a.TableName_単価区分_文字 = str採用).ToList, 発注者マスターの基準優先順, 発注者マスターの基準テーブル名, 発注者マスターの適用年月日ルール, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の地区, コンボで選択された単価適用年月, コンボで選択された単価適用年月_文字, コンボで選択されている地区ID, コンボで選択された歩掛年月, dateコンボで選択された歩掛年月日)
+          lst単価名 = Rule_KisoTanka_適用年月_地区_To_LinQ((From a In _lstTankaName Where a.TankaSyuruiNo = intTankaSyuruiNo And a.TableName_単価区分_文字 = str採用).ToList, 発注者マスターの基準優先順, 発注者マスターの基準テーブル名, 発注者マスターの適用年月日ルール, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の採用, 発注者マスターの現在優先順の地区, int単価適用年月_元, コンボで選択された単価適用年月_文字, コンボで選択されている地区ID, コンボで選択された歩掛年月, dateコンボで選択された歩掛年月日)
         End If
       End If
       Return lst単価名
