@@ -89,9 +89,10 @@ Public Class PropertyData_LoadAndSave
             Dim prmList As New Dictionary(Of String, Object)
 
             Dim rec計算設定 As New Row_KeisanSettei_Header
-            ' The Boolean result is not checked; if the XML cannot be read, the returned list
-            ' comes from the freshly created header.
-            sys.Keisansetei_Read_Main(計算設定データ, rec計算設定)
+            ' If the XML cannot be read, an exception is raised so the caller sees a read error.
+            If Not sys.Keisansetei_Read_Main(計算設定データ, rec計算設定) Then
+                Throw New System.InvalidOperationException("計算設定データを読み込めませんでした。")
+            End If
 
             Return rec計算設定.Row_KeisanSettei_Meisai1
         Catch ex As Exception
