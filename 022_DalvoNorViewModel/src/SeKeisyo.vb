@@ -56,7 +56,7 @@ Public Class SeKeisyo
             Dim StrLevel_1_Meisyo As String = ""
             Dim str明細種類 As String = ""
 
-            Call MakeHyoList(blnMode, dicHyo, T000_T040, dic定数)
+            If MakeHyoList(blnMode, dicHyo, T000_T040, dic定数) = False Then Return False
 
 
             'ハイパーリンク・キー
@@ -505,7 +505,7 @@ Public Class SeKeisyo
                 ' Expense routes are built as 経費積上 trees only when comparing against an order
                 ' document; the total route (50) never gets one.
                 If dic定数.ContainsKey("比較_発注図書") AndAlso dic定数("比較_発注図書") = "発注図書" _
-                    AndAlso intSekkeiCount < 50 Then
+                    AndAlso intSekkeiCount < 50 AndAlso intSaisyo_Keihi_Michi_Check(intSekkeiCount) >= 0 Then
                     Call MakeHyoList_sub(blnMode, lstT000_T040, intSaisyo_Keihi_Michi_Check(intSekkeiCount), dicHyoList, dicHyo, "経費積上", -1, intSekkeiCount, "")
                 End If
 
@@ -626,7 +626,7 @@ Public Class SeKeisyo
                                 If IsNumeric(strMeisainum(0)) Then
                                     If dicL002_L003(strMeisainum(0)) > -1 Then
                                         '選択行が登録されていない、かつ金額が０円の場合は表示しない（１つ表示しているところがあったり・・・印刷は除く）
-                                        If lstU000_U040_Taisyo(strMeisainum(0)).U040_C012_金額 <> 0 Then blnAddItiran = True
+                                        If lstU000_U040_Taisyo(dicL002_L003(strMeisainum(0))).U040_C012_金額 <> 0 Then blnAddItiran = True
                                     End If
 
                                 End If
@@ -639,7 +639,7 @@ Public Class SeKeisyo
                                     If lstU000_U040_Taisyo.Count > 0 Then
                                         If dicL002_L003(strMeisainum_sub) > -1 Then
                                             '選択行が登録されていない、かつ金額が０円の場合は表示しない（１つ表示しているところがあったり・・・印刷は除く）
-                                            If lstU000_U040_Taisyo(strMeisainum_sub).U040_C012_金額 <> 0 Then blnAddItiran = True
+                                            If lstU000_U040_Taisyo(dicL002_L003(strMeisainum_sub)).U040_C012_金額 <> 0 Then blnAddItiran = True
                                         End If
                                     End If
                                 End If
@@ -809,7 +809,7 @@ Public Class SeKeisyo
 
                         While (U000_U040.U000_L004_設計書階層親No = lstU000_U040_Taisyo_sort(intII).U000_L004_設計書階層親No) AndAlso (U000_U040.U000_L003_設計書階層行 > lstU000_U040_Taisyo_sort(intII).U000_L003_設計書階層行)
                             intII = intII + 1
-                            If intII + 1 >= lstU000_U040_Taisyo_sort.Count Then Exit While
+                            If intII >= lstU000_U040_Taisyo_sort.Count Then Exit While
 
                             If (U000_U040.U000_L004_設計書階層親No = lstU000_U040_Taisyo_sort(intII).U000_L004_設計書階層親No) AndAlso (U000_U040.U000_L003_設計書階層行 = lstU000_U040_Taisyo_sort(intII).U000_L003_設計書階層行) Then
                                 dicL002_L003.Add(U000_U040.U040_C015_C_予備1, lstU000_U040_Taisyo_sort(intII).U040_C015_C_予備1)
@@ -823,12 +823,13 @@ Public Class SeKeisyo
 
                     While (U000_U040.U000_L004_設計書階層親No > lstU000_U040_Taisyo_sort(intII).U000_L004_設計書階層親No)
                         intII = intII + 1
-                        If intII + 1 >= lstU000_U040_Taisyo_sort.Count Then Exit While
+                        If intII >= lstU000_U040_Taisyo_sort.Count Then Exit While
 
                         If U000_U040.U000_L004_設計書階層親No = lstU000_U040_Taisyo_sort(intII).U000_L004_設計書階層親No _
                             AndAlso U000_U040.U000_L003_設計書階層行 = lstU000_U040_Taisyo_sort(intII).U000_L003_設計書階層行 Then
                             dicL002_L003.Add(U000_U040.U040_C015_C_予備1, lstU000_U040_Taisyo_sort(intII).U040_C015_C_予備1)
                             intII = intII + 1
+                            If intII + 1 >= lstU000_U040_Taisyo_sort.Count Then Exit While
                         End If
                     End While
                 End If
