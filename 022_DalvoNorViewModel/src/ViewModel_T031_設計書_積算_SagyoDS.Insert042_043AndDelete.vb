@@ -18,7 +18,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
         Try
             ' Rows for the current estimate are loaded from storage only if none are in memory
             ' yet. A failed load ends the method with False.
-            If _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.L000_設計書No = 設計書No And
+            If _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
                                                         c.L001_積算No = 積算ID
                                                     ).Count < 1 _
                                                     Then
@@ -80,8 +80,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 End If
             End If
 
-            Dim rs = _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.L000_設計書No = 設計書No And
-                                                          c.L001_積算No = 積算ID And
+            Dim rs = _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                                          c.L001_積算No = 積算ID AndAlso
                                                           c.L002_階層ID = 30)
 
             ' New rows go into a list first and are added after the loop. Adding to U042 while
@@ -116,12 +116,12 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
     ''' </summary>
     Protected Overrides Function insert_複数設計書レコード_043(int追加対象L001 As Integer, 追加_複数設計書No As Integer, row複数設計書 As Row_複数設計書) As Boolean
         Try
-            If _dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.L000_設計書No = 設計書No And
+            If _dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
                                                            c.L001_積算No = 積算ID).Count < 1 _
                                                    Then If Not _dm_Sagyo.U043_FillBy_L000(_dsSagyo, 設計書No, False) Then Return False
 
-            Dim rs = _dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.L000_設計書No = 設計書No And
-                                        c.L001_積算No = 積算ID And
+            Dim rs = _dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                        c.L001_積算No = 積算ID AndAlso
                                         c.L002_階層ID = 30)
 
             Dim lst = New List(Of DataSet_Sagyo.U043Row)
@@ -156,7 +156,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
         Try
             For Each ro As DataSet_Sagyo.U031Row In _dsSagyo.U031.Where(Function(c As DataSet_Sagyo.U031Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L001_積算No >= 130000 AndAlso c.L001_積算No <= 139999)
+                                                                   c.L001_積算No >= 130000 AndAlso c.L001_積算No <= 139999).ToList()
                 Dim no = ro.L001_積算No
                 ' The fifth digit of the six-digit 積算No is compared. For 130020 it is 2, so
                 ' the row goes when 複数設計書No_以降削除 is 2 or less. The 130000–139999 range keeps
@@ -175,7 +175,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             ' lstT031_複数設計書_明細.
             For Each ro As DataSet_Sagyo.U031Row In _dsSagyo.U031.Where(Function(c As DataSet_Sagyo.U031Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999)
+                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999).ToList()
                 Dim no = ro.L001_積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
                     Dim r_rem = lstT031_複数設計書_明細.Where(Function(c) c.T031_L001_積算ID = ro.L001_積算No).FirstOrDefault
@@ -188,8 +188,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             ' Storage is read only when no hierarchy rows above 10 are in memory for this
             ' estimate. Otherwise the in-memory rows are used as they are.
-            If (_dsSagyo.U040.Where(Function(c As DataSet_Sagyo.U040Row) c.L000_設計書No = 設計書No And
-                                                             c.L001_積算No = 積算ID And
+            If (_dsSagyo.U040.Where(Function(c As DataSet_Sagyo.U040Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                                             c.L001_積算No = 積算ID AndAlso
                                                              c.L002_階層ID > 10).Count < 1 _
                                                     ) Then
                 If Not _dm_Sagyo.U040_FillBy_L000(_dsSagyo, 設計書No, False) Then Return False
@@ -197,7 +197,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             For Each ro As DataSet_Sagyo.U040Row In _dsSagyo.U040.Where(Function(c As DataSet_Sagyo.U040Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                  c.L000_設計書No = 設計書No AndAlso
-                                                                 c.L002_階層ID < 10000)
+                                                                 c.L002_階層ID < 10000).ToList()
                 Dim no = ro.L002_階層ID
                 ' Here the second digit of 階層ID is compared with a strict >, unlike the >=
                 ' used on 積算No. For 1300 it is 3, so the row stays when 複数設計書No_以降削除 is 3 and
@@ -208,7 +208,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             Next
             For Each ro As DataSet_Sagyo.U040Row In _dsSagyo.U040.Where(Function(c As DataSet_Sagyo.U040Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999)
+                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999).ToList()
                 Dim no = ro.L001_積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
                     ro.Delete()
@@ -217,8 +217,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             ' Same rule as for U040: the table is read only when no count numbers above 10 are
             ' in memory for this estimate.
-            If (_dsSagyo.U000.Where(Function(c As DataSet_Sagyo.U000Row) c.L000_設計書No = 設計書No And
-                                                             c.L001_設計書階層積算No = 積算ID And
+            If (_dsSagyo.U000.Where(Function(c As DataSet_Sagyo.U000Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                                             c.L001_設計書階層積算No = 積算ID AndAlso
                                                              c.L002_設計書階層カウントNo > 10).Count < 1 _
                                                     ) Then
                 If Not _dm_Sagyo.U000_FillBy_L000(_dsSagyo, 設計書No, False) Then Return False
@@ -226,7 +226,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             For Each ro As DataSet_Sagyo.U000Row In _dsSagyo.U000.Where(Function(c As DataSet_Sagyo.U000Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L002_設計書階層カウントNo < 10000)
+                                                                   c.L002_設計書階層カウントNo < 10000).ToList()
                 Dim no = ro.L002_設計書階層カウントNo
                 Dim no2 = CInt(no.ToString.Substring(1, 1))
                 ' With 0, every hierarchy row under 10000 has its child document ID cleared,
@@ -241,14 +241,14 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             Next
             For Each ro As DataSet_Sagyo.U000Row In _dsSagyo.U000.Where(Function(c As DataSet_Sagyo.U000Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L001_設計書階層積算No >= 100000 AndAlso c.L001_設計書階層積算No <= 199999)
+                                                                   c.L001_設計書階層積算No >= 100000 AndAlso c.L001_設計書階層積算No <= 199999).ToList()
                 Dim no = ro.L001_設計書階層積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
                     ro.Delete()
                 End If
             Next
 
-            If (_dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.L000_設計書No = 設計書No And
+            If (_dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
                                                          c.L001_積算No = 積算ID).Count < 1 _
                                                     ) Then
                 If Not _dm_Sagyo.U042_FillBy_L000(_dsSagyo, 設計書No, False) Then Return False
@@ -260,21 +260,21 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 For Each ro As DataSet_Sagyo.U042Row In _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                 c.L000_設計書No = 設計書No AndAlso
                                                                 c.L001_積算No = 0 AndAlso
-                                                                (c.L002_階層ID = 10 Or c.L002_階層ID = 20))
+                                                                (c.L002_階層ID = 10 Or c.L002_階層ID = 20)).ToList()
                     ro.Delete()
                 Next
             End If
 
             For Each ro As DataSet_Sagyo.U042Row In _dsSagyo.U042.Where(Function(c As DataSet_Sagyo.U042Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                   c.L000_設計書No = 設計書No AndAlso
-                                                                  c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999)
+                                                                  c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999).ToList()
                 Dim no = ro.L001_積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
                     ro.Delete()
                 End If
             Next
 
-            If (_dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.L000_設計書No = 設計書No And
+            If (_dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
                                                          c.L001_積算No = 積算ID).Count < 1 _
                                                     ) Then
                 If Not _dm_Sagyo.U043_FillBy_L000(_dsSagyo, 設計書No, False) Then Return False
@@ -282,7 +282,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             For Each ro As DataSet_Sagyo.U043Row In _dsSagyo.U043.Where(Function(c As DataSet_Sagyo.U043Row) c.RowState <> DataRowState.Deleted AndAlso
                                                                    c.L000_設計書No = 設計書No AndAlso
-                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999)
+                                                                   c.L001_積算No >= 100000 AndAlso c.L001_積算No <= 199999).ToList()
                 Dim no = ro.L001_積算No
                 If CInt(no.ToString.Substring(4, 1)) >= 複数設計書No_以降削除 Then
                     ro.Delete()
