@@ -23,11 +23,12 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             Dim sd = New DalviLin()
             ' Loads from the database only when the table holds no code-replacement row for this
             ' 設計書No under any 積算No. Rows already in memory, including unsaved edits, are not
-            ' reloaded.
+            ' reloaded; a row marked for deletion (whose fields can't be read) counts as loaded.
             If _dsSagyo.U041.
-                Where(Function(c) c.L000_設計書No = 設計書No _
-                                And c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
-                                And c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え).FirstOrDefault Is Nothing Then
+                Where(Function(c) c.RowState = DataRowState.Deleted _
+                                OrElse (c.L000_設計書No = 設計書No _
+                                AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                                AndAlso c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)).FirstOrDefault Is Nothing Then
                 If _dm_Sagyo.U041_FillBy_L000_L002_I000(_dsSagyo, 設計書No, FenleTra.eDataKbn.指定行区分_10, FenleTra.eU041_データ区分.EL_7_コード置き換え) = False Then
                     Return "Fillエラー"
                 End If
@@ -36,10 +37,11 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 ' This check is narrower than the load check above because it also matches 積算ID.
                 ' Rows for other estimates of the same 設計書No do not count.
                 Dim query = _dsSagyo.U041.
-                Where(Function(c) c.L000_設計書No = 設計書No _
-                                  And c.L001_積算No = 積算ID _
-                                  And c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
-                                  And c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)
+                Where(Function(c) c.RowState <> DataRowState.Deleted _
+                                  AndAlso c.L000_設計書No = 設計書No _
+                                  AndAlso c.L001_積算No = 積算ID _
+                                  AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                                  AndAlso c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)
                 If query.Count < 1 Then
                     Return "T041無し"
                 End If
@@ -77,9 +79,9 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             ' it from the table, which would otherwise change the collection during the loop.
             Dim query = _dsSagyo.U041.
                 Where(Function(a) ((a.RowState <> DataRowState.Deleted AndAlso a.L000_設計書No = 設計書No) _
-                                  And a.L001_積算No = 積算ID _
-                                  And a.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
-                                  And a.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)).ToList
+                                  AndAlso a.L001_積算No = 積算ID _
+                                  AndAlso a.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                                  AndAlso a.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)).ToList
             If query.Count > 0 Then
                 For idx = 0 To query.Count - 1
                     Dim row = query.Item(idx)
@@ -101,11 +103,12 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
         Try
             Dim sd = New DalviLin()
             If _dsSagyo.U041.
-                Where(Function(c) c.L000_設計書No = 設計書No _
-                                  And c.L001_積算No = 積算ID _
-                                  And c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
-                                  And c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え _
-                                  And c.L004_区分行 = 連番).FirstOrDefault Is Nothing Then
+                Where(Function(c) c.RowState <> DataRowState.Deleted _
+                                  AndAlso c.L000_設計書No = 設計書No _
+                                  AndAlso c.L001_積算No = 積算ID _
+                                  AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                                  AndAlso c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え _
+                                  AndAlso c.L004_区分行 = 連番).FirstOrDefault Is Nothing Then
                 Dim row As DataSet_Sagyo.U041Row = _dsSagyo.U041.NewRow
                 row.L000_設計書No = 設計書No
                 row.L001_積算No = 積算ID
@@ -190,13 +193,12 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                     If _dm_Sagyo.U041_Update(_dsSagyo) = True Then
                         If _dm_Sagyo.U042_Update(_dsSagyo) = True Then
                             If _dm_Sagyo.U043_Update(_dsSagyo) = True Then
-                                _dm_Sagyo.U031_Update(_dsSagyo)
+                                ret = _dm_Sagyo.U031_Update(_dsSagyo)
                             End If
                         End If
                     End If
                 End If
             End If
-            ret = True
         Catch ex As Exception
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
