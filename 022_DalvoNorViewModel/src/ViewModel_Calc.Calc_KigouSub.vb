@@ -43,6 +43,9 @@ Partial Public Class ViewModel_Calc
                             ' back to "G", then "".
                             Select Case Strings.Right(Tx4, 1)
                                 Case "G"
+                                    If Strings.Len(Tx4) <= Strings.Len(Tx3) - Strings.Len(Strings.Replace(Tx3, "3", "")) Then
+                                        Tx4 = Tx4 & "3"
+                                    End If
                                 Case Else
                                     Tx4 = Tx4 & "3"
                             End Select
@@ -69,7 +72,9 @@ Partial Public Class ViewModel_Calc
                             Erc = 6
                             Calc_KigouSub_Err(strSrc, Erc, Dsp, Msg)
                     End Select
-                    Tx3 = Strings.Left(Tx3, Strings.Len(Tx3) - 1)
+                    If Strings.Len(Tx3) > 0 Then
+                        Tx3 = Strings.Left(Tx3, Strings.Len(Tx3) - 1)
+                    End If
                 Case ","
                     Tx1 = "5"
                     Tx2 = "5"
@@ -344,6 +349,7 @@ NOT_DEFINE:
                             If (q And La1) <> 0 Then
                                 Select Case x
                                     Case 0 '--------------------------------------------------------------------------------
+                                        Erc = -1
                                         For k = 1 To Strings.Len(K002) Step 10
                                             Get_Data(L000, L001, CLng(Strings.Mid(K002, k, 10)), I000, strDst, Tx0, "", "", "", 0, i, "", "", Erc, Dsp, Msg)
                                             If Erc = 0 Then
