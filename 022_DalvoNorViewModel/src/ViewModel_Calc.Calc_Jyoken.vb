@@ -93,7 +93,7 @@ cls1:
 
         Dim Sw As Integer
         ' Sw is the search start. It moves past matches that are not calls, and the switch
-        ' loop below starts from wherever this loop left it.
+        ' loop below starts again from the first character.
         Sw = 1
 
         Try
@@ -247,6 +247,7 @@ cls1:
 
             ' switch is split the same way, with its arguments read as condition and value
             ' pairs.
+            Sw = 1
             Do While InStr(Sw, Tx0, "switch(", CompareMethod.Binary) <> 0
 
                 Dim Strt As Integer
