@@ -139,7 +139,7 @@ Partial Public Class ViewModel_Calc
                 Tx1 = String.Concat(Enumerable.Repeat(Left(WkM_TxJ, 1), Tx0.Length))  '先頭の文字
                 Tx2 = Tx1
             End If
-            Exit Function
+            Return True
 M910:
             If Erc = 0 Then
                 Erc = Err.Number
@@ -151,7 +151,8 @@ M910:
             End If
 
         Catch ex As Exception
-            ' On an exception, Erc is left as it was and False is returned.
+            ' On an exception, Erc is set to -1 and False is returned.
+            Erc = -1
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)  '(m)FileLog追加対応
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
