@@ -292,7 +292,8 @@ Partial Public Class ViewModel_Calc
                                 Res = VB6.Format(CDec(Lr0) ^ CDec(Rx0))
                             End If
 
-                            If Err.Number <> 0 Then
+                            If Res <> "0" AndAlso Double.IsInfinity(CDec(Lr0) ^ CDec(Rx0)) Then
+                                Res = "0"
                                 Beep()
                                 MsgBox(Lr0 & " ^ " & Rx0 & " 計算は、桁をオーバーしてしまいます。", MsgBoxStyle.MsgBoxHelp Or MsgBoxStyle.Information, "確認")
                             End If
@@ -398,6 +399,7 @@ Err_Calc_Moji:
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
+            If Erc = 0 Then Erc = -1
 
             Return False
         End Try
