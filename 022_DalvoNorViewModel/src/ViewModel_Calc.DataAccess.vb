@@ -152,7 +152,7 @@ Partial Public Class ViewModel_Calc
                                             ' Storing the computed value under the stripped name
                                             ' means the next call finds it through Get_Data and
                                             ' skips the formula search.
-                                            Me.Put_Data(L000, L001, CLng(Mid(K002, 1, 10)), I000, strTx, Tx0, "", "", "", 0, 0, "", "", Erc, Dsp, Msg)
+                                            Me.Put_Data(L000, L001, CLng(Mid(K002, 1, 10)), I000, strTx, strTx_New, "", "", "", 0, 0, "", "", Erc, Dsp, Msg)
                                             If Not (Erc = 0) Then
                                                 Erc = -1
                                                 GoTo Err_Calc_Data
@@ -197,7 +197,7 @@ Partial Public Class ViewModel_Calc
                                                 Tx2 = "B"
 
 
-                                                Me.Put_Data(L000, L001, CLng(Mid(K002, 1, 10)), I000, strTx, Tx0, "", "", "", 0, 0, "", "", Erc, Dsp, Msg)
+                                                Me.Put_Data(L000, L001, CLng(Mid(K002, 1, 10)), I000, strTx, strTx_New, "", "", "", 0, 0, "", "", Erc, Dsp, Msg)
                                                 If Not (Erc = 0) Then
                                                     Erc = -1
                                                     GoTo Err_Calc_Data
@@ -269,6 +269,7 @@ Err_Calc_Data:
                 ' Removing the entry means Get_Data and Put_Data no longer find this row.
                 Me._dicIndex_T042_L001_L002_I000_A001.Remove(strKey1)
             End If
+            Return True
 
         Catch ex As Exception
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
@@ -449,10 +450,8 @@ Err_Calc_Data:
                     .M011_0_定数変数_設定PlusMinus用_経費_手修正 = M011
                 End With
                 Me._dsSekkeisyo.T042.AddT042Row(w_row)
-                ' The new row's index is recorded as the current entry count, which points at
-                ' the right row only while the dictionary holds exactly one entry per row of
-                ' T042, in row order.
-                Me._dicIndex_T042_L001_L002_I000_A001.Add(strKey1, Me._dicIndex_T042_L001_L002_I000_A001.Count)
+                ' The new row's index is recorded as its position, the last row of T042.
+                Me._dicIndex_T042_L001_L002_I000_A001.Add(strKey1, Me._dsSekkeisyo.T042.Rows.Count - 1)
             End If
             Return True
 
