@@ -123,7 +123,7 @@ Public Class ViewModel_Calc_共通関数
                     If sHead_I_number IsNot Nothing Then
                         'このカラムが存在している場合
                         '本来のカラム番号を取得する
-                        If row000.Item(sHead_I_number.ColumnName) IsNot Nothing Then
+                        If row000.Item(sHead_I_number.ColumnName) IsNot Nothing AndAlso Not IsDBNull(row000.Item(sHead_I_number.ColumnName)) Then
                             IDat = CInt(row000.Item(sHead_I_number.ColumnName))
                         End If
                     End If
