@@ -268,7 +268,8 @@ Public Class ViewModel_Cyokkou
                         '  属性変更の同期処理をする
                         strKey2 = intL001.ToString(New String("0"c, 10)) & vbCr & dicL002(strL002).ToString(New String("0"c, 10))
 
-                        Dim r As T040Row = _dsSekkeisyo.T040(_dicIndex_T040_L001_L002(strKey2))
+                        Dim r As T040Row = Nothing
+                        If _dicIndex_T040_L001_L002.ContainsKey(strKey2) Then r = _dsSekkeisyo.T040(_dicIndex_T040_L001_L002(strKey2))
                         If r IsNot Nothing Then
                             Select Case strPropertyName
                                 Case dtT040.M033_労務費一括割増Column.ColumnName.Substring(0, 4)
