@@ -243,6 +243,7 @@ Partial Public Class ViewModel_Haccyuusya
               Dim int1 As Integer = -1
               ' Ordering by L001 makes the output follow L001 order.
               For Each r工事マスター In lst工事マスター.OrderBy(Function(a) a.L001_積算No)
+                If r工事マスター.IsM900_M_予備9Null Then Continue For
                 For Each item1 In Split(Skstr.PrmGet(r工事マスター.M900_M_予備9, "プログラム区分"), ",")
                   If item1 = (Global_Protect.ProKubu).ToString Then
                     int1 = Global_Protect.ProKubu
