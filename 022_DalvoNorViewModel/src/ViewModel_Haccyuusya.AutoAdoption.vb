@@ -71,6 +71,7 @@ Partial Public Class ViewModel_Haccyuusya
                     End If
                 Case Else
                     MessageBox.Show("0/Z 以外の「標準/ユーザー」が設定されています。 更新できません。")
+                    AddHandler _clt発注者マスター.ItemPropertyChanged, AddressOf _HaccyuusyaMaster_ItemPropertyChanged
                     Exit Sub
             End Select
             ' Only one of the two rows can be set, since only one branch above ran. If no
@@ -130,10 +131,10 @@ Partial Public Class ViewModel_Haccyuusya
                     ' the grid and in its stored L001_初期値設定_元設計書No, whether D is being switched on
                     ' or off.
                     Case "自動採用"
-                        ' Items are matched by ID alone. Any other item sharing D's ID, even one
-                        ' from the other table, is left untouched.
+                        ' Items are matched by ID together with the standard/user marker, so an
+                        ' item from the other table sharing D's ID is also switched off.
                         Dim vw = From p In _clt発注者マスター
-                                 Where p.ID <> D.ID
+                                 Where p.ID <> D.ID OrElse p.HyoujyunUser <> D.HyoujyunUser
 
                         ' ToList takes a snapshot first, so the loop does not walk the live query
                         ' while items in the collection are being changed.
@@ -1003,6 +1004,8 @@ Partial Public Class ViewModel_Haccyuusya
             ' not told, and any columns assigned before the failure keep their new values.
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
+            RemoveHandler _clt発注者マスター.ItemPropertyChanged, AddressOf _HaccyuusyaMaster_ItemPropertyChanged
+            AddHandler _clt発注者マスター.ItemPropertyChanged, AddressOf _HaccyuusyaMaster_ItemPropertyChanged
         End Try
 
     End Sub
