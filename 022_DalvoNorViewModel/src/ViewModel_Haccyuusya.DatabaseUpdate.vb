@@ -24,13 +24,13 @@ Partial Public Class ViewModel_Haccyuusya
                         Dim idx As Integer
                         Dim i As row_HaccyuusyaMaster = TryCast(newItem, row_HaccyuusyaMaster)
                         If i Is Nothing Then
-                            ' Exit Sub leaves the whole handler. Any later items in the same Add
-                            ' event are not processed once one item has no ID, has no parent ID or
-                            ' has a non-integer ID.
-                            Exit Sub
+                            ' Continue For skips only this item. Later items in the same Add
+                            ' event are still processed when one item has no ID, has no parent ID
+                            ' or has a non-integer ID.
+                            Continue For
                         End If
-                        If i.ID Is Nothing Or i.Kaisou_ParentID Is Nothing Then Exit Sub
-                        If Not Integer.TryParse(i.ID, idx) Then Exit Sub
+                        If i.ID Is Nothing Or i.Kaisou_ParentID Is Nothing Then Continue For
+                        If Not Integer.TryParse(i.ID, idx) Then Continue For
 
                         ' An empty originalSourceID means a brand-new client. Otherwise the client
                         ' is a copy, and its links, name and details are copied from the source
@@ -296,6 +296,7 @@ Partial Public Class ViewModel_Haccyuusya
     Public Function UpdateDatabase() As Boolean
         Try
 
+            Dim hyoujyunSaved As Boolean = False
             '■標準へ保存？
             If Update_T146() Then '発注者マスタ
                 If Update_T130() Then '表題
@@ -303,6 +304,7 @@ Partial Public Class ViewModel_Haccyuusya
 
                         RemoveHandler _clt発注者マスター.ItemPropertyChanged, AddressOf _HaccyuusyaMaster_ItemPropertyChanged '変更通知の登録解除
                         Me.set特殊設定()
+                        hyoujyunSaved = True
                     Else
                         MessageBox.Show("標準積算を保存できませんでした。", "確認", MessageBoxButton.OK, MessageBoxImage.Error)
                     End If
@@ -320,7 +322,7 @@ Partial Public Class ViewModel_Haccyuusya
                     If Update_T231() Then '積算
 
                         RemoveHandler _clt発注者マスター.ItemPropertyChanged, AddressOf _HaccyuusyaMaster_ItemPropertyChanged '変更通知の登録解除
-                        Return True
+                        Return hyoujyunSaved
                     Else
                         MessageBox.Show("ユーザー積算を保存できませんでした。", "確認", MessageBoxButton.OK, MessageBoxImage.Error)
                     End If
