@@ -155,13 +155,13 @@ Public Class ViewModel_Innsatu
                         Value = dic任意登録項目.Item(Key)
                         Exit Select
                     Case "set"
-                        ' The field is looked up by フィールド名, but the line to change is picked by
-                        ' its 項目名. Lines are rejoined with "[改行]" between them and none after the
+                        ' The field is looked up by フィールド名, and the line to change is picked by
+                        ' the same フィールド名. Lines are rejoined with "[改行]" between them and none after the
                         ' last.
                         If dic任意登録項目.ContainsKey(Key) Then
                             Dim str As String = ""
                             For i As Integer = 0 To str任意登録項目.Length - 1
-                                If cSdata.PrmGet(str任意登録項目(i), "項目名") = Key Then
+                                If cSdata.PrmGet(str任意登録項目(i), "フィールド名") = Key Then
                                     str任意登録項目(i) = cSdata.PrmSet(str任意登録項目(i), "項目値=" & Value)
                                 End If
                                 str = str & str任意登録項目(i)
@@ -657,55 +657,55 @@ next1:
                             ' scale, even-page insertion and 工事の点在 into the master pattern's 定義情報
                             ' by name.
                             Dim strx表示項目区分 As String = cSD.PrmGet(dic帳票パターン("定義情報"), "金額欄小数桁")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "金額欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "金額欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "単価欄小数桁")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "単価欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "単価欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "数量欄小数桁")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "数量欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "数量欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "表題数量_桁指定欄小数桁")
                             ' The title settings are read under names ending in 桁指定欄小数桁 and
                             ' written under names ending in 欄小数桁. For example, 表題数量_桁指定欄小数桁 is
                             ' written as 表題数量欄小数桁.
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "表題数量欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "表題数量欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "表題単位当_桁指定欄小数桁")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "表題単位当欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "表題単位当欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "表題合計_桁指定欄小数桁")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "表題合計欄小数桁=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "表題合計欄小数桁=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "金額欄カッコ")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "金額欄カッコ=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "金額欄カッコ=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "単価欄カッコ")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "単価欄カッコ=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "単価欄カッコ=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "数量欄カッコ")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "数量欄カッコ=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "数量欄カッコ=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "プリンター_余白上")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "プリンター_余白上=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "プリンター_余白上=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "プリンター_余白下")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "プリンター_余白下=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "プリンター_余白下=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "プリンター_余白左")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "プリンター_余白左=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "プリンター_余白左=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "プリンター_余白右")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "プリンター_余白右=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "プリンター_余白右=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "プリンター_縮小率")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "プリンター_縮小率=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "プリンター_縮小率=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "偶数ページ挿入")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "偶数ページ挿入=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "偶数ページ挿入=" & strx表示項目区分)
 
                             strx表示項目区分 = cSD.PrmGet(dic帳票パターン("定義情報"), "工事の点在")
-                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン("定義情報"), "工事の点在=" & strx表示項目区分)
+                            dic帳票パターン_正("定義情報") = cSD.PrmSet(dic帳票パターン_正("定義情報"), "工事の点在=" & strx表示項目区分)
 
 
                             ' Merges into each nested entry of the master pattern that is a
@@ -1731,9 +1731,8 @@ next1:
                 strD010_備考 = getRow.M900_M_予備1
             End If
 
-            ' Reads the column directly, so a null 計算式 throws here and the empty dictionary is
-            ' returned.
-            cd.DicReverse("定義", getRow.M010_計算式, dic定義_代理店)
+            ' Reads the text taken above, so a null 計算式 is read as empty.
+            cd.DicReverse("定義", str定義, dic定義_代理店)
 
             Dim str社内備考 As String = cd.ValueGet(dic定義_代理店, "社内備考", "")
 
