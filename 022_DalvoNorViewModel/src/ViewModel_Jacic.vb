@@ -429,7 +429,7 @@ Public Class ViewModel_Jacic
 
                     ' For example, the term "[J2]:3" matches only when the second selection entry
                     ' is 3. A term whose number could not be parsed leaves 0 and fails the group.
-                    If int条件番号 > 0 AndAlso lst_条件選択番号.Count > int条件番号 AndAlso IsNumeric(CDbl(lst_条件選択番号(int条件番号 - 1)) + 1) AndAlso CInt(lst_条件選択番号(int条件番号 - 1)) = int条件選択番号 Then
+                    If int条件番号 > 0 AndAlso lst_条件選択番号.Count >= int条件番号 AndAlso IsNumeric(CDbl(lst_条件選択番号(int条件番号 - 1)) + 1) AndAlso CInt(lst_条件選択番号(int条件番号 - 1)) = int条件選択番号 Then
                         '一致
                     Else
                         'データと違う
@@ -548,7 +548,7 @@ Public Class ViewModel_Jacic
             End If
 
             If str判定式.Length > 1 AndAlso str判定式.Substring(str判定式.Length - 1, 1) = "]" Then
-                str判定式 = str判定式.Substring(0, str判定式.Length - 2)
+                str判定式 = str判定式.Substring(0, str判定式.Length - 1)
             End If
 
             Return str判定式
