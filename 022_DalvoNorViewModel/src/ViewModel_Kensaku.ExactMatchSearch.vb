@@ -196,8 +196,8 @@ Partial Public Class ViewModel_Kensaku
                 End If
             End If
 
-            skDic.valueGet2(dic設定("パラメータセンタ"), "自動計上設定,名称規格単位一致で自動計上する機能", "")
-            If skDic.valueGet2(dic設定("パラメータセンタ"), "自動計上設定[,]自動計上時に発注図書の基礎単価明細コードと検索結果が一致した時自動動計上する機能", "").Contains("有効にする_名称規格単位の完全一致") Then
+            If dic設定.ContainsKey("パラメータセンタ") Then skDic.valueGet2(dic設定("パラメータセンタ"), "自動計上設定,名称規格単位一致で自動計上する機能", "")
+            If dic設定.ContainsKey("パラメータセンタ") AndAlso skDic.valueGet2(dic設定("パラメータセンタ"), "自動計上設定[,]自動計上時に発注図書の基礎単価明細コードと検索結果が一致した時自動動計上する機能", "").Contains("有効にする_名称規格単位の完全一致") Then
                 Dim str検索名称 As String = skData.skReplace(StrConv(StrConv(CType(dic設定("A011"), String), VbStrConv.Wide), VbStrConv.Uppercase), "　", "")
                 Dim str検索規格 As String = CType(dic設定("A012"), String)
                 str検索規格 = 単位変換(str検索規格)
@@ -330,8 +330,8 @@ Partial Public Class ViewModel_Kensaku
         Catch ex As Exception
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
-            ' Unlike the method above, a failure returns an empty list rather than Nothing.
-            Return New List(Of KensakuTaisyoMeisai_Model)
+            ' Unlike the method above, a failure returns the list as it stands rather than Nothing.
+            Return lstTankahyoItiran
         End Try
     End Function
     ''' <summary>
