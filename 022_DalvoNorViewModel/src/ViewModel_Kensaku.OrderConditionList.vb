@@ -23,7 +23,7 @@ Partial Public Class ViewModel_Kensaku
         If Not IsNumeric(str実数入力値) OrElse CDec(str実数入力値) = 0D Then Return retData
 
         Dim tmpTitle単位 As String = skData.MojiSeiri_Itigenka_単位(strTitle).Trim
-        Dim tmp補正単位 As String = skData.MojiSeiri_Itigenka_単位("").Trim
+        Dim tmp補正単位 As String = skData.MojiSeiri_Itigenka_単位(str補正).Trim
         Dim tmp発注者選択値単位 As String = MojiSeiri_Itigenka_単位抽出(retData).Trim
         ' "＿" is removed before the unit is extracted from the joined text.
         Dim tmp合成単位 As String = skData.skReplace(tmpTitle単位 & tmp補正単位, "＿", "").Trim
