@@ -228,7 +228,7 @@ Partial Public Class ViewModel_Kensaku
                             MessageBox.Show("条件選択番号が抽出できません")
                             Return ""
                         ElseIf strJyoken.IndexOf(" ") = -1 Then
-                            Return LCase(StrConv(strRecJyoken, VbStrConv.Wide)).Trim()
+                            Return LCase(StrConv(strJyoken, VbStrConv.Wide)).Trim()
                         Else
                             Return strJyoken.Substring(strJyoken.IndexOf(" ")).Trim()
                         End If
