@@ -386,8 +386,8 @@ Partial Public Class ViewModel_Kensaku
 
             ' Every "[,]" piece of the condition side is paired with every piece of the master
             ' side. The first pair that passes returns True.
-            Dim str発注者 As String() = Split(str発注者条件値 + "[,]" + str選択値 + "[,]" + str選択値_org, "[,]")
-            Dim strマスタ As String() = Split(strName + "[,]" + strRec_Disp, "[,]")
+            Dim str発注者 As String() = Split(skData.skReplace(str発注者条件値_w, "［，］", "[,]") + "[,]" + str選択値 + "[,]" + str選択値_org, "[,]")
+            Dim strマスタ As String() = Split(skData.skReplace(strName_w, "［，］", "[,]") + "[,]" + strRec_Disp, "[,]")
             For Each str発注者条件値_w0 In str発注者
                 For Each strName_w0 In strマスタ
                     Call GetHacyuJyokenValue_sub_判定_必須文字須文字列判定(str必須文字, blnF_w, blnF_発注者, blnF_マスタ, str発注者条件値_w0, strName_w0, strタイトル_w)
