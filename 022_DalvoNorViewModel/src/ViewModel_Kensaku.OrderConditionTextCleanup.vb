@@ -116,11 +116,11 @@ Partial Public Class ViewModel_Kensaku
 
             '除却工事の前処理
             If StrConv(str文字列, vbStrConv.Wide).Contains(StrConv("1:1", vbStrConv.Wide)) Then
-                str文字列 = skData.skReplace(str文字列, StrConv(str文字列, vbStrConv.Wide), StrConv("1:01", vbStrConv.Wide))
+                str文字列 = skData.skReplace(str文字列, StrConv("1:1", vbStrConv.Wide), StrConv("1:01", vbStrConv.Wide))
             ElseIf StrConv(str文字列, vbStrConv.Wide).Contains(StrConv("1:2", vbStrConv.Wide)) Then
-                str文字列 = skData.skReplace(str文字列, StrConv(str文字列, vbStrConv.Wide), StrConv("1:02", vbStrConv.Wide))
+                str文字列 = skData.skReplace(str文字列, StrConv("1:2", vbStrConv.Wide), StrConv("1:02", vbStrConv.Wide))
             ElseIf StrConv(str文字列, vbStrConv.Wide).Contains(StrConv("1:3", vbStrConv.Wide)) Then
-                str文字列 = skData.skReplace(str文字列, StrConv(str文字列, vbStrConv.Wide), StrConv("1:03", vbStrConv.Wide))
+                str文字列 = skData.skReplace(str文字列, StrConv("1:3", vbStrConv.Wide), StrConv("1:03", vbStrConv.Wide))
             End If
             If str文字列 Is Nothing Then Return ""
 
@@ -183,7 +183,7 @@ Partial Public Class ViewModel_Kensaku
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
 
-            Return False
+            Return ""
         End Try
     End Function
 
