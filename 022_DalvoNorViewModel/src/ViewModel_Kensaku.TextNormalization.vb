@@ -347,7 +347,7 @@ Partial Public Class ViewModel_Kensaku
 
             ' Longer units come before units they contain ("ｍｍ３" before "ｍｍ", "ｍ３" before "ｍ"), so
             ' the longer unit is cut out before a shorter one can take part of it.
-            Dim str単位Candidate As String = "min;mpa;kva;t/m3;m3/h;mm3;mm2;mm;cm2;cm3;cm;km2;km3;km;m3;m2;m;t;㎏;kn;g;n;≦;%;個;個所;箇所;ケ所;か所;カ所;ヶ所;ヵ所;日;人;回;時;ｾｯﾄ"
+            Dim str単位Candidate As String = "min;mpa;kva;t/m3;m3/h;mm3;mm2;mm;cm2;cm3;cm;km2;km3;km;m3;m2;m;t;㎏;kn;g;n;≦;%;個所;箇所;ケ所;か所;カ所;ヶ所;ヵ所;個;日;人;回;時;ｾｯﾄ"
 
             Dim strWorkArray() As String = Split(str単位Candidate, ";")
             Dim strBefor As String = str文字列
