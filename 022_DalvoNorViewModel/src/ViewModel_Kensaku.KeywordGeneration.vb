@@ -97,7 +97,7 @@ Partial Public Class ViewModel_Kensaku
                     If str数字 <> "" Then
                         ' By the same precedence this reads as (two-character suffix check) Or
                         ' (single 超 check).
-                        If j <= str文字列.Length - 2 AndAlso ("以上　以下　未満 ".Contains(str文字列.Substring(j, 2))) Or "超".Contains(str文字列.Substring(j, 1)) Then
+                        If j <= str文字列.Length - 2 AndAlso (Array.IndexOf({"以上", "以下", "未満"}, str文字列.Substring(j, 2)) >= 0) Or "超".Contains(str文字列.Substring(j, 1)) Then
                             If "以上　以下　未満".Contains(str文字列.Substring(j, 2)) Then
                                 str数字 = skData.skReplace(str数字, "，", "")
                                 ' Thousands commas are removed, and a whole value is rewritten
@@ -146,7 +146,7 @@ Partial Public Class ViewModel_Kensaku
     End Function
     Public Function GetHacyuJyokenValue_数値取り出し(str文字列 As String, ByRef str数字Array As String()) As Boolean
         Try
-            数値取り出し(str文字列, str数字Array)
+            Return 数値取り出し(str文字列, str数字Array)
         Catch ex As Exception
             Throw
         End Try
@@ -481,7 +481,7 @@ Partial Public Class ViewModel_Kensaku
                                 ' Each word maps to the keys it came from, joined by "［，］". The
                                 ' dictionary passed in is changed in place and also returned, or
                                 ' Nothing is returned on error.
-                                If Not dicKeyWord.Item(sText).Contains(strKey) Then
+                                If Array.IndexOf(Split(dicKeyWord.Item(sText), "［，］"), strKey) < 0 Then
                                     dicKeyWord.Item(sText) &= "［，］" & strKey
                                 End If
                             End If
