@@ -84,7 +84,9 @@ Partial Public Class ViewModel_Kensaku
                         If strSplitStr.Length = 11 Then
                             Dim new_KensakuTaisyoMeisai_Model As 検索対象
                             new_KensakuTaisyoMeisai_Model = テキストファイル_To_KensakuTaisyoMeisai_Model_set(strSplitStr, intCount)
-                            lst検索対象.Add(new_KensakuTaisyoMeisai_Model)
+                            If new_KensakuTaisyoMeisai_Model IsNot Nothing Then
+                                lst検索対象.Add(new_KensakuTaisyoMeisai_Model)
+                            End If
                         End If
                         str読込文字 = sr.ReadLine
                     Loop Until str読込文字 Is Nothing
@@ -509,8 +511,8 @@ Partial Public Class ViewModel_Kensaku
                     End If
                 Next
 
-                Dim lstCount2 = lst検索対象.Count
-                For i = 1 To (lstCount - lstCount2)
+                Dim lstCount2 = int基礎単価T116件数 + int追加cnt
+                For i = 1 To (lst検索対象.Count - lstCount2)
                     lst検索対象.RemoveAt(lst検索対象.Count - 1)
                 Next
 
@@ -557,7 +559,7 @@ Partial Public Class ViewModel_Kensaku
                 Dim strdic階層 As String = skData.skReplace(textFilePath, ".txt", "") & "_dic階層.txt"
                 Using sw2 As New IO.StreamWriter(strdic階層, False, System.Text.Encoding.GetEncoding("shift_jis"))
                     For Each KeyValuePair As KeyValuePair(Of Integer, String) In dic階層All
-                        sw2.Write(KeyValuePair.Key & "[,]" & KeyValuePair.Value & System.Environment.NewLine)
+                        sw2.Write(KeyValuePair.Key & vbTab & KeyValuePair.Value & System.Environment.NewLine)
                     Next
                     sw2.Close()
                 End Using
