@@ -111,7 +111,7 @@ Partial Public Class ViewModel_Kensaku
 
                         End If
                         If strA011_W.StartsWith("小型擁壁（Ａ）") Then
-                            If IsDate(skDic.ValueGet(dic設定, "歩掛年月", "")) AndAlso skDic.ValueGet(dic設定, "歩掛年月", "") > "#2021/03/31#" Then strA011_W = VM_Kensaku.名称_カッコ内文字削除(strA011_W, "")
+                            If IsDate(skDic.ValueGet(dic設定, "歩掛年月", "")) AndAlso CDate(skDic.ValueGet(dic設定, "歩掛年月", "")) > #2021/03/31# Then strA011_W = VM_Kensaku.名称_カッコ内文字削除(strA011_W, "")
 
                         End If
                     Case "広島県"
