@@ -24,7 +24,9 @@ Partial Public Class ViewModel_Kensaku
             Dim strKijyunTanka As String = skDic.valueGet2(dic優先順, "施工パッケージ設定,適用基準単価",)
 
 
+            Dim strA011_W_元 As String = strA011_W
             For Each kvp As KeyValuePair(Of String, String) In dic一覧
+                strA011_W = strA011_W_元
 
                 '川崎市,横浜市港湾の場合は-CDは、施工P。
                 If "[神奈川県]　[神奈川県ARIC]　[川崎市]　[横浜市]".Contains("[" & strKijyunTanka.Trim & "]") = False AndAlso kvp.Key.Contains("-CD") Then
@@ -83,8 +85,8 @@ Partial Public Class ViewModel_Kensaku
                              AndAlso skData.PrmGet(dic設定("M900"), "pdf明細区分") = "施工Ｐ" _
                              AndAlso ("庄原市 世羅町 三次市".Contains(dic設定("発注者")) AndAlso
                              StrConv(strA011_W.Trim, VbStrConv.Wide).IndexOf(StrConv(Split(kvp.Value, ",")(1).Trim, VbStrConv.Wide)) = 0) Then
-                        ' strA011_W is reassigned here, so the shortened name stays in effect
-                        ' for every later entry of the loop, not just this one. It is replaced
+                        ' strA011_W is reassigned here for this entry only; the original name
+                        ' is restored at the start of each entry of the loop. It is replaced
                         ' only when its full-width form starts with field 1; for example,
                         ' "ＡＢＣ工" with field 1 "ＡＢＣ" becomes "ＡＢＣ".
                         strA011_W = Split(kvp.Value, ",")(1).Trim
