@@ -43,7 +43,7 @@ Public Function 比較条件チェック(ByVal strAtai_名称 As String,
 
         ' Split with no delimiter cuts at single spaces, so repeated spaces give empty terms,
         ' which the blank check below skips.
-        Dim strBunkatsuTango() As String = Split(LCase(str比較条件))
+        Dim strBunkatsuTango() As String = Split(strTemp)
         Dim B_flg As Boolean = False
 
         For Each strTango In strBunkatsuTango
@@ -306,9 +306,10 @@ Public Function Yobidashi_Shiborikomi_条件選択値検索(ByRef dic設定 As D
                         is_taishou_row = False
                         Dim strTitle As String = ""
                         ' Columns 19 to 33 hold condition values and columns 4 to 18 their
-                        ' titles; for example, i = 19 pairs with title column 4. Each row
-                        ' needs at least 34 tab fields.
+                        ' titles; for example, i = 19 pairs with title column 4. A row with
+                        ' fewer fields is read up to its last field.
                         For i = 19 To 33
+                            If Split(str行, vbTab).Length <= i Then Exit For
                             Dim strHacchusyo1 As String = Split(str行, vbTab)(i)
                             strTitle = Split(str行, vbTab)(i - 15)
                             If String.IsNullOrWhiteSpace(strHacchusyo1) = False Then
@@ -342,6 +343,7 @@ Public Function Yobidashi_Shiborikomi_条件選択値検索(ByRef dic設定 As D
                     If String.IsNullOrWhiteSpace(strAutokakuteilist) = False Then
                         strAutokakuteilist &= ";"
                     End If
+                    strAutokakuteilist &= dr_row.A004_単価表標準ID
                     obj = New KensakuTaisyoMeisai_Model
                     obj.L000 = CType(-1, String)
                     obj.L001 = CType(-1, String)
