@@ -137,13 +137,13 @@ Partial Public Class ViewModel_Kensaku
 
             For Each lstKensakuTaisyoMeisai_結果灰 In lstKensakuTaisyoMeisai_結果
 
-                ' Integer division puts 4000 to 4999 here. Only the first row per A001 in that
-                ' band is kept, and other scores pass untouched.
+                ' Integer division puts 4000 to 4999 here. Only the first row per code (A001, else
+                ' A010) in that band is kept, and other scores pass untouched.
                 If lstKensakuTaisyoMeisai_結果灰.ポイント \ 1000 = 4 Then
-                    If dic除外コード2.ContainsKey(lstKensakuTaisyoMeisai_結果灰.A001) Then
+                    If dic除外コード2.ContainsKey(If(lstKensakuTaisyoMeisai_結果灰.A001, lstKensakuTaisyoMeisai_結果灰.A010)) Then
                         Continue For
                     Else
-                        dic除外コード2.Add(lstKensakuTaisyoMeisai_結果灰.A001, "")
+                        dic除外コード2.Add(If(lstKensakuTaisyoMeisai_結果灰.A001, lstKensakuTaisyoMeisai_結果灰.A010), "")
                     End If
                 Else
 
@@ -203,6 +203,7 @@ Partial Public Class ViewModel_Kensaku
 
                 If skData.PrmGet(DR_定義データ, "区分").Trim = "コード" Then
                     str定義キーワード = StrConv(str定義キーワード, VbStrConv.Narrow)
+                    str使用KeyWord = str定義キーワード
                     lstKensakuTaisyoMeisai = コード検索実行(lst検索対象, str定義キーワード, dic設定, dic階層All)
                 Else
                     If String.IsNullOrWhiteSpace(str定義キーワード) = True Then
@@ -270,9 +271,9 @@ Partial Public Class ViewModel_Kensaku
 
             sw.Stop()
 
-            ' Only the seconds field of the elapsed time is used. A run of 00:01:02.3456789 reads
-            ' "2.346秒".
-            str所要時間 = Format(CDec(Split(sw.Elapsed.ToString, ":")(2)), "0.000") & "秒"
+            ' The whole elapsed time is given in seconds. A run of 00:01:02.3456789 reads
+            ' "62.346秒".
+            str所要時間 = Format(CDec(sw.Elapsed.TotalSeconds), "0.000") & "秒"
             Return lstKensakuTaisyoMeisai_絞込後
         Catch ex As Exception
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
@@ -338,9 +339,9 @@ Partial Public Class ViewModel_Kensaku
                         ' as the token variable leaves them intact.
                         strRec = strFourthHier
                         If String.IsNullOrWhiteSpace(strRec) = False Then
-                            ' This is a substring test against the row's unit as stored, so "m"
+                            ' This is a substring test against the row's unit in half width, so "m"
                             ' also excludes units containing "m".
-                            If skData.PrmGet(row_lstKensakuTaisyoMeisai_結果.M900, "単位").Contains(strRec.Trim) Then
+                            If StrConv(skData.PrmGet(row_lstKensakuTaisyoMeisai_結果.M900, "単位"), VbStrConv.Narrow).Contains(strRec.Trim) Then
                                 flg_除外確認 = False
                                 Exit For
                             End If
@@ -379,7 +380,7 @@ Partial Public Class ViewModel_Kensaku
                     For Each strFourthHier In Split(str定義除外コード, " ")
                         strRec = strFourthHier
                         '除外に引っかかったら
-                        If row_lstKensakuTaisyoMeisai_結果.A010 IsNot Nothing AndAlso
+                        If row_lstKensakuTaisyoMeisai_結果.A010 IsNot Nothing AndAlso String.IsNullOrWhiteSpace(strRec) = False AndAlso
                             row_lstKensakuTaisyoMeisai_結果.A010.IndexOf(strRec) = 0 Then
                             flg_除外確認 = False
                             Exit For
