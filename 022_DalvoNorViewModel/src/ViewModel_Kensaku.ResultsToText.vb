@@ -17,6 +17,7 @@ Partial Public Class ViewModel_Kensaku
             Dim work As FenleTra.Common.ObraNex.ObraNex = New FenleTra.Common.ObraNex.ObraNex
             Dim dic重複判定 As New Dictionary(Of String, Object)
             Dim kensu As Integer = 0
+            Dim 行番号 As Integer = -1
             Dim sbResult As String = ""
             ' A missing モード entry throws here, and the method then returns "".
             Dim モード As String = dic設定("モード")
@@ -28,6 +29,7 @@ Partial Public Class ViewModel_Kensaku
             ' Otherwise every row is listed as is.
             If (Global_Variable.Program_Mode = 2 Or Global_Variable.Program_Mode = 1 Or モード = "自動積み上げ") And (Not String.IsNullOrWhiteSpace(モード) AndAlso Not モード.StartsWith("既積算設計書")) Then
                 For Each row As KensakuTaisyoMeisai_Model In lstTankahyoItiran_Hyoji
+                    行番号 += 1
                     '------------------標準コード追加処理
                     If Not String.IsNullOrWhiteSpace(skData.PrmGet(row.M900, "標準コード")) AndAlso skData.PrmGet(row.M900, "標準コード").Length > 2 Then
                         '特殊パターン処理
@@ -114,40 +116,39 @@ Partial Public Class ViewModel_Kensaku
                     Else
                         key01 = row.A001
                     End If
-                    ' The fields are tab-separated, but the condition is appended straight after
-                    ' the unit with no tab.
-                    Dim key As String = key01 & vbTab & 名称 & vbTab & 規格 & vbTab & 単位 & sz条件
+                    ' The fields, including the condition, are tab-separated.
+                    Dim key As String = key01 & vbTab & 名称 & vbTab & 規格 & vbTab & 単位 & vbTab & sz条件
                     If dic重複判定.ContainsKey(key) Then
                         Dim i As Integer = dic重複判定(key)
                         ' The first row seen for a key always stays the one that is output. A
                         ' later duplicate never replaces it and at most rewrites its PDFファイル名 and
-                        ' 工事名. The value written is the duplicate's own DicItiran entry, then ":",
+                        ' 工事名. The value written is the kept row's DicItiran entry, then ":",
                         ' then the duplicate's property.
                         If key01 = "E" And lstTankahyoItiran_Hyoji(dic重複判定(key)).単価世代 > row.単価世代 Then
                             'Eコードは、単価世代が新しい物を採用
                         Else
                             '過去は、単価世代が古い物を採用（決定日などは古い方が良い）
-                            lstTankahyoItiran_Hyoji(i).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(i).DicItiran, "PDFファイル名 =" & skData.PrmGet(row.DicItiran, "PDFファイル名") & ":" & row.PDFファイル名)
-                            lstTankahyoItiran_Hyoji(i).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(i).DicItiran, "工事名 =" & skData.PrmGet(row.DicItiran, "工事名") & ":" & row.工事名)
+                            lstTankahyoItiran_Hyoji(i).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(i).DicItiran, "PDFファイル名 =" & skData.PrmGet(lstTankahyoItiran_Hyoji(i).DicItiran, "PDFファイル名") & ":" & row.PDFファイル名)
+                            lstTankahyoItiran_Hyoji(i).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(i).DicItiran, "工事名 =" & skData.PrmGet(lstTankahyoItiran_Hyoji(i).DicItiran, "工事名") & ":" & row.工事名)
                         End If
                     Else
-                        ' The stored value is kensu and is later used as an index into
-                        ' lstTankahyoItiran_Hyoji. Only the first row for a key gets name, spec,
-                        ' unit, code and cost fields written into its DicItiran.
-                        dic重複判定.Add(key, kensu)
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "名称 =" & skData.KeywordHenkanToWord(名称))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "規格 =" & skData.KeywordHenkanToWord(規格))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "単位 =" & skData.KeywordHenkanToWord(単位))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "コード =" & pdfコード)
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "特殊製品=" & skData.PrmGet(row.M900, "特殊製品"))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "共通仮設費=" & skData.PrmGet(row.M900, "共通仮設費"))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "現場管理費=" & skData.PrmGet(row.M900, "現場管理費"))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "一般管理費=" & skData.PrmGet(row.M900, "一般管理費"))
-                        lstTankahyoItiran_Hyoji(kensu).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(kensu).DicItiran, "諸経費=" & skData.PrmGet(row.M900, "諸経費"))
+                        ' The stored value is the row's list position and is later used as an
+                        ' index into lstTankahyoItiran_Hyoji. Only the first row for a key gets
+                        ' name, spec, unit, code and cost fields written into its DicItiran.
+                        dic重複判定.Add(key, 行番号)
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "名称 =" & skData.KeywordHenkanToWord(名称))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "規格 =" & skData.KeywordHenkanToWord(規格))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "単位 =" & skData.KeywordHenkanToWord(単位))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "コード =" & pdfコード)
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "特殊製品=" & skData.PrmGet(row.M900, "特殊製品"))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "共通仮設費=" & skData.PrmGet(row.M900, "共通仮設費"))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "現場管理費=" & skData.PrmGet(row.M900, "現場管理費"))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "一般管理費=" & skData.PrmGet(row.M900, "一般管理費"))
+                        lstTankahyoItiran_Hyoji(行番号).DicItiran = skData.PrmSet(lstTankahyoItiran_Hyoji(行番号).DicItiran, "諸経費=" & skData.PrmGet(row.M900, "諸経費"))
 
                     End If
                     kensu += 1
-                    If intMax < kensu Then
+                    If intMax <= kensu Then
                         Exit For
                     End If
                 Next
@@ -253,7 +254,7 @@ Partial Public Class ViewModel_Kensaku
                     Next
                     For Each kvp In dic重複判定
                         Dim row As KensakuTaisyoMeisai_Model = lstTankahyoItiran_Hyoji(kvp.Value)
-                        If Not row.A006 Is Nothing AndAlso row.A006.Substring(0, 1) <> "B" Then
+                        If Not row.A006 Is Nothing AndAlso (row.A006 = "" OrElse row.A006.Substring(0, 1) <> "B") Then
                             If sbResult <> "" Then sbResult += "[区切]"
                             Dim str歩掛 = ""
                             If IsDate(row.歩掛年度) AndAlso row.歩掛年度 > CDate("2010/1/1") Then
@@ -290,7 +291,7 @@ Partial Public Class ViewModel_Kensaku
                             row.M900 = Replace(row.M900, "ｺｰﾄﾞ=", "コード=")
                             Dim s() As String = Split(row.M900, ";")
                             For Each 追加コード As String In s
-                                If String.IsNullOrWhiteSpace(追加コード) AndAlso 追加コード.Trim.Contains("=") AndAlso Not String.IsNullOrWhiteSpace(Split(追加コード.Trim, "=")(0)) Then
+                                If Not String.IsNullOrWhiteSpace(追加コード) AndAlso 追加コード.Trim.Contains("=") AndAlso Not String.IsNullOrWhiteSpace(Split(追加コード.Trim, "=")(0)) Then
                                     result2 = skData.PrmSet(result2, Split(追加コード, "=")(0) & "=" & skData.KeywordHenkanToKey(Split(追加コード, "=")(1)))
                                 End If
                             Next
@@ -315,9 +316,9 @@ Partial Public Class ViewModel_Kensaku
                         End If
                     Next
                 End If
-                ' The loop stops when kensu reaches 501, so the note reports kensu - 1. For
-                ' example, 800 rows with a stop at 501 gives [800] and [500].
-                If intMax < kensu Then str処理内容 = skData.PrmSet(str処理内容, "注意=検索結果は[" & CStr(lstTankahyoItiran_Hyoji.Count) & "]件ありました。そのうち最初の[" & CStr(kensu - 1) & "]件を表示しています。")
+                ' The loop stops when kensu reaches 500, and the note is shown only when rows
+                ' remain after the stop. For example, 800 rows give [800] and [500].
+                If intMax <= kensu AndAlso 行番号 < lstTankahyoItiran_Hyoji.Count - 1 Then str処理内容 = skData.PrmSet(str処理内容, "注意=検索結果は[" & CStr(lstTankahyoItiran_Hyoji.Count) & "]件ありました。そのうち最初の[" & CStr(kensu) & "]件を表示しています。")
             Else
                 ' This branch lists every row without merging or limit. Rows with L000 = -1 also
                 ' get コード and A004 from ユーザーID.
