@@ -88,7 +88,7 @@ Partial Public Class ViewModel_Kensaku
 			End If
 			strKeyWord = skData.skReplace(strKeyWord, "損料", " 損料 ")
 			If strKeyWord.Contains("特殊運転手") = False AndAlso strKeyWord.Contains("一般運転手") = False Then    '元々「運転手」があれば「運転」に変換していたが「運転」が欲しい意図が不明なため、削除
-				skData.skReplace(strKeyWord, "運転", " 運転 ")
+				strKeyWord = skData.skReplace(strKeyWord, "運転", " 運転 ")
 			End If
 			strKeyWord = skData.skReplace(strKeyWord, "削岩", " さく岩 ")
 			strKeyWord = skData.skReplace(strKeyWord, "ｃｏ蓋", " 蓋 ")
@@ -556,7 +556,7 @@ Partial Public Class ViewModel_Kensaku
 				strKeyWord = "覆工板 " & strKeyWord
 			End If
 
-			If strKeyWord.Contains("アルミ腹起し賃料") AndAlso strKeyWord.Contains("幅") OrElse strKeyWord.Contains("高") OrElse strKeyWord.Contains("長") Then
+			If strKeyWord.Contains("アルミ腹起し賃料") AndAlso (strKeyWord.Contains("幅") OrElse strKeyWord.Contains("高") OrElse strKeyWord.Contains("長")) Then
 				strKeyWord = skData.skReplace(strKeyWord, "幅", "")
 				strKeyWord = skData.skReplace(strKeyWord, "高", "")
 				strKeyWord = skData.skReplace(strKeyWord, "長", "")
