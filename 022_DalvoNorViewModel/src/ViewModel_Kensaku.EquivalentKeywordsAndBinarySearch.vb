@@ -156,7 +156,7 @@ Partial Public Class ViewModel_Kensaku
             Dim 基準日 As Date
             If Not IsDate(str基準日) Then
                 '基準日は前年度の3月31日とする
-                If Date.Now.Month > 10 Then
+                If Date.Now.Month >= 10 Then
                     'メニュー作成は10月～12月が多いため
                     基準日 = DateSerial(Date.Now.Year, 3, 31)
                 Else
@@ -373,12 +373,12 @@ Partial Public Class ViewModel_Kensaku
                     Next
                 End If
                 If intCnt < al検索キー.Count Then
-                    ' Walks forward from the hit while keys match exactly.
+                    ' Walks forward from the hit while keys still match.
                     For I As Integer = intCnt + 1 To al検索キー.Count - 1
                         strFound = al検索キー(I)
                         strKeyWord1 = Split(strFound, "[_]")(0).Trim()
                         intNo = Split(strFound, "[_]")(1)
-                        If strKeyWord1 = strKeyWord Then
+                        If strKeyWord1 = strKeyWord OrElse (Not bln完全一致 AndAlso Not String.IsNullOrWhiteSpace(strKeyWord1) AndAlso strKeyWord1.StartsWith(strKeyWord)) Then
                             lst検索対象(intNo).予備2 = clsSrMath.StrSuti("D7", intNo)
                             lst検索結果.Add(lst検索対象(intNo))
                             If lst検索結果.Count > intMax検索件数 Then
