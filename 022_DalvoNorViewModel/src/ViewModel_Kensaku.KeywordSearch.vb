@@ -435,7 +435,7 @@ Partial Public Class ViewModel_Kensaku
                                 ピックアップ = False
                                 str対象項目 = rec.A010 & " " & str項目追加コード
                                 For Each s As String In Split(str抽出文字列のみ, ":")
-                                    If str対象項目.Contains(s) Then
+                                    If Not String.IsNullOrEmpty(s) AndAlso str対象項目.Contains(s) Then
                                         ピックアップ = True
                                         Exit For
                                     End If
@@ -685,12 +685,12 @@ SKIP3:
                         End If
                     End If
 
-                    ' TimeSpan.Seconds is the 0–59 seconds part, not TotalSeconds. When it is over
+                    ' TimeSpan.TotalSeconds is the whole elapsed time in seconds. When it is over
                     ' 5 the remaining keywords are dropped and the notice key is added, unless
                     ' 開発モード is set.
                     Dim ts As TimeSpan = sw.Elapsed
                     strError &= "　5-7 "
-                    If Not dic設定.ContainsKey("開発モード") AndAlso ts.Seconds > 5 Then
+                    If Not dic設定.ContainsKey("開発モード") AndAlso ts.TotalSeconds > 5 Then
                         skDic.ValueSet(dicKeyWordAll, "以降のキーワードを切捨", "")
                         Exit For
                     Else
@@ -762,11 +762,11 @@ SKIP3:
                                 str対象文字列 = Split(検索対象.名称, "[:]")(1)
                             End If
                         End If
-                        str = Split(str, "[:]")(0)
+                        Dim str除外語 As String = Split(str, "[:]")(0)
                         str対象文字列 &= 検索対象.A010
                         ' Contains is case-sensitive, and A010 is appended, so a word found in the
                         ' code also excludes the record.
-                        If str対象文字列.Contains(str) = False Then lst検索対象_New.Add(検索対象)
+                        If str対象文字列.Contains(str除外語) = False Then lst検索対象_New.Add(検索対象)
                     Next
 
                     lst検索対象 = lst検索対象_New
