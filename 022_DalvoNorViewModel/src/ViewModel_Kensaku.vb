@@ -244,8 +244,8 @@ Partial Public Class ViewModel_Kensaku
 
 #Region "絞込_指定階層 検索対象版"
     ''' <summary>
-    ''' Converts to 検索対象, filters, converts back; the empty catch makes the function return
-    ''' Nothing on failure.
+    ''' Converts to 検索対象, filters, converts back; on failure the function returns the list
+    ''' it was given.
     ''' </summary>
     Public Function 絞込_指定階層(lstKensakuTaisyoMeisai_結果 As List(Of KensakuTaisyoMeisai_Model), dic設定 As Dictionary(Of String, Object),
                                dic階層 As Dictionary(Of String, Integer), dic階層All As Dictionary(Of Integer, String), rec検索キーワード As Row_Select_検索キーワード) As List(Of KensakuTaisyoMeisai_Model)
@@ -254,6 +254,7 @@ Partial Public Class ViewModel_Kensaku
             lst検索対象 = 絞込_指定階層(lst検索対象, dic設定, dic階層, dic階層All, rec検索キーワード)
             Return lst検索対象_to_lstKensakuTaisyoMeisai(lst検索対象)
         Catch ex As Exception
+            Return lstKensakuTaisyoMeisai_結果
         End Try
     End Function
 
@@ -305,10 +306,9 @@ Partial Public Class ViewModel_Kensaku
                 Dim str階層Ary = Split(strM900階層, ",")
                 Dim str新M900階層 As String = ""
                 For i = 0 To str階層Ary.Count - 1
-                    ' An unknown number throws here; the catch keeps the fully converted list,
-                    ' but this and later records keep their numeric 階層. Each name gets a
+                    ' An unknown number is kept as it is. Each name gets a
                     ' trailing comma, e.g. "3,5" becomes "name3,name5,".
-                    If String.IsNullOrWhiteSpace(str階層Ary(i)) = False AndAlso IsNumeric(str階層Ary(i)) = True Then str新M900階層 &= dic階層All(str階層Ary(i)) & ","
+                    If String.IsNullOrWhiteSpace(str階層Ary(i)) = False AndAlso IsNumeric(str階層Ary(i)) = True Then str新M900階層 &= If(dic階層All.ContainsKey(CInt(str階層Ary(i))), dic階層All(CInt(str階層Ary(i))), str階層Ary(i)) & ","
                 Next
                 ' With no numeric entries the original 階層 text is kept.
                 If String.IsNullOrWhiteSpace(str新M900階層) = True Then str新M900階層 = strM900階層
