@@ -1193,7 +1193,7 @@ Public Class ViewModel_KisoTanka
                 If vmc._dicIndex_T010_A000.ContainsKey(strA001) Then
                     intSenyou_Hyoujyun_User = 0
                     intDataSet_No = 0
-                    intData_Index = 0
+                    intData_Index = vmc._dicIndex_T010_A000.Item(strA001)
                     '専用項目の参照
                     blnData = True
                 End If
@@ -1642,7 +1642,7 @@ Public Class ViewModel_KisoTanka
                 Dim strValue As String = Nothing
                 ' The return value is ignored. A failed read leaves strValue as Nothing, which
                 ' deletes the entry.
-                vmc.Parent_Property_Get_Value(intL001, intL002, intL002, strA000, strValue)
+                vmc.Parent_Property_Get_Value(intL001, intL004, intL004, strA000, strValue)
                 If strValue = "_" Then strValue = Nothing
                 If String.IsNullOrEmpty(strValue) Then
 
@@ -1745,7 +1745,7 @@ Public Class ViewModel_KisoTanka
                 Dim intFillAfter As Integer = DataSet_Hyoujyun_KisoTanka.T110.Count
                 Return True
             Else
-                Return True
+                Return False
             End If
 
         Catch ex As Exception
