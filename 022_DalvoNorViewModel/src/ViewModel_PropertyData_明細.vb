@@ -101,7 +101,8 @@ Public Class ViewModel_PropertyData_明細
                     Else
                         ' On success this assigns a new dictionary to dic既読階層, so each cached
                         ' level holds its own object.
-                        GetPropertyData(DataSetNo, L000設計書ID, L001積算ID, li, dic既読階層)
+                        dic既読階層 = New Dictionary(Of String, Object)
+                        If GetPropertyData(DataSetNo, L000設計書ID, L001積算ID, li, dic既読階層) = False Then Continue Do
                         _dicProperty既読.Add(li, dic既読階層)
                     End If
                     ' The line's own values (dicDummy) go in with every ancestor. The group
@@ -373,7 +374,7 @@ Public Class ViewModel_PropertyData_明細
                     End If
 
                 Case 29
-                Case 30
+                Case "稼動状態補正", 30
                     Return GetT041M010Value(lst設計書T041, 5, 0)
                 Case "賃料地域補正", 31
                     Return GetT041M010Value(lst設計書T041, 5, 1)
@@ -1087,7 +1088,7 @@ Public Class ViewModel_PropertyData_明細
                             If Row設計書T040.M100_最優先基礎単価 = kvp.Value Then Continue For
                             Row設計書T040.M100_最優先基礎単価 = kvp.Value
                         End If
-                    Case 2
+                    Case "損料優先順位", 2
                         If Row設計書T040.IsM150_最優先損料単価Null Then
                             If String.IsNullOrEmpty(kvp.Value) = False Then
                                 Row設計書T040.M150_最優先損料単価 = kvp.Value
@@ -1108,7 +1109,7 @@ Public Class ViewModel_PropertyData_明細
 
                     Case 7
                     Case 9
-                    Case 10
+                    Case "労務費一括割増", 10
                         If Row設計書T040.IsM033_労務費一括割増Null Then
                             If String.IsNullOrEmpty(kvp.Value) = False Then
                                 Row設計書T040.M033_労務費一括割増 = kvp.Value
@@ -1458,9 +1459,11 @@ Public Class ViewModel_PropertyData_明細
                 End Select
             Next
         Catch ex As Exception
+            myFilelog.Append(ex.Message, EventLogEntryType.Error, 0)
+            Return False
         End Try
 
-
+        Return True
     End Function
     ''' <summary>
     ''' Sets the M010 text of the T041 row with the given 区分 and 区分行. Only lstT041 is searched,
