@@ -351,7 +351,7 @@ Partial Public Class ViewModel_PropertyData_設計書
     ''' <summary>
     ''' Copies the non-rounding estimate values into dicProperty. Only indices 0 to 4 and 7 to
     ''' 14 are handled; other index values fall through the Select and do nothing. Exceptions
-    ''' are swallowed here and are not logged.
+    ''' are logged here and give a False result.
     ''' </summary>
     Public Function GetPropertyData_計算設定以外(ByVal DataSetNo As Integer,
                             ByVal Row設計書T030 As Row_T030_設計書, ByVal Row設計書T031 As Row_T031_設計書_積算,
@@ -487,8 +487,11 @@ Partial Public Class ViewModel_PropertyData_設計書
                         End If
                 End Select
             Next
+            result = True
 
         Catch ex As Exception
+            myFilelog.Append(ex.Message, EventLogEntryType.Error, 0)
+            result = False
         End Try
         Return result
     End Function
