@@ -47,7 +47,7 @@ Public Class ViewModel_Sekkeisyo
                 ' Integer.Parse would throw. The "dataset_connection_sekkeisyo" keys do not
                 ' start with this prefix.
                 If strKey <> "dataset_sekkeisyo" AndAlso strKey.StartsWith("dataset_sekkeisyo") Then
-                    Dim strConnection As String = TryCast(Application.Current.Properties(strKey), String)
+                    Dim strConnection As String = TryCast(Application.Current.Properties("dataset_connection_sekkeisyo" & strKey.Substring("dataset_sekkeisyo".Length)), String)
                     If strConnection = strDataSet_Connection_Sekkeisyo Then
                         ' The suffix after the prefix is the number, so "dataset_sekkeisyo12"
                         ' gives 12. A non-numeric suffix throws FormatException, which is
