@@ -1637,7 +1637,7 @@ Public Class ViewModel_SonryouTanka
                         strTarget = "賃料休日割増率"
                 End Select
                 Dim strData As String = Nothing
-                vmTyousyo.Parent_Property_Get_Value(intL001, intL002, intL002, strKeyName, strData)
+                vmTyousyo.Parent_Property_Get_Value(intL001, intL004, intL004, strKeyName, strData)
                 ' An underscore counts as empty, so the existing entry is deleted instead of
                 ' stored. The delete result is ignored, so a missing entry is not an error.
                 If strData = "_" Then
