@@ -176,6 +176,9 @@ Public MustInherit Class ViewModel_T030_設計書
                     dic基本情報.Add("工事情報_発注者名", Me._T030_設計書.T030_A025_発注者名)
                     dic基本情報.Add("発注図書_発注者名", Me._T030_設計書.T030_M900_絞込キーワード)
                     dic書類ごと.Add("dic基本情報", dic基本情報)
+                    If e.PropertyName = NameOf(_T030_設計書.T030_A025_発注者名) Then
+                        Me.PropertyChange_T030_A025_発注者名()
+                    End If
                 Else
                     Dim varok As New ViewModel_Innsatu
                     ' Stored strings may hold the pattern ID under either "パターンID" or "帳票パターンID".
@@ -446,7 +449,7 @@ Public MustInherit Class ViewModel_T030_設計書
     End Function
 
     Public Function saveAll() As Boolean
-        save_Database()
+        Return save_Database()
     End Function
 
     ''' <summary>
@@ -526,12 +529,13 @@ Public MustInherit Class ViewModel_T030_設計書
             If s_積算ID > 0 Then
                 Dim entries = From r In Me.childViewModel_T031_設計書_積算.lstT031_設計書_積算 Where r.T031_L001_積算ID = s_積算ID
                 If entries.Count > 0 Then
-                    Me.childViewModel_T031_設計書_積算.lstT031_設計書_積算.Remove(entries.First)
+                    Dim entryToRemove = entries.First
 
                     If remove積算_Dataset(s_積算ID) = False Then
                         MessageBox.Show("積算ID" & s_積算ID & "の削除に失敗しました。")
                         Return False
                     Else
+                        Me.childViewModel_T031_設計書_積算.lstT031_設計書_積算.Remove(entryToRemove)
                         '最後の積算を削除した場合にタイトル行が変更されないので、ここで変更する
                         set積算タイトル(s_積算ID, "積算" & (s_積算ID + 1) & "：")
                     End If
