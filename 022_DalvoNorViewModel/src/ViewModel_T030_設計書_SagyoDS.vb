@@ -435,6 +435,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
             Dim mmm As Integer = hu2.WorkingSet
 
             Dim ro As Model.DataSet_Sagyo.U031Row
+            Dim addedU031 As Model.DataSet_Sagyo.U031Row = Nothing
             ' When the source header row is not found, no U031 copy is made, but the child rows
             ' are still copied.
             If _dm_Sagyo.GetRow_U031_L000_L001(_dsSagyo, ro, MyBase._T030_設計書.設計書No, source積算ID) Then
@@ -448,6 +449,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
                 Next
                 r_new.L001_積算No = create積算ID
                 _dsSagyo.U031.AddU031Row(r_new)
+                addedU031 = r_new
             End If
 
             Dim hu As New FenleTra.Common.Diagnostics.Process
@@ -466,9 +468,8 @@ Public Class ViewModel_T030_設計書_SagyoDS
                     If _dm_Sagyo.U000_FillBy_L000(_dsSagyo, MyBase._T030_設計書.設計書No) = False Then Return False
                 End If
             Else
-                ' RejectChanges reverts every pending change in U031, not only the header copied
-                ' above.
-                _dsSagyo.U031.RejectChanges()
+                ' Only the header copied above is removed from U031.
+                If addedU031 IsNot Nothing Then _dsSagyo.U031.Rows.Remove(addedU031)
 
                 Return False
             End If
@@ -509,7 +510,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
                                   c1.L000_設計書No = MyBase._T030_設計書.設計書No)
                 If _dm_Sagyo.U040_FillBy_L000(_dsSagyo, MyBase._T030_設計書.設計書No) = False Then Return False
             Else
-                _dsSagyo.U031.RejectChanges()
+                If addedU031 IsNot Nothing Then _dsSagyo.U031.Rows.Remove(addedU031)
                 Return False
             End If
 
@@ -528,7 +529,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
                     If _dm_Sagyo.U042_FillBy_L000(_dsSagyo, MyBase._T030_設計書.設計書No) = False Then Return False
                 End If
             Else
-                _dsSagyo.U031.RejectChanges()
+                If addedU031 IsNot Nothing Then _dsSagyo.U031.Rows.Remove(addedU031)
                 Return False
             End If
 
@@ -541,7 +542,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
                     If _dm_Sagyo.U043_FillBy_L000(_dsSagyo, MyBase._T030_設計書.設計書No) = False Then Return False
                 End If
             Else
-                _dsSagyo.U031.RejectChanges()
+                If addedU031 IsNot Nothing Then _dsSagyo.U031.Rows.Remove(addedU031)
                 Return False
             End If
 
@@ -549,7 +550,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
             ' The memory growth since the start of the clone is checked as well, in addition to
             ' the per-table estimates.
             If hu.checkCurrentProcessMemorFree32(hu2.WorkingSet - mmm, _設計書のサイズが大きい場合のメッセージ) = False Then
-                _dsSagyo.U031.RejectChanges()
+                If addedU031 IsNot Nothing Then _dsSagyo.U031.Rows.Remove(addedU031)
                 Return False
             End If
 
@@ -828,11 +829,12 @@ Public Class ViewModel_T030_設計書_SagyoDS
             _dsSagyo.U030(0).Y013_積算4 = False
         End If
 
-        ' The template row is saved through U041_Update before the header is saved, and its result
-        ' does not affect the return value.
-        T041Update自動読込設計書ファイルData()
+        ' The template row is saved through U041_Update before the header is saved, and a failure
+        ' there makes the return value False.
+        Dim blTemplate = T041Update自動読込設計書ファイルData()
 
-        Return _dm_Sagyo.U030_Update(_dsSagyo)
+        Dim blHeader = _dm_Sagyo.U030_Update(_dsSagyo)
+        Return blHeader AndAlso blTemplate
 
     End Function
 
@@ -855,7 +857,8 @@ Public Class ViewModel_T030_設計書_SagyoDS
     Protected Overrides Function T041Fill自動読込設計書ファイルData() As Boolean
 
         Dim row41 = (From c In _dsSagyo.U041
-                    Where c.L000_設計書No = _T030_設計書.設計書No AndAlso
+                    Where c.RowState <> DataRowState.Deleted AndAlso
+                              c.L000_設計書No = _T030_設計書.設計書No AndAlso
                               c.L001_積算No = 0 AndAlso
                               c.L002_階層ID = 0 AndAlso
                               c.L004_区分行 = 0 AndAlso
@@ -881,8 +884,8 @@ Public Class ViewModel_T030_設計書_SagyoDS
                 ' If no template row exists in either place, the stored row reference is left as
                 ' it was and True is still returned.
                 If row41 IsNot Nothing Then
-                    _T041Row_自動読込設計書ファイルData = row41
                     _dsSagyo.U041.ImportRow(row41)
+                    _T041Row_自動読込設計書ファイルData = _dsSagyo.U041(_dsSagyo.U041.Count - 1)
                 End If
             Else
                 _T041Row_自動読込設計書ファイルData = row41
@@ -945,7 +948,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
                         row41.E010_テンプレート = _byt自動読込設計書lzhファイル
                     End If
 
-                    _dm_Sagyo.U041_Update(_dsSagyo)
+                    If _dm_Sagyo.U041_Update(_dsSagyo) = False Then Return False
 
                 End If
             End If
