@@ -731,7 +731,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
     ''' </summary>
     Protected Overrides Function T041Fill自動読込設計書ファイルData() As Boolean
         ' Fill
-        Dim row = _dsSekkeisyo.T041.Where(Function(a) a.L000_設計書No = _T030_設計書.設計書No AndAlso
+        Dim row = _dsSekkeisyo.T041.Where(Function(a) a.RowState <> DataRowState.Deleted AndAlso a.L000_設計書No = _T030_設計書.設計書No AndAlso
                       a.L001_積算No = 0 AndAlso
                       a.L002_階層ID = 0 AndAlso
                       a.L004_区分行 = 0 AndAlso
@@ -746,9 +746,9 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                               a.L004_区分行 = 0 AndAlso
                               a.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 100).FirstOrDefault
                 If row IsNot Nothing Then
-                    _T041Row_自動読込設計書ファイルData = row
                     ' ImportRow adds a copy of the row to the shared table.
                     _dsSekkeisyo.T041.ImportRow(row)
+                    _T041Row_自動読込設計書ファイルData = _dsSekkeisyo.T041(_dsSekkeisyo.T041.Count - 1)
                 End If
             Else
                 _T041Row_自動読込設計書ファイルData = row
