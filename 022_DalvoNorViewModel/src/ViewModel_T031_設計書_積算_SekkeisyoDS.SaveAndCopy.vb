@@ -24,6 +24,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                         If _dm_Sekkeisyo.T042_Update(_dsSekkeisyo) Then
                             If _dm_Sekkeisyo.T043_Update(_dsSekkeisyo) Then
                                 If _dm_Sekkeisyo.T031_Update(_dsSekkeisyo) Then
+                                    bRet = True
                                 End If
                             End If
                         End If
@@ -31,7 +32,6 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                 End If
             End If
 
-            bRet = True
         Catch ex As Exception
 
             ' Any exception skips the assignment to bRet, so the result stays False. The message
@@ -175,6 +175,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                     _dm_Sekkeisyo.ADO_COPY_T000_L000_L001(a.L000_設計書No, a.L001_設計書階層積算No, strコピー先設計書No)
                 End If
             Next
+
+            bRet = True
 
         Catch ex As Exception
 
