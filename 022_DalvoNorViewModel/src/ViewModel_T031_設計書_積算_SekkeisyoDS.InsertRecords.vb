@@ -92,7 +92,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                 If Not T030row.IsA015_事業名_タイトルNull Then
                     row2.A011_経費区分名称_子設計書基本情報_事業名称タイトル = T030row.A015_事業名_タイトル
                 End If
-                If Not T030row.IsA012_積算3_タイトルNull Then
+                If Not T030row.IsA016_工事名_タイトルNull Then
                     row2.A012_経費区分規格_子設計書基本情報_工事名称タイトル = T030row.A016_工事名_タイトル
                 End If
                 If Not T030row.IsA017_工事場所_タイトルNull Then
