@@ -1210,7 +1210,7 @@ Public MustInherit Class ViewModel_T031_設計書_積算
                 rowT031_設計書_積算.T031_I082_機械運転_明細数量端数処理強制_損耗費 = drT131.
                                 I082_機械運転_明細数量端数処理強制_損耗費
             End If
-            If drT131.IsI084_機械運転_明細数量端数処理強制_労務費Null Then
+            If drT131.IsI083_機械運転_明細数量端数処理強制_賃料Null Then
                 rowT031_設計書_積算.T031_I083_機械運転_明細数量端数処理強制_賃料 = Nothing
             Else
                 rowT031_設計書_積算.T031_I083_機械運転_明細数量端数処理強制_賃料 = drT131.
@@ -1783,7 +1783,7 @@ Public MustInherit Class ViewModel_T031_設計書_積算
                 rowT031_設計書_積算.T031_I082_機械運転_明細数量端数処理強制_損耗費 = drT231.
                                 I082_機械運転_明細数量端数処理強制_損耗費
             End If
-            If drT231.IsI084_機械運転_明細数量端数処理強制_労務費Null Then
+            If drT231.IsI083_機械運転_明細数量端数処理強制_賃料Null Then
                 rowT031_設計書_積算.T031_I083_機械運転_明細数量端数処理強制_賃料 = Nothing
             Else
                 rowT031_設計書_積算.T031_I083_機械運転_明細数量端数処理強制_賃料 = drT231.
