@@ -132,16 +132,18 @@ Public Class ViewModel_T031_設計書_積算_SQLServer_Sagyo
     End Function
 
     Protected Overrides Function SetInstance_from_DataSet() As Boolean
+        Dim cm As SqlCommand = Nothing
+        Dim dr As SqlDataReader = Nothing
         Try
 
             _SQLdm_Sagyo.getSqlConnection()
-            Dim cm As SqlCommand = _SQLdm_Sagyo.CreateCommand
+            cm = _SQLdm_Sagyo.CreateCommand
 
             ' L000 selects the design document. The value is bound as a parameter, not spliced
             ' into the SQL text.
             cm.CommandText = " SELECT * FROM U031 WHERE L000=@L000"
             cm.Parameters.AddWithValue("@L000", 設計書No)
-            Dim dr As SqlDataReader = cm.ExecuteReader
+            dr = cm.ExecuteReader
             While dr.Read()
 
                 ' Each row has its own handler, so one bad row is logged and the loop moves on to
@@ -150,6 +152,9 @@ Public Class ViewModel_T031_設計書_積算_SQLServer_Sagyo
                     'T031設計書_積算のロード
                     Dim rowT031_設計書_積算 As Row_T031_設計書_積算 = New Row_T031_設計書_積算
                     rowT031_設計書_積算 = SetInstance_from_DataSet_Sub(dr)
+                    If rowT031_設計書_積算 Is Nothing Then
+                        Continue While
+                    End If
                     Dim lngL001 As Integer = 0
                     'L001
                     If dr("L001") IsNot DBNull.Value Then
@@ -184,6 +189,16 @@ Public Class ViewModel_T031_設計書_積算_SQLServer_Sagyo
             '新規作成するので、家庭は不要
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
+        Finally
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
+            If cm IsNot Nothing Then
+                If cm.Connection IsNot Nothing Then
+                    cm.Connection.Close()
+                End If
+                cm.Dispose()
+            End If
         End Try
     End Function
     ''' <summary>
