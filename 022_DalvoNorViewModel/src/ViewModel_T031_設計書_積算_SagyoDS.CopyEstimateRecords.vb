@@ -154,11 +154,13 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                         CInt(w_設計書階層積算No))
                 End If
             Next
+            Return True
         Catch ex As Exception
             ' A failure skips all later tables, and nothing here undoes copies already made. The
             ' error is only logged and not rethrown, so the caller gets no exception.
             myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
+            Return False
         End Try
 
     End Function
