@@ -69,12 +69,14 @@ Friend Overrides Function delete_積算_複数設計書レコード(コピー先
                 Me._dm_Sagyo.ADO_DELETE_U000_L000_L001_IN(設計書No, .Select(Function(c) c.L001_設計書階層積算No).ToList)
             End If
         End With
+        Return True
 
     Catch ex As Exception
-        ' An exception here skips the tables not yet reached. It is only logged as a warning
-        ' and not rethrown.
+        ' An exception here skips the tables not yet reached. It is logged as a warning
+        ' and reported to the caller by returning False.
         myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
         myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
+        Return False
     End Try
 
 End Function
