@@ -69,10 +69,9 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 r.L006_経費合算設計書No = int追加対象L001 + 30000
                 r.L007_経費合算積算No = int追加対象L001
 
-                ' Converting the two-character vbCrLf to Char keeps only the carriage return,
-                ' so the name is split on CR. The first part becomes the 名称 title, the second
-                ' the 規格 title, and any further parts are ignored.
-                Dim s() As String = row複数設計書.経費区分名.Split(CType(vbCrLf, Char))
+                ' The name is split on CRLF, CR or LF. The first part becomes the 名称 title,
+                ' the second the 規格 title, and any further parts are ignored.
+                Dim s() As String = row複数設計書.経費区分名.Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
                 If s.Length >= 1 Then
                     r.A011_経費区分名称_子設計書基本情報_事業名称タイトル = s(0)
                 End If
@@ -122,7 +121,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
                 r_Ov.A010_経費近接項目_子設計書基本情報_子設計書番号 = CType(row複数設計書.工事費番号, String)
 
                 If r0.IsA015_事業名_タイトルNull = False Then r_Ov.A011_経費区分名称_子設計書基本情報_事業名称タイトル = r0.A015_事業名_タイトル
-                If r0.IsA012_積算3_タイトルNull = False Then r_Ov.A012_経費区分規格_子設計書基本情報_工事名称タイトル = r0.A016_工事名_タイトル
+                If r0.IsA016_工事名_タイトルNull = False Then r_Ov.A012_経費区分規格_子設計書基本情報_工事名称タイトル = r0.A016_工事名_タイトル
                 If r0.IsA017_工事場所_タイトルNull = False Then r_Ov.A013_合算シミュレーション追加設計書_工事名_子設計書基本情報_工事場所タイトル = r0.A017_工事場所_タイトル
                 If r0.IsA025_発注者名Null = False Then r_Ov.A014_合算シミュレーション追加設計書_積算タイトル_子設計書基本情報_発注者名 = r0.A025_発注者名
 
