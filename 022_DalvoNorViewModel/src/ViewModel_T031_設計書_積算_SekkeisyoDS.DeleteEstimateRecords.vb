@@ -58,11 +58,13 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 			If group_l5.Count > 0 Then
 				_dm_Sekkeisyo.ADO_DELETE_T000_L000_L001_IN(CInt(設計書No), group_l5.Select(Function(a) a.L001_設計書階層積算No).ToList)
 			End If
+			Return True
 		Catch ex As Exception
 			' An exception skips the tables not yet deleted, and deletes already run are not
 			' undone here. The exception is logged as a warning and is not rethrown.
 			myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
 			myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
+			Return False
 		End Try
 	End Function
 
