@@ -26,7 +26,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
         Try
             ' Load T042 from the store only when the dataset holds no rows for this 設計書No and
             ' 積算ID, so rows already loaded or edited are not read in a second time.
-            If _dsSekkeisyo.T042.Where(Function(c) (c.L000_設計書No = 設計書No) And (c.L001_積算No = 積算ID)).Count < 1 Then
+            If _dsSekkeisyo.T042.Where(Function(c) (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso (c.L001_積算No = 積算ID)).Count < 1 Then
                 If _dm_Sekkeisyo.T042_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
             ' The default rows are created only when 追加_複数設計書No is 0: an amount row and a
@@ -87,7 +87,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             End If
 
             ' Only rows at 階層ID 30 of the current 積算ID are copied to the new 積算No.
-            Dim q = _dsSekkeisyo.T042.Where(Function(c) (c.L000_設計書No = 設計書No) And (c.L001_積算No = 積算ID) And (c.L002_階層ID = 30))
+            Dim q = _dsSekkeisyo.T042.Where(Function(c) (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso (c.L001_積算No = 積算ID) AndAlso (c.L002_階層ID = 30))
             Dim lstT042 As New List(Of DataSet_Sekkeisyo.T042Row)
             ' q is evaluated lazily over T042, so the copies are gathered in a list and added
             ' after the loop; adding them inside the loop would change the table while it is
@@ -130,13 +130,13 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
         Try
             ' Same rule as for T042: load from the store only when no rows for this 設計書No and
             ' 積算ID are in the dataset.
-            If _dsSekkeisyo.T043.Where(Function(c) (c.L000_設計書No = 設計書No) And (c.L001_積算No = 積算ID)).Count < 1 Then
+            If _dsSekkeisyo.T043.Where(Function(c) (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso (c.L001_積算No = 積算ID)).Count < 1 Then
                 If _dm_Sekkeisyo.T043_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
 
             ' Only rows at 階層ID 30 are copied; the list is filled first for the same reason as
             ' in the T042 copy.
-            Dim q = _dsSekkeisyo.T043.Where(Function(c) (c.L000_設計書No = 設計書No) And (c.L001_積算No = 積算ID) And (c.L002_階層ID = 30))
+            Dim q = _dsSekkeisyo.T043.Where(Function(c) (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso (c.L001_積算No = 積算ID) AndAlso (c.L002_階層ID = 30))
             Dim lstT043 As New List(Of DataSet_Sekkeisyo.T043Row)
             For Each row In q
                 Dim rowT043 = _dsSekkeisyo.T043.NewT043Row
@@ -183,7 +183,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                             AndAlso row.L001_積算No >= 130000 _
                             AndAlso (row.L001_積算No <= 139999)
 
-            For Each row In query
+            For Each row In query.ToList()
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_積算No
 
@@ -213,7 +213,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                                     AndAlso (row.L001_積算No >= 100000) _
                                     AndAlso (row.L001_積算No <= 199999)
 
-            For Each row In q_today
+            For Each row In q_today.ToList()
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_積算No
                 Dim str1 = CInt(複数設計書No.ToString.Substring(4, 1))
@@ -230,7 +230,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 
             ' T040 is reloaded only when no rows above 階層ID 10 exist for this 積算ID.
             If (From c In _dsSekkeisyo.T040
-                Where (c.L000_設計書No = 設計書No) And c.L001_積算No = 積算ID And c.L002_階層ID > 10
+                Where (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID > 10
                 ).Count() < 1 Then
                 If _dm_Sekkeisyo.T040_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
@@ -239,7 +239,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                          Where (row.RowState <> DataRowState.Deleted) _
                             AndAlso row.L000_設計書No = 設計書No _
                             AndAlso row.L002_階層ID <= 9999
-            For Each row In query1
+            For Each row In query1.ToList()
                 Dim 階層ID = row.L002_階層ID
 
                 ' The document number is the second digit of 階層ID, e.g. 1230 gives "2", so
@@ -255,7 +255,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                                 AndAlso (row.L001_積算No >= 100000) _
                                 AndAlso (row.L001_積算No <= 199999)
 
-            For Each row In query2
+            For Each row In query2.ToList()
 
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_積算No
@@ -267,7 +267,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             Next
 
             If (From c In _dsSekkeisyo.T000
-                Where (c.L000_設計書No = 設計書No) And c.L001_設計書階層積算No = 積算ID And c.L002_設計書階層カウントNo > 10
+                Where (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso c.L001_設計書階層積算No = 積算ID AndAlso c.L002_設計書階層カウントNo > 10
                ).Count() < 1 Then
                 If _dm_Sekkeisyo.T000_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
@@ -277,7 +277,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                              AndAlso row.L000_設計書No = 設計書No _
                              AndAlso row.L002_設計書階層カウントNo <= 9999
 
-            For Each row In query10
+            For Each row In query10.ToList()
 
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L002_設計書階層カウントNo
@@ -304,7 +304,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                              AndAlso (row.L001_設計書階層積算No >= 100000) _
                              AndAlso (row.L001_設計書階層積算No <= 199999)
 
-            For Each row In query20
+            For Each row In query20.ToList()
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_設計書階層積算No
                 Dim str1 = CInt(複数設計書No.ToString.Substring(4, 1))
@@ -314,7 +314,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             Next
 
 
-            If _dsSekkeisyo.T042.Where(Function(c) (c.L000_設計書No = 設計書No) And (c.L001_積算No = 積算ID)).Count < 1 Then
+            If _dsSekkeisyo.T042.Where(Function(c) (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso (c.L001_積算No = 積算ID)).Count < 1 Then
                 If _dm_Sekkeisyo.T042_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
 
@@ -329,7 +329,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                                  )
 
 
-                For Each row In q_add_t10
+                For Each row In q_add_t10.ToList()
                     row.Delete()
                 Next
             End If
@@ -344,7 +344,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                                  AndAlso (row.L001_積算No <= 199999)
 
 
-            For Each row In q_add_temp
+            For Each row In q_add_temp.ToList()
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_積算No
                 ' The same fifth-digit rule removes the breakdown rows of every document from
@@ -356,7 +356,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 
             ' T043 is reloaded under the same condition as T042 before its rows are deleted.
             If (From c In _dsSekkeisyo.T043
-                Where (c.L000_設計書No = 設計書No) And c.L001_積算No = 積算ID
+                Where (c.RowState <> DataRowState.Deleted) AndAlso (c.L000_設計書No = 設計書No) AndAlso c.L001_積算No = 積算ID
                ).Count() < 1 Then
                 If _dm_Sekkeisyo.T043_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
             End If
@@ -366,7 +366,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                                 AndAlso (row.L001_積算No >= 100000) _
                                 AndAlso (row.L001_積算No <= 199999)
 
-            For Each row In query4
+            For Each row In query4.ToList()
 
                 '複数設計書No取得し 複数設計書No_以降削除なら削除
                 Dim 複数設計書No = row.L001_積算No
@@ -376,6 +376,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                 End If
             Next
 
+            Return True
         Catch ex As Exception
             ' Errors are logged as warnings only, and the exception is not passed on to the
             ' caller.
