@@ -31,14 +31,18 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 
             ' This test spans the whole 設計書No rather than one 積算ID. The rows are therefore
             ' loaded from the database only when none of this document's rows are in the
-            ' dataset yet, which avoids a second load on later calls.
-            If _dsSekkeisyo.T041.Where(Function(c) c.L000_設計書No = 設計書No And c.L002_階層ID = 10 _
-            And c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7).FirstOrDefault Is Nothing Then
+            ' dataset yet, which avoids a second load on later calls. A row marked for deletion
+            ' is matched on its original fields, since its current ones can't be read.
+            If _dsSekkeisyo.T041.Where(Function(c) If(c.RowState = DataRowState.Deleted,
+            CInt(c("L000_設計書No", DataRowVersion.Original)) = 設計書No AndAlso CInt(c("L002_階層ID", DataRowVersion.Original)) = 10 _
+            AndAlso CInt(c("I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価", DataRowVersion.Original)) = 7,
+            c.L000_設計書No = 設計書No AndAlso c.L002_階層ID = 10 _
+            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7)).FirstOrDefault Is Nothing Then
                 If _dm_Sekkeisyo.T041_FillBy_L000_L002_I000(_dsSekkeisyo, 設計書No, 10, 7, False) = False Then Return "Fillエラー"
             End If
 
-            Dim dts = _dsSekkeisyo.T041.Where(Function(c) c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID = 10 _
-            And c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7)
+            Dim dts = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 10 _
+            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7)
 
             If dts.Count < 1 Then Return "T041無し"
 
@@ -98,8 +102,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
         Try
             Dim stringData As New FenleTra.Common.ObraNex.DalviLin
 
-            Dim row = _dsSekkeisyo.T041.Where(Function(c) c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID = 10 _
-                And c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7 And c.L004_区分行 = 連番).FirstOrDefault
+            Dim row = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 10 _
+                AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7 AndAlso c.L004_区分行 = 連番).FirstOrDefault
 
             If row Is Nothing Then
                 Dim rowT041 = CType(_dsSekkeisyo.T041.NewRow, DataSet_Sekkeisyo.T041Row)
