@@ -253,6 +253,8 @@ Public Class ViewModel_T121_船舶船員供用係数
             ' An empty result still returns True, so callers must also check LoadError.
             If _dic供用係数.Count = 0 Then
                 _LoadError = True
+            Else
+                _LoadError = False
             End If
             Return True
         Catch ex As Exception
