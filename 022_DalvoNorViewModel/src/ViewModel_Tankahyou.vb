@@ -495,7 +495,8 @@ Public Class ViewModel_Tankahyou
     ''' use. intHyoujyun_User_FukuSuu is -1 when nothing matched, 1 for a standard match and 2
     ''' for a user match. A user match overrides a standard one because it is checked second.
     ''' The index outputs are row positions in T154 and T254, or -1. The method returns False
-    ''' only on an exception; whether a table was found is reported in blnData.
+    ''' on an exception or when the found table's data fails to load; whether a table was
+    ''' found is reported in blnData.
     ''' </summary>
     Public Function Get_Tankahyou_Meisyou(ByVal intL000 As Integer, ByVal intL001 As Integer, ByVal strA001 As String, _
                             ByVal dtmNendo As Date, _
@@ -562,7 +563,9 @@ Public Class ViewModel_Tankahyou
                             Dim arrKeys() As String = strTankaKanri.Split(vbCr)
                             Integer.TryParse(arrKeys(0), intWorkL000)
                             strWorkA000 = arrKeys(1)
-                            Get_Tankahyou_Data_Hyoujyun(intWorkL000, strWorkA000)
+                            If Not Get_Tankahyou_Data_Hyoujyun(intWorkL000, strWorkA000) Then
+                                Return False
+                            End If
                         End If
 
                     End If
@@ -640,7 +643,9 @@ Public Class ViewModel_Tankahyou
                             Dim arrKeys() As String = strTankaKanri.Split(vbCr)
                             Integer.TryParse(arrKeys(0), intWorkL000)
                             strWorkA000 = arrKeys(1)
-                            Get_Tankahyou_Data_User(intWorkL000, strWorkA000)
+                            If Not Get_Tankahyou_Data_User(intWorkL000, strWorkA000) Then
+                                Return False
+                            End If
                         End If
 
                     End If
@@ -1098,7 +1103,7 @@ Public Class ViewModel_Tankahyou
                     Next
 
                     ' If T150_Update returns False, the unpacked rows stay in T150 but are not
-                    ' indexed, and the method still returns True.
+                    ' indexed, and the method returns False.
                     If _dmHyoujyun.T150_Update(_dsHyoujyun) Then
                         For intIndex_T150 As Integer = _dicIndex_T150_L000_A000_L003.Count To _dsHyoujyun.T150.Count - 1
                             With _dsHyoujyun.T150.Item(intIndex_T150)
@@ -1131,6 +1136,8 @@ Public Class ViewModel_Tankahyou
                             End If
                         Next
 
+                    Else
+                        Return False
                     End If
                 End If
 
@@ -1299,7 +1306,7 @@ Public Class ViewModel_Tankahyou
                     _dicIndex_T152_L000_A000_L003.Add(strIndex, intIndex_T152)
 
                     With _dsHyoujyun.T152.Item(intIndex_T152)
-                        If Not .IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null AndAlso CInt(.IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null) = 0 Then
+                        If Not .IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null AndAlso CInt(.I011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置) = 0 Then
                             If Not .IsL010_セル_Col_XNull AndAlso .L010_セル_Col_X = -1 Then
                                 If Not .IsL011_セル_Row_YNull AndAlso .L011_セル_Row_Y = -1 Then
                                     ' intL003 ends as the condition ID of the last qualifying
@@ -1751,6 +1758,8 @@ Public Class ViewModel_Tankahyou
                             End If
                         Next
 
+                    Else
+                        Return False
                     End If
                 End If
 
@@ -1908,7 +1917,7 @@ Public Class ViewModel_Tankahyou
                     _dicIndex_T252_L000_A000_L003.Add(strIndex, intIndex_T252)
 
                     With _dsUser.T252.Item(intIndex_T252)
-                        If Not .IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null AndAlso CInt(.IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null) = 0 Then
+                        If Not .IsI011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置Null AndAlso CInt(.I011_属性_0_シート名_1_メモ_2_タイトル_3_選択項目_4_項目値_5_一覧選択_6_計算式_7_特記_Minus1_罫線_Minus2_SS_Minus3_表示位置) = 0 Then
                             If Not .IsL010_セル_Col_XNull AndAlso .L010_セル_Col_X = -1 Then
                                 If Not .IsL011_セル_Row_YNull AndAlso .L011_セル_Row_Y = -1 Then
                                     intL003 = .L003_条件表カウントID
