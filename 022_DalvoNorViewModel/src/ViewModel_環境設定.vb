@@ -374,6 +374,7 @@ Public Class ViewModel_環境設定
 
         End If
 
+        Return True
     End Function
 
     ''' <summary>
@@ -535,7 +536,7 @@ Public Class ViewModel_環境設定
                 If _dm_Gakusyu.GetRow_T330_L000_A000_I000_A001(_dsGakusyu, wrow_設計書自動読込, 2, "U500", -1, "Check.0.Value") Then
                     ' The value is assigned only when the text differs, so an unchanged switch
                     ' leaves the row as it is.
-                    If wrow_設計書自動読込.M010_値 <> v Then
+                    If wrow_設計書自動読込.IsM010_値Null OrElse wrow_設計書自動読込.M010_値 <> v Then
                         wrow_設計書自動読込.M010_値 = v
                     End If
                 Else
@@ -597,7 +598,7 @@ Public Class ViewModel_環境設定
                 End If
                 Dim wrow_連携機能有効 As DataSet_Gakusyu.T330Row = Nothing
                 If _dm_Gakusyu.GetRow_T330_L000_A000_I000_A001(_dsGakusyu, wrow_連携機能有効, 2, "U500", -1, "Check.1.Value") Then
-                    If wrow_連携機能有効.M010_値 <> v Then
+                    If wrow_連携機能有効.IsM010_値Null OrElse wrow_連携機能有効.M010_値 <> v Then
                         wrow_連携機能有効.M010_値 = v
                     End If
                 Else
@@ -625,7 +626,7 @@ Public Class ViewModel_環境設定
                 End If
                 Dim wrow_連携機能有効 As DataSet_Gakusyu.T330Row = Nothing
                 If _dm_Gakusyu.GetRow_T330_L000_A000_I000_A001(_dsGakusyu, wrow_連携機能有効, 2, "U500", -1, "Check.3.Value") Then
-                    If wrow_連携機能有効.M010_値 <> v Then
+                    If wrow_連携機能有効.IsM010_値Null OrElse wrow_連携機能有効.M010_値 <> v Then
                         wrow_連携機能有効.M010_値 = v
                     End If
                 Else
@@ -651,7 +652,7 @@ Public Class ViewModel_環境設定
                 End If
                 Dim wrow_連携機能有効 As DataSet_Gakusyu.T330Row = Nothing
                 If _dm_Gakusyu.GetRow_T330_L000_A000_I000_A001(_dsGakusyu, wrow_連携機能有効, 2, "U500", -1, "Check.4.Value") Then
-                    If wrow_連携機能有効.M010_値 <> v Then
+                    If wrow_連携機能有効.IsM010_値Null OrElse wrow_連携機能有効.M010_値 <> v Then
                         wrow_連携機能有効.M010_値 = v
                     End If
                 Else
@@ -676,7 +677,7 @@ Public Class ViewModel_環境設定
                 End If
                 Dim wrow_連携機能有効 As DataSet_Gakusyu.T330Row = Nothing
                 If _dm_Gakusyu.GetRow_T330_L000_A000_I000_A001(_dsGakusyu, wrow_連携機能有効, 2, "U500", -1, "Check.5.Value") Then
-                    If wrow_連携機能有効.M010_値 <> v Then
+                    If wrow_連携機能有効.IsM010_値Null OrElse wrow_連携機能有効.M010_値 <> v Then
                         wrow_連携機能有効.M010_値 = v
                     End If
                 Else
