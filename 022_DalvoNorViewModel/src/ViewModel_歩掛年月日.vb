@@ -89,6 +89,7 @@ Public Class ViewModel_歩掛年月日
                             ' their own numbered parameters because all inserts run as one
                             ' batch.
                             myCommand_SQL_T131.Parameters.Add("@L001", SqlDbType.Int)
+                            Dim queuedL001 As New HashSet(Of Integer)
                             For Each tempDat In temp_lstDateTime_2
                                 Dim L001 As DateTime = tempDat
                                 myCommand_SQL_T131.CommandText =
@@ -99,7 +100,7 @@ Public Class ViewModel_歩掛年月日
                                 Dim intCnt As Integer = CType(myCommand_SQL_T131.ExecuteScalar, Integer)
 
                                 '標準、ユーザーテーブルのT150＆T264の最新の歩掛年月日をT131へ追加
-                                If intCnt <= 0 Then
+                                If intCnt <= 0 AndAlso queuedL001.Add(CInt(L001.ToString("yyyyMMdd"))) Then
 
                                     ' Each queued row adds two parameters to the same command.
                                     ' SQL Server accepts at most 2100 parameters per command,
@@ -138,6 +139,7 @@ Public Class ViewModel_歩掛年月日
                             Catch ex2 As Exception
                                 Throw New ApplicationException(ex2.ToString)
                             End Try
+                            Throw
 
                         End Try
 
@@ -544,6 +546,7 @@ Public Class ViewModel_歩掛年月日
                         '2024/02/01 追加
                         newBukanendo.表示区分 = "広島市令和04年度 (令和05年5月改訂)"
                     ElseIf tempDat4.Year <= 2023 AndAlso
+                            Not (tempDat4.Year = 2017 AndAlso tempDat4.Month = 3 AndAlso tempDat4.Day = 23) AndAlso
                             ((tempDat4.Month = 1 AndAlso tempDat4.Day = 15) Or
                              (tempDat4.Month = 3 AndAlso tempDat4.Day = 23)) Then
                         '2023/12/20
@@ -718,9 +721,10 @@ Public Class ViewModel_歩掛年月日
             Dim lst = (From c In lstAll Order By c.歩掛年月日 Descending)
 
             For Each tempBuka3 In lst.ToList
-                ' A repeated date makes Add throw. The handler logs it, and the entries added
-                ' so far are returned.
-                dict.Add(tempBuka3.歩掛年月日, tempBuka3.DispLabel)
+                ' A repeated date keeps the first entry for that date.
+                If Not dict.ContainsKey(tempBuka3.歩掛年月日) Then
+                    dict.Add(tempBuka3.歩掛年月日, tempBuka3.DispLabel)
+                End If
             Next
 
         Catch ex As Exception
@@ -1406,10 +1410,10 @@ Public Class ViewModel_歩掛年月日
                     Case "平成30年度土木+平成29年度水道"
                         歩掛年月開始年月日 = New DateTime(2018, 7, 7)
                         歩掛年月終了年月日 = New DateTime(2018, 7, 7)
-                    Case "平成29年度土木+平成29年度水道"
+                    Case "平成29年度土木+平成28年度水道"
                         歩掛年月開始年月日 = New DateTime(2017, 7, 7)
                         歩掛年月終了年月日 = New DateTime(2017, 7, 7)
-                    Case "平成29年度土木(経費)+平成29年度水道"
+                    Case "平成29年度土木(経費)+平成28年度水道"
                         歩掛年月開始年月日 = New DateTime(2017, 8, 8)
                         歩掛年月終了年月日 = New DateTime(2017, 8, 8)
                     Case "平成28年度土木+平成27年度水道"
@@ -2102,6 +2106,8 @@ Public Class ViewModel_歩掛年月日
                 End If
             Next
         Catch ex As Exception
+            If myFilelog IsNot Nothing Then myFilelog.Append(ex.ToString, EventLogEntryType.Error, 0)
+            lstKosyuBukakari = Nothing
             Return Nothing
         Finally
             ' This runs on every exit, so any non-empty result also switches per-work-type
