@@ -95,7 +95,7 @@ Public Class ViewModel_マスター検索
     End Function
     Public Function 検索エンジンMain_検索実行(ByVal row_検索キーワード As Row_Select_検索キーワード,
                                              ByVal Selected歩掛年月日 As Date, ByVal 自動再検索モード As String,
-                                             ByVal 検索で使用した文字列 As String,
+                                             ByRef 検索で使用した文字列 As String,
                                              dic設定 As Dictionary(Of String, Object),
                                              ByVal dic階層All As Dictionary(Of Integer, String),
                                              Optional ByVal Lst検索対象 As List(Of 検索対象) = Nothing) As List(Of Model.KensakuTaisyoMeisai_Model)
@@ -240,9 +240,8 @@ Public Class ViewModel_マスター検索
                 Dim seldicLst As New SortedDictionary(Of String, String)
                 ' SortedDictionary orders its string keys by string comparison. Keys(0) and the
                 ' last key are the earliest and latest dates only when every date string has the
-                ' same fixed-width format; an unpadded month 10 sorts before month 4. Add throws
-                ' when a specified date equals the base date or another specified date, which ends
-                ' in the catch below with an empty result.
+                ' same fixed-width format; an unpadded month 10 sorts before month 4. A specified
+                ' date equal to the base date or another specified date is kept only once.
                 seldicLst.Add(dic設定("歩掛年月"), "基準")
                 For Each param As String In str単価期間指定
                     param = skData.Delimita_Keyword_Nrrow(param)
@@ -251,7 +250,7 @@ Public Class ViewModel_マスター検索
                     Dim str値() As String = skData.ParameterCenter値取出(param, str属性名)
                     If skData.ParameterCenter値取出_有効範囲判定(dic設定("歩掛年月"), str値) Then
                         Dim str歩掛年月 As String = skData.ParameterCenter値取出(param, str属性名, "歩掛年月日")
-                        If IsDate(str歩掛年月) Then
+                        If IsDate(str歩掛年月) AndAlso Not seldicLst.ContainsKey(str歩掛年月) Then
                             seldicLst.Add(str歩掛年月, "指定")
                         End If
                     End If
@@ -285,11 +284,12 @@ Public Class ViewModel_マスター検索
             End If
 
             Trace.WriteLine(Date.Now.ToString("yyyy/MM/dd/ HH:mm:ss:fff") + ":①")
-            ' The cache is written in every mode, including 検索_2, where the list was not
-            ' date-filtered.
+            ' The cache is not written in 検索_2 mode, where the list was not date-filtered.
             _str前回指定階層 = strインデックスキー用キーワード
-            _前回歩掛年月日 = str検索開始日時 + "_" + str検索終了日時
-            _前回lst検索対象 = lst検索対象
+            If dicParam.ValueGet(dic設定, "モード", "") <> "検索_2" Then
+                _前回歩掛年月日 = str検索開始日時 + "_" + str検索終了日時
+                _前回lst検索対象 = lst検索対象
+            End If
 
             Dim lst検索結果明細_Model As New List(Of Model.KensakuTaisyoMeisai_Model)
 
@@ -339,7 +339,7 @@ Public Class ViewModel_マスター検索
                         lst検索対象2 = lst検索対象
                     End If
 
-                    lst検索結果明細_Model = svm.検索キーワード解析_検索実行(lst検索対象, row_検索キーワード, str検索に使用したKeyWord, dic設定, dic階層All)
+                    lst検索結果明細_Model = svm.検索キーワード解析_検索実行(lst検索対象2, row_検索キーワード, str検索に使用したKeyWord, dic設定, dic階層All)
 
                     '検索結果で返した文字列を元に戻す
                     row_検索キーワード.名称_規格 = str検索に使用したKeyWord
@@ -768,7 +768,7 @@ Public Class ViewModel_マスター検索
                 If StrConv(str検索階層名, vbWide).StartsWith(StrConv(strK, vbWide)) Then
                     dec検索優先度 = kvp.Value
                     If Not String.IsNullOrWhiteSpace(str単価種類) AndAlso
-                     str単価種類.StartsWith(kvp.Key.Substring(0, 3)) Then
+                     str単価種類.StartsWith(Strings.Left(kvp.Key, 3)) Then
                     Else
                         dec検索優先度 += 0.5
                     End If
@@ -1147,6 +1147,7 @@ Public Class ViewModel_マスター検索
         Try
 
             If search基礎単価_Fill(strインデックスキー用キーワード, dte歩掛年月日) Then
+                rows_結果 = search基礎単価_Dataset_Linq(strインデックスキー用キーワード, dic検索キーワード, dte歩掛年月日)
                 For Each row_結果 In rows_結果
                     If str戻り値指定.Contains("M900") Then
                         Dim strM900 As String = "T116_M900=" & row_結果.Bikou
