@@ -1049,10 +1049,9 @@ Public Class ViewModel_施工パッケージ設定
                 If dic設定.ContainsKey(strID) Then
                     If st.設定Type = "combobox" Then
                         Dim s1e As String = GetConvertedLoadValue(strID, dic設定(strID))
-                        ' Contains is a substring test on the whole "[item]" string, not a
-                        ' match against single items. A stored "有効" is found inside "有効にしない"
-                        ' and is not appended.
-                        If st.設定値Item IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(s1e) AndAlso Not st.設定値Item.Contains(s1e) Then
+                        ' The "[item]" string is split and the value is matched against single
+                        ' items. A stored "有効" is not found in "有効にしない" and is appended.
+                        If st.設定値Item IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(s1e) AndAlso Not st.設定値Item.Split({"[item]"}, StringSplitOptions.None).Contains(s1e) Then
                             st.設定値Item = st.設定値Item & "[item]" & s1e
                         End If
                     End If
@@ -1179,6 +1178,7 @@ Public Class ViewModel_施工パッケージ設定
             If Not skdic.dicserialize(0, dic, l) Then Throw New ArgumentException("パラメータセンタ設定のdicserializeエラー[Setパラメータセンタ設定Sub設定]")
         Catch ex As Exception
             myFilelog.Append(ex.Message, EventLogEntryType.Error, 0)
+            l = If(strPrm, "")
         Finally
             skdic = Nothing         ' NoClear
         End Try
