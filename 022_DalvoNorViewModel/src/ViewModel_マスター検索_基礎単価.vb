@@ -10,10 +10,11 @@ Public Class ViewModel_マスター検索_基礎単価
     Inherits ViewModel_マスター検索
 
     ''' <summary>
-    ''' Rows from the last hierarchy search. They are reused while the hierarchy keyword stays the
-    ''' same.
+    ''' Rows from the last hierarchy search. They are reused while the hierarchy keyword and the
+    ''' date stay the same.
     ''' </summary>
     Private _lst前回lstT116 As List(Of DataSet_Hyoujyun.T116Row)
+    Private _dte前回歩掛年月日 As Date
 
     Private Event 検索進捗(ByVal パーセント As Integer)
 
@@ -90,9 +91,9 @@ Public Class ViewModel_マスター検索_基礎単価
             If dic検索キーワード Is Nothing OrElse dic検索キーワード.Count < 1 Then
                 Return New List(Of DalvoNor.Model.DataSet_Hyoujyun.T116Row)
             End If
-            ' The cache is keyed on the hierarchy keyword alone. On a match, the cached rows
-            ' replace the list passed in, and the date given to this call is not applied again.
-            If (Me._str前回指定階層 = strインデックスキー用キーワード) Then
+            ' The cache is keyed on the hierarchy keyword and the date. On a match, the cached
+            ' rows replace the list passed in.
+            If (Me._str前回指定階層 = strインデックスキー用キーワード AndAlso Me._dte前回歩掛年月日 = dte歩掛年月日) Then
                 lstT116_w_Old = Me._lst前回lstT116
             Else
                 ' Keeps only rows whose L004_0階層1明細 is 1 and that carry M900 text, since every
@@ -105,10 +106,10 @@ Public Class ViewModel_マスター検索_基礎単価
                 ' With a blank keyword, the filtered p1 is not used. The list passed in is what
                 ' gets cached and searched.
                 If (Not String.IsNullOrWhiteSpace(strインデックスキー用キーワード)) Then
-                    ' Full-width spaces become half-width before splitting. Repeated spaces leave
-                    ' empty keys, and an empty key matches every row starting with "階層=".
+                    ' Full-width spaces become half-width before splitting. Empty keys left by
+                    ' repeated spaces are dropped.
                     strインデックスキー用キーワード = strインデックスキー用キーワード.Replace("　", " ").Trim
-                    Dim arrayStrインデックスキー用キーワード = Split(strインデックスキー用キーワード, " ")
+                    Dim arrayStrインデックスキー用キーワード = strインデックスキー用キーワード.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                     ' A prefix test on the whole M900 text, so the 階層 parameter must come first in
                     ' it. Any one of the space-separated keys is enough.
@@ -121,6 +122,7 @@ Public Class ViewModel_マスター検索_基礎単価
                 '過去の検索条件を記録
                 Me._lst前回lstT116 = lstT116_w_Old
                 Me._str前回指定階層 = strインデックスキー用キーワード
+                Me._dte前回歩掛年月日 = dte歩掛年月日
             End If
             myFilelog.Append(Now.ToString("yyyy/MM/dd HH:mm:ss:") & Now.Millisecond & " search基礎単価_Dataset T116準備完了", EventLogEntryType.Warning, 1)
 
@@ -598,6 +600,7 @@ Public Class ViewModel_マスター検索_基礎単価
 
 
             rvalue.Memo = row_KensakuTaisyoMeisai_Model.予備2
+            rvalue.単価コード = skstr.PrmGet(row_KensakuTaisyoMeisai_Model.M900, "コード")
             ' The unit price code falls back to the ID when blank.
             If String.IsNullOrWhiteSpace(rvalue.単価コード) Then rvalue.単価コード = rvalue.ID
 
