@@ -228,9 +228,8 @@ Public Class ViewModel_tools
 
             'フォルダ内フォルダ呼出
             For Each tmpP As String In Directory.GetDirectories(strPath)
-                ' A subfolder is entered only when it has subfolders of its own. Leaf folders
-                ' below this level are not read.
-                If Directory.Exists(tmpP) AndAlso Directory.GetDirectories(tmpP).Count > 0 Then
+                ' Every subfolder is entered, including leaf folders.
+                If Directory.Exists(tmpP) Then
                     ログ読込_sub(tmpP, lstLog, dteSDate, dteEdate, strプロジェクト名)
                 End If
             Next
@@ -277,9 +276,9 @@ Public Class ViewModel_tools
                     Dim SPTime As TimeSpan = dteメインTime - dte日付
                     tmp.Disp = tmpfile
                     tmp.Name = txt(intI)
-                    ' TimeSpan.Minutes is only the minute component, not the total. For example, 1
-                    ' h 05 min before the last write gives 5.
-                    tmp.ID = SPTime.Minutes
+                    ' The whole gap in minutes is kept. For example, 1 h 05 min before the last
+                    ' write gives 65.
+                    tmp.ID = CInt(Fix(SPTime.TotalMinutes))
 
                     lstLog.Add(tmp)
                 Next
@@ -291,7 +290,7 @@ Public Class ViewModel_tools
         End Try
     End Function
     ''' <summary>
-    ''' One log line: ID is a line index or a minute component, Name is the line text, and Disp is
+    ''' One log line: ID is a line index or a total minute count, Name is the line text, and Disp is
     ''' the source file path.
     ''' </summary>
     Private Class ListClass
