@@ -188,7 +188,7 @@ Namespace パラメータセンタ
             Dim list = New List(Of DalvoNor.Model.SetteiTemplate)
             Try
 
-                list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "優先順設定", .名称 = "初期値設定", .設定Type = "group", .設定値Item = "", .初期値 = "",
+                list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "初期値設定", .名称 = "初期値設定", .設定Type = "group", .設定値Item = "", .初期値 = "",
                              .説明 = "損料単価に関する初期値設定", .分類１ = "初期値設定", .表示区分 = Model.Row_SetteiBase_表示モード.リストに表示しない})
 
                 list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "単価欄設定", .名称 = "単価欄設定", .設定Type = "combobox", .初期値 = "", .設定値Item = "設定しない[item] 9欄（h、日）[item]11欄（供用日）[item]13欄（h、日）[item]15欄（供用日）[item]13欄（なければ15欄）",
