@@ -40,7 +40,7 @@ Namespace パラメータセンタ
                 list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "高速化機能を無効にする明細数", .名称 = "高速化機能を無効にする明細数", .設定Type = "text", .設定値Item = "", .初期値 = "10000",
                              .説明 = "メモリ不足対策の為に本設定値を超える明細数の設計書は高速化機能を無効にします。",
                              .分類１ = "機能設定", .設定レベル = Model.Row_SetteiBase_設定レベル.一般設定, .表示区分 = Model.Row_SetteiBase_表示モード.リストに表示しない})
-                list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "印刷対象のファイル形式指定", .名称 = "印刷対象のファイル形式指定", .設定Type = "text", .設定値Item = "設定しない[item]エクセル[item]PDF", .初期値 = "",
+                list.Add(New DalvoNor.Model.SetteiTemplate With {.名称_ID = "印刷対象のファイル形式指定", .名称 = "印刷対象のファイル形式指定", .設定Type = "combobox", .設定値Item = "設定しない[item]エクセル[item]PDF", .初期値 = "",
                              .説明 = "印刷時に対象とするファイル形式を選択します。" & vbCrLf & vbCrLf & "プリンターの特殊な設定、（1枚に2ページ出力するなど）の機能を使用するときは、PDFを選択してください。" & vbCrLf & "エクセルを指定した時は、最初の一部の印刷しか指定が有効にならないことがあります。",
                              .分類１ = "機能設定", .設定レベル = Model.Row_SetteiBase_設定レベル.ユーザー設定, .表示区分 = Model.Row_SetteiBase_表示モード.リストに表示しない})
                 ' The percentage is a bare number: 95 means 95%, and blank means none. The
