@@ -56,6 +56,10 @@ Friend Class TalveDexMainManager
     ''' </summary>
     Public Function ShowPDF(strFileName As String, intPageNo As Integer, ByRef strErrorMessage As String, strWindowTitle As String) As Boolean Implements FenleTra.Win.Interface_TalveDex.IAHPDFViewerManager.ShowPDF
         Try
+            If _timer Is Nothing Then
+                _timer = New DispatcherTimer()
+                _timer.Interval = New TimeSpan(0, 0, 0, 0, 500)
+            End If
             If _timer.IsEnabled = False Then
                 _timer.Start()
             End If
@@ -509,15 +513,20 @@ Friend Class TalveDexMainManager
 
         ' Skips order files last written more than 100 seconds before the time recorded by
         ' StartExe. Stale commands left from an earlier run are therefore not replayed.
-        If PDFInfo.LastWriteTime < _dtTimerStart.AddSeconds(-100) Then
+        If _dtTimerStart <> Date.MinValue AndAlso PDFInfo.LastWriteTime < _dtTimerStart.AddSeconds(-100) Then
             Exit Sub
         End If
 
         Dim line As String
-        Using r As System.IO.StreamReader = PDFInfo.OpenText()
-            line = r.ReadToEnd()
-            r.Close()
-        End Using
+        Try
+            Using r As System.IO.StreamReader = PDFInfo.OpenText()
+                line = r.ReadToEnd()
+                r.Close()
+            End Using
+        Catch ex As IO.IOException
+            _fileupdatetime = Nothing
+            Exit Sub
+        End Try
 
         'PDFPath=C:\temp\NANX20170712.xls-0705ii.pdf
         'PDFPage=1
@@ -558,7 +567,7 @@ Friend Class TalveDexMainManager
                 Case linet.StartsWith("windowID=")
                     windowID = linet.Substring("windowID=".Length)
 
-                Case linet.ToLower = "close", linet.ToLower = "show", linet.ToLower = "ChangePrintButtonVisible".ToLower, linet.ToLower = "ChangeWindowTitle".ToLower, linet.ToLower = "dispose", linet.ToLower = "directprint"
+                Case linet.ToLower = "close", linet.ToLower = "show", linet.ToLower = "ChangePrintButtonVisible".ToLower, linet.ToLower = "ChangeWindowTitle".ToLower, linet.ToLower = "ChangeWindowSubTitle".ToLower, linet.ToLower = "dispose", linet.ToLower = "directprint"
 
                     WindowCommand = linet.ToLower
 
@@ -663,7 +672,7 @@ Friend Class TalveDexMainManager
                 Me.Dispose()
                 _blnBusy = False
             Case "ChangePrintButtonVisible".ToLower
-            Case Me.PrintButtonVisible = PrintButtonVisible
+                Me.PrintButtonVisible = PrintButtonVisible
             Case "ChangeWindowSubTitle".ToLower
                 Me.PDFWindowSubTitle = PDFWindowSubTitle
 
