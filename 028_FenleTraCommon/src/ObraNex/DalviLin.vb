@@ -15,11 +15,11 @@ Namespace ObraNex
         ''' <param name="strFileName"></param>
         ''' <returns></returns>
         Public Function ファイル名禁則文字処理(strFileName As String) As String
-            ' Each of the nine characters is replaced by its full-width form, so "<" becomes "＜".
-            ' Backslash and double quote are not in the list. On failure the message text is
+            ' Each of the eleven characters is replaced by its full-width form, so "<" becomes "＜".
+            ' Backslash and double quote are in the list too. On failure the message text is
             ' returned as the file name.
             Try
-                For Each s In Split("< > ? [ ] : | * /", " ")
+                For Each s In Split("< > ? [ ] : | * / \ """, " ")
                     strFileName = skReplace(strFileName, s, StrConv(s, VbStrConv.Wide))
                 Next
                 Return strFileName
@@ -555,7 +555,7 @@ Namespace ObraNex
                 Do While (strMoijiretu.IndexOf(" =", idxB + 1) > -1 OrElse
                     strMoijiretu.IndexOf("　=", idxB + 1) > -1)
                     'キーの表示はスペース許容
-                    If strMoijiretu.IndexOf(" =", idxB + 1) > -1 Then
+                    If strMoijiretu.IndexOf(" =", idxB + 1) > -1 AndAlso (strMoijiretu.IndexOf("　=", idxB + 1) = -1 OrElse strMoijiretu.IndexOf(" =", idxB + 1) < strMoijiretu.IndexOf("　=", idxB + 1)) Then
                         idxB = strMoijiretu.IndexOf(" =", idxB + 1) + 2
                     Else
                         idxB = strMoijiretu.IndexOf("　=", idxB + 1) + 2
@@ -794,8 +794,11 @@ Namespace ObraNex
 
             For Each stritemA As String In Split(strAtai, strDelimita)
                 ' Here the value is everything after the first "=". An entry without "=" becomes
-                ' its own key, with the whole entry as value. An empty entry, as after a trailing
-                ' delimiter, adds the key "", so two of them throw on the duplicate.
+                ' its own key, with the whole entry as value. A blank entry, as after a trailing
+                ' delimiter, is skipped.
+                If String.IsNullOrWhiteSpace(stritemA) Then
+                    Continue For
+                End If
                 dicFlag.Add(Trim(Split(stritemA, "=")(0)), Mid(stritemA, InStr(stritemA, "=") + 1))
             Next
             Return PrmSet(strMoijiretu, dicFlag, strDelimita)
