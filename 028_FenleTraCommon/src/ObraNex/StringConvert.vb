@@ -15,7 +15,7 @@ Public Class StringConvert
         ' Wide converts kana, spaces and symbols as well as letters and digits.
         Dim moji As String = StrConv(TargetMoji, VbStrConv.Wide)
         '▲全角化すると \ が全角化されて\ に変換すると、半角でも表示された時に全角になってしまうので
-        moji = moji.Replace("\", "￥")
+        moji = moji.Replace("＼", "￥")
         Return moji
     End Function
     ''' <summary>
