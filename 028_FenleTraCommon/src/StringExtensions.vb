@@ -32,16 +32,10 @@ Public Module StringExtensions
             {"五"c, "５"}, {"六"c, "６"}, {"七"c, "７"}, {"八"c, "８"}, {"九"c, "９"}
         }
 
+        restAddress = Regex.Replace(restAddress, "[〇一二三四五六七八九十百千]+", AddressOf KanjiNumberToWide)
+
         For Each pair In unitMap
             restAddress = restAddress.Replace(pair.Key, pair.Value)
-        Next
-
-        Dim unitTenMap = New Dictionary(Of Char, String) From {
-            {"十"c, "１０"}, {"百"c, "１００"}, {"千"c, "１０００"}
-        }
-        For Each pair In unitTenMap
-            restAddress = restAddress.Replace("一" & pair.Key, pair.Value)
-            restAddress = restAddress.Replace(pair.Key, "")
         Next
 
         ' 「丁目」「番地」「番」「号」→ すべて「－」
@@ -58,6 +52,25 @@ Public Module StringExtensions
         result = city & restAddress
 
         Return result
+    End Function
+
+    Private Function KanjiNumberToWide(ByVal m As Match) As String
+        Dim s As String = m.Value
+        If s.IndexOfAny({"十"c, "百"c, "千"c}) < 0 Then Return s
+        Dim digits As String = "〇一二三四五六七八九"
+        Dim total As Long = 0
+        Dim current As Long = 0
+        For Each c As Char In s
+            Dim d As Integer = digits.IndexOf(c)
+            If d >= 0 Then
+                current = d
+            Else
+                Dim unitValue As Long = If(c = "十"c, 10L, If(c = "百"c, 100L, 1000L))
+                total += If(current = 0, 1L, current) * unitValue
+                current = 0
+            End If
+        Next
+        Return StrConv((total + current).ToString(), VbStrConv.Wide)
     End Function
 
 
