@@ -577,7 +577,10 @@ Namespace ActiveBarLibrary
         End Function
 
         Public Function Menus() As ICollection(Of System.Windows.Forms.MenuItem)
-            Dim result = Me.MenuStrip.Items
+            Dim result As New List(Of System.Windows.Forms.MenuItem)
+            For Each itm As System.Windows.Forms.ToolStripItem In Me.MenuStrip.Items
+                result.Add(New System.Windows.Forms.MenuItem(itm.Text) With {.Name = itm.Name})
+            Next
             Return result
         End Function
         ''' <summary>
