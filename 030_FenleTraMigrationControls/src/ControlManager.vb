@@ -31,8 +31,8 @@ Public Class ControlManager
             Return sender
         End If
 
-        If TypeOf sender Is ToolStripDropDownButton Then
-            Dim w As System.Windows.Forms.ToolStripDropDownButton = CType(sender, ToolStripDropDownButton)
+        If TypeOf sender Is ToolStripDropDownButton OrElse TypeOf sender Is ToolStripSplitButton Then
+            Dim w As System.Windows.Forms.ToolStripItem = CType(sender, ToolStripItem)
             Return getParentContainerControl(w.GetCurrentParent())
         ElseIf TypeOf sender Is ToolStripButton Then
             Dim w As System.Windows.Forms.ToolStripButton = CType(sender, ToolStripButton)
@@ -220,6 +220,9 @@ Public Class ControlManager
       Return False
     End If
     Dim wForm = ControlManager.getParentContainerControl(親コントロール)
+    If wForm Is Nothing Then
+      Return False
+    End If
     Dim wMembers As System.Reflection.MemberInfo() = wForm.GetType.GetMembers(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public)
     Dim wMember As System.Reflection.MemberInfo
     For Each wMember In wMembers
@@ -532,8 +535,8 @@ Public Class ControlManager
       Dim msgResume As System.Windows.Forms.Message = System.Windows.Forms.Message.Create(control.Handle, WM_SETREDRAW, New IntPtr(1), IntPtr.Zero)
       System.Windows.Forms.NativeWindow.FromHandle(control.Handle).DefWndProc(msgResume)
 
-      ' Turning redraw back on does not repaint what was skipped, so the control is invalidated.
-      control.Invalidate()
+      ' Turning redraw back on does not repaint what was skipped, so the control and its children are invalidated.
+      control.Invalidate(True)
       If TypeOf control Is Controls.FPSpreadADO.fpSpread Then
         DirectCast(control, Controls.FPSpreadADO.fpSpread).ResumeLayout(True)
       End If
