@@ -184,7 +184,7 @@ Partial Public Class fpSpread
         If NewCellArea.Column >= 0 Then Row = 0 : Col = NewCellArea.Column + 1 : Exit Sub
         NewCellArea = GetRootWorkbook().GetRowHeaderCellFromPixel(x, y)
         If NewCellArea.Row >= 0 Then NewCellArea = GetRootWorkbook().GetRowHeaderCellFromPixel(x, y) : Row = NewCellArea.Row + 1 : Col = 0 : Exit Sub
-        NewCellArea = GetCellFromPixel(Row, Col, x, y)
+        NewCellArea = GetCellFromPixel(0, 0, x, y)
         Row = NewCellArea.Row + 1 : Col = NewCellArea.Column + 1
     End Sub
 
@@ -465,7 +465,7 @@ Partial Public Class fpSpread
                             If bcell.Items IsNot Nothing Then
                                 lPosition = Array.IndexOf(bcell.Items, Var)
                                 If lPosition < 0 Then
-                                    lPosition = Array.IndexOf(bcell.ItemData, Var)
+                                    lPosition = If(bcell.ItemData Is Nothing, -1, Array.IndexOf(bcell.ItemData, Var))
                                     If lPosition < 0 Then
                                         Sheets(0).Cells(Row - 1, Col - 1).Value = Var
                                     Else
@@ -568,6 +568,7 @@ Partial Public Class fpSpread
     Public Function AddCellSpan(ByVal lCol As Integer, ByVal lRow As Integer, ByVal lNumCols As Integer, ByVal lNumRows As Integer) As Boolean
         '2005/10/31 Multiref
         ActiveSheet.AddSpanCell(lRow - 1, lCol - 1, lNumRows, lNumCols)
+        Return True
     End Function
 
     ''' <summary>
