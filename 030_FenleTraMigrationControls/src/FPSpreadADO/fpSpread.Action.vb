@@ -42,7 +42,7 @@ Partial Public Class fpSpread
 						MyBase.ShowActiveCell(VerticalPosition.Center, HorizontalPosition.Nearest)
 					Case ActionConstants.ActionClear
 						If BlockMode = True Then
-							MyBase.Sheets(0).ClearRange(ActionRange_Row, ActionRange_Col, getCellRangeRowCount(), getCellRangeColCount(), True)
+							MyBase.Sheets(0).ClearRange(ActionRange_Row_少値開始点, ActionRange_Col_少値開始点, getCellRangeRowCount(), getCellRangeColCount(), True)
 						Else
 							MyBase.Sheets(0).ClearRange(_Row, _Col, 1, 1, True)
 						End If
@@ -116,9 +116,9 @@ Partial Public Class fpSpread
 						MaxRows = lastCount
 					Case ActionConstants.ActionClearText
 						If BlockMode = True Then
-							MyBase.Sheets(0).ClearRange(ActionRange_Row, ActionRange_Col, getCellRangeRowCount(), getCellRangeColCount(), True)
+							MyBase.Sheets(0).ClearRange(ActionRange_Row_少値開始点, ActionRange_Col_少値開始点, getCellRangeRowCount(), getCellRangeColCount(), True)
 						Else
-							MyBase.Sheets(0).ClearRange(_Row, _Col, getCellRangeRowCount(), getCellRangeColCount(), True)
+							MyBase.Sheets(0).ClearRange(_Row, _Col, 1, 1, True)
 						End If
 
 					Case ActionConstants.ActionDeselectBlock
@@ -150,7 +150,11 @@ Partial Public Class fpSpread
 								ec = _Col2
 							End If
 							If _Row2 < _Row Then
-								sr = _Row2
+								If _Row2 < 0 Then
+									sr = _Row
+								Else
+									sr = _Row2
+								End If
 								er = _Row
 							Else
 								sr = _Row
@@ -450,12 +454,12 @@ Partial Public Class fpSpread
 		End Function
 
 		''' <summary>
-		''' A -1 _Col gives ColumnCount - 1, and a negative _Col2 gives 0. Otherwise the span is
+		''' A -1 _Col gives ColumnCount, and a negative _Col2 gives 0. Otherwise the span is
 		''' inclusive. Example: columns 6 and 3 give 4.
 		''' </summary>
 		Private Function getCellRangeColCount() As Integer
 			If _Col = -1 Then
-				Return MyBase.Sheets(0).ColumnCount - 1
+				Return MyBase.Sheets(0).ColumnCount
 			ElseIf _Col2 <= -1 Then
 				Return 0
 			ElseIf _Col2 < 0 Then
