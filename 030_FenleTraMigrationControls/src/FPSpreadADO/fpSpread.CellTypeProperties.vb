@@ -110,7 +110,7 @@ Partial Public Class fpSpread
     Public Property TypeEditMultiLine() As Boolean
       Get
         ' Only the column's type is read; _Row plays no part.
-        If MyBase.Sheets(0).Columns.Count > _Col Then
+        If _Col >= 0 AndAlso MyBase.Sheets(0).Columns.Count > _Col Then
           Dim VisualBasic6TextCellType As TextCellType = TryCast(MyBase.Sheets(0).Columns.Get(_Col).CellType, TextCellType)
           If VisualBasic6TextCellType IsNot Nothing Then
             Return VisualBasic6TextCellType.Multiline
@@ -121,7 +121,7 @@ Partial Public Class fpSpread
         Return Nothing
       End Get
       Set(ByVal Value As Boolean)
-        If MyBase.Sheets(0).Columns.Count > _Col Then
+        If _Col >= 0 AndAlso MyBase.Sheets(0).Columns.Count > _Col Then
           Dim VisualBasic6TextCellType As TextCellType = TryCast(MyBase.Sheets(0).Columns.Get(_Col).CellType, TextCellType)
           If VisualBasic6TextCellType IsNot Nothing Then
             ' Multi-line and word wrap always change together, and the type is assigned back to
@@ -665,7 +665,7 @@ Partial Public Class fpSpread
             Dim cellTypeCurrent As ICellType = getCelltype_Row_Col()
             If TypeOf cellTypeCurrent Is ImageCellType Then
                 Dim pictureCelltype As ImageCellType = DirectCast(cellTypeCurrent, ImageCellType)
-                If CBool(Value) Then
+                If pictureCelltype.Style = FarPoint.Win.RenderStyle.Stretch Then
                     Return True
                 End If
             End If
@@ -852,8 +852,8 @@ Partial Public Class fpSpread
         '全ての列においてロックの場合は行自体のロックとみなす
         If _VB6_Col <= -1 Then
 
-          For i As Integer = 0 To MaxRows - 1
-            If Not DirectCast(MyBase.Sheets(0).GetStyleInfo(i, _Col), GrapeCity.Spreadsheet.Win.BaseStyleInfo).Locked Then
+          For i As Integer = 0 To MaxCols - 1
+            If Not DirectCast(MyBase.Sheets(0).GetStyleInfo(_Row, i), GrapeCity.Spreadsheet.Win.BaseStyleInfo).Locked Then
               Return False
             End If
           Next
