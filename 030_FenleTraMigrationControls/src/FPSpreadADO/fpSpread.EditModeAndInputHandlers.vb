@@ -112,15 +112,15 @@ Namespace FPSpreadADO
                     Dim strText As String = datamodel.GetValue(e.Row, e.Column)
                     If strText IsNot Nothing Then
                         Dim intByteCount As Integer = encode.GetByteCount(strText)
-                        If intByteCount > aType.MaxLength Then
+                        If aType.MaxLength > 0 AndAlso intByteCount > aType.MaxLength Then
                             ' Only the first MaxLength bytes are decoded. Example: MaxLength 5 and
                             ' "あいう" (6 bytes, 2 per char) decode to "あい" plus one fallback char
                             ' made from the split lead byte of "う".
                             Dim cString As Char() = encode.GetChars(encode.GetBytes(strText), 0, aType.MaxLength)
-                            ' The last decoded char is dropped whenever it is not a letter. This
-                            ' removes the char left by a split double-byte char, but it also drops
-                            ' a digit or symbol that ends a cleanly cut string.
-                            If Not Char.IsLetter(cString(cString.Length - 1)) Then
+                            ' The last decoded char is dropped when the decoded text is not a
+                            ' prefix of the original text or is still too long. This removes the
+                            ' char left by a split double-byte char and keeps a cleanly cut string.
+                            If encode.GetByteCount(cString) > aType.MaxLength OrElse Not strText.StartsWith(New String(cString), System.StringComparison.Ordinal) Then
                                 Array.Resize(Of Char)(cString, cString.Length - 1)
                             End If
 
