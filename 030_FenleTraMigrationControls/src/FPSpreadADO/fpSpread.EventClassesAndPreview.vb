@@ -166,10 +166,9 @@ Namespace FPSpreadADO
                 'スプレッドで編集モードに切り替わった状態かつCheckedが変更された場合はイベントを発生させる
                 If _blnCheckBoxCellEditOn AndAlso _blnCheckBoxEditBefore IsNot Nothing AndAlso _blnCheckBoxEditBefore <> oCheckbox.Checked Then
                     Dim eve As EditorNotifyEventArgs
-                    ' The row and column always come from the active cell of sheet 0, whichever
-                    ' sheet is active.
-                    eve = New EditorNotifyEventArgs(Nothing, Me, Me.Sheets(0).ActiveCell.Row.Index,
-                        Me.Sheets(0).ActiveCell.Column.Index)
+                    ' The row and column come from the active cell of the active sheet.
+                    eve = New EditorNotifyEventArgs(Nothing, Me, Me.ActiveSheet.ActiveCell.Row.Index,
+                        Me.ActiveSheet.ActiveCell.Column.Index)
                     'editmode後のチェック状態を保存
                     Me._blnCheckBoxEditBefore = oCheckbox.Checked
                     CellEditEvent(Me, eve, 0)
@@ -188,8 +187,8 @@ Namespace FPSpreadADO
         ''' <summary>
         ''' Orders values numerically when both parse as Decimal, so "9" sorts before "10". If
         ''' either side does not parse, it falls back to a culture-aware, case-sensitive string
-        ''' comparison. The result is -1 only when x is strictly less than y; equal numbers return
-        ''' 1.
+        ''' comparison. The result is -1 when x is less than y, 1 when greater, and 0 for equal
+        ''' numbers.
         ''' </summary>
         Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
@@ -198,10 +197,13 @@ Namespace FPSpreadADO
             Dim dy As Decimal
             Dim st1 As String = Convert.ToString(x)
             Dim st2 As String = Convert.ToString(y)
-            ' A blank or whitespace value on either side returns 1 before any parsing.
+            ' Blank or whitespace values sort after all others and compare equal to each other,
+            ' before any parsing.
             ' Convert.ToString turns Nothing into an empty string, so Nothing counts as blank.
             If String.IsNullOrWhiteSpace(st1) Or String.IsNullOrWhiteSpace(st2) Then
-                Return 1
+                If String.IsNullOrWhiteSpace(st1) And String.IsNullOrWhiteSpace(st2) Then Return 0
+                If String.IsNullOrWhiteSpace(st1) Then Return 1
+                Return -1
             End If
             If Not Decimal.TryParse(st1.Trim().Trim(","), dx) Then
                 Return String.Compare(st1, st2, False)
@@ -211,8 +213,10 @@ Namespace FPSpreadADO
             End If
             If dx < dy Then
                 Return -1
-            Else
+            ElseIf dx > dy Then
                 Return 1
+            Else
+                Return 0
             End If
         End Function
     End Class
@@ -853,6 +857,7 @@ Namespace FPSpreadADO
                             ' alignment.
                             If myColumn.HorizontalAlignment <> CellHorizontalAlignment.General Then hAlignment = myColumn.HorizontalAlignment
                             Dim stringFormat As New System.Drawing.StringFormat()
+                            Dim drawText As String = myCell.Text
 
                             ' Text wraps only when the column's cell type is TextCellType with
                             ' WordWrap on. Every other column draws on a single line.
@@ -874,12 +879,10 @@ Namespace FPSpreadADO
                                     Case CellHorizontalAlignment.Left
                                         stringFormat.Alignment = StringAlignment.Near
                                     Case CellHorizontalAlignment.Right
-                                        ' Assigning the flags here replaces the NoWrap flag set
-                                        ' above; they are not combined.
-                                        stringFormat.FormatFlags = StringFormatFlags.MeasureTrailingSpaces
-                                        ' This writes the trimmed text back into the cell itself,
-                                        ' not only into what is drawn.
-                                        myCell.Text = myCell.Text.TrimStart
+                                        ' This flag is combined with the NoWrap flag set above.
+                                        stringFormat.FormatFlags = stringFormat.FormatFlags Or StringFormatFlags.MeasureTrailingSpaces
+                                        ' Only the drawn text is trimmed; the cell keeps its value.
+                                        drawText = drawText.TrimStart
                                         stringFormat.Alignment = StringAlignment.Far
                                 End Select
                             End If
@@ -889,13 +892,15 @@ Namespace FPSpreadADO
                                     stringFormat.LineAlignment = StringAlignment.Near
                                 Case CellVerticalAlignment.Bottom
                                     stringFormat.LineAlignment = StringAlignment.Far
-                                ' Center and any other vertical alignment are drawn at the top,
+                                Case CellVerticalAlignment.Center
+                                    stringFormat.LineAlignment = StringAlignment.Center
+                                ' Any other vertical alignment is drawn at the top,
                                 ' the same as Top.
                                 Case Else
                                     stringFormat.LineAlignment = StringAlignment.Near
                             End Select
                             'テキストを描画する
-                            g.DrawString(myCell.Text, font, foreBrush, rect, stringFormat)     'myCell.Textで該当セルの値を取得
+                            g.DrawString(drawText, font, foreBrush, rect, stringFormat)     'myCell.Textで該当セルの値を取得
                         End Using
                     End Using
                 Else
