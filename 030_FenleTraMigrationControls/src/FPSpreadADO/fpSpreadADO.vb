@@ -554,6 +554,7 @@ Partial Public Class fpSpread
                 Dim _控えbutton As ButtonCellType = getButtonCellTypeCurrent(lBln, _Row, _Col)
                 If _控えbutton IsNot Nothing Then
                     If lBln = True Then
+                        If _Row < 0 Then _控えbutton.Text = Value
                         Me.Sheets(0).Columns(_Col).CellType = _控えbutton
 
                     Else
@@ -940,6 +941,9 @@ Partial Public Class fpSpread
                         End If
                         Me.Sheets(0).Columns(_Col).CellType = _控えCombo
                     ElseIf Me.Row <> 0 Then
+                        If Not (TypeOf Me.Sheets(0).Cells(_Row, _Col).CellType Is ComboBoxCellType) Then
+                            _控えCombo = _控えCombo.Clone
+                        End If
                         Dim 文字列 As String = Me.Sheets(0).Cells(_Row, _Col).Text
 
                         Dim list As String()
