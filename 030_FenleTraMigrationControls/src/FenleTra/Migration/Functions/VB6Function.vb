@@ -469,7 +469,7 @@ Namespace Global.FenleTra.Migration.Functions
                 If sl.Count < 1 Then
                     ' The first control is not added to any container; the caller must place it.
                     m = New fpSpread
-                    m.Name = "SS_" & index
+                    m.Name = "_SS_" & index
                 Else
                     '20231204 タブコントロール内にコントロール配列を配置する処理を追記 -start
                     If Parent Is Nothing Then
@@ -1179,6 +1179,7 @@ Namespace Global.FenleTra.Migration.Functions
                 If i_ByteCount < i_LeftByteCount Then
                     i_LeftByteCount = i_ByteCount
                 End If
+                i_LeftByteCount -= i_LeftByteCount Mod 2
 
 
                 Dim byData() As Byte = System.Text.Encoding.Unicode.GetBytes(st_Value)
