@@ -530,7 +530,7 @@ Namespace TrueDBGrid
 		Public Property HeadAlignment() As Integer
 			Get
 				If _currentDiplayColumn Is Nothing Then
-					Return CInt("")
+					Return CInt(AlignmentConstants.dbgGeneral)
 				Else
 					Return CInt(C1TrueDBGridConverter.AlignmentToVB6TrueDBGrid(_currentDiplayColumn.HeadingStyle.HorizontalAlignment))
 				End If
@@ -560,7 +560,7 @@ Namespace TrueDBGrid
 					Throw New NullReferenceException("設定対象の列が指定されていません。")
 				Else
 					If _currentDiplayColumn.Style Is Nothing Then
-						_currentDiplayColumn.Style = New C1.Win.C1TrueDBGrid.Style
+						_currentDiplayColumn.Style = value
 					Else
 						_currentDiplayColumn.Style = value
 					End If
