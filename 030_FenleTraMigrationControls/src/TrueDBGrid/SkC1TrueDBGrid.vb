@@ -71,6 +71,9 @@ Namespace TrueDBGrid
 						'c1TrueDBグリッドではFieldのユニーク制約がある。回避する為にカラムの複製をする。
 						newdatafield = strDataField & "_Sub" & indexCol.ToString
 					Else
+						If _dicDataFieldName.ContainsKey(indexCol) Then
+							_dicDataFieldName.Remove(indexCol)
+						End If
 						newdatafield = strDataField
 					End If
 				End If
@@ -171,9 +174,10 @@ Namespace TrueDBGrid
 							'c1TrueDBグリッドでは同じFieldを指定出来ない。そこでカラムの複製を行っている。
 							'重複するデータフィールド名の場合、配列の列名を付け直す。
 							If CheckDataField(i, Me.Columns(i).DataField) Then
-								' For a duplicated field, the table column takes the name
-								' GetDataFieldSub reports for this grid column.
-								dt.Columns(i).ColumnName = GetDataFieldSub(i)
+								' For a duplicated field, the grid column gets a unique suffixed
+								' DataField and the table column takes that name.
+								SetDataFieldSub(i, Me.Columns(i).DataField)
+								dt.Columns(i).ColumnName = Me.Columns(i).DataField
 							Else
 								dt.Columns(i).ColumnName = Me.Columns(i).DataField
 							End If
@@ -195,7 +199,7 @@ Namespace TrueDBGrid
 			' descending, bookmark 0 can be table row 9. Without an array, the bookmark is
 			' returned unchanged.
 			Dim indx As Int32 = Me.Bookmark
-			If Not _array Is Nothing AndAlso Not _array.BindingDataView Is Nothing Then
+			If indx >= 0 AndAlso Not _array Is Nothing AndAlso Not _array.BindingDataView Is Nothing Then
 				If Not _array.DataSource Is Nothing Then
 					' IndexOf gives -1 if the view row is not found in the table.
 					indx = _array.DataSource.Rows.IndexOf(_array.BindingDataView(Me.Bookmark).Row)
