@@ -12,7 +12,7 @@ Public Class SkSplit
     End Sub
 
     Sub New(ByVal Split As C1.Win.C1TrueDBGrid.Split)
-        _AllowSizing = False
+        _AllowSizing = Split IsNot Nothing AndAlso Split.AllowHorizontalSizing AndAlso Split.AllowVerticalSizing
         _split = Split
     End Sub
 
@@ -22,6 +22,9 @@ Public Class SkSplit
         End Get
         Set(ByVal value As C1.Win.C1TrueDBGrid.Split)
             _split = value
+            If _split IsNot Nothing Then
+                _AllowSizing = _split.AllowHorizontalSizing AndAlso _split.AllowVerticalSizing
+            End If
         End Set
     End Property
 
@@ -30,8 +33,8 @@ Public Class SkSplit
             Return _AllowSizing
         End Get
         Set(ByVal value As Boolean)
-            ' The flag is kept even when there is no Split. Assigning Split later does not apply
-            ' it to the new Split.
+            ' Without a Split the flag is only stored. Assigning Split later reads the flag
+            ' from the new Split, so the getter reports what the grid has.
             _AllowSizing = value
             If _split IsNot Nothing Then
                 _split.AllowHorizontalSizing = value
@@ -77,9 +80,8 @@ Public Class SkSplit
             Return 0
         End Get
         Set(ByVal value As Integer)
-            ' Zero and negative values are ignored, so LeftCol cannot be set back to 0 through
-            ' this wrapper.
-            If _split IsNot Nothing AndAlso value > 0 Then
+            ' Negative values are ignored.
+            If _split IsNot Nothing AndAlso value >= 0 Then
                 _split.LeftCol = value
             End If
         End Set
