@@ -9,6 +9,13 @@ Public Class VB6ExCheckBox
         Me.ToolTip1 = New System.Windows.Forms.ToolTip
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Me.ToolTip1 IsNot Nothing Then
+            Me.ToolTip1.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Property ToolTipText() As String
         Get
             Return ToolTip1.GetToolTip(Me)
