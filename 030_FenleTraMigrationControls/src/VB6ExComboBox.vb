@@ -249,10 +249,11 @@ Public Class VB6ExComboBox
 
     Private Sub DrawRectangle()
         Try
-            ControlPaint.DrawBorder(Me.CreateGraphics _
-               (), Me.ClientRectangle, _BorderColor, _BorderWidth, _BorderStyle, _
-               _BorderColor, _BorderWidth, _BorderStyle, _BorderColor, _BorderWidth, _
-               _BorderStyle, _BorderColor, _BorderWidth, _BorderStyle)
+            Using g As System.Drawing.Graphics = Me.CreateGraphics()
+                ControlPaint.DrawBorder(g, Me.ClientRectangle, _BorderColor, _BorderWidth, _BorderStyle, _
+                   _BorderColor, _BorderWidth, _BorderStyle, _BorderColor, _BorderWidth, _
+                   _BorderStyle, _BorderColor, _BorderWidth, _BorderStyle)
+            End Using
         Catch
             'この処理を行うと[デザイナでエラーが発生しました]が表示されるため、エラーを回避
         End Try
@@ -296,8 +297,8 @@ Public Class VB6ExComboBox
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         If (keyData = (Keys.Control Or Keys.C)) Then
             'キー入力もコントロールならば
-            Clipboard.SetText(Me.Text)
-            Clipboard.SetText(Me.Text.Substring(Me.SelectionStart, Me.SelectionLength))
+            If Me.Text <> "" Then Clipboard.SetText(Me.Text)
+            If Me.SelectionLength > 0 Then Clipboard.SetText(Me.Text.Substring(Me.SelectionStart, Me.SelectionLength))
             ' Returning True keeps the base control from also handling Ctrl+C.
             Return True
         ElseIf (keyData = (Keys.Control Or Keys.V)) Then
