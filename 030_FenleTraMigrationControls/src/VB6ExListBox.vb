@@ -19,7 +19,7 @@ Public Class VB6ExListBox
                 If index < 0 Then
                     Throw New ArgumentException("indexに負の整数が指定されています。indexは0以上の整数でなければななりません。")
                 End If
-                If _lstItemData.Count < index Then
+                If _lstItemData.Count <= index Then
                     Throw New ArgumentException("範囲外のindexが指定されています。")
                 End If
                 Return _lstItemData(index)
@@ -32,7 +32,7 @@ Public Class VB6ExListBox
                 If index < 0 Then
                     Throw New ArgumentException("indexに負の整数が指定されています。indexは0以上の整数でなければななりません。")
                 End If
-                If _lstItemData.Count < index Then
+                If _lstItemData.Count <= index Then
                     Throw New ArgumentException("範囲外のindexが指定されています。")
                 End If
                 _lstItemData(index) = value
@@ -45,13 +45,13 @@ Public Class VB6ExListBox
         ' Failures are caught and discarded, so an add whose Items.Add call fails leaves NewIndex
         ' unchanged.
         Try
-            Me.Items.Add(item)
+            Dim addedIndex As Integer = Me.Items.Add(item)
             If _lstItemData Is Nothing Then
                 _lstItemData = New List(Of Integer)
                 _lstItemData.Clear()
             End If
-            _lstItemData.Add(0)
-            _NewIndex = Me.Items.Count - 1
+            If addedIndex <= _lstItemData.Count Then _lstItemData.Insert(addedIndex, 0) Else _lstItemData.Add(0)
+            _NewIndex = addedIndex
         Catch ex As Exception
         End Try
     End Sub
