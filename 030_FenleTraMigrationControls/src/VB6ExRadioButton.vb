@@ -19,7 +19,13 @@ Public Class VB6ExRadioButton
                 ' Click handlers are caught and discarded.
                 If Me.Checked <> Value Then
                     Me.Checked = Value
-                    Me.OnClick(New EventArgs())
+                    Dim autoChk As Boolean = Me.AutoCheck
+                    Me.AutoCheck = False
+                    Try
+                        Me.OnClick(New EventArgs())
+                    Finally
+                        Me.AutoCheck = autoChk
+                    End Try
                 End If
             Catch ex As Exception
 
