@@ -38,6 +38,7 @@ Public Class VB6Image
             Next
 
         End Using
+        bmp.Dispose()
 
         Return BackgroundImg
     End Function
