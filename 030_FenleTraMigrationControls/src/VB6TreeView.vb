@@ -50,14 +50,17 @@ Public Class VB6TreeView
                 ' Any key that parses as an integer is taken as a top-level index, so a node named
                 ' "5" cannot be reached by its key through this property.
                 If Integer.TryParse(key, i) Then
+                    If i < 0 OrElse i >= MyBase.Nodes.Count Then Return Nothing
                     Return MyBase.Nodes(i)
                 Else
                     ' Searches the whole tree and returns the first node whose Name matches.
-                    Return MyBase.Nodes.Find(key, True)(0)
+                    Dim found() As TreeNode = MyBase.Nodes.Find(key, True)
+                    If found.Length = 0 Then Return Nothing
+                    Return found(0)
                 End If
             Catch ex As Exception
-                ' A bad index or an unmatched key ends here: the error is shown in a message box
-                ' and the property returns Nothing.
+                ' An index outside the collection or an unmatched key returns Nothing above. Any
+                ' other error ends here: it is shown in a message box and the property returns Nothing.
                 MessageBox.Show(ex.ToString())
             End Try
         End Get
