@@ -59,11 +59,11 @@ Public Class VSPrinter
 
     ''' <summary>
     ''' This overrides Control.Font, so every reader, including one holding a Control reference,
-    ''' gets Nothing. Dereferencing it, as in Font.Size, throws NullReferenceException.
+    ''' gets the inherited base font. Assignments are discarded, so the base font never changes.
     ''' </summary>
     Public Overrides Property Font As Font
         Get
-            Return Nothing
+            Return MyBase.Font
         End Get
         Set(ByVal value As Font)
         End Set
