@@ -334,7 +334,9 @@ Namespace XArrayDBObject
                     ' what makes DeleteRows and the bound properties report real values.
                     ReDim Me._arryDBObj(rowUB, columnUB)
                 Else
-                    ReDim Preserve Me._arryDBObj(rowUB, columnUB)
+                    ' A second ReDim starts new tables, so the bounds are the ones given.
+                    Me._tblarryDB = Nothing : Me._tblarryDB2 = Nothing : Me._dtview = Nothing : Me._dvTable = Nothing
+                    ReDim Me._arryDBObj(rowUB, columnUB)
                 End If
                 If Me._tblarryDB Is Nothing Then
                     Me._tblarryDB = New DataTable
@@ -391,8 +393,8 @@ Namespace XArrayDBObject
 
         Public ReadOnly Property DataView() As DataView
             Get
-                ' The view is created once and cached, so it keeps the table that existed when it
-                ' was first read.
+                ' The view is created once and cached, and it is created again after
+                ' DefaultColumnType replaces the table.
                 If Me._dtview Is Nothing AndAlso _tblarryDB IsNot Nothing Then Me._dtview = _tblarryDB.AsDataView
                 Return Me._dtview
             End Get
@@ -407,7 +409,7 @@ Namespace XArrayDBObject
                 Throw New ArgumentNullException("XArrayDBのDataSource")
             End If
 
-            If iRow >= _tblarryDB.Rows.Count Then
+            If iRow - _rowLB >= _tblarryDB.Rows.Count Then
                 If _rowLB = -1 Then _rowLB = iRow
                 Return AppendRows(cRows)
             End If
@@ -437,7 +439,7 @@ Namespace XArrayDBObject
                 Return 0
             End If
 
-            If iRow >= _tblarryDB.Rows.Count OrElse iRow < _rowLB Then
+            If iRow - _rowLB >= _tblarryDB.Rows.Count OrElse iRow < _rowLB Then
                 Throw New ArgumentOutOfRangeException("iRow", "インデックスが有効範囲にありません。")
             End If
 
@@ -535,11 +537,11 @@ Namespace XArrayDBObject
                 If arydatarow Is Nothing OrElse arydatarow.Length = 0 Then Return result
                 ' Matches are visited in the requested sort order, not in row order. With
                 ' descending order, the result is the largest matching value at or after the
-                ' start, not the nearest row. The start is compared with the zero-based table
-                ' position, and only the returned value is shifted by _rowLB.
+                ' start, not the nearest row. The start is compared with the table position
+                ' shifted by _rowLB, and the returned value is shifted the same way.
                 For Each dtrowTarget In arydatarow
                     iRowIndex = _tblarryDB.Rows.IndexOf(dtrowTarget)
-                    If iRowIndex >= iRowStart Then
+                    If iRowIndex + _rowLB >= iRowStart Then
                         result = iRowIndex + _rowLB
                         Exit For
                     End If
@@ -818,6 +820,11 @@ Namespace XArrayDBObject
                     For Each o As Object In _tblarryDB.Rows
                         tblcloneTarget.ImportRow(DirectCast(o, System.Data.DataRow))
                     Next
+                    If _dvTable IsNot Nothing AndAlso _dvTable.Table Is _tblarryDB Then
+                        tblcloneTarget.DefaultView.Sort = _dvTable.Sort
+                        _dvTable = tblcloneTarget.DefaultView
+                    End If
+                    If Me._dtview IsNot Nothing AndAlso Me._dtview.Table Is _tblarryDB Then Me._dtview = Nothing
                     _tblarryDB.Clear()
                     ' This replaces the table object. Any DataSource reference or DataView taken
                     ' earlier still points at the old table, which was just cleared, so read
