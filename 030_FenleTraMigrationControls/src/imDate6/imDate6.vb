@@ -355,6 +355,8 @@ Public Class ImDate
             ElseIf TypeOf objValue Is String Then
                 If IsDate(objValue) Then
                     result = CDate(objValue)
+                Else
+                    Return Nothing
                 End If
             ElseIf TypeOf objValue Is Integer Then
                 ' Only eight-character numbers are split; others become DateTime.MinValue.
@@ -365,6 +367,8 @@ Public Class ImDate
                 Else
                     result = DateTime.MinValue
                 End If
+            Else
+                Return Nothing
             End If
             Return New DateTime?(result)
         Catch ex As Exception
