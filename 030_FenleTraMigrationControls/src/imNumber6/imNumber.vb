@@ -89,7 +89,7 @@ Public Class ImNumber
 
     Public ReadOnly Property hWnd() As Integer
         Get
-            Return CInt(Me.ErrorBeep)
+            Return Me.Handle.ToInt32()
         End Get
     End Property
 
@@ -525,7 +525,7 @@ Public Class ImNumber
         ' CloseUp is delivered only through the container method; the CloseUp event is not raised
         ' here.
         If c.クラス内メソッドの存在(ControlManager.getParentContainerControl(Me), Me, "CloseUp") Then
-            c.汎用メソッド呼び出し(Me, "CloseUp", New Object() {Me, New INumEvents_DropOpenEvent})
+            c.汎用メソッド呼び出し(Me, "CloseUp", New Object() {Me, New INumEvents_CloseUpEvent})
         End If
     End Sub
     Private Sub ImNumber_TextChanged(sender As Object, e As EventArgs) Handles Me.TextChanged
