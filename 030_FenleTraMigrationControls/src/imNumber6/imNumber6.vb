@@ -3,7 +3,7 @@ Namespace imNumber6
 Public Class Caption
     Public Property Font() As System.Drawing.Font
         Get
-            Return Nothing
+            Return _Font
         End Get
         Set(ByVal value As System.Drawing.Font)
             _Font = value
