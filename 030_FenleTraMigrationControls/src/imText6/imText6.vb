@@ -274,7 +274,9 @@ Public Class ImText
         Set(ByVal Value As String)
             If MyBase.Text <> Value Then
                 MyBase.Text = Value
-                RaiseEvent Change(Me, New System.EventArgs)
+                If Not Me.Focused Then
+                    RaiseEvent Change(Me, New System.EventArgs)
+                End If
             End If
         End Set
     End Property
@@ -404,6 +406,13 @@ Public Class ImText
             ToolTip1.SetToolTip(Me, Value)
         End Set
     End Property
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            ToolTip1.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 
 End Class
 
