@@ -180,7 +180,7 @@ Public Class TabControlPageManager
         Else
             If _dicTabpage IsNot Nothing Then
                 firstVisible = -1
-                selectedIndex = TabControl.SelectedIndex
+                selectedIndex = GetCurTabFromSelectedIndex(TabControl.SelectedIndex)
                 newIndex = -1
                 ' Pages whose caption starts with "-" are hidden; a page with no caption
                 ' stays. If the selected page is hidden, selection moves to the first visible
@@ -206,7 +206,7 @@ Public Class TabControlPageManager
                     End If
                 Next
                 If Not newIndex < 0 Then
-                    If Not newIndex = selectedIndex Then TabControl.SelectedIndex = newIndex
+                    If Not newIndex = selectedIndex Then TabControl.SelectedIndex = GetSelectedIndexFromCurTab(newIndex)
                 End If
             End If
         End If
@@ -270,6 +270,7 @@ Public Class TabControlPageManager
             If Not _dicTabpage.ContainsValue(addedtabpage) Then
                 Dim newKey As Integer = _dicTabpage.Keys.Max() + 1
                 _dicTabpage.Add(newKey, addedtabpage)
+                If TabControl IsNot Nothing AndAlso Not TabControl.Controls.Contains(addedtabpage) Then _invisiblePageCount += 1
             End If
         End If
     End Sub
