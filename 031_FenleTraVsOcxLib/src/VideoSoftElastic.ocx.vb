@@ -108,19 +108,19 @@ Public Class VideoSoftElastic
                 w = 0
                 h = 0
 
-                ' For each axis, the last visible sibling in Controls order whose far edge lies
-                ' before this panel's edge wins. It need not be the nearest one.
+                ' For each axis, the visible sibling whose far edge lies nearest before this
+                ' panel's edge wins.
                 For Each ctrl In ParentControl.Controls
-                    If Name = ctrl.Name Or Not ctrl.Visible Then Continue For
+                    If ctrl Is Me Or Not ctrl.Visible Then Continue For
                     r = ctrl.Left + ctrl.Width
 
-                    If Left > r Then
+                    If Left > r AndAlso r > w Then
                         w = r
                     End If
 
                     t = ctrl.Top + ctrl.Height
 
-                    If Top > t Then
+                    If Top > t AndAlso t > h Then
                         h = t
                     End If
                 Next
@@ -492,9 +492,9 @@ Public Class VideoSoftElastic
     ''' MouseUpEvent.
     ''' </summary>
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
-        ' The first two arguments are fixed, whichever button was released. Only shift is filled
-        ' in, and only for the Shift key.
-        Dim VideoSoftElasticMouseUpEventArgs = New _DvsElasticEvents_MouseUpEvent(1S, 0S, e.X, e.Y)
+        ' The button argument reports the released button. Only shift is filled in, and only for
+        ' the Shift key.
+        Dim VideoSoftElasticMouseUpEventArgs = New _DvsElasticEvents_MouseUpEvent(VB6Button(e.Button), 0S, e.X, e.Y)
 
         If (Control.ModifierKeys And Keys.Shift) = Keys.Shift Then
             VideoSoftElasticMouseUpEventArgs.shift = 1
@@ -588,17 +588,25 @@ Public Class VideoSoftElastic
     End Sub
 
     Private Sub VideoSoftElastic_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
-        ' This handler runs alongside the standard MouseMove event, so both fire. The buttons and
-        ' shift arguments are fixed.
-        RaiseEvent MouseMoveEvent(sender, New _DvsElasticEvents_MouseEvent(1S, 0S, e.X, e.Y))
+        ' This handler runs alongside the standard MouseMove event, so both fire. The shift
+        ' argument is fixed.
+        RaiseEvent MouseMoveEvent(sender, New _DvsElasticEvents_MouseEvent(VB6Button(e.Button), 0S, e.X, e.Y))
     End Sub
+
+    Private Shared Function VB6Button(ByVal buttons As MouseButtons) As Short
+        Dim result As Short = 0S
+        If (buttons And MouseButtons.Left) = MouseButtons.Left Then result = result Or 1S
+        If (buttons And MouseButtons.Right) = MouseButtons.Right Then result = result Or 2S
+        If (buttons And MouseButtons.Middle) = MouseButtons.Middle Then result = result Or 4S
+        Return result
+    End Function
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
 
-        ' The fill is drawn only where ProgressBarRenderer reports visual styles, even though it
-        ' is painted with FillRectangle. A percent of 0 draws nothing.
-        If (FloodDirection <> FloodDirSettings.fdNone) AndAlso ProgressBarRenderer.IsSupported AndAlso FloodPercent > 0 Then
+        ' The fill is painted with FillRectangle and needs no visual styles. A percent of 0 draws
+        ' nothing.
+        If (FloodDirection <> FloodDirSettings.fdNone) AndAlso FloodPercent > 0 Then
             Dim percent As Double = CDbl(FloodPercent) / 100.0
             ' Each fill length is the client size less a 1-pixel border on both sides, times the
             ' percent. Implicit conversion rounds half to even: 51 wide at 50% gives 49 * 0.5 =
@@ -609,13 +617,13 @@ Public Class VideoSoftElastic
             Dim rectangle As Rectangle
             Select Case (FloodDirection)
                 Case FloodDirSettings.fdLeft
-                    ' The fill starts at 1 + width and keeps the full width, so its far edge runs
-                    ' past the client area and is clipped. fdUp does the same vertically.
-                    rectangle = New Rectangle(1 + width, 1, Me.ClientSize.Width - 2, Me.ClientSize.Height - 2)
+                    ' The fill is anchored at the right edge and grows leftward. fdUp does the
+                    ' same from the bottom edge.
+                    rectangle = New Rectangle(Me.ClientSize.Width - 1 - width, 1, width, Me.ClientSize.Height - 2)
                 Case FloodDirSettings.fdDown
                     rectangle = New Rectangle(1, 1, Me.ClientSize.Width - 2, height)
                 Case FloodDirSettings.fdUp
-                    rectangle = New Rectangle(1, 1 + height, Me.ClientSize.Width - 2, Me.ClientSize.Height - 2)
+                    rectangle = New Rectangle(1, Me.ClientSize.Height - 1 - height, Me.ClientSize.Width - 2, height)
                 ' Any direction other than fdLeft, fdDown and fdUp fills from the left edge.
                 Case Else
                     rectangle = New Rectangle(1, 1, width, Me.ClientSize.Height - 2)
