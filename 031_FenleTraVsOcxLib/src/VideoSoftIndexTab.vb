@@ -303,7 +303,7 @@ Public Class VideoSoftIndexTab
             ' Switch is raised only when a tab is already selected and the target differs. Setting
             ' the tab that is already current raises nothing.
             If intSelectedIndex > -1 AndAlso intSelectedIndex <> Value Then
-                Dim shortIndex As Short = CShort(Me.SelectedIndex)
+                Dim shortIndex As Short = CShort(intSelectedIndex)
                 Dim shortIntCancel As Short = 0
                 Dim objSWITCHEvent As New _DvsIndexTabEvents_SwitchEvent(shortIndex, Value, shortIntCancel)
                 RaiseEvent Switch(Me, objSWITCHEvent)
@@ -628,8 +628,8 @@ Public Class VideoSoftIndexTab
     ''' <returns></returns>
     ''' <remarks></remarks>
     Protected Function GetNewCaption(ByVal intTabPage As Integer, ByVal strNewTabCaption As String) As String
-        ' Builds the full caption list after one tab's text has changed. _Caption must be
-        ' non-Nothing when tabs exist, because it is split.
+        ' Builds the full caption list after one tab's text has changed. With no stored list
+        ' (_Caption is Nothing) it gives "", and the Caption getter reads the tabs' texts.
         Dim strNewCap As String = ""
 
         Dim intTabCount As Integer
@@ -639,7 +639,7 @@ Public Class VideoSoftIndexTab
             intTabCount = Me.TabCount
         End If
 
-        If intTabCount > 0 Then
+        If intTabCount > 0 AndAlso _Caption IsNot Nothing Then
             Dim TabCaptions As String()
             TabCaptions = _Caption.Split("|"c)
             ' The index is beyond the stored list. The missing entries are filled from the tabs'
@@ -974,6 +974,7 @@ Public Class VideoSoftIndexTab
                         drawRect = New RectangleF(-drawRect.Height / 2, -drawRect.Width / 2, drawRect.Height, drawRect.Width)
                 End Select
                 e.Graphics.DrawString(Me.TabPages(index).Text, Me.Font, g2, drawRect, drawFormat)
+                drawFormat.Dispose()
                 ' The transform is undone in reverse order, because the same Graphics draws the
                 ' next tab.
                 Select Case Alignment
@@ -1221,7 +1222,7 @@ Public Class VideoSoftIndexTab
                 If OldSelectedIndexShort = -1 Then
                     Exit Try
                 End If
-
+                Throw
             Catch ex As Exception
                 Throw
             End Try
@@ -1282,11 +1283,13 @@ Public Class VideoSoftIndexTab
     ''' <remarks></remarks>
     Public Sub TabDogEarHiden(hiden As Boolean)
         If hiden Then
+            If Not _TabDogEarsHiden Then
+                _AppearanceOrigin = Me.Appearance
+                _SizeModeOrigin = Me.SizeMode
+                _TabWidthOrigin = Me.ItemSize.Width
+                _TabHeightOrigin = Me.ItemSize.Height
+            End If
             _TabDogEarsHiden = True
-            _AppearanceOrigin = Me.Appearance
-            _SizeModeOrigin = Me.SizeMode
-            _TabWidthOrigin = Me.ItemSize.Width
-            _TabHeightOrigin = Me.ItemSize.Height
             Select Case Me.Alignment
                 Case TabAlignment.Top, TabAlignment.Bottom
                     ' Side tabs take the 1 in Width rather than Height.
@@ -1426,7 +1429,7 @@ Public Class VideoSoftIndexTab
         End If
 
         '-- タブの数を超えたインデックス
-        If newTabIndex >= Me.TabCount Then
+        If newTabIndex < 0 OrElse newTabIndex >= Me.TabCount Then
             Exit Sub
         End If
 
