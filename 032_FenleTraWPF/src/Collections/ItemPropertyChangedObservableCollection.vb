@@ -45,6 +45,14 @@ Namespace Collections
             End If
         End Sub
 
+        Protected Overrides Sub ClearItems()
+            For Each item As T In Me.Items
+                Dim notifyPropertyChangedItem = CType(item, INotifyPropertyChanged)
+                RemoveHandler notifyPropertyChangedItem.PropertyChanged, AddressOf Me.OnItemPropertyChanged
+            Next
+            MyBase.ClearItems()
+        End Sub
+
         Protected Overrides Sub OnCollectionChanged(e As NotifyCollectionChangedEventArgs)
             MyBase.OnCollectionChanged(e)
 
