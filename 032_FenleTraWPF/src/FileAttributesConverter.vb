@@ -71,7 +71,7 @@ Public Class FileAttributesConverter
 
         ' Checked before the directory test, so a folder whose name ends in ".lnk" is labelled as
         ' a shortcut.
-        If filesysinfo.Extension = ".lnk" Then
+        If String.Equals(filesysinfo.Extension, ".lnk", StringComparison.OrdinalIgnoreCase) Then
             種類 = "ショートカット"
         ElseIf (filesysinfo.Attributes And FileAttributes.Directory) = FileAttributes.Directory Then
             Dim dir As DirectoryInfo
