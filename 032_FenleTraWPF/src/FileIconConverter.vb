@@ -240,7 +240,10 @@ Public Class FileIconConverter
             Dim fileIcon As Icon = Icon.FromHandle(fi.hIcon)
             ' GetHbitmap creates a GDI bitmap that the caller owns and must free with
             ' DeleteObject.
-            Dim hBmp = fileIcon.ToBitmap.GetHbitmap()
+            Dim hBmp As IntPtr
+            Using iconBmp As Bitmap = fileIcon.ToBitmap()
+                hBmp = iconBmp.GetHbitmap()
+            End Using
             ' Empty rect means the whole bitmap; the pixels are copied, so hBmp can be deleted
             ' afterwards.
             Dim source = System.Windows.Interop.Imaging.CreateBitmapSourceFromHBitmap(hBmp, IntPtr.Zero, System.Windows.Int32Rect.Empty, BitmapSizeOptions.FromEmptyOptions)
