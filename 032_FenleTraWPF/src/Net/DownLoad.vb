@@ -80,6 +80,7 @@ Public Class DownLoad
 			End If
 		Next
 
+		Return True
 	End Function
 	''' <summary>
 	''' フォルダ内のファイル一覧と前回のファイル一覧を比較して合計サイズを取得
@@ -128,10 +129,10 @@ Public Class DownLoad
 					ps.DownloadTaisyo = True
 				End If
 			Catch ex As Exception
-				' Any error while checking marks the item complete, so it is skipped, not retried.
-				ps.flgStart = True
-				ps.flgComplate = True
-				ps.DownloadTaisyo = False
+				' Any error while checking marks the item incomplete, so it is downloaded again.
+				ps.flgStart = False
+				ps.flgComplate = False
+				ps.DownloadTaisyo = True
 			End Try
 		Next
 
