@@ -121,6 +121,7 @@ Public Class PDFViewerManeger
                     RemoveHandler webpv.Unloaded, AddressOf _webpdfview_Unloaded
                     webpv.ClearPDFView()
                     webpv.Close()
+                    webpv.Dispose()
                 End If
 
             Next
