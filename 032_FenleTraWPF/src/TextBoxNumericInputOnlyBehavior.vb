@@ -81,8 +81,8 @@ Public Class TextBoxNumericInputOnlyBehavior
         Dim txt As TextBox = TryCast(sender, TextBox)
 
         If txt IsNot Nothing Then
-            ' Only key codes are checked; modifier keys such as Shift are not examined.
-            If (e.Key >= Key.D0 AndAlso e.Key <= Key.D9) OrElse (e.Key >= Key.NumPad0 AndAlso e.Key <= Key.NumPad9) Then
+            ' Top-row digit keys are allowed only while Shift is not held.
+            If (e.Key >= Key.D0 AndAlso e.Key <= Key.D9 AndAlso (Keyboard.Modifiers And ModifierKeys.Shift) = ModifierKeys.None) OrElse (e.Key >= Key.NumPad0 AndAlso e.Key <= Key.NumPad9) Then
                 '数字キーであれば入力を許可
                 e.Handled = Not True
 
