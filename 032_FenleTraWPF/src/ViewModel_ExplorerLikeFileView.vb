@@ -21,8 +21,9 @@ Public Class ViewModel_ExplorerLikeFileView
         End Get
         Set(value As String)
             If IO.Directory.Exists(value) Then
-                ' A trailing backslash is removed, so "D:\work\" is stored as "D:\work".
+                ' A trailing backslash is removed, so "D:\work\" is stored as "D:\work". A drive root keeps it.
                 _CurrentDirectoryPath = value.TrimEnd("\"c)
+                If _CurrentDirectoryPath.EndsWith(":") Then _CurrentDirectoryPath &= "\"
                 OnPropertyCahnged("CurrentDirectoryPath")
                 OnPropertyCahnged("CurrentDirectoryFileInfos")
             Else
@@ -167,7 +168,7 @@ Public Class ViewModel_ExplorerLikeFileView
                         Return True
                     End If
                     '拡張子=拡張子 の場合
-                    If strFilter.Contains(strExtension) Then Return True
+                    If (strFilter & ";").Contains(strExtension & ";") Then Return True
                     Return False
             End Select
         End If
@@ -205,10 +206,10 @@ Public Class ViewModel_ExplorerLikeFileView
             If Not File.Exists(strTargetPath) Then Return False
             If _blnLinkFileVisible Then
                 If String.IsNullOrWhiteSpace(strFilter) OrElse strFilter = "*" Then Return True
-                ' The filter is expected to be a list of extensions, each ending in ";". For
-                ' example, a target "a.pdf" matches ".pdf;.txt;". The target extension is compared
-                ' as it is, without lowercasing.
-                If strFilter.Contains(strExt & ";") Then Return True
+                ' The filter is a list of extensions separated by ";". For example, a target
+                ' "a.pdf" matches ".pdf;.txt". The target extension is lowercased before it is
+                ' compared.
+                If (strFilter & ";").Contains(strExt.ToLower & ";") Then Return True
                 Return False
             Else
                 Return False
