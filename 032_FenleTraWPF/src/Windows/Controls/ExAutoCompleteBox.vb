@@ -33,7 +33,7 @@ Namespace Windows.Controls
             MyBase.OnMouseUp(e)
             If e.ChangedButton = MouseButton.Left Then
                 ' A left release copies the remembered choice into Text and clears the state.
-                Me.Text = selectionText
+                If int同名一致 <> 0 Then Me.Text = selectionText
                 int同名一致 = 0
                 selectionText = ""
             End If
