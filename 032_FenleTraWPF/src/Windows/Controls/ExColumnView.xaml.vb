@@ -95,7 +95,7 @@ Partial Public Class ExColumnView : Implements IDisposable
     Public Function createSSList() As Boolean
         ' Resetting to -1 makes the first grid created SS0.
         _SS_Count = -1
-        createSS(ItemsSource)
+        Return createSS(ItemsSource)
     End Function
     Private Function createSS(tv_Model As IEnumerable(Of TreeView_Model)) As Boolean
         Try
@@ -255,6 +255,7 @@ Partial Public Class ExColumnView : Implements IDisposable
                           End If
 
 
+                          RemoveHandler thisSS.SelectionChanged, AddressOf SS_SelectionChanged
                           AddHandler thisSS.SelectionChanged, AddressOf SS_SelectionChanged
 
                       End Sub, System.Windows.Threading.DispatcherPriority.Loaded)
@@ -297,7 +298,10 @@ Partial Public Class ExColumnView : Implements IDisposable
             ' navigates.
             If Me.IsKeyboardFocusWithin Then
                 If TypeOf sender Is GcSpreadGrid Then
-                    If sender.ActiveColumn.Name = "表示" Then Exit Sub
+                    If sender.ActiveColumn.Name = "表示" Then
+                        If System.Windows.Input.Mouse.LeftButton = System.Windows.Input.MouseButtonState.Pressed Then IgnoreSsMouseLeftButtonUpEvent = True
+                        Exit Sub
+                    End If
                     SS_MouseDown(sender)
                 End If
             Else
@@ -306,7 +310,7 @@ Partial Public Class ExColumnView : Implements IDisposable
             End If
             ' Marks the click as handled so the MouseLeftButtonUp from the same click does not
             ' rebuild the columns a second time.
-            IgnoreSsMouseLeftButtonUpEvent = True
+            If System.Windows.Input.Mouse.LeftButton = System.Windows.Input.MouseButtonState.Pressed Then IgnoreSsMouseLeftButtonUpEvent = True
 
         Catch ex As Exception
             Throw New ApplicationException(ex.Message)
@@ -393,6 +397,11 @@ Partial Public Class ExColumnView : Implements IDisposable
 
                 If UseSsMouseLeftButtonUpEvent Then RemoveHandler SS.MouseLeftButtonUp, AddressOf SsMouseLeftButtonUp
 
+                Dim 加算した幅 As Double = 0
+                If _加算済みの幅.TryGetValue(SS.Name, 加算した幅) Then
+                    Me.Width -= 加算した幅
+                    _加算済みの幅.Remove(SS.Name)
+                End If
                 Grid1.Children.Remove(SS)
                 Grid1.UnregisterName("SS" & i)
 
@@ -425,7 +434,10 @@ Partial Public Class ExColumnView : Implements IDisposable
                                   ' ActualWidth is zero until layout, which is why this work is
                                   ' deferred to Loaded priority. The control widens by each column
                                   ' laid out.
+                                  Dim 前回の幅 As Double = 0
+                                  If _加算済みの幅.TryGetValue(thisSS.Name, 前回の幅) Then Me.Width -= 前回の幅
                                   Me.Width += thisSS.ActualWidth
+                                  _加算済みの幅(thisSS.Name) = thisSS.ActualWidth
                                   ' SSAllLoad fires when the column at the level of the last
                                   ' confirmed leaf has been laid out.
                                   If thisSS.Tag = lastLevel Then
@@ -655,6 +667,7 @@ Partial Public Class ExColumnView : Implements IDisposable
     ''' </summary>
     Private _SS_Count As Integer = -1
     Private _SS_ClickIndex As Integer = 0
+    Private _加算済みの幅 As New Dictionary(Of String, Double)
     ''' <summary>
     ''' Node chosen at each level, keyed by column index.
     ''' </summary>
