@@ -11,6 +11,7 @@ Public Class AnimatedGIFViewer
     Private _GIFDecoder As GifBitmapDecoder
     Private _FrameTimer As Timer
     Private _ShowingFrame As Boolean = False
+    Private ReadOnly _FrameLock As New Object()
     Private _FrameIndex As Integer
     Public Shared ReadOnly GIFSourceProperty As DependencyProperty =
        DependencyProperty.Register("GIFSource", GetType(Uri), GetType(AnimatedGIFViewer),
@@ -36,15 +37,20 @@ Public Class AnimatedGIFViewer
         _FrameTimer = New Timer(AddressOf ShowFrame, Nothing, 100, 100)
     End Sub
     Private Sub ShowFrame(ByVal State As Object)
-        ' Skips a tick while the previous one is still inside Dispatcher.Invoke, so ticks do not
+        ' Skips a tick while the previous frame update is still queued on the UI thread, so ticks do not
         ' pile up on the UI thread.
-        If Not _ShowingFrame Then
+        Dim Enter As Boolean
+        SyncLock _FrameLock
+            Enter = Not _ShowingFrame
             _ShowingFrame = True
-            Dispatcher.Invoke(System.Windows.Threading.DispatcherPriority.Normal, New Action(AddressOf OnFrameChanged))
-            _ShowingFrame = False
+        End SyncLock
+        If Enter Then
+            Dispatcher.BeginInvoke(System.Windows.Threading.DispatcherPriority.Normal, New Action(AddressOf OnFrameChanged))
         End If
     End Sub
     Private Sub OnFrameChanged()
+        _ShowingFrame = False
+        If IsNothing(_GIFDecoder) Then Exit Sub
         Me.Source = _GIFDecoder.Frames(_FrameIndex)
         _FrameIndex += 1
         ' Wraps after the last frame. For example, 4 frames show 0, 1, 2, 3, 0.
@@ -58,7 +64,7 @@ Public Class AnimatedGIFViewer
             Dim WaitHandle As New AutoResetEvent(False)
             ' Waits up to one second for a running callback to finish before the timer is dropped.
             _FrameTimer.Dispose(WaitHandle)
-            WaitHandle.WaitOne(1000)
+            If WaitHandle.WaitOne(1000) Then WaitHandle.Dispose()
             _ShowingFrame = False
             _FrameTimer = Nothing
         End If
