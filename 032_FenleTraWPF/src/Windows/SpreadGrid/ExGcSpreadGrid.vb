@@ -377,9 +377,9 @@ Public Class ExGcSpreadGrid
 
         If SS.ActiveRow IsNot Nothing Then
 
-            ' Nothing clears the row's own brush, so the row shows the grid's inherited
-            ' background.
-            SS.ActiveRow.Background = Nothing 'セルからアクティブ状態が外れた場合は元の色に戻す
+            ' The brush saved on enter is put back, so a row without its own brush shows the
+            ' grid's inherited background.
+            SS.ActiveRow.Background = cellBackGround 'セルからアクティブ状態が外れた場合は元の色に戻す
 
         End If
 
