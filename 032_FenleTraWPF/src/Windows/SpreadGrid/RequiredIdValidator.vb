@@ -18,7 +18,7 @@ Public Class RequiredIdValidator
     Public Overrides Function IsValid(ByVal evaluator As ICalcEvaluator, ByVal rowIndex As Integer, ByVal columnIndex As Integer, ByVal actualValue As IActualValue) As Boolean
         Dim val = actualValue.GetValue()
         ' Only Nothing or an empty string fail. Whitespace passes.
-        If val Is Nothing OrElse val = "" Then
+        If val Is Nothing OrElse (TypeOf val Is String AndAlso DirectCast(val, String) = "") Then
             Return False
         End If
         Return True
