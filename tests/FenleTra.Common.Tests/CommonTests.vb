@@ -24,6 +24,23 @@ Public Class CommonTests
     End Sub
 
     <Fact>
+    Public Sub Parameter_set_with_a_trailing_delimiter_appends_no_bare_entry()
+        Dim d As New DalviLin
+        Assert.Equal("a=1,b=3", d.PrmSet("a=1,b=2", "b=3,", ","))
+    End Sub
+
+    <Fact>
+    Public Sub Parameter_key_written_with_a_full_width_space_before_equals_is_found()
+        Dim d As New DalviLin
+        Assert.Equal("1", d.PrmGet("甲　=1;乙 =2", "甲"))
+    End Sub
+
+    <Fact>
+    Public Sub Address_kanji_numbers_with_ten_are_written_as_digits()
+        Assert.Equal("架空市本町３０－１５", NormalizeAddressStr("架空市本町三十番十五号"))
+    End Sub
+
+    <Fact>
     Public Sub Era_dates_are_written_in_the_Japanese_calendar()
         Dim d As New DalviLin
         Dim value As String = "2019/05/01"
