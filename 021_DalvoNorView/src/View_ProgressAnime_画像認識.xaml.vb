@@ -222,9 +222,11 @@ Public Class View_ProgressAnime_画像認識
             ' application.
             If System.IO.File.Exists(System.IO.Path.Combine(_strTempFolder, "非表示.inf")) Then
                 Me.Close()
+                Return
             End If
             If System.IO.File.Exists(System.IO.Path.Combine(_strTempFolder, "終了.inf")) Then
                 Me.Close()
+                Return
             End If
             ' The check on 0 avoids dividing by zero. CInt rounds half to even, so 1/8 = 12.5
             ' shows "1/8  12%" and 3/12 shows "3/12  25%".
