@@ -255,16 +255,16 @@ Public Class View_ProgressAnime_画像認識
                 System.Windows.Forms.Screen.GetWorkingArea( _
                     New System.Drawing.Point(CInt(Me.Left), CInt(Me.Top)))
             ' The window is placed 300 units above the vertical centre of the working area and
-            ' clamped to 0. Example: work area 1920x1040 gives Left 660 and Top 95.
+            ' clamped to its origin. Example: work area 1920x1040 gives Left 660 and Top 95.
             Dim formTop As Double = workingRect.Y + _
                 (workingRect.Height - Me.Height) / 2 - 300
             Dim formLeft As Double = workingRect.X + _
                 (workingRect.Width - Me.Width) / 2
-            If formLeft < 0 Then
-                formLeft = 0
+            If formLeft < workingRect.X Then
+                formLeft = workingRect.X
             End If
-            If formTop < 0 Then
-                formTop = 0
+            If formTop < workingRect.Y Then
+                formTop = workingRect.Y
             End If
             Me.Left = formLeft
             Me.Top = formTop
