@@ -332,15 +332,14 @@ Public Class H2ProgressViewManager
                 Return
             End If
 
-            ' The file's own write time becomes the new baseline, so only a later write is treated
-            ' as new, and the idle timeout counts from the last write.
-            _dtChecked前回 = fileChecked.LastWriteTime
-
             Using reader As IO.StreamReader = fileChecked.OpenText
                 '内容を全て読み込む。
                 strResult = reader.ReadToEnd()
                 reader.Close() 'ファイルを閉じる
             End Using
+            ' After a read with content, the file's own write time becomes the new baseline, so
+            ' only a later write is treated as new, and the idle timeout counts from the last write.
+            If String.IsNullOrEmpty(strResult) = False Then _dtChecked前回 = fileChecked.LastWriteTime
 
             Dim stringData As New FenleTra.Common.ObraNex.DalviLin
             Dim strText As String
@@ -351,7 +350,7 @@ Public Class H2ProgressViewManager
 
             ' blnTrueOrFalse is always True, so each "blnTrueOrFalse = x" test here and below is
             ' just x itself. Empty content throws; the catch below logs it, and since the write
-            ' time was already recorded, that write is not read again.
+            ' time was not recorded, the next tick reads the file again.
             If blnTrueOrFalse = String.IsNullOrEmpty(strResult) Then
                 Throw New ArgumentException("指定のファイルに記述がありません。")
             End If
