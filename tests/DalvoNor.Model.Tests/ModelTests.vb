@@ -25,6 +25,20 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub Get全帳票種類_NoTwoColumnsOfATableReadTheSameCell()
+        Dim 全帳票定義 As New H2_全帳票定義Class
+        Call New set帳票定義().Get全帳票種類(全帳票定義)
+
+        ' 神奈川県横浜市土木_登録単価一覧表_2 read 単価 from the cell of 単価年月
+        For Each d In 全帳票定義.lst帳票定義.Where(Function(x) x.lst表 IsNot Nothing)
+            For Each t In d.lst表.Where(Function(x) x.lst列 IsNot Nothing)
+                Dim cells = t.lst列.Select(Function(c) c.row & "," & c.col).ToList
+                Assert.True(cells.Distinct.Count = cells.Count, d.帳票名 & " " & String.Join(" ", cells))
+            Next
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Get全帳票種類_個別設定TakesOnlyTheDefinitionsOfTheImagesKind()
         Dim 全帳票定義 As New H2_全帳票定義Class
         Dim countDefault = 121
