@@ -120,6 +120,14 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub 誤認識辞書_KeyAfterHalfWidthVoicedKanaReplacesOnlyTheKey()
+        Dim setter As New set帳票定義
+        Dim dic As New Dictionary(Of String, String) From {{"工亊", "工事"}}
+        ' "ｶﾞ" is two characters, but one once widened for the search
+        Assert.Equal("ｶﾞｽ工事", setter.認識結果置換_分割("広島県", "ｶﾞｽ工亊", dic))
+    End Sub
+
+    <Fact>
     Public Sub 誤認識辞書_FromText_SkipsBadLinesAndPutsBlankReplacementsLast()
         Dim setter As New set帳票定義
         Dim dic As New Dictionary(Of String, String) From {{"ＡＢ", "x"}}
