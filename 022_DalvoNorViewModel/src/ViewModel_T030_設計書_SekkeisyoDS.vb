@@ -383,6 +383,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
     ''' </summary>
     Protected Overrides Function clone積算_Dataset(source積算ID As Integer, create積算ID As Integer) As Boolean
         Dim dr As DataSet_Sekkeisyo.T031Row = Nothing
+        Dim addedT031 As DataSet_Sekkeisyo.T031Row = Nothing
         'source積算データを取得する
         Try
             'Workingset
@@ -401,6 +402,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                 Next
                 newrow_327.L001_積算No = create積算ID
                 _dsSekkeisyo.T031.AddT031Row(newrow_327)
+                addedT031 = newrow_327
             End If
             'ProcessMemorFree
             Dim pmf = New FenleTra.Common.Diagnostics.Process()
@@ -417,10 +419,8 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                     End If
                 End If
             Else
-                ' RejectChanges reverts every pending change in T031, not only the copied row.
-                ' Edits made earlier that are still unsaved are lost here and at the other early
-                ' exits.
-                _dsSekkeisyo.T031.RejectChanges()
+                ' Only the row copied above is removed from T031.
+                If addedT031 IsNot Nothing Then _dsSekkeisyo.T031.Rows.Remove(addedT031)
                 Return False
             End If
             If _dsSekkeisyo.T010.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = Me._T030_設計書.設計書No).Count < 1 Then 'datasetにない
@@ -453,7 +453,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                     Return False
                 End If
             Else
-                _dsSekkeisyo.T031.RejectChanges()
+                If addedT031 IsNot Nothing Then _dsSekkeisyo.T031.Rows.Remove(addedT031)
                 Return False
             End If
             If _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = Me._T030_設計書.設計書No).Count < 1 Then 'datasetにない
@@ -469,7 +469,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                     End If
                 End If
             Else
-                _dsSekkeisyo.T031.RejectChanges()
+                If addedT031 IsNot Nothing Then _dsSekkeisyo.T031.Rows.Remove(addedT031)
                 Return False
             End If
             current.Refresh()
@@ -480,7 +480,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
                     End If
                 End If
             Else
-                _dsSekkeisyo.T031.RejectChanges()
+                If addedT031 IsNot Nothing Then _dsSekkeisyo.T031.Rows.Remove(addedT031)
                 Return False
             End If
             current.Refresh()
@@ -489,7 +489,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
             ' 300,000,000 and a current value of 420,000,000 give a delta of 120,000,000.
             Dim delta As Integer = current.WorkingSet - inputSize
             If Not pmf.checkCurrentProcessMemorFree32(delta, _設計書のサイズが大きい場合のメッセージ) Then
-                _dsSekkeisyo.T031.RejectChanges()
+                If addedT031 IsNot Nothing Then _dsSekkeisyo.T031.Rows.Remove(addedT031)
                 Return False
             End If
 
