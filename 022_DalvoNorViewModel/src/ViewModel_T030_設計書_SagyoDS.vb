@@ -950,6 +950,8 @@ Public Class ViewModel_T030_設計書_SagyoDS
 
                     If _dm_Sagyo.U041_Update(_dsSagyo) = False Then Return False
 
+                Else
+                    Return False
                 End If
             End If
 

@@ -692,7 +692,7 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
     ''' <summary>
     ''' The Y010 to Y013 flags record which of the section IDs 0 to 3 exist. Example: sections 0 and
     ''' 2 give True, False, True, False. The archive row is written before T030, and T030 is saved
-    ''' whatever that step returns.
+    ''' whatever that step returns; a failure there makes the return value False.
     ''' </summary>
     Public Overrides Function save_Database() As Boolean
         If childViewModel_T031_設計書_積算.lstT031_設計書_積算.Where(Function(c) c.T031_L001_積算ID = 0).Count > 0 Then
@@ -715,8 +715,8 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
         Else
             _dsSekkeisyo.T030(0).Y013_積算4 = False
         End If
-        Me.T041Update自動読込設計書ファイルData()
-        Return _dmSekkeisyo.T030_Update(_dsSekkeisyo)
+        Dim blTemplate = Me.T041Update自動読込設計書ファイルData()
+        Return _dmSekkeisyo.T030_Update(_dsSekkeisyo) AndAlso blTemplate
     End Function
     ''' <summary>
     ''' This writes every table of the shared dataset, not only T030.
@@ -762,10 +762,10 @@ Public Class ViewModel_T030_設計書_SekkeisyoDS
     'save
     Protected Overrides Function T041Update自動読込設計書ファイルData() As Boolean
         Try
-            ' Exit Try jumps past the Catch to Return True. Having no archive bytes and failing
-            ' the lookup both report success.
+            ' Exit Try jumps past the Catch to Return True: having no archive bytes reports
+            ' success. A failed lookup reports failure.
             If _byt自動読込設計書lzhファイル Is Nothing Then Exit Try
-            If T041Fill自動読込設計書ファイルData() = False Then Exit Try
+            If T041Fill自動読込設計書ファイルData() = False Then Return False
 
             Dim row As DataSet_Sekkeisyo.T041Row
             If _T041Row_自動読込設計書ファイルData Is Nothing Then
