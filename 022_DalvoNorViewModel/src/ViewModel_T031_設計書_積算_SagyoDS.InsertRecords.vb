@@ -20,7 +20,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim r1 As DataSet_Sagyo.U031Row = _
                 (From c In _dsSagyo.U031 _
-                Where c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0).FirstOrDefault
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0).FirstOrDefault
 
             ' Example: No 2 gives 20, so the new sub-estimate's L001 is 100020.
             Dim int振分積算No As Integer = 追加_複数設計書No * 10
@@ -196,8 +196,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
         Try
 
             '40レコードの追加
-            If _dsSagyo.U040.Where(Function(c) c.L000_設計書No = 設計書No And
-                                           c.L001_積算No = 積算ID And
+            If _dsSagyo.U040.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                           c.L001_積算No = 積算ID AndAlso
                                            c.L002_階層ID > 10).Count < 1 Then
 
                 If _dm_Sagyo.U040_FillBy_L000(_dsSagyo, CType(設計書No, Integer), False) = False Then Return False
@@ -206,8 +206,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_10 As DataSet_Sagyo.U040Row = _
                 (From c In _dsSagyo.U040 _
-                Where c.L000_設計書No = 設計書No And
-                      c.L001_積算No = 積算ID And
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                      c.L001_積算No = 積算ID AndAlso
                       c.L002_階層ID = 10 _
                 ).FirstOrDefault
 
@@ -238,8 +238,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_20 As DataSet_Sagyo.U040Row = _
                 (From c In _dsSagyo.U040 _
-                Where c.L000_設計書No = 設計書No And
-                      c.L001_積算No = 積算ID And
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                      c.L001_積算No = 積算ID AndAlso
                       c.L002_階層ID = 20 _
                 ).FirstOrDefault
 
@@ -261,8 +261,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_30以降 As IEnumerable(Of DataSet_Sagyo.U040Row) = _
                 From c In _dsSagyo.U040 _
-                Where c.L000_設計書No = 設計書No And
-                      c.L001_積算No = 積算ID And
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                      c.L001_積算No = 積算ID AndAlso
                       c.L002_階層ID >= 30 '階層10、20以外は 30以上であると仮定
 
             Dim rs30 = New List(Of DataSet_Sagyo.U040Row)
@@ -318,8 +318,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             '一度,表示/印刷操作をすれば,リストと同じ数のレコードがDSに格納され,2度目からは実行されない.
 
-            If _dsSagyo.U000.Where(Function(c) c.L000_設計書No = 設計書No And
-                                           c.L001_設計書階層積算No = 積算ID And
+            If _dsSagyo.U000.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                                           c.L001_設計書階層積算No = 積算ID AndAlso
                                            c.L002_設計書階層カウントNo > 10).Count < 1 Then
 
                 If _dm_Sagyo.U000_FillBy_L000(_dsSagyo, CType(設計書No, Integer), False) = False Then Return False
@@ -328,8 +328,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_10 As DataSet_Sagyo.U000Row = _
                 (From c In _dsSagyo.U000 _
-                Where c.L000_設計書No = 設計書No And
-                      c.L001_設計書階層積算No = 積算ID And
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                      c.L001_設計書階層積算No = 積算ID AndAlso
                       c.L002_設計書階層カウントNo = 10 _
                 ).FirstOrDefault
 
@@ -361,8 +361,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_20 As DataSet_Sagyo.U000Row = _
                 (From c In _dsSagyo.U000 _
-                Where c.L000_設計書No = 設計書No And
-                      c.L001_設計書階層積算No = 積算ID And
+                Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                      c.L001_設計書階層積算No = 積算ID AndAlso
                       c.L002_設計書階層カウントNo = 20 _
                 ).FirstOrDefault
 
@@ -388,8 +388,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             Dim target階層_30以降 As IEnumerable(Of DataSet_Sagyo.U000Row) = _
              From c In _dsSagyo.U000 _
-             Where c.L000_設計書No = 設計書No And
-                   c.L001_設計書階層積算No = 積算ID And
+             Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso
+                   c.L001_設計書階層積算No = 積算ID AndAlso
                    c.L002_設計書階層カウントNo >= 30 '現在,下層に子は無い.……10階層固定
 
             Dim rs30 = New List(Of DataSet_Sagyo.U000Row)

@@ -18,7 +18,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
         Try
             ' Reloads only when no rows above level 10 exist yet, so loaded edits are not
             ' refilled.
-            If (From c In _dsSagyo.U040 Where c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID > 10).Count < 1 Then
+            If (From c In _dsSagyo.U040 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID > 10).Count < 1 Then
                 If Not _dm_Sagyo.U040_FillBy_L000(_dsSagyo, 設計書No, False) Then
                     Return False
                 End If
@@ -26,7 +26,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
 
             ' The summary row for document N sits under 積算No 0 at 階層ID 10 + N, e.g. document 3
             ' gives 13.
-            Dim row As DataSet_Sagyo.U040Row = (From c In _dsSagyo.U040 Where (c.L000_設計書No = 設計書No And c.L001_積算No = 0) And c.L002_階層ID = 10 + 更新_複数設計書No).FirstOrDefault
+            Dim row As DataSet_Sagyo.U040Row = (From c In _dsSagyo.U040 Where c.RowState <> DataRowState.Deleted AndAlso (c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0) AndAlso c.L002_階層ID = 10 + 更新_複数設計書No).FirstOrDefault
 
 
             ' A missing summary row is not an error and still returns True.
