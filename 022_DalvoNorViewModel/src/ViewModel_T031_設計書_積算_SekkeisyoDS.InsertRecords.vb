@@ -17,7 +17,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             Dim T030row = (From c In _dsSekkeisyo.T030
                            Where c.L000_設計書No = 設計書No).FirstOrDefault
             Dim T031row = (From c In _dsSekkeisyo.T031
-                           Where c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0).FirstOrDefault
+                           Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0).FirstOrDefault
             ' Slot numbers step by ten, so section 2 gives 20, a summary 積算No of 100020 and a
             ' title 積算No of 130020.
             Dim int複数設計書No As Integer = 追加_複数設計書No * 10
@@ -155,13 +155,13 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
     Protected Overrides Function insert_複数設計書レコード_040(int追加対象L001 As Integer, 追加_複数設計書No As Integer, row複数設計書 As Row_複数設計書) As Boolean
         Try
             ' The table is loaded only when no rows above 階層ID 10 are present for this 積算.
-            If (From c In _dsSekkeisyo.T040 Where c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID > 10).Count < 1 Then
+            If (From c In _dsSekkeisyo.T040 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID > 10).Count < 1 Then
                 If _dm_Sekkeisyo.T040_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then
                     Return False
                 End If
             End If
 
-            Dim rowT40 = (From c In _dsSekkeisyo.T040 Where c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID = 10).FirstOrDefault
+            Dim rowT40 = (From c In _dsSekkeisyo.T040 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 10).FirstOrDefault
             '複数設計書_積算L002 = 30 複数設計書選択行
             '工事費整理行
             Dim s As New DalviLin
@@ -182,7 +182,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             End If
 
             '直工、準備行
-            Dim rowT40_chokuko = (From c In _dsSekkeisyo.T040 Where c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID = 20).FirstOrDefault
+            Dim rowT40_chokuko = (From c In _dsSekkeisyo.T040 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 20).FirstOrDefault
             If rowT40_chokuko IsNot Nothing Then
                 ' Section 0 reuses the existing row 20, so a copy is made only for later
                 ' sections.
@@ -197,7 +197,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             End If
 
             '2点目以降の工事費
-            Dim rows2 = From c In _dsSekkeisyo.T040 Where c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID >= 30
+            Dim rows2 = From c In _dsSekkeisyo.T040 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID >= 30
             Dim addrows As New List(Of DataSet_Sekkeisyo.T040Row)
             ' First throws when no row has 階層ID 30 or more; the catch then logs it and returns
             ' False. Copies are numbered upward from the current highest 階層ID.
@@ -242,13 +242,13 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
     Protected Overrides Function insert_複数設計書レコード_000(int追加対象L001 As Integer, 追加_複数設計書No As Integer, row複数設計書 As Row_複数設計書) As Boolean
         Try
             ' The table is loaded only when no rows above count 10 are present for this 積算.
-            If (From c In _dsSekkeisyo.T000 Where c.L000_設計書No = 設計書No And c.L001_設計書階層積算No = 積算ID And c.L002_設計書階層カウントNo > 10).Count < 1 Then
+            If (From c In _dsSekkeisyo.T000 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_設計書階層積算No = 積算ID AndAlso c.L002_設計書階層カウントNo > 10).Count < 1 Then
                 If _dm_Sekkeisyo.T000_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then
                     Return False
                 End If
             End If
 
-            Dim rowT000 = (From c In _dsSekkeisyo.T000 Where c.L000_設計書No = 設計書No And c.L001_設計書階層積算No = 積算ID And c.L002_設計書階層カウントNo = 10).FirstOrDefault
+            Dim rowT000 = (From c In _dsSekkeisyo.T000 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_設計書階層積算No = 積算ID AndAlso c.L002_設計書階層カウントNo = 10).FirstOrDefault
             '複数設計書_積算L002 = 30 複数設計書選択行
             '工事費整理行
             Dim s As New DalviLin
@@ -272,7 +272,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             End If
 
             '直工、準備行
-            Dim rowT000_chokuko = (From c In _dsSekkeisyo.T000 Where c.L000_設計書No = 設計書No And c.L001_設計書階層積算No = 積算ID And c.L002_設計書階層カウントNo = 20).FirstOrDefault
+            Dim rowT000_chokuko = (From c In _dsSekkeisyo.T000 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_設計書階層積算No = 積算ID AndAlso c.L002_設計書階層カウントNo = 20).FirstOrDefault
             If rowT000_chokuko IsNot Nothing Then
                 If 追加_複数設計書No = 0 Then
                     rowT000_chokuko.L007_子設計書ID = 130000
@@ -290,7 +290,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             End If
 
             '2点目以降の工事費
-            Dim rows2 = From c In _dsSekkeisyo.T000 Where c.L000_設計書No = 設計書No And c.L001_設計書階層積算No = 積算ID And c.L002_設計書階層カウントNo >= 30
+            Dim rows2 = From c In _dsSekkeisyo.T000 Where c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_設計書階層積算No = 積算ID AndAlso c.L002_設計書階層カウントNo >= 30
             Dim addrows As New List(Of DataSet_Sekkeisyo.T000Row)
             ' Same numbering as the T040 copies. First throws when there are no rows at 30 or
             ' above.

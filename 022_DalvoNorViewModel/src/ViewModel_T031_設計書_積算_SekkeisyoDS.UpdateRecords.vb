@@ -22,12 +22,12 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
 	Public Overrides Function update_複数設計書レコード(更新_複数設計書No As Integer, row複数設計書 As Row_複数設計書) As Boolean
 		' T040 rows are loaded only when none beyond 階層ID 10 exist for this 積算ID, so rows already
 		' present are kept.
-		Dim l10数量 = _dsSekkeisyo.T040.Where(Function(c) c.L000_設計書No = 設計書No And c.L001_積算No = 積算ID And c.L002_階層ID > 10).Count
+		Dim l10数量 = _dsSekkeisyo.T040.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID > 10).Count
 		If l10数量 < 1 Then
 			If _dm_Sekkeisyo.T040_FillBy_L000(_dsSekkeisyo, 設計書No, False) = False Then Return False
 		End If
 		' The renamed entry sits on 積算No 0 at 階層ID 10 + 更新_複数設計書No, e.g. No 3 gives 階層ID 13.
-		Dim dr As DalvoNor.Model.DataSet_Sekkeisyo.T040Row = _dsSekkeisyo.T040.FirstOrDefault(Function(c) c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0 And c.L002_階層ID = 10 + 更新_複数設計書No)
+		Dim dr As DalvoNor.Model.DataSet_Sekkeisyo.T040Row = _dsSekkeisyo.T040.FirstOrDefault(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 0 AndAlso c.L002_階層ID = 10 + 更新_複数設計書No)
 		If dr IsNot Nothing Then
 			Dim s = New FenleTra.Common.ObraNex.DalviLin()
 			' The new name goes into M900_M_予備2 under the key 名称_編集.
