@@ -55,7 +55,7 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
                 row.L007_経費合算積算No = int複数設計書_L001
                 ' The first line of the name becomes the title and the second the spec; any
                 ' further lines are dropped.
-                Dim ss As String() = row複数設計書.経費区分名.Split(vbCr)
+                Dim ss As String() = row複数設計書.経費区分名.Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
                 If ss.Length >= 1 Then
                     row.A011_経費区分名称_子設計書基本情報_事業名称タイトル = ss(0)
                 End If
