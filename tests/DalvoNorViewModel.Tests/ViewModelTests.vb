@@ -42,4 +42,168 @@ Public Class ViewModelTests
         Assert.Same(hits, 数値範囲検索.Invoke(vm, New Object() {hits, ""}))
     End Sub
 
+    ' --- Estimate view models (T031): sub-documents and code replacements, on in-memory datasets ---
+
+    Private Shared Sub SetEstimateMember(target As Object, name As String, value As Object)
+        Dim t = target.GetType
+        Do While t IsNot Nothing
+            Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly
+            Dim f = t.GetField(name, flags)
+            If f IsNot Nothing Then f.SetValue(target, value) : Return
+            Dim p = t.GetProperty(name, flags)
+            If p IsNot Nothing Then p.SetValue(target, value) : Return
+            t = t.BaseType
+        Loop
+        Throw New MissingMemberException(name)
+    End Sub
+
+    Private Shared Function CallEstimateMember(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim m = target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Try
+            Return m.Invoke(target, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>Adds a row with the given column values; other non-null columns get 0 or "".</summary>
+    Private Shared Function AddEstimateRow(table As DataTable, ParamArray values() As Object) As DataRow
+        Dim row = table.NewRow
+        For i = 0 To values.Length - 1 Step 2
+            row(CStr(values(i))) = values(i + 1)
+        Next
+        For Each c As DataColumn In table.Columns
+            If Not c.AllowDBNull AndAlso row.IsNull(c) Then row(c) = If(c.DataType Is GetType(String), CObj(""), Convert.ChangeType(0, c.DataType))
+        Next
+        table.Rows.Add(row)
+        Return row
+    End Function
+
+    ''' <summary>
+    ''' Design document 1 with estimate 0 (levels 10, 20 and 30) as loaded from storage, in the
+    ''' Sagyo (U tables) or Sekkeisyo (T tables) dataset, behind a view model made without services.
+    ''' </summary>
+    Private Shared Function EstimateOnDataset(vm As ViewModel_T031_設計書_積算, ds As DataSet, u As String, dsField As String) As DataSet
+        AddEstimateRow(ds.Tables(u & "030"), "L000_設計書No", 1)
+        AddEstimateRow(ds.Tables(u & "031"), "L000_設計書No", 1, "L001_積算No", 0)
+        For Each level In {10, 20, 30}
+            AddEstimateRow(ds.Tables(u & "040"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", level, "M900_M_予備2", "")
+            AddEstimateRow(ds.Tables(u & "000"), "L000_設計書No", 1, "L001_設計書階層積算No", 0, "L002_設計書階層カウントNo", level)
+        Next
+        AddEstimateRow(ds.Tables(u & "042"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 30, "A001_Key_変数名_一覧名_規格順序_選択順", "k")
+        AddEstimateRow(ds.Tables(u & "043"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 30)
+        ds.AcceptChanges()
+        SetEstimateMember(vm, dsField, ds)
+        vm.設計書No = "1"
+        SetEstimateMember(vm, "積算ID", 0)
+        For Each name In {"lstT031_複数設計書_表題", "lstT031_複数設計書_明細"}
+            SetEstimateMember(vm, name, Activator.CreateInstance(GetType(ViewModel_T031_設計書_積算).GetProperty(name).PropertyType))
+        Next
+        Return ds
+    End Function
+
+    Private Shared Function SubDocument() As Row_複数設計書
+        Return New Row_複数設計書 With {.経費区分名 = "名称" & vbCrLf & "規格", .工事費名 = "工事"}
+    End Function
+
+    Private Shared Function SubDocumentRows(ds As DataSet, u As String) As Integer
+        Return ds.Tables(u & "031").Select("L001_積算No >= 100000").Length +
+               ds.Tables(u & "040").Select("L001_積算No >= 100000").Length +
+               ds.Tables(u & "000").Select("L001_設計書階層積算No >= 100000").Length +
+               ds.Tables(u & "042").Select("L001_積算No >= 100000 OR L002_階層ID < 30").Length +
+               ds.Tables(u & "043").Select("L001_積算No >= 100000").Length
+    End Function
+
+    <Fact>
+    Public Sub SagyoSubDocumentAddedThenRemovedBeforeSavingLeavesNoRows()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SagyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sagyo, "U", "_dsSagyo")
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        Assert.NotEqual(0, SubDocumentRows(ds, "U"))
+        ' The rows just added leave their tables while the delete walks them.
+        Assert.True(vm.delete_複数設計書レコード(0))
+        Assert.Equal(0, SubDocumentRows(ds, "U"))
+    End Sub
+
+    <Fact>
+    Public Sub SagyoSubDocumentCanBeAddedAgainAfterASavedOneWasRemoved()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SagyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sagyo, "U", "_dsSagyo")
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        ds.AcceptChanges()
+        ' The removed rows stay in their tables, marked Deleted, until the next save.
+        Assert.True(vm.delete_複数設計書レコード(0))
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        Assert.Equal(2, ds.Tables("U031").Select("L001_積算No >= 100000").Length)
+    End Sub
+
+    <Fact>
+    Public Sub SagyoSubDocumentNameSplitsIntoTitleAndSpecOnCrLf()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SagyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sagyo, "U", "_dsSagyo")
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        Dim row = ds.Tables("U031").Select("L001_積算No = 100000").Single
+        Assert.Equal("名称", row("A011_経費区分名称_子設計書基本情報_事業名称タイトル"))
+        Assert.Equal("規格", row("A012_経費区分規格_子設計書基本情報_工事名称タイトル"))
+    End Sub
+
+    <Fact>
+    Public Sub SekkeisyoSubDocumentAddedThenRemovedBeforeSavingLeavesNoRows()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SekkeisyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sekkeisyo, "T", "_dsSekkeisyo")
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        Assert.NotEqual(0, SubDocumentRows(ds, "T"))
+        Assert.True(vm.delete_複数設計書レコード(0))
+        Assert.Equal(0, SubDocumentRows(ds, "T"))
+    End Sub
+
+    <Fact>
+    Public Sub SekkeisyoSubDocumentCanBeAddedAgainAfterASavedOneWasRemoved()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SekkeisyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sekkeisyo, "T", "_dsSekkeisyo")
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        ds.AcceptChanges()
+        Assert.True(vm.delete_複数設計書レコード(0))
+        Assert.True(vm.insert_複数設計書レコード(0, SubDocument()))
+        Assert.Equal(2, ds.Tables("T031").Select("L001_積算No >= 100000").Length)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the code-replacement steps as the estimate screen does: the rules are checked, the
+    ''' stored rules deleted and new ones inserted, then cleared.
+    ''' </summary>
+    Private Shared Sub ReplaceAndClearCodeReplacementRules(vm As ViewModel_T031_設計書_積算, rules As DataTable)
+        Assert.Equal("全て_計算設定_ID有り", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        ' The rules are entered again: the old ones go and the new ones come in their place.
+        CallEstimateMember(vm, "T041_コード置き換え_Delete")
+        CallEstimateMember(vm, "T041_コード置き換え_Insert", 0, "A", "B", "K2", Nothing)
+        Assert.Equal("全て_計算設定_ID有り", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        Dim live = rules.Select("", "", DataViewRowState.CurrentRows)
+        Assert.Equal("B", live.Single()("A011_データ1"))
+        ' The list is emptied: the rules are only deleted, and none are left to check.
+        CallEstimateMember(vm, "T041_コード置き換え_Delete")
+        Assert.Equal("T041無し", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        Assert.Empty(rules.Select("", "", DataViewRowState.CurrentRows))
+    End Sub
+
+    <Fact>
+    Public Sub SagyoCodeReplacementRulesCanBeReplacedAndCleared()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SagyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sagyo, "U", "_dsSagyo")
+        AddEstimateRow(ds.Tables("U041"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 10, "I000_区分_1_明細_5_共通基礎単価_6_共通損料単価", 7,
+               "L004_区分行", 0, "A001_Key1", "A", "A011_データ1", "C", "M900_M_予備1", "計算設定_ID=K1;")
+        ds.AcceptChanges()
+        ReplaceAndClearCodeReplacementRules(vm, ds.Tables("U041"))
+    End Sub
+
+    <Fact>
+    Public Sub SekkeisyoCodeReplacementRulesCanBeReplacedAndCleared()
+        Dim vm = Create(Of ViewModel_T031_設計書_積算_SekkeisyoDS)()
+        Dim ds = EstimateOnDataset(vm, New DataSet_Sekkeisyo, "T", "_dsSekkeisyo")
+        AddEstimateRow(ds.Tables("T041"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 10, "I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価", 7,
+               "L004_区分行", 0, "A001_Key1", "A", "A011_データ1", "C", "M900_M_予備1", "計算設定_ID=K1;")
+        ds.AcceptChanges()
+        ReplaceAndClearCodeReplacementRules(vm, ds.Tables("T041"))
+    End Sub
+
 End Class
