@@ -396,6 +396,7 @@ cnt:
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
+            If Erc = 0 Then Erc = -1
             Return False
         End Try
     End Function

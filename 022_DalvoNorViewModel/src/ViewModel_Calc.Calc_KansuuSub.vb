@@ -225,6 +225,7 @@ Partial Public Class ViewModel_Calc
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             'MessageBoxにメッセージ出力_PG
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
+            If Erc = 0 Then Erc = -1
 
             ' Tx0 and Tt6 may already be partly changed at this point.
             Return False

@@ -573,6 +573,7 @@ NOT_DEFINE:
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1, Nothing, Nothing, Nothing)
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
+            If Erc = 0 Then Erc = -1
             Calc_KigouSub = False
             Exit Function
         End Try

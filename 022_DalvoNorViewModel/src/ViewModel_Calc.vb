@@ -623,6 +623,7 @@ Kigou_Error:
             _myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
             _myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             _myMessagelog.Show(ex.Message, EventLogEntryType.Warning, 1)
+            If Erc = 0 Then Erc = -1
 
             Return False
 
