@@ -206,4 +206,56 @@ Public Class ViewModelTests
         ReplaceAndClearCodeReplacementRules(vm, ds.Tables("T041"))
     End Sub
 
+    <Fact>
+    Public Sub FormulaBracketsOfACallInsideASumCloseInStep()
+        Dim vm = Create(Of ViewModel_Calc)()
+        Dim Tx1 = "", Tx2 = "", Tx3 = "", Tx4 = "", Msg = ""
+        Dim Erc As Long = 0
+        Dim Dsp As Integer = 0
+        ' Tokens of "合算(a+f(b))": each function name leaves kind "H", and 合算 also leaves its "G" mark.
+        Dim Token = Sub(text As String)
+                        Assert.True(vm.Calc_KigouSub(0, 0, 0, 0, 0, 0, 0, "", 0, Date.Today, -1, text, Tx1, Tx2, Tx3, Tx4, Erc, Dsp, Msg))
+                    End Sub
+        Tx1 = "H" : Tx4 = "G"
+        Token("(")
+        Tx1 = "H"
+        Token("(")
+        Assert.Equal("G3", Tx4)
+        Token(")")
+        Token(")")
+        Assert.Equal("", Tx3)
+        Assert.Equal("", Tx4)
+        Assert.Equal(0L, Erc)
+    End Sub
+
+    <Fact>
+    Public Sub FormulaValueStoredAfterADeleteGetsItsOwnRow()
+        Dim vm = Create(Of ViewModel_Calc)()
+        vm._dsSekkeisyo = New DataSet_Sekkeisyo
+        vm._dicIndex_T042_L001_L002_I000_A001 = New Dictionary(Of String, Integer)
+        vm.Put_Data(1, 1, 1, 0, "a", "1", "", "", "", 0D, 0, "", "", 0L, 0, "")
+        vm.Put_Data(1, 1, 1, 0, "b", "2", "", "", "", 0D, 0, "", "", 0L, 0, "")
+        vm._dsSekkeisyo.AcceptChanges()
+        vm.Delete_Data(1, 1, 1, 0, "a", "", "", "", "", 0D, 0, "", "", 0L, 0, "")
+        vm.Put_Data(1, 1, 1, 0, "c", "3", "", "", "", 0D, 0, "", "", 0L, 0, "")
+        Dim Value = Function(name As String) As String
+                        Dim A010 = "", A011 = "", A012 = "", A013 = "", m010 = "", M011 = "", Msg = ""
+                        Dim C010 As Decimal, I010 As Integer, Dsp As Integer, Erc As Long
+                        vm.Get_Data(1, 1, 1, 0, name, A010, A011, A012, A013, C010, I010, m010, M011, Erc, Dsp, Msg)
+                        Return A010
+                    End Function
+        Assert.Equal("2", Value("b"))
+        Assert.Equal("3", Value("c"))
+    End Sub
+
+    <Fact>
+    Public Sub EditedLinePropertiesAreWrittenUnderTheirNames()
+        Dim vm = Create(Of ViewModel_PropertyData_明細)()
+        Dim row = DirectCast(New DataSet_Sekkeisyo().Tables("T040").NewRow(), DataSet_Sekkeisyo.T040Row)
+        Dim edits As New Dictionary(Of String, Object) From {{"損料優先順位", "3"}, {"労務費一括割増", "1"}}
+        vm.UpdatePropertyData(Nothing, row, New List(Of DataSet_Sekkeisyo.T041Row), edits)
+        Assert.Equal("3", row.M150_最優先損料単価)
+        Assert.Equal("1", row.M033_労務費一括割増)
+    End Sub
+
 End Class
