@@ -258,4 +258,28 @@ Public Class ViewModelTests
         Assert.Equal("1", row.M033_労務費一括割増)
     End Sub
 
+    <Fact>
+    Public Sub BasePriceResultShowsTheStoredPriceCode()
+        Dim vm = Create(Of ViewModel_マスター検索_基礎単価)()
+        Dim model As New KensakuTaisyoMeisai_Model With {.A010 = "1001", .M900 = "階層=土木;コード=KT0101;単位=m"}
+        Dim result = vm.KensakuTaisyoMeisai_Model_To_Row_Select_検索結果(model)
+        Assert.Equal("KT0101", result.単価コード)
+    End Sub
+
+    <Fact>
+    Public Sub LabourYearDropdownKeepsOlderYearsAfterASharedDate()
+        Dim vm = Create(Of ViewModel_歩掛年月日)()
+        ' A filled full list keeps getItemsSource from reading the tables again.
+        vm.lst歩掛年月日全て = New List(Of Row_歩掛年月日) From {New Row_歩掛年月日 With {.歩掛年月日 = #3/24/2024#}}
+        vm.lst歩掛年度_履歴 = New List(Of Row_歩掛年月日)
+        ' The 広島市委託 copy of an edition shares its date under another year label.
+        vm.lst歩掛年度のみ = New List(Of Row_歩掛年月日) From {
+            New Row_歩掛年月日 With {.歩掛年度 = "令和05年度 (令和06年5月改訂)", .歩掛年月日 = #3/24/2024#, .DispLabel = "令和05年度 (令和06年5月改訂)"},
+            New Row_歩掛年月日 With {.歩掛年度 = "令和05年度", .歩掛年月日 = #3/24/2024#, .DispLabel = "令和05年度"},
+            New Row_歩掛年月日 With {.歩掛年度 = "令和04年度 (令和05年5月改訂)", .歩掛年月日 = #3/24/2023#, .DispLabel = "令和04年度 (令和05年5月改訂)"}}
+        Dim dict = vm.getlst歩掛年度と履歴()
+        Assert.Equal({#3/24/2024#, #3/24/2023#}, dict.Keys)
+        Assert.Equal("令和05年度 (令和06年5月改訂)", dict(#3/24/2024#))
+    End Sub
+
 End Class
