@@ -282,4 +282,75 @@ Public Class ViewModelTests
         Assert.Equal("令和05年度 (令和06年5月改訂)", dict(#3/24/2024#))
     End Sub
 
+#Region "Search (ViewModel_Kensaku)"
+
+    ''' <summary>A search view model with the text helpers its fields hold, made without the WPF services.</summary>
+    Private Shared Function CreateKensaku() As ViewModel_Kensaku
+        Dim vm = Create(Of ViewModel_Kensaku)()
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(ViewModel_Kensaku).GetField("skData", flags).SetValue(vm, New FenleTra.Common.ObraNex.DalviLin)
+        GetType(ViewModel_Kensaku).GetField("skDic", flags).SetValue(vm, New FenleTra.Common.Dictionary)
+        Return vm
+    End Function
+
+    <Fact>
+    Public Sub KeywordConversionKeepsHeightAndLengthInOtherWords()
+        Dim vm = CreateKensaku()
+        Dim keyword = vm.検索キーワード_変換("高圧洗浄機 延長", New Dictionary(Of String, Object), New Row_Select_検索キーワード With {.マスター区分 = "D"})
+        Assert.Contains("高圧", keyword)
+        Assert.Contains("延長", keyword)
+    End Sub
+
+    <Fact>
+    Public Sub UnitExtractionTakesTheLongerUnit()
+        Dim vm = CreateKensaku()
+        Dim unit As String = ""
+        Assert.Equal("１００_", vm.MojiSeiri_Itigenka_単位("100円/個所", unit))
+        Assert.Equal("円／個所", unit)
+    End Sub
+
+    <Fact>
+    Public Sub RequiredWordCheckReadsRecycledFromTheRMark()
+        ' An orderer value with "r" (recycled) meets a master name with 再生.
+        Dim vm = CreateKensaku()
+        Assert.True(vm.GetHacyuJyokenValue_sub_判定_必須文字("ｒ４０", "ｒ４０", "ｒ４０", "再生クラッシャーラン", "再生クラッシャーラン", "種別"))
+    End Sub
+
+    <Fact>
+    Public Sub ListDefinitionCodeExclusionIgnoresDoubleSpaces()
+        Dim vm = CreateKensaku()
+        Dim 除外 = GetType(ViewModel_Kensaku).GetMethod("検索結果に対する除外", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim hits = {"B100", "D100"}.Select(Function(c) New KensakuTaisyoMeisai_Model With {.A010 = c, .M900 = ""}).ToList
+        Dim kept = DirectCast(除外.Invoke(vm, New Object() {"除外コード=D1  D2", hits}), List(Of KensakuTaisyoMeisai_Model))
+        Assert.Equal({"B100"}, kept.Select(Function(m) m.A010))
+    End Sub
+
+    <Fact>
+    Public Sub ResultTextKeepsRowsAfterASkippedRow()
+        ' The first row has no usable code and is skipped; the second must still be listed.
+        Dim vm = CreateKensaku()
+        GetType(ViewModel_Kensaku).GetField("Global_Variable", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(vm, Create(Of Global_Variable)())
+        Dim rows = New List(Of KensakuTaisyoMeisai_Model) From {
+            New KensakuTaisyoMeisai_Model With {.A001 = "X", .A006 = "Z", .M900 = "", .名称 = "杭"},
+            New KensakuTaisyoMeisai_Model With {.A001 = "D0001", .M900 = "", .名称 = "砂"}}
+        Dim text = vm.lstTankahyoItiran_Hyoji_To_文字列("", New Dictionary(Of String, Object) From {{"モード", "自動積み上げ"}}, rows)
+        Assert.Contains("A001=D0001;", text)
+        Assert.DoesNotContain("A001=X;", text)
+    End Sub
+
+    <Fact>
+    Public Sub ResultTextListsRowsWithoutACategoryLetter()
+        ' A code outside B, D, I and J with no A6_7_8 leaves A006 blank; the row is listed with the others.
+        Dim vm = CreateKensaku()
+        GetType(ViewModel_Kensaku).GetField("Global_Variable", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(vm, Create(Of Global_Variable)())
+        Dim rows = New List(Of KensakuTaisyoMeisai_Model) From {
+            New KensakuTaisyoMeisai_Model With {.A001 = "D0001", .M900 = "", .名称 = "砂"},
+            New KensakuTaisyoMeisai_Model With {.A001 = "E0001", .M900 = "", .名称 = "杭"}}
+        Dim text = vm.lstTankahyoItiran_Hyoji_To_文字列("", New Dictionary(Of String, Object) From {{"モード", "自動積み上げ"}}, rows)
+        Assert.Contains("A001=D0001;", text)
+        Assert.Contains("A001=E0001;", text)
+    End Sub
+
+#End Region
+
 End Class
