@@ -141,7 +141,7 @@ Namespace FPSpreadADO
                             Dim intByteCount As Integer = encode.GetByteCount(strText)
                             If intByteCount > aType.MaxLength Then
                                 Dim cString As Char() = encode.GetChars(encode.GetBytes(strText), 0, aType.MaxLength)
-                                If Not Char.IsLetter(cString(cString.Length - 1)) Then
+                                If encode.GetByteCount(cString) > aType.MaxLength OrElse Not strText.StartsWith(New String(cString), System.StringComparison.Ordinal) Then
                                     Array.Resize(Of Char)(cString, cString.Length - 1)
                                 End If
 
