@@ -554,7 +554,13 @@ Partial Public Class fpSpread
 
     Public Sub TypeComboBoxClear(ByVal lCol As Integer, ByVal lRow As Integer)
 
-        Dim cell As FarPoint.Win.Spread.CellType.ComboBoxCellType = getComboCellTypeCurrent(True, lRow - 1, lCol - 1)
+        Dim bln列全体 As Boolean = False
+        Dim cell As FarPoint.Win.Spread.CellType.ComboBoxCellType = getComboCellTypeCurrent(bln列全体, lRow - 1, lCol - 1)
+        ' A cell that uses its column's combo gets its own clone, so the column keeps its items.
+        If bln列全体 AndAlso lRow > 0 AndAlso lRow <= Sheets(0).RowCount Then
+            cell = cell.Clone
+            Sheets(0).Cells(lRow - 1, lCol - 1).CellType = cell
+        End If
         If Not cell Is Nothing Then cell.Items = Nothing
     End Sub
 
