@@ -79,4 +79,46 @@ Public Class MigrationControlsTests
         Assert.Equal("Text (*.txt)|*.txt|All|*.*", dialog.Filter)
     End Sub
 
+    <Fact>
+    Public Sub SpreadBlockClearEmptiesOnlyTheBlock()
+        Using spread As New FPSpreadADO.fpSpread
+            spread.MaxCols = 3
+            spread.MaxRows = 4
+            For r As Integer = 1 To 4
+                For c As Integer = 1 To 3
+                    spread.SetText(c, r, c & "," & r)
+                Next
+            Next
+            spread.Col = 1 : spread.Row = 1 : spread.Col2 = 2 : spread.Row2 = 2
+            spread.BlockMode = True
+            spread.Action = FPSpreadADO.ActionConstants.ActionClear
+
+            Dim text As String = ""
+            spread.GetText(1, 1, text) : Assert.Equal("", text)
+            spread.GetText(2, 2, text) : Assert.Equal("", text)
+            spread.GetText(3, 1, text) : Assert.Equal("3,1", text)
+            spread.GetText(1, 3, text) : Assert.Equal("1,3", text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpreadClearTextOutsideBlockModeEmptiesOneCell()
+        Using spread As New FPSpreadADO.fpSpread
+            spread.MaxCols = 2
+            spread.MaxRows = 4
+            For r As Integer = 1 To 4
+                spread.SetText(1, r, "v" & r)
+            Next
+            spread.Col = 1 : spread.Row = 1 : spread.Col2 = 1 : spread.Row2 = 4
+            spread.BlockMode = False
+            spread.Row = 1
+            spread.Action = FPSpreadADO.ActionConstants.ActionClearText
+
+            Dim text As String = ""
+            spread.GetText(1, 1, text) : Assert.Equal("", text)
+            spread.GetText(1, 2, text) : Assert.Equal("v2", text)
+            spread.GetText(1, 4, text) : Assert.Equal("v4", text)
+        End Using
+    End Sub
+
 End Class
