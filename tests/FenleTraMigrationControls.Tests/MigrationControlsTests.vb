@@ -121,4 +121,17 @@ Public Class MigrationControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SpreadTextOverMaxLengthKeepsACleanlyCutLastChar()
+        Using spread As New FPSpreadADO.fpSpread
+            spread.MaxCols = 1
+            spread.MaxRows = 1
+            spread.Sheets(0).Columns(0).CellType = New FarPoint.Win.Spread.CellType.TextCellType With {.MaxLength = 5}
+            spread.SetText(1, 1, "abc123")
+
+            Dim text As String = ""
+            spread.GetText(1, 1, text) : Assert.Equal("abc12", text)
+        End Using
+    End Sub
+
 End Class
