@@ -134,4 +134,38 @@ Public Class MigrationControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TrueDBGridBindsAnArrayToColumnsThatShareADataField()
+        Using grid As New TrueDBGrid.SkC1TrueDBGrid
+            grid.ColumnsAdd(0).DataField = "Code"
+            grid.ColumnsAdd(1).DataField = "Name"
+            grid.ColumnsAdd(2).DataField = "Code"
+            Dim xa As New XArrayDBObject.XArrayDB
+            xa.ReDim(0, 1, 0, 2)
+            xa.Value(0, 0) = "1" : xa.Value(0, 1) = "pear" : xa.Value(0, 2) = "1"
+            xa.Value(1, 0) = "2" : xa.Value(1, 1) = "fig" : xa.Value(1, 2) = "2"
+
+            grid.Array = xa
+
+            For i As Integer = 0 To 2
+                Assert.Equal(xa.DataSource.Columns(i).ColumnName, grid.Columns(i).DataField)
+            Next
+            Assert.Equal(2, xa.DataSource.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrueDBGridWithoutACurrentRowGivesNoArrayIndex()
+        Using grid As New TrueDBGrid.SkC1TrueDBGrid
+            Dim xa As New XArrayDBObject.XArrayDB
+            xa.ReDim(1, 2, 1, 1)
+            xa.Value(1, 1) = "b" : xa.Value(2, 1) = "a"
+            grid.AllowSort = False
+            grid.Array = xa
+            xa.QuickSort(1, 2, 1, XArrayDBObject.XORDER.XORDER_ASCEND, XArrayDBObject.XTYPE.XTYPE_STRING)
+
+            Assert.Equal(-1, grid.BookmarkToArryIndex())
+        End Using
+    End Sub
+
 End Class
