@@ -269,9 +269,9 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Function Span(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer) As (Integer, Integer, Integer, Integer)
-            If row < 0 Then row = 0 : rowCount = RowCount
-            If column < 0 Then column = 0 : columnCount = ColumnCount
-            Return (row, column, Math.Min(rowCount, RowCount - row), Math.Min(columnCount, ColumnCount - column))
+            If row < 0 Then row = 0 : rowCount = Me.RowCount
+            If column < 0 Then column = 0 : columnCount = Me.ColumnCount
+            Return (row, column, Math.Min(rowCount, Me.RowCount - row), Math.Min(columnCount, Me.ColumnCount - column))
         End Function
 
         Public Sub ClearRange(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer, dataOnly As Boolean)
