@@ -508,7 +508,7 @@ Namespace Global.FenleTra.Migration.Functions
                 If sl.Count < 1 Then
                     ' An empty list gets a bare control with no container.
                     m = New VB6ExLabel
-                    m.Name = "Label_" & index
+                    m.Name = "_Label_" & index
                 Else
                     Dim sourceKey As VB6ExLabel = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -534,7 +534,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New Button
-                    m.Name = "Button_" & index
+                    m.Name = "_Button_" & index
                 Else
                     Dim sourceKey As Button = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -560,7 +560,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New VB6ExRadioButton
-                    m.Name = "RadioButton_" & index
+                    m.Name = "_RadioButton_" & index
                 Else
                     Dim sourceKey As VB6ExRadioButton = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -586,7 +586,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New VB6ExCheckBox
-                    m.Name = "CheckBox_" & index
+                    m.Name = "_CheckBox_" & index
                 Else
                     Dim sourceKey As VB6ExCheckBox = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -613,7 +613,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New CheckBox
-                    m.Name = "CheckBox_" & index
+                    m.Name = "_CheckBox_" & index
                 Else
                     Dim sourceKey As CheckBox = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -640,7 +640,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New TextBox
-                    m.Name = "Text_" & index
+                    m.Name = "_Text_" & index
                 Else
                     Dim sourceKey As TextBox = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -666,7 +666,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New TabPage
-                    m.Name = "TabPage_" & index
+                    m.Name = "_TabPage_" & index
                 Else
                     Dim sourceKey As TabPage = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -695,7 +695,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New VB6TreeView
-                    m.Name = "TV_" & index
+                    m.Name = "_TV_" & index
                 Else
                     Dim sourceKey As VB6TreeView = sl.First.Value
                     Dim instance As VB6Function = New VB6Function
@@ -922,7 +922,7 @@ Namespace Global.FenleTra.Migration.Functions
                 End If
                 If sl.Count < 1 Then
                     m = New VB6ExComboBox()
-                    m.Name = "cmb_" & index
+                    m.Name = "_cmb_" & index
                 Else
                     Dim original As ComboBox = sl.First.Value
                     m = New VB6ExComboBox()
