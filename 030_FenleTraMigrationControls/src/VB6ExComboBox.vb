@@ -229,6 +229,13 @@ Public Class VB6ExComboBox
         If Not Me.Items Is Nothing Then Me.Items.Clear()
     End Sub
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Me.ToolTip1 IsNot Nothing Then
+            Me.ToolTip1.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Property ToolTipText() As String
         Get
             Return ToolTip1.GetToolTip(Me)

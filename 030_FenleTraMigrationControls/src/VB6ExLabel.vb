@@ -25,6 +25,13 @@ Public Class VB6ExLabel
         End Set
     End Property
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Me.ToolTip1 IsNot Nothing Then
+            Me.ToolTip1.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Public Property ToolTipText() As String
         Get
             Return ToolTip1.GetToolTip(Me)

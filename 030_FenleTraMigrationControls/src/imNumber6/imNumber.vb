@@ -77,6 +77,13 @@ Public Class ImNumber
         End Get
     End Property
 
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Me.ToolTip1 IsNot Nothing Then
+            Me.ToolTip1.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     Private ToolTip1 As System.Windows.Forms.ToolTip
     Public Property ToolTipText() As String
         Set(ByVal Value As String)
