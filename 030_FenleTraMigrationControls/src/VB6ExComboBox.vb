@@ -57,7 +57,7 @@ Public Class VB6ExComboBox
                 If index < 0 Then
                     Throw New ArgumentException("indexに負の整数が指定されています。indexは0以上の整数でなければななりません。")
                 End If
-                If _lstItemData.Count < index Then
+                If _lstItemData.Count <= index Then
                     Throw New ArgumentException("範囲外のindexが指定されています。")
                 End If
                 Return _lstItemData(index)
@@ -92,14 +92,15 @@ Public Class VB6ExComboBox
 
     '要素を追加するメソッド
     Public Overloads Sub AddItem(ByVal item As String)
-        Me.Items.Add(item)
+        Dim addedIndex As Integer = Me.Items.Add(item)
         If _lstItemData Is Nothing Then
             _lstItemData = New List(Of Integer)
             _lstItemData.Clear()
         End If
-        ' Each new item gets ItemData 0, which keeps the two lists index-aligned.
-        _lstItemData.Add(0)
-        _NewIndex = Me.Items.Count - 1
+        ' Each new item gets ItemData 0 at its own position, which keeps the two lists
+        ' index-aligned also when the list is sorted.
+        If Me.Sorted AndAlso addedIndex <= _lstItemData.Count Then _lstItemData.Insert(addedIndex, 0) Else _lstItemData.Add(0)
+        _NewIndex = addedIndex
     End Sub
 
     '要素を指定位置に追加するメソッド
