@@ -107,7 +107,7 @@ Public Class ImNumber
 
     Public Property MouseIcon() As System.Drawing.Image
         Get
-            Return Nothing
+            Return _MouseIcon
         End Get
         Set(ByVal Value As System.Drawing.Image)
             _MouseIcon = Value
@@ -263,7 +263,7 @@ Public Class ImNumber
 
     Public Property Key As Key
         Get
-            Return Nothing
+            Return _Key
         End Get
         Set(value As Key)
             _Key = value
