@@ -168,4 +168,108 @@ Public Class MigrationControlsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LoadCtlNamesTheCloneAfterTheTemplateBaseName()
+        Dim sl As New SortedList(Of Integer, VB6ExLabel)
+        VB6Function.LoadCtl_Label(sl, 0)
+        Assert.Equal("_Label_1", VB6Function.LoadCtl_Label(sl, 1).Name)
+    End Sub
+
+    <Fact>
+    Public Sub LeftBDropsAHalfCharacter()
+        Assert.Equal("漢", VB6Function.LeftB("漢字ab", 3))
+    End Sub
+
+    <Fact>
+    Public Sub SortedListBoxKeepsItemDataWithItsItem()
+        Using list As New VB6ExListBox With {.Sorted = True}
+            list.AddItem("pear")
+            list(list.NewIndex) = 30
+            list.AddItem("apple")
+            list(list.NewIndex) = 10
+            Assert.Equal("apple", list.List(0))
+            Assert.Equal(10, list(0))
+            Assert.Equal(30, list(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RadioButtonValueCanBeCleared()
+        Using radio As New VB6ExRadioButton
+            radio.Value = True
+            radio.Value = False
+            Assert.False(radio.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextBoxRaisesChangeOnceForTextSetWhileFocused()
+        Using form As New Windows.Forms.Form, box As New imText6.ImText
+            form.Controls.Add(box)
+            form.Show()
+            box.Focus()
+            Assert.True(box.Focused)
+            Dim count As Integer = 0
+            AddHandler box.Change, Sub(sender, e) count += 1
+            box.Text = "abc"
+            Assert.Equal(1, count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBTakesASecondReDimWithMoreRows()
+        Dim xa As New XArrayDBObject.XArrayDB
+        xa.ReDim(0, 1, 0, 0)
+        xa.ReDim(0, 3, 0, 0)
+        Assert.Equal(0, xa.LowerBound(1))
+        Assert.Equal(3, xa.UpperBound(1))
+        Assert.Equal(0, xa.UpperBound(2))
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBInsertsRowsAtTheLogicalIndex()
+        Dim xa As New XArrayDBObject.XArrayDB
+        xa.ReDim(1, 3, 1, 1)
+        xa.Value(1, 1) = "a" : xa.Value(2, 1) = "b" : xa.Value(3, 1) = "c"
+        Assert.Equal(1, xa.InsertRows(3))
+        Assert.Null(xa.Value(3, 1))
+        Assert.Equal("c", xa.Value(4, 1))
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBDeletesItsLastRow()
+        Dim xa As New XArrayDBObject.XArrayDB
+        xa.ReDim(1, 3, 1, 1)
+        xa.Value(1, 1) = "a" : xa.Value(2, 1) = "b" : xa.Value(3, 1) = "c"
+        Assert.Equal(1, xa.DeleteRows(3))
+        Assert.Equal(2, xa.UpperBound(1))
+        Assert.Equal("b", xa.Value(2, 1))
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBFindsAMatchOnTheStartRow()
+        Dim xa As New XArrayDBObject.XArrayDB
+        xa.ReDim(1, 3, 1, 1)
+        xa.Value(1, 1) = "a" : xa.Value(2, 1) = "b" : xa.Value(3, 1) = "a"
+        Assert.Equal(3, xa.Find(3, 1, "a"))
+    End Sub
+
+    <Fact>
+    Public Sub XArrayDBSortViewShowsTheRowsAfterAColumnIsTyped()
+        Dim xa As New XArrayDBObject.XArrayDB With {.AllowSort = True}
+        xa.ReDim(0, 2, 0, 0)
+        xa.Value(0, 0) = "30" : xa.Value(1, 0) = "5" : xa.Value(2, 0) = "100"
+        xa.QuickSort(0, 2, 0, XArrayDBObject.XORDER.XORDER_ASCEND, XArrayDBObject.XTYPE.XTYPE_STRING)
+        xa.DefaultColumnType(0) = XArrayDBObject.XTYPE.XTYPE_LONG
+        Assert.Equal(3, xa.BindingDataView.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DateBoxBoundFallsBackForTextThatIsNoDate()
+        Using box As New imDate6.ImDate
+            box.MinDate = "no date"
+            Assert.Equal(19000101, CInt(box.MinDate))
+        End Using
+    End Sub
+
 End Class
