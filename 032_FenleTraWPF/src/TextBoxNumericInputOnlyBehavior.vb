@@ -89,7 +89,7 @@ Public Class TextBoxNumericInputOnlyBehavior
             ElseIf e.Key = Key.Delete OrElse e.Key = Key.Back Then
                 e.Handled = Not True
 
-            ElseIf e.Key = Key.OemPeriod OrElse e.Key = Key.Decimal Then
+            ElseIf (e.Key = Key.OemPeriod AndAlso (Keyboard.Modifiers And ModifierKeys.Shift) = ModifierKeys.None) OrElse e.Key = Key.Decimal Then
 
                 ' A second decimal point is blocked unless the whole text is selected and about to
                 ' be replaced.
@@ -104,7 +104,7 @@ Public Class TextBoxNumericInputOnlyBehavior
                     e.Handled = Not True
                 End If
 
-            ElseIf e.Key = Key.OemMinus OrElse e.Key = Key.Subtract Then
+            ElseIf (e.Key = Key.OemMinus AndAlso (Keyboard.Modifiers And ModifierKeys.Shift) = ModifierKeys.None) OrElse e.Key = Key.Subtract Then
 
                 ' A minus is allowed in empty text, over a full selection, or at position 0 when
                 ' there is no leading minus. For example, the caret at 0 in 12 gives -12.
