@@ -558,6 +558,7 @@ Public Class ViewModel_パラメータセンタ設定一覧
             End If
         Catch ex As Exception
             myFilelog.Append(ex.Message, System.Diagnostics.EventLogEntryType.Error, 0)
+            ret = If(strPrm, "")
         Finally
             sk = Nothing
         End Try
