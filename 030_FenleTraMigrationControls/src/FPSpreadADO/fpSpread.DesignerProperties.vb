@@ -630,7 +630,7 @@ Partial Public Class fpSpread
                                     End If
 
                                 Case EditorValue.ItemData
-                                    If Sheets(0).Cells(_Row, _Col).Value IsNot Nothing Then
+                                    If Sheets(0).Cells(_Row, _Col).Value IsNot Nothing AndAlso ComboCellType.ItemData IsNot Nothing Then
                                         ' In ItemData mode the cell Value is a key, and its
                                         ' position in ItemData picks the item shown. Example:
                                         ' ItemData {"10","20"}, Items {"A","B"} and Value "20"
