@@ -287,9 +287,8 @@ Public Class ViewModelTests
     ''' <summary>A search view model with the text helpers its fields hold, made without the WPF services.</summary>
     Private Shared Function CreateKensaku() As ViewModel_Kensaku
         Dim vm = Create(Of ViewModel_Kensaku)()
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        GetType(ViewModel_Kensaku).GetField("skData", flags).SetValue(vm, New FenleTra.Common.ObraNex.DalviLin)
-        GetType(ViewModel_Kensaku).GetField("skDic", flags).SetValue(vm, New FenleTra.Common.Dictionary)
+        SetEstimateMember(vm, "skData", New FenleTra.Common.ObraNex.DalviLin)
+        SetEstimateMember(vm, "skDic", New FenleTra.Common.Dictionary)
         Return vm
     End Function
 
