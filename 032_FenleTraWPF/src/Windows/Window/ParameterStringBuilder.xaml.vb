@@ -47,7 +47,7 @@ Public Class ParameterStringBuilder
         ' This is a substring test, not an equality test, so any name found inside this text takes
         ' the group path. Other names keep the string as given and compare against its
         ' key-converted form at close.
-        If "数量補正率グループ 査定率グループ設定".Contains(_str設定項目名) = False Then
+        If "数量補正率グループ 単価補正率グループ 査定率グループ設定".Contains(_str設定項目名) = False Then
             Me._ParameterString = argParameterString
             Me._ParameterString_起動時 = data.KeywordHenkanToKey(Me._ParameterString)
             Exit Sub
@@ -73,7 +73,7 @@ Public Class ParameterStringBuilder
         Else
             Me._ParameterString = argParameterString
         End If
-        Me._ParameterString_起動時 = Me._ParameterString
+        Me._ParameterString_起動時 = If(String.IsNullOrEmpty(argParameterString), "", Me._ParameterString)
 
 
     End Sub
@@ -233,6 +233,7 @@ Public Class ParameterStringBuilder
             Me.GcSpreadGrid1.Columns(1).IsVisible = False
             Me.GcSpreadGrid1.Columns(2).IsVisible = False
             Me._Validator_必須_数値チェック = New Validator_必須_数値チェック(Me.GcSpreadGrid1, "")
+            int行番号 = 0
             For Each str行データ As String In strParams
                 Dim str属性 As String() = Split(str行データ, "[")
                 Dim 項目1 As New 設定項目
@@ -621,6 +622,7 @@ Public Class ParameterStringBuilder
                     If dataFarld = c01 Then
                         MessageBox.Show("この項目名は使用できません→" + c01)
                         c01 = c01 + "_要変更"
+                        Me.GcSpreadGrid1.Columns(i).Header = c01
                     End If
 
 
@@ -969,9 +971,9 @@ Public Class ParameterStringBuilder
                 End If
             End If
 
-            ' Any result that starts with "[" and ends with "]" is cleared, not only a bare
-            ' header: "[率]" becomes empty, and so does "[名称]A[備考]", whose last value is empty.
-            If Me._ParameterString.StartsWith("[") And Me._ParameterString.EndsWith("]") Then
+            ' Only a bare header is cleared: "[率]" becomes empty, while "[名称]A[備考]", whose
+            ' last value is empty, is kept.
+            If Me._ParameterString.StartsWith("[") And Me._ParameterString.IndexOf("]") = Me._ParameterString.Length - 1 Then
                 Me._ParameterString = ""
             End If
 
