@@ -581,7 +581,12 @@ VISIBLE_JUMP:
 
         '列名取得
         Dim strClmPath As String = cfg.ControlName
-        strClmPath = strClmPath.Substring(strSpreadKuzomei.Length).TrimStart("_"c)
+        strClmPath = strClmPath.Substring(strSpreadKuzomei.Length)
+        If strClmPath.StartsWith("_[Column]_") Then
+          strClmPath = strClmPath.Substring("_[Column]_".Length)
+        Else
+          strClmPath = strClmPath.TrimStart("_"c)
+        End If
         Dim clmnToMove As GrapeCity.Windows.SpreadGrid.Column = spreadgrid.Columns(strClmPath)
 
         If Not clmnToMove Is Nothing Then
@@ -952,9 +957,9 @@ VISIBLE_JUMP:
   ''' <param name="definition">適用する行・列</param>
   Public Sub Grid_DefinitionPropertySet(ByVal FormName As String, ByVal FormMode As String, ByVal definition As DefinitionBase)
     If TypeOf definition Is RowDefinition Then
-      GridRowDefinitionPropertySet(FormName, "", definition)
+      GridRowDefinitionPropertySet(FormName, FormMode, definition)
     ElseIf TypeOf definition Is ColumnDefinition Then
-      GridColumnDefinitionPropertySet(FormName, "", definition)
+      GridColumnDefinitionPropertySet(FormName, FormMode, definition)
     End If
   End Sub
 
@@ -1536,7 +1541,7 @@ OBJ_EMPTY:
     collcfg.Add(New ControlPropertyConfig With {.FormName = FormName, .Mode = FormMode, .ControlName = conName, .ControlTypeName = "GcSpreadGridColumn".ToLower, _
                                                  .ControlIndex1 = ColumnIndex, .ControlPropertyName = "Index".ToLower, .ValueTypeName = sgclmn.Index.GetType.Name, .SetteiValue = ColumnIndex})
 
-    If DataGridSortNotSave Then
+    If Not DataGridSortNotSave Then
       cfg = New ControlPropertyConfig With {.FormName = FormName, .Mode = FormMode, .ControlName = conName, .ControlTypeName = "GcSpreadGridColumn".ToLower, _
                                                  .ControlIndex1 = ColumnIndex, .ValueTypeName = "Boolean", .ControlPropertyName = "SortDirection".ToLower}
       If sgclmn.SortDirection.HasValue = True Then
