@@ -106,9 +106,9 @@ Public Class ControlPropertyConfig
                 Case "sortdirection"
                     Dim sortdirectionreturn As System.ComponentModel.ListSortDirection
                     Select Case SetteiValue.ToLower
-                        Case "0", "asc", "asecnding"
+                        Case "0", "asc", "asecnding", "ascending"
                             sortdirectionreturn = System.ComponentModel.ListSortDirection.Ascending
-                        Case "1", "desc", "desecnding"
+                        Case "1", "desc", "desecnding", "descending"
                             sortdirectionreturn = System.ComponentModel.ListSortDirection.Descending
                         ' Unknown text always gives Ascending. The default is not used here.
                         Case Else
@@ -128,7 +128,8 @@ Public Class ControlPropertyConfig
                         rtn = objDefaultValue
                     Else
                         Dim windowstatereturn As Object
-                        Select Case SetteiValue
+                        Dim windowstatename As System.Windows.WindowState
+                        Select Case If([Enum].TryParse(SetteiValue, True, windowstatename), CInt(windowstatename).ToString(), SetteiValue)
                             Case System.Windows.WindowState.Maximized
                                 windowstatereturn = System.Windows.WindowState.Maximized
                             Case System.Windows.WindowState.Minimized
