@@ -347,12 +347,7 @@ Partial Module T000B
                                         ' Like treats *, ?, # and [ ] in the search text as
                                         ' pattern characters, not literals. Case sensitivity
                                         ' follows the module's Option Compare setting. An invalid pattern matches nothing.
-                                        Dim blnLike As Boolean = False
-                                        Try
-                                            blnLike = strSin Like "*" & strSea & "*"
-                                        Catch exLike As ArgumentException
-                                        End Try
-                                        If blnLike Then
+                                        If T100B.T100Like(strSin, "*" & strSea & "*") Then
                                             itmLvw = New ListViewItem
                                             itmLvw.Name = strKey0
                                             Select Case intData

@@ -480,7 +480,7 @@ Partial Module T100B
             End If
         Next
     End Function
-    Private Function T100Like(ByVal strText As String, ByVal strPattern As String) As Boolean
+    Friend Function T100Like(ByVal strText As String, ByVal strPattern As String) As Boolean
         Try
             Return strText Like strPattern
         Catch ex As ArgumentException
