@@ -238,10 +238,8 @@ Partial Module T100B
                                             End If
                                         Else
                                             Log(4, cRec.Exception, EventLogEntryType.Warning)
+                                            Continue For
                                         End If
-                                        ' Columns 1 and 10 are filled and the list item is added
-                                        ' even when AddNew failed. The list can then
-                                        ' show an item that has no saved row.
                                         Select Case frm.frm.Name
                                             Case "J000F"
                                                 strMei(1) = Microsoft.VisualBasic.Right("    " & frm.t_0012_int002_Count, 4)
