@@ -166,7 +166,6 @@ Partial Module O000B
                                                 Finally
 
                                                     MRComObject(xlBook)
-                                                    xlBook = Nothing
                                                 End Try
                                             End If
                                         Catch ex As Exception
@@ -185,7 +184,6 @@ Partial Module O000B
                                                 Finally
 
                                                     MRComObject(xlBook)
-                                                    xlBook = Nothing
                                                 End Try
                                             End If
 

@@ -106,7 +106,6 @@ Partial Module O000B
                     Log(1, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(bookIn)
-                    bookIn = Nothing
                 End Try
             End If
             If oBooks IsNot Nothing Then
@@ -116,7 +115,6 @@ Partial Module O000B
                     Log(2, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(oBooks)
-                    oBooks = Nothing
                 End Try
             End If
             If app IsNot Nothing Then
@@ -126,7 +124,6 @@ Partial Module O000B
                     Log(3, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(app)
-                    app = Nothing
                 End Try
             End If
         Catch ex As Exception

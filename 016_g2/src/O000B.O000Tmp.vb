@@ -113,7 +113,6 @@ Partial Module O000B
                     Log(1, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlSheet)
-                    xlSheet = Nothing
                 End Try
             End If
 
@@ -124,7 +123,6 @@ Partial Module O000B
                     Log(2, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlBook)
-                    xlBook = Nothing
                 End Try
             End If
 
@@ -137,7 +135,6 @@ Partial Module O000B
                     Log(3, ex.Message, EventLogEntryType.Error)
                 Finally
                     MRComObject(xlApp)
-                    xlApp = Nothing
                 End Try
             End If
 
