@@ -98,6 +98,7 @@ Public Class S010F
                     ' S010Get names the boxes "0", "1", ... in LoadArray order, so this index
                     ' finds the matching box.
                     ctlCheck = CType(Me.Controls.Item(i.ToString), System.Windows.Forms.CheckBox)
+                    If ctlCheck Is Nothing Then Continue For
                     ' Any nonzero number converts to True, and the 0 used below converts to False.
                     ctlCheck.Checked = -1
                     ctlCheck = Nothing
@@ -107,6 +108,7 @@ Public Class S010F
                 Dim i As Integer
                 For i = 0 To LoadArray.Count - 1
                     ctlCheck = CType(Me.Controls.Item(i.ToString), System.Windows.Forms.CheckBox)
+                    If ctlCheck Is Nothing Then Continue For
                     ctlCheck.Checked = 0
                     ctlCheck = Nothing
                 Next
