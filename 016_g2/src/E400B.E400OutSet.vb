@@ -137,7 +137,7 @@ Partial Module E400B
                                             Return False
                                         End If
                                     End If
-                                    vntCmt = Mid(vntZen, Int(Len(vntZen) * (RowHadd / (RowHadd + RowHin))))
+                                    vntCmt = Mid(vntZen, Int(Len(vntZen) * (RowHadd / (RowHadd + RowHin))) + 2)
                                     wSheetExcel.Cells(lngChkRow, lngChkCol).Value = vntCmt
 
                                     wSheetExcel.Rows(lngChkRow).AutoFit()                           ' è¡Œå¹…è‡ªå‹•èª¿æ•´
