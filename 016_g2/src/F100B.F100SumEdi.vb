@@ -38,14 +38,13 @@ Partial Module F100B
 		' below to remove the summary.
 		date1 = #12/31/2099#
 		date2 = #1/1/1900#
-        ' A SelectedIndex of -1 does not fit in a Byte; the overflow is logged and returns False.
-        Try
+        ' With no selection (-1) the form's intSta is taken below, as a SelectedIndex of -1 does
+        ' not fit in a Byte.
+        If frm.frmE900 IsNot Nothing AndAlso frm.frmE900.ComboBox1.SelectedIndex >= 0 Then
             age = frm.frmE900.ComboBox1.SelectedIndex
-        Catch excError As Exception
-            g2.Log(14, excError.Message, EventLogEntryType.Error)
-            F100SumEdi = False
-            Return False
-        End Try
+        Else
+            age = frm.intSta
+        End If
 
 		' Max-Min-Datum ermitteln
 		strSQL = ModuB.SQL_SELECT_FROM("t_0100") & _
