@@ -550,27 +550,13 @@ Partial Module E300B
     End Function
 
     ''' <summary>
-    ''' Returns a copy of the selected ranges ordered from the highest row index down, so removing
+    ''' Returns the selected ranges sorted in place from the highest row index down, so removing
     ''' one range leaves the rows of the ranges still to come where they were.
     ''' </summary>
     Private Function E300SelDesc(ByVal rngs() As CellRange) As CellRange()
 
-        Dim arr() As CellRange = CType(rngs.Clone(), CellRange())
-        Dim i As Integer
-        Dim j As Integer
-        Dim tmp As CellRange
-
-        For i = 1 To arr.Length - 1
-            tmp = arr(i)
-            j = i - 1
-            Do While j >= 0 AndAlso arr(j).Row < tmp.Row
-                arr(j + 1) = arr(j)
-                j -= 1
-            Loop
-            arr(j + 1) = tmp
-        Next
-
-        Return arr
+        Array.Sort(rngs, Function(a As CellRange, b As CellRange) b.Row.CompareTo(a.Row))
+        Return rngs
 
     End Function
 
