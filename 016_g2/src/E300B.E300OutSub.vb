@@ -525,9 +525,6 @@ Line_Aine:
                                                     Do While wSheetExcel.Cells(intInx, intCol).MergeArea.Address = strMerge
                                                         fltSizeRow = fltSizeRow + wSheetExcel.Rows(intInx).RowHeight
                                                         intInx = intInx + 1
-                                                        If intInx = 0 Then
-                                                            Exit Do
-                                                        End If
                                                         If wSheetExcel.Cells(intInx, intCol).MergeCells = False Then
                                                             Exit Do
                                                         End If
