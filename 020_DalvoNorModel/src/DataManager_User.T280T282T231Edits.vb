@@ -1,7 +1,6 @@
 Option Compare Text
 
 Imports System.ComponentModel.DataAnnotations
-Imports System.Data
 Imports FenleTra
 Imports FenleTra.WebCom
 Imports FenleTra.DocSty
