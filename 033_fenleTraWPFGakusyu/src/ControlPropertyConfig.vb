@@ -129,7 +129,7 @@ Public Class ControlPropertyConfig
                     Else
                         Dim windowstatereturn As Object
                         Dim windowstatename As System.Windows.WindowState
-                        Select Case If([Enum].TryParse(SetteiValue, True, windowstatename), CInt(windowstatename).ToString(), SetteiValue)
+                        Select Case If([Enum].TryParse(SetteiValue, True, windowstatename), windowstatename, System.Windows.WindowState.Normal)
                             Case System.Windows.WindowState.Maximized
                                 windowstatereturn = System.Windows.WindowState.Maximized
                             Case System.Windows.WindowState.Minimized
