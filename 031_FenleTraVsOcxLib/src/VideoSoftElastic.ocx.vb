@@ -494,7 +494,7 @@ Public Class VideoSoftElastic
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
         ' The button argument reports the released button. Only shift is filled in, and only for
         ' the Shift key.
-        Dim VideoSoftElasticMouseUpEventArgs = New _DvsElasticEvents_MouseUpEvent(VB6Button(e.Button), 0S, e.X, e.Y)
+        Dim VideoSoftElasticMouseUpEventArgs = New _DvsElasticEvents_MouseUpEvent(ControlManager.conv_MouseEvent(e).shortButton, 0S, e.X, e.Y)
 
         If (Control.ModifierKeys And Keys.Shift) = Keys.Shift Then
             VideoSoftElasticMouseUpEventArgs.shift = 1
@@ -590,16 +590,8 @@ Public Class VideoSoftElastic
     Private Sub VideoSoftElastic_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         ' This handler runs alongside the standard MouseMove event, so both fire. The shift
         ' argument is fixed.
-        RaiseEvent MouseMoveEvent(sender, New _DvsElasticEvents_MouseEvent(VB6Button(e.Button), 0S, e.X, e.Y))
+        RaiseEvent MouseMoveEvent(sender, New _DvsElasticEvents_MouseEvent(ControlManager.conv_MouseEvent(e).shortButton, 0S, e.X, e.Y))
     End Sub
-
-    Private Shared Function VB6Button(ByVal buttons As MouseButtons) As Short
-        Dim result As Short = 0S
-        If (buttons And MouseButtons.Left) = MouseButtons.Left Then result = result Or 1S
-        If (buttons And MouseButtons.Right) = MouseButtons.Right Then result = result Or 2S
-        If (buttons And MouseButtons.Middle) = MouseButtons.Middle Then result = result Or 4S
-        Return result
-    End Function
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
