@@ -220,7 +220,9 @@ Public Class MigrationControlsTests
     Public Sub XArrayDBTakesASecondReDimWithMoreRows()
         Dim xa As New XArrayDBObject.XArrayDB
         xa.ReDim(0, 1, 0, 0)
+        xa.Value(1, 0) = "b"
         xa.ReDim(0, 3, 0, 0)
+        Assert.Equal("b", xa.Value(1, 0))
         Assert.Equal(0, xa.LowerBound(1))
         Assert.Equal(3, xa.UpperBound(1))
         Assert.Equal(0, xa.UpperBound(2))

@@ -328,13 +328,15 @@ Namespace XArrayDBObject
 
         '渡された行・列の下限・上限をメンバに退避する
         Public Sub [ReDim](ByVal rowLB As Integer, ByVal rowUB As Integer, ByVal columnLB As Integer, ByVal columnUB As Integer)
+            Dim oldTable As DataTable = Me._tblarryDB, oldRowLB As Integer = Me._rowLB, oldColLB As Integer = Me._colLB
             Try
                 If Me._arryDBObj Is Nothing Then
                     ' The array is zero-based and sized rowUB + 1 by columnUB + 1. Its presence is
                     ' what makes DeleteRows and the bound properties report real values.
                     ReDim Me._arryDBObj(rowUB, columnUB)
                 Else
-                    ' A second ReDim starts new tables, so the bounds are the ones given.
+                    ' A second ReDim starts new tables with the given bounds and copies over the values that
+                    ' still fit, as XArrayDB's ReDim keeps its data.
                     Me._tblarryDB = Nothing : Me._tblarryDB2 = Nothing : Me._dtview = Nothing : Me._dvTable = Nothing
                     ReDim Me._arryDBObj(rowUB, columnUB)
                 End If
@@ -373,6 +375,13 @@ Namespace XArrayDBObject
                     ' 3 give 3 rows.
                     Me.AppendRows()
                 Next
+                If oldTable IsNot Nothing Then
+                    For iRow = Math.Max(rowLB, oldRowLB) To Math.Min(rowUB, oldRowLB + oldTable.Rows.Count - 1)
+                        For iColumn = Math.Max(columnLB, oldColLB) To Math.Min(columnUB, oldColLB + oldTable.Columns.Count - 1)
+                            _tblarryDB.Rows(iRow - rowLB)(iColumn - columnLB) = oldTable.Rows(iRow - oldRowLB)(iColumn - oldColLB)
+                        Next
+                    Next
+                End If
 
                 ' This adds one extra entry, so the list always has one more element than there
                 ' are columns. The guard "_lstType.Count - 1 > index" therefore holds for every
