@@ -23,13 +23,17 @@ Partial Public Class ViewModel_T031_設計書_積算_SagyoDS
             Dim sd = New DalviLin()
             ' Loads from the database only when the table holds no code-replacement row for this
             ' 設計書No under any 積算No. Rows already in memory, including unsaved edits, are not
-            ' reloaded; a row marked for deletion (whose fields can't be read) counts as loaded.
+            ' reloaded, and the load keeps them. A row marked for deletion is matched on its original
+            ' fields, since its current ones can't be read.
             If _dsSagyo.U041.
-                Where(Function(c) c.RowState = DataRowState.Deleted _
-                                OrElse (c.L000_設計書No = 設計書No _
+                Where(Function(c) If(c.RowState = DataRowState.Deleted,
+                                CInt(c("L000_設計書No", DataRowVersion.Original)) = 設計書No _
+                                AndAlso CInt(c("L002_階層ID", DataRowVersion.Original)) = FenleTra.eDataKbn.指定行区分_10 _
+                                AndAlso CInt(c("I000_区分_1_明細_5_共通基礎単価_6_共通損料単価", DataRowVersion.Original)) = FenleTra.eU041_データ区分.EL_7_コード置き換え,
+                                c.L000_設計書No = 設計書No _
                                 AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
                                 AndAlso c.I000_区分_1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)).FirstOrDefault Is Nothing Then
-                If _dm_Sagyo.U041_FillBy_L000_L002_I000(_dsSagyo, 設計書No, FenleTra.eDataKbn.指定行区分_10, FenleTra.eU041_データ区分.EL_7_コード置き換え) = False Then
+                If _dm_Sagyo.U041_FillBy_L000_L002_I000(_dsSagyo, 設計書No, FenleTra.eDataKbn.指定行区分_10, FenleTra.eU041_データ区分.EL_7_コード置き換え, False) = False Then
                     Return "Fillエラー"
                 End If
             End If
