@@ -101,7 +101,6 @@ Public Class ViewModel_PropertyData_明細
                     Else
                         ' On success this assigns a new dictionary to dic既読階層, so each cached
                         ' level holds its own object.
-                        dic既読階層 = New Dictionary(Of String, Object)
                         If GetPropertyData(DataSetNo, L000設計書ID, L001積算ID, li, dic既読階層) = False Then Continue Do
                         _dicProperty既読.Add(li, dic既読階層)
                     End If
