@@ -335,17 +335,17 @@ Partial Public Class AHPDFViewer
 
         End If
 
-        Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
+        Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
         _ViewModeChangeState = False
     End Sub
 
     ''' <summary>
-    ''' The caller must set _ViewModeChangeState first. sZoom must be within 10 to 200, because
-    ''' NumericUpDown.Value throws outside its Minimum and Maximum. CInt rounds, so 149.6 shows as
-    ''' 150.
+    ''' The caller must set _ViewModeChangeState first. sZoom must not exceed 200, and a zoom below
+    ''' 10 shows as 10, because NumericUpDown.Value throws outside its Minimum and Maximum. CInt
+    ''' rounds, so 149.6 shows as 150.
     ''' </summary>
     Private Sub PDFZoomDisplayRefresh(ByVal sZoom As Single)
-        Me.NumericUpDownZoom.Value = CInt(sZoom)
+        Me.NumericUpDownZoom.Value = CInt(Math.Max(sZoom, 10.0F))
         Me.TrackBar1.Value = Me.TrackBarZoomConvertFromZoomToValue(CType(sZoom, Integer))
         Me.PDFPageViewCtrl1.Refresh()
         Me.PDFPageViewCtrl1.ResumeLayout()
@@ -492,7 +492,7 @@ Partial Public Class AHPDFViewer
                 Me.RadioButtonFitPage.Checked = False
             End If
 
-            Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
+            Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
 
             _ViewModeChangeState = False
 
@@ -517,7 +517,7 @@ Partial Public Class AHPDFViewer
                 Me.RadioButtonFitWidth.Checked = False
             End If
 
-            Call PDFZoomDisplayRefresh(Math.Max(PDFPageViewCtrl1.ZoomRatio, 10.0F))
+            Call PDFZoomDisplayRefresh(PDFPageViewCtrl1.ZoomRatio)
 
             _ViewModeChangeState = False
 
