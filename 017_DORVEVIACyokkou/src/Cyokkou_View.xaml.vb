@@ -133,6 +133,8 @@ Public Class b
 
         Try
 
+            ' IsEnabled is False only if Initialized or Loaded failed. The window is then closed
+            ' after its first render, and Closing skips the ViewModel check.
             If Not IsEnabled Then
 
                 Close()
@@ -161,14 +163,6 @@ Public Class b
             _myFilelog.Append(Timer.ToString("#0.0000") & " Cyokkou_View_ContentRendered", EventLogEntryType.Information, SkEventId.Link_Insatu_Layout_Insert)
 
             _Cyokkou_ViewModel.Kihon_Property_Set()
-
-            ' IsEnabled is False only if Initialized or Loaded failed. The window is then closed
-            ' after its first render, and Closing skips the ViewModel check.
-            If Not IsEnabled Then
-
-                Close()
-
-            End If
 
         Catch ex As Exception
 
