@@ -200,18 +200,12 @@ Partial Public Class skTreeviewClaClass
     End Sub
     ''' <summary>
     ''' Walks nested 図面階層 nodes, extending strNodePath by one level per step. Each 図面データ found adds
-    ''' its records to strElements.
+    ''' its records to strElements. The record counter intRecCnt is passed down, so every level of
+    ''' the walk shares it, and it starts at 0 with the outermost call.
     ''' </summary>
     Private Sub Zumen_FX_XmlAnalysis(ByRef strElements As String, ByVal nodx As System.Xml.XmlNode, _
-                               ByRef strNodePath As String)
-        ' The record counter is shared by every level of the walk and restarts only when the
-        ' outermost call begins.
-        Static intRecCnt As Integer
-        Static intDepth As Integer
+                               ByRef strNodePath As String, Optional ByRef intRecCnt As Integer = 0)
         Dim common_TrimString As String
-        If intDepth = 0 Then intRecCnt = 0
-        intDepth += 1
-        Try
         If nodx.HasChildNodes Then
             nodx = nodx.FirstChild
             Do While IsNothing(nodx) = False
@@ -231,20 +225,17 @@ Partial Public Class skTreeviewClaClass
                         Dim stChildEl As XmlElement
                         stChildEl = CType(nodx, XmlElement)
                         strNodePath &= "/" & skWinConXml.GetXmlAttrbute(stChildEl, "name")
-                        Zumen_FX_XmlAnalysis(strElements, nodx, strNodePath)
+                        Zumen_FX_XmlAnalysis(strElements, nodx, strNodePath, intRecCnt)
                         ' strNodePath is ByRef and shared by every level, so the name added above
                         ' is removed again after the recursive call.
                         strNodePath = skWinConTV.ParentPath(strNodePath)
                         nodx = nodx.NextSibling
                     Case Else
-                        Debugger.Break()
+                        If Debugger.IsAttached Then Debugger.Break()
                         nodx = nodx.NextSibling
                 End Select
             Loop
         End If
-        Finally
-            intDepth -= 1
-        End Try
     End Sub
     ''' <summary>
     ''' Drawing counterpart of Photo_FX_Node. The folder is the caller's strNodePath rather than one
