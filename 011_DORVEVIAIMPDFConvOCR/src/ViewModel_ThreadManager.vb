@@ -91,8 +91,8 @@ Public Class ViewModel_ThreadManager
             If Not System.IO.Directory.Exists(strImageFolder) Then Return
 
             Dim fileName As String = System.IO.Path.GetFileNameWithoutExtension(strPdfFilePath)
-            ' Any JPEG whose name starts with the PDF's name matches, searching the top folder
-            ' only.
+            ' Every JPEG whose name starts with the PDF's name is listed, from the top folder only;
+            ' the loop below keeps only this PDF's pages.
             Dim files() As String = System.IO.Directory.GetFiles(strImageFolder, fileName & "*.jpg", System.IO.SearchOption.TopDirectoryOnly)
 
             '順番にソートする
