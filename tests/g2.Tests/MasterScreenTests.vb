@@ -91,7 +91,7 @@ Public Class MasterScreenTests
     <Fact>
     Public Sub M060_PaletteDeletesCheckedFolder_MarksItsLevelsAndSheets()
         Execute("INSERT INTO t_2060 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001様式');" &
-                "INSERT INTO t_2060 (tin000, int000, int001, int002, int003, int004, vch010) VALUES (0, 1, 2, 0, 1, 1, '見積書'), (0, 1, 3, 0, 2, NULL, '請求書'), (0, 1, 4, 2, 1, 2, '内訳');" &
+                "INSERT INTO t_2060 (tin000, int000, int001, int002, int003, int004, vch010) VALUES (0, 1, 2, 0, 1, 1, '見積書'), (0, 1, 3, 0, 2, NULL, '請求書'), (0, 1, 4, 2, 1, 2, '内訳'), (0, 1, 5, 0, 3, 2, '明細');" &
                 "INSERT INTO t_2065 (tin000, int000, int001, ima010) VALUES (0, 1, 1, @p0), (0, 1, 2, @p0)", Book("見積"))
         Global.g2.My.Settings.N100F_Menu1 = 6
         Global.g2.My.Settings.N100F_Menu2 = 0
@@ -106,29 +106,8 @@ Public Class MasterScreenTests
 
         Dim levels = G2Fixture.Rows("SELECT int001 FROM t_2060 WHERE tin000 = 0 AND int000 = 1 AND tin001 = 2 ORDER BY int001")
         Assert.Equal({2, 4}, levels.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
-        Assert.Equal(2, G2Fixture.Rows("SELECT int001 FROM t_2065 WHERE tin000 = 0 AND tin001 = 2").Rows.Count)
-    End Sub
-
-    ''' <summary>Deleting a folder keeps the sheets that levels outside it still use: 見積書 and its 内訳 go, 請求書 and 明細 keep theirs.</summary>
-    <Fact>
-    Public Sub M060_PaletteDeletesCheckedFolder_KeepsSheetsOtherLevelsUse()
-        Execute("INSERT INTO t_2060 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001様式');" &
-                "INSERT INTO t_2060 (tin000, int000, int001, int002, int003, int004, vch010) VALUES (0, 1, 2, 0, 1, 1, '見積書'), (0, 1, 3, 0, 2, 1, '請求書'), (0, 1, 4, 2, 1, 2, '内訳'), (0, 1, 5, 0, 3, 2, '明細');" &
-                "INSERT INTO t_2065 (tin000, int000, int001, ima010) VALUES (0, 1, 1, @p0), (0, 1, 2, @p0)", Book("見積"))
-        Global.g2.My.Settings.N100F_Menu1 = 6
-        Global.g2.My.Settings.N100F_Menu2 = 0
-        menu03()
-        Dim frm As M060F = Application.OpenForms.OfType(Of M060F)().Single()
-        frm.TreeView(0).SelectedNode = frm.TreeView(0).Nodes("T3")
-        frm.TreeView(0).Nodes("T2").Checked = True
-        Dim box = G2Fixture.Answer("確認", DialogResult.Yes)
-        Application.OpenForms.OfType(Of M900F)().Single().Command_Renamed(23).PerformClick()
-        Assert.NotNull(box.Result)
-        frm.Option_Renamed(0).Checked = True
-
-        Dim levels = G2Fixture.Rows("SELECT int001 FROM t_2060 WHERE tin000 = 0 AND int000 = 1 AND tin001 = 2 ORDER BY int001")
-        Assert.Equal({2, 4}, levels.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
-        Assert.Equal(0, G2Fixture.Rows("SELECT int001 FROM t_2065 WHERE tin000 = 0 AND tin001 = 2").Rows.Count)
+        ' 明細, outside the folder, still uses sheet 2, so only sheet 1 is marked.
+        Assert.Equal(1, G2Fixture.Rows("SELECT int001 FROM t_2065 WHERE tin000 = 0 AND tin001 = 2").Rows.Count)
     End Sub
 
     ''' <summary>A 明細情報 record as FX writes it for G2_meisai (GItoG2_meisai), with the 施工日数 and 備考 that the importers also read.</summary>
