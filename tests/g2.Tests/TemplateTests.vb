@@ -119,40 +119,24 @@ Public Class TemplateTests
         Assert.Equal({1, 5}, {CInt(rows.Rows(1)("tin010")), CInt(rows.Rows(1)("int010"))})
     End Sub
 
-    ''' <summary>H100F's narrowing of a new document: entries whose condition (tex011) does not match the document's values go.</summary>
+    ''' <summary>H100F's narrowing of a new document: entries with a condition (tex011) that does not match the document's values go.</summary>
     <Fact>
     Public Sub H100Upd_DropsEntriesWhoseConditionDoesNotMatch()
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
             cn.Open()
             Using cmd = cn.CreateCommand()
-                ' Item 6010 (vch010) of record 1 in t_0036 is the document's 工事名; entry 1 asks for 橋梁, entry 2 for トンネル.
-                cmd.CommandText = "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (10, 1, 0, 1, '橋梁');" &
-                    "INSERT INTO t_0010 (tin000, int000, int001, sin002, sin020, vch021) VALUES (10, 1, 0, -1, 0, 'タブ');" &
-                    "INSERT INTO t_0010 (tin000, int000, int001, sin002, tex011) VALUES (10, 1, 1, 0, '0.36.1.6010.橋梁:'), (10, 1, 2, 0, '0.36.1.6010.トンネル:'), (10, 1, 3, 0, NULL)"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Assert.True(H100Upd(New H100F With {.intTool = 0, .lngUID = 1}))
-        Dim rows = G2Fixture.Rows("SELECT int001 FROM t_0010 WHERE tin000 = 10 AND int000 = 1 AND sin002 = 0 ORDER BY int001")
-        Assert.Equal({1, 3}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
-    End Sub
-
-    ''' <summary>H100F's narrowing: an entry with two conditions goes when its second does not match, though its first does.</summary>
-    <Fact>
-    Public Sub H100Upd_DropsEntryWhoseSecondConditionDoesNotMatch()
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                ' Records 1 and 2 of t_0036 are the document's 工事名 and 路線名; entry 1 asks for 橋梁 and 県道, entry 2 for 橋梁 and 国道1号.
+                ' Item 6010 (vch010) of records 1 and 2 in t_0036 holds the document's 工事名 and 路線名; entry 1 asks for 橋梁, entry 2 for トンネル,
+                ' entry 4 for 橋梁 and 県道, entry 5 for 橋梁 and 国道1号.
                 cmd.CommandText = "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (10, 1, 0, 1, '橋梁'), (10, 1, 0, 2, '国道1号');" &
                     "INSERT INTO t_0010 (tin000, int000, int001, sin002, sin020, vch021) VALUES (10, 1, 0, -1, 0, 'タブ');" &
-                    "INSERT INTO t_0010 (tin000, int000, int001, sin002, tex011) VALUES (10, 1, 1, 0, '0.36.1.6010.橋梁:0.36.2.6010.県道:'), (10, 1, 2, 0, '0.36.1.6010.橋梁:0.36.2.6010.国道1号:')"
+                    "INSERT INTO t_0010 (tin000, int000, int001, sin002, tex011) VALUES (10, 1, 1, 0, '0.36.1.6010.橋梁:'), (10, 1, 2, 0, '0.36.1.6010.トンネル:'), (10, 1, 3, 0, NULL)," &
+                    " (10, 1, 4, 0, '0.36.1.6010.橋梁:0.36.2.6010.県道:'), (10, 1, 5, 0, '0.36.1.6010.橋梁:0.36.2.6010.国道1号:')"
                 cmd.ExecuteNonQuery()
             End Using
         End Using
         Assert.True(H100Upd(New H100F With {.intTool = 0, .lngUID = 1}))
         Dim rows = G2Fixture.Rows("SELECT int001 FROM t_0010 WHERE tin000 = 10 AND int000 = 1 AND sin002 = 0 ORDER BY int001")
-        Assert.Equal({2}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        Assert.Equal({1, 3, 5}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
     ''' <summary>H000F's maintenance set (tin000 20): a pattern, a tab through its InputBox, a template entry and its V000F property.</summary>
