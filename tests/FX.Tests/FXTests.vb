@@ -52,31 +52,18 @@ Public Class FXTests
     Public Sub FrmTreeviewG2_OpensTheChosenJob()
         Dim ds As New FX.DataSet_G2
         ds.Table_KaisouKihon.Rows.Add(1, 0, 0, 1, 0, "工事", DBNull.Value)
-        ds.Table_KaisouKihon.Rows.Add(2, 1, 1, 1, 1, "", 42)
-        Using frm As New FX.frmTreeview_G2
-            frm.TreeDataSet = ds
-            frm.Show()
-            Assert.Equal("工事", frm.TreeView1.Nodes(0).Text)
-            frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(1).Cells(0)
-            frm.btnOpen.PerformClick()
-            Assert.Equal(42, frm.DataID)
-            Assert.Equal(-1, frm.Cancel)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub FrmTreeviewG2_OpensTheJobChosenInTheSortedGrid()
-        Dim ds As New FX.DataSet_G2
-        ds.Table_KaisouKihon.Rows.Add(1, 0, 0, 1, 0, "工事", DBNull.Value)
         ds.Table_KaisouKihon.Rows.Add(2, 1, 1, 1, 1, "B", 43)
         ds.Table_KaisouKihon.Rows.Add(3, 1, 1, 2, 1, "A", 42)
         Using frm As New FX.frmTreeview_G2
             frm.TreeDataSet = ds
             frm.Show()
+            Assert.Equal("工事", frm.TreeView1.Nodes(0).Text)
+            ' Sorted, the grid's second row is job 42, the table's third.
             frm.DataGridView1.Sort(frm.DataGridView1.Columns("t_0020_int000"), System.ComponentModel.ListSortDirection.Ascending)
             frm.DataGridView1.CurrentCell = frm.DataGridView1.Rows(1).Cells(0)
             frm.btnOpen.PerformClick()
             Assert.Equal(42, frm.DataID)
+            Assert.Equal(-1, frm.Cancel)
         End Using
     End Sub
 
