@@ -31,10 +31,13 @@ Public Class OCRTests
         ' 広島県_工種別内訳: judged by 備考 and 費目・工種・施工名称など in the title row; 数量 is a column of numbers.
         WritePage(Path.Combine(_folder, "est_page1.jpg"), ("工種別内訳書", 1200, 260, 64), ("費目・工種・施工名称など", 60, 410, 34),
                   ("備考", 2890, 410, 34), ("1,250", 1250, 570, 48), ("1-2", 1250, 770, 48))
+        ' est2 is another PDF whose name starts alike; its page image is not read.
+        WritePage(Path.Combine(_folder, "est2_page1.jpg"))
         Dim manager As New ViewModel_ThreadManager With {.runThreads = 1, .str発注者 = "広島県", .outputFolder = _folder}
 
         manager.Run1(_folder, Path.Combine(_folder, "est.pdf"))
 
+        Assert.Equal({Path.Combine(_folder, "est_page1.jpg")}, manager.images)
         Dim lines = File.ReadAllLines(Path.Combine(_folder, "est_page1.txt"), Text.Encoding.GetEncoding("shift_jis"))
         Assert.Equal("帳票名=広島県_工種別内訳;定義区分=工種別内訳;領域属性=文字;領域属性字種=帳票タイトル;row=0;col=0;x=750;x1=2600;y=245;y1=348;コード識別キーワード=;text=工種別内訳書;", lines(0))
         Assert.Contains("帳票名=広島県_工種別内訳;定義区分=工種別内訳;領域属性=表;領域属性字種=数量;row=1;col=1;x=1182;x1=1500;y=550;y1=649;コード識別キーワード=;text=1[カンマ]250;", lines)
@@ -62,14 +65,4 @@ Public Class OCRTests
         Assert.Contains(page2, Function(line) line.StartsWith("帳票名=広島県_工種別内訳;") AndAlso line.EndsWith(";text=1[カンマ]250;"))
     End Sub
 
-    <Fact>
-    Public Sub Run1_reads_only_the_page_images_of_the_given_PDF()
-        WritePage(Path.Combine(_folder, "est_page1.jpg"), ("工種別内訳書", 1200, 260, 64))
-        WritePage(Path.Combine(_folder, "est2_page1.jpg"), ("工種別内訳書", 1200, 260, 64))
-        Dim manager As New ViewModel_ThreadManager With {.runThreads = 1, .str発注者 = "広島県", .outputFolder = _folder}
-
-        manager.Run1(_folder, Path.Combine(_folder, "est.pdf"))
-
-        Assert.Equal({Path.Combine(_folder, "est_page1.jpg")}, manager.images)
-    End Sub
 End Class
