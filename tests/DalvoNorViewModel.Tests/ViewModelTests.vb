@@ -284,11 +284,12 @@ Public Class ViewModelTests
 
 #Region "Search (ViewModel_Kensaku)"
 
-    ''' <summary>A search view model with the text helpers its fields hold, made without the WPF services.</summary>
+    ''' <summary>A search view model with the text helpers and Global_Variable its fields hold, made without the WPF services.</summary>
     Private Shared Function CreateKensaku() As ViewModel_Kensaku
         Dim vm = Create(Of ViewModel_Kensaku)()
         SetEstimateMember(vm, "skData", New FenleTra.Common.ObraNex.DalviLin)
         SetEstimateMember(vm, "skDic", New FenleTra.Common.Dictionary)
+        SetEstimateMember(vm, "Global_Variable", Create(Of Global_Variable)())
         Return vm
     End Function
 
@@ -318,9 +319,8 @@ Public Class ViewModelTests
     <Fact>
     Public Sub ListDefinitionCodeExclusionIgnoresDoubleSpaces()
         Dim vm = CreateKensaku()
-        Dim 除外 = GetType(ViewModel_Kensaku).GetMethod("検索結果に対する除外", BindingFlags.Instance Or BindingFlags.NonPublic)
         Dim hits = {"B100", "D100"}.Select(Function(c) New KensakuTaisyoMeisai_Model With {.A010 = c, .M900 = ""}).ToList
-        Dim kept = DirectCast(除外.Invoke(vm, New Object() {"除外コード=D1  D2", hits}), List(Of KensakuTaisyoMeisai_Model))
+        Dim kept = DirectCast(CallEstimateMember(vm, "検索結果に対する除外", "除外コード=D1  D2", hits), List(Of KensakuTaisyoMeisai_Model))
         Assert.Equal({"B100"}, kept.Select(Function(m) m.A010))
     End Sub
 
@@ -328,7 +328,6 @@ Public Class ViewModelTests
     Public Sub ResultTextKeepsRowsAfterASkippedRow()
         ' The first row has no usable code and is skipped; the second must still be listed.
         Dim vm = CreateKensaku()
-        GetType(ViewModel_Kensaku).GetField("Global_Variable", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(vm, Create(Of Global_Variable)())
         Dim rows = New List(Of KensakuTaisyoMeisai_Model) From {
             New KensakuTaisyoMeisai_Model With {.A001 = "X", .A006 = "Z", .M900 = "", .名称 = "杭"},
             New KensakuTaisyoMeisai_Model With {.A001 = "D0001", .M900 = "", .名称 = "砂"}}
@@ -341,7 +340,6 @@ Public Class ViewModelTests
     Public Sub ResultTextListsRowsWithoutACategoryLetter()
         ' A code outside B, D, I and J with no A6_7_8 leaves A006 blank; the row is listed with the others.
         Dim vm = CreateKensaku()
-        GetType(ViewModel_Kensaku).GetField("Global_Variable", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(vm, Create(Of Global_Variable)())
         Dim rows = New List(Of KensakuTaisyoMeisai_Model) From {
             New KensakuTaisyoMeisai_Model With {.A001 = "D0001", .M900 = "", .名称 = "砂"},
             New KensakuTaisyoMeisai_Model With {.A001 = "E0001", .M900 = "", .名称 = "杭"}}
