@@ -21,17 +21,8 @@ Public Class CommonTests
         Assert.Equal("0", d.PrmGet(prm, "条件自動設定"))
         Assert.Equal("あ", d.PrmGet(prm, "追加"))
         Assert.Equal("", d.PrmGet(prm, "無い"))
-    End Sub
-
-    <Fact>
-    Public Sub Parameter_set_with_a_trailing_delimiter_appends_no_bare_entry()
-        Dim d As New DalviLin
+        ' A trailing delimiter adds no bare entry; a key spaced with a full-width blank is found.
         Assert.Equal("a=1,b=3", d.PrmSet("a=1,b=2", "b=3,", ","))
-    End Sub
-
-    <Fact>
-    Public Sub Parameter_key_written_with_a_full_width_space_before_equals_is_found()
-        Dim d As New DalviLin
         Assert.Equal("1", d.PrmGet("甲　=1;乙 =2", "甲"))
     End Sub
 

@@ -37,6 +37,7 @@ Public Class MigrationControlsTests
 
         Assert.Equal({"apple", "fig", "pear"}, xa.BindingDataView.Cast(Of Data.DataRowView)().Select(Function(r) CStr(r(0))).ToArray())
         Assert.Equal(3, xa.Find(1, 1, "fig"))
+        Assert.Equal(3, xa.Find(3, 1, "fig"))
         Assert.Equal(0, xa.Find(1, 1, "plum"))
 
         xa.Value(1, 1) = "30" : xa.Value(2, 1) = "5" : xa.Value(3, 1) = "100"
@@ -68,6 +69,7 @@ Public Class MigrationControlsTests
     Public Sub VB6FunctionsCountShiftJisBytes()
         Assert.Equal(6, VB6Function.LenB("漢字ab"))
         Assert.Equal("漢", VB6Function.LeftB("漢字ab", 2))
+        Assert.Equal("漢", VB6Function.LeftB("漢字ab", 3))
         Assert.Equal("字a", VB6Function.MidB("漢字ab", 3, 3))
         Assert.Equal({"a", "b", ""}, VB6Function.VB6Split("a,b,", ","))
     End Sub
@@ -176,11 +178,6 @@ Public Class MigrationControlsTests
     End Sub
 
     <Fact>
-    Public Sub LeftBDropsAHalfCharacter()
-        Assert.Equal("漢", VB6Function.LeftB("漢字ab", 3))
-    End Sub
-
-    <Fact>
     Public Sub SortedListBoxKeepsItemDataWithItsItem()
         Using list As New VB6ExListBox With {.Sorted = True}
             list.AddItem("pear")
@@ -246,14 +243,6 @@ Public Class MigrationControlsTests
         Assert.Equal(1, xa.DeleteRows(3))
         Assert.Equal(2, xa.UpperBound(1))
         Assert.Equal("b", xa.Value(2, 1))
-    End Sub
-
-    <Fact>
-    Public Sub XArrayDBFindsAMatchOnTheStartRow()
-        Dim xa As New XArrayDBObject.XArrayDB
-        xa.ReDim(1, 3, 1, 1)
-        xa.Value(1, 1) = "a" : xa.Value(2, 1) = "b" : xa.Value(3, 1) = "a"
-        Assert.Equal(3, xa.Find(3, 1, "a"))
     End Sub
 
     <Fact>
