@@ -44,6 +44,9 @@ Public Class IMPDFConvTests
             帳票 & "領域属性=表;領域属性字種=数量;row=1;col=1;x=1182;x1=1500;y=550;y1=649;コード識別キーワード=;text=1-2;"}, enc)
         File.WriteAllLines(Path.Combine(_folder, "est_page10.txt"), {
             帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=広島県;"}, enc)
+        ' est2 is another PDF whose name starts alike; its page stays out of est's workbook.
+        File.WriteAllLines(Path.Combine(_folder, "est2_page3.txt"), {
+            帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=岡山県;"}, enc)
         Dim 数値 As New H2_誤認識リスト With {.PageNo = 2, .テキストデータ行番号 = 2, .区分 = "数値", .項目名 = "数量", .定義区分 = "工種別内訳",
             .認識文字列１ = "1-2", .採用文字列 = "1-2", .座標 = New H2_座標Class With {.x = 1182, .x1 = 1500, .y = 550, .y1 = 649}}
         Dim lst As New List(Of H2_誤認識リスト) From {数値}
@@ -64,23 +67,6 @@ Public Class IMPDFConvTests
         Assert.Contains("  道路改良", lst.Where(Function(r) r.区分 = "").Select(Function(r) r.採用文字列))
         Assert.Contains("工種別内訳書", ReadText(Path.Combine(_folder, "est_テキスト.txt")))
         Assert.True(File.Exists(Path.Combine(_folder, "終了.inf")))
-    End Sub
-
-    <Fact>
-    Public Sub エクセル書出実行_leaves_out_the_pages_of_another_PDF_whose_name_starts_alike()
-        Dim enc = Text.Encoding.GetEncoding("shift_jis")
-        Dim 帳票 = "帳票名=広島県_工種別内訳;定義区分=工種別内訳;"
-        File.WriteAllLines(Path.Combine(_folder, "est_page1.txt"), {
-            帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=広島県;"}, enc)
-        File.WriteAllLines(Path.Combine(_folder, "est2_page3.txt"), {
-            帳票 & "領域属性=文字;領域属性字種=発注者;row=0;col=0;x=1400;x1=2000;y=2253;y1=2300;コード識別キーワード=;text=岡山県;"}, enc)
-
-        Assert.True(New View_エクセル変換実行().エクセル書出実行(_folder, _folder, "広島県", "est", "", New List(Of H2_誤認識リスト), Path.Combine(_folder, "est.pdf")))
-
-        Using fs = File.OpenRead(Path.Combine(_folder, "estIM変換.xlsx"))
-            Dim book As New NPOI.XSSF.UserModel.XSSFWorkbook(fs)
-            Assert.Equal({"0000_0001"}, Enumerable.Range(0, book.NumberOfSheets).Select(Function(i) book.GetSheetName(i)).ToArray)
-        End Using
     End Sub
 
     ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面) with its columns, and a page image est_page1.jpg.</summary>
