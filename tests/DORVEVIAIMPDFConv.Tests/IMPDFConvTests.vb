@@ -69,24 +69,13 @@ Public Class IMPDFConvTests
         Assert.True(File.Exists(Path.Combine(_folder, "終了.inf")))
     End Sub
 
-    ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面) with its columns, and a page image est_page1.jpg.</summary>
+    ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面, not shown so its Load does not run), and a page image est_page1.jpg.</summary>
     Private Function 誤認識Grid(ByRef image As String) As Windows.Forms.DataGridView
         image = Path.Combine(_folder, "est_page1.jpg")
         Using page As New Drawing.Bitmap(400, 300)
             page.Save(image, Drawing.Imaging.ImageFormat.Jpeg)
         End Using
-        Dim grid As New Windows.Forms.DataGridView With {.AllowUserToAddRows = False}
-        For Each name In {"PageNo", "Level", "定義区分", "項目名", "画像", "採用文字列", "chk訂正", "訂正", "認識文字列１", "認識文字列２"}
-            Dim col As Windows.Forms.DataGridViewColumn
-            Select Case name
-                Case "画像" : col = New Windows.Forms.DataGridViewImageColumn
-                Case "chk訂正" : col = New Windows.Forms.DataGridViewCheckBoxColumn
-                Case Else : col = New Windows.Forms.DataGridViewTextBoxColumn
-            End Select
-            col.Name = name
-            grid.Columns.Add(col)
-        Next
-        Return grid
+        Return DirectCast(New View_誤認識確認画面().Controls("DataGridView1"), Windows.Forms.DataGridView)
     End Function
 
     <Fact>
