@@ -193,7 +193,7 @@ Partial Module E000B
                                     Dim gistView As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
                                     Dim LView As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
                                     tbTMP2.Name = "TabPage" & sinCnt.ToString
-                                    tbTMP2.Text = CStr(strTabName)
+                                    tbTMP2.Text = strTabName
                                     ' sinCnt counts only tabs actually created, so names, Tag and
                                     ' the saved sin020 stay contiguous when slots are skipped. For
                                     ' example, if slot 2 is "-", slot 3 becomes TabPage2 with

@@ -233,7 +233,7 @@ Partial Module E300B
                                                                         .T_0040_TableAdapter.FillBy( _
                                                                             .T_0040_DataSet.t_0040, _
                                                                             CByte(intTool + 20), _
-                                                                            CInt(lngUID), _
+                                                                            lngUID, _
                                                                             Ctl.bytKub, _
                                                                             CInt(Ctl.lngRec))
                                                                     End With
@@ -419,7 +419,7 @@ Partial Module E300B
                                                         .T_0040_TableAdapter.FillBy( _
                                                             .T_0040_DataSet.t_0040, _
                                                             CByte(intTool + 20), _
-                                                            CInt(lngUID), _
+                                                            lngUID, _
                                                             Ctl.bytKub, _
                                                             CInt(Ctl.lngRec))
                                                     End With

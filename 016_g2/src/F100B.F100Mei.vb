@@ -412,7 +412,7 @@ Partial Module F100B
                                                                                     shtLnk = CShort(adoRs(1).Fields("int001").Value)
                                                                                     'コントロール配列の配置
                                                                                     shpLinkBX1 = New LineShape
-                                                                                    With CType(shpLinkBX1, LineShape)
+                                                                                    With shpLinkBX1
                                                                                         '名前の設定
                                                                                         .Name = "EventX" & shtLnk.ToString
                                                                                         .Tag = shtLnk.ToString
@@ -463,7 +463,7 @@ Partial Module F100B
 
                                                                                     'コントロール配列の配置
                                                                                     shpLinkY1 = New LineShape
-                                                                                    With CType(shpLinkY1, LineShape)
+                                                                                    With shpLinkY1
                                                                                         '名前の設定
                                                                                         .Name = "EventY" & shtLnk.ToString
                                                                                         .Tag = shtLnk.ToString
