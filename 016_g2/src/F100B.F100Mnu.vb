@@ -795,11 +795,11 @@ Partial Module F100B
 
                                                 ' This is the same quantity column 8 used by the
                                                 ' spread.
-                                                Const X_COL01 As Integer = 8
+                                                Const X_COL08 As Integer = 8
 
                                                 With frm.FpSpread1
 
-                                                    Dim dblSuryo As Decimal = CDec(.ActiveSheet.GetValue(.Sheets(0).ActiveRowIndex, X_COL01))
+                                                    Dim dblSuryo As Decimal = CDec(.ActiveSheet.GetValue(.Sheets(0).ActiveRowIndex, X_COL08))
 
                                                     ' Only column 6 is cleared; column 7 keeps its
                                                     ' amounts. The column 10 total below therefore still
