@@ -561,7 +561,7 @@ Friend Class E100F
 		Me.NumUD.Value = sender.Sheets(0).GetValue(0, 0)
 		Me.NumUD.Controls.Remove(sender)
 	End Sub
-	''2013.12.24 A#32944対応 Start
+	''2013.12.24 Start
 
 	''南 マウスでスクロールさせた時、選択されているタブを移動する
 	Private Sub TabControl2_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl2.MouseWheel
@@ -571,5 +571,5 @@ Friend Class E100F
 			.AutoScrollPosition = New Point(-.AutoScrollPosition.X, -.AutoScrollPosition.Y - e.Delta)
 		End With
 	End Sub
-	''2013.12.24 A#32944対応 End
+	''2013.12.24 End
 End Class

@@ -88,7 +88,7 @@ Partial Module E300B
                                 ' The workbook was saved above, so it is closed here without
                                 ' saving again. Finally releases the COM reference even when Close
                                 ' fails.
-                                frm.tBookExcel.Close(False)   '2011/07/21 NO2011070017 upd  'InterOPインスタンスの解放
+                                frm.tBookExcel.Close(False)   '2011/07/21 upd  'InterOPインスタンスの解放
                             Catch ex As Exception
                                 Log(3, ex.Message, EventLogEntryType.Error)
                             Finally
