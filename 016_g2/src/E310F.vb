@@ -105,7 +105,6 @@ Public Class E310F
 
     Public Function OLE_New(ByRef intInd As Short, ByRef strFile As String, ByRef lng002 As Integer) As Boolean
 
-        Dim bluRtn As Boolean
         Dim lngRow As Integer
         Spread = FpSpread1
         lngRow = Spread.Sheets(0).ActiveRowIndex
@@ -129,9 +128,7 @@ Public Class E310F
         strFile = dlgc.bytKub & "-" & dlgc.lngRec & "-" & lng002.ToString & ".xls"
         E300B.E300Mei(Me, intInd, 20, dlgc.bytKub, dlgc.lngTbl, dlgc.lngRec, 0)
         E300B.E300Ole(Me, intInd, 20, dlgc.bytKub, dlgc.lngTbl, dlgc.lngRec, lngRow)
-        bluRtn = True
-
-        Return bluRtn
+        Return True
 
     End Function
 

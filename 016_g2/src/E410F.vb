@@ -110,7 +110,6 @@ Public Class E410F
 
     Public Function OLE_New(ByRef intInd As Short, ByRef strFile As String, ByRef lng002 As Integer) As Boolean
 
-        Dim bluRtn As Boolean
         Dim lngRow As Integer
         lngRow = Spread.Sheets(0).ActiveRowIndex
         Dim dlgc As New ModuB.GridColumn_Parameter
@@ -132,9 +131,7 @@ Public Class E410F
         strFile = dlgc.bytKub & "-" & dlgc.lngRec & "-" & lng002.ToString & ".xls"
         E400B.E400Mei(Me, intInd, 20, dlgc.bytKub, dlgc.lngTbl, dlgc.lngRec, 0)
         E400B.E400Ole(Me, intInd, 20, dlgc.bytKub, dlgc.lngTbl, dlgc.lngRec, lngRow)
-        bluRtn = True
-
-        Return bluRtn
+        Return True
 
     End Function
 
