@@ -397,7 +397,7 @@ Partial Public Class skTreeviewClaClass
         ' When nothing was collected, Split returns a single empty string, not an empty array.
         strFilePathDic = Split(strElements, "[改行]" & vbCr & "[改行]")
         strDic = strFilePathDic
-        Return CType(fxFrmPrg.DialogResult, DialogResult)
+        Return fxFrmPrg.DialogResult
     End Function
 
 

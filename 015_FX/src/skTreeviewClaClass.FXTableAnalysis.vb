@@ -218,7 +218,7 @@ Partial Public Class skTreeviewClaClass
         Dim dicZumen As New Dictionary(Of String, String)
         dicZumen.Add("FileName_Cal", strFileName_Cal)
         ' When no data row has added text, strElement stays empty and nothing is trimmed.
-        If strElement.Length > 0 AndAlso CStr(strElement.Substring(Len(strElement) - 1, 1)) = ";" Then
+        If strElement.Length > 0 AndAlso strElement.Substring(Len(strElement) - 1, 1) = ";" Then
             strElement = strElement.Substring(0, Len(strElement) - 1)
         End If
         ' The trailing ";" is removed before PrmSet and added back afterwards, so the file fields

@@ -26,7 +26,7 @@ Partial Public Class skTreeviewClaClass
         Dim strSingleName As String
         Dim strPrm_SingleName As String
         Dim intX As Integer
-        Dim intNum As Integer = CInt(intImage + snw.intKaishi)
+        Dim intNum As Integer = intImage + snw.intKaishi
 
         ' An empty first column means there is no item, so the tile is cleared and nothing else
         ' runs.
