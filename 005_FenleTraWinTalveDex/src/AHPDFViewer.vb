@@ -397,7 +397,7 @@ Partial Public Class AHPDFViewer
             Exit Sub
         End If
 
-        Dim insValue As Integer = CType(TrackBar1.Value, Integer)
+        Dim insValue As Integer = TrackBar1.Value
 
         If Not (PDFPageViewCtrl1 Is Nothing) Then
 
@@ -567,7 +567,7 @@ Partial Public Class AHPDFViewer
 
             _ViewModeChangeState = True
 
-            Me.TrackBar1.Value = CType(TrackBarZoomConvertFromZoomToValue(CType(Int(PDFPageViewCtrl1.ZoomRatio), Integer)), Integer)
+            Me.TrackBar1.Value = TrackBarZoomConvertFromZoomToValue(CType(Int(PDFPageViewCtrl1.ZoomRatio), Integer))
 
             _ViewModeChangeState = False
 
