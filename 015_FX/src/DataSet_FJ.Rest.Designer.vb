@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 '''<summary>
-'''Parts of the generated DataSet_FJ that no slice holds, in the generator's form.
+'''Parts of the generated DataSet_FJ that its other partial files do not hold, in the generator's form.
 '''</summary>
 Partial Public Class DataSet_FJ
     Inherits Global.System.Data.DataSet

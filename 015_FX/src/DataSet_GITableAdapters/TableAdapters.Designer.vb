@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 '''<summary>
-'''The parts of DataSet_GI's TableAdapters that no slice holds, in the generator's form.
+'''The parts of DataSet_GI's TableAdapters that the other files of this folder do not hold, in the generator's form.
 '''</summary>
 Namespace DataSet_GITableAdapters
 
