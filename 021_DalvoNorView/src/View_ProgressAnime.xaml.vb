@@ -230,13 +230,13 @@ Public Class View_ProgressAnime
 
             Dim elapsedSeconds As Double
             If _Testmode Then elapsedSeconds = (Now - _dtChecked前回).TotalSeconds
-            ' The last check time becomes the file's write time, not Now, so the next write
-            ' must carry a strictly newer timestamp, and the 300-second timeout counts from
-            ' the last real write.
             Using sr As System.IO.StreamReader = f.OpenText()
                 strText = sr.ReadToEnd()
                 sr.Close()
             End Using
+            ' After a read with content, the last check time becomes the file's write time, not Now,
+            ' so the next write must carry a strictly newer timestamp, and the 300-second timeout
+            ' counts from the last real write.
             If String.IsNullOrEmpty(strText) = False Then _dtChecked前回 = updatetime
             f = Nothing
             Dim strData As New FenleTra.Common.ObraNex.DalviLin
