@@ -34,15 +34,15 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             ' dataset yet, which avoids a second load on later calls. A row marked for deletion
             ' is matched on its original fields, since its current ones can't be read.
             If _dsSekkeisyo.T041.Where(Function(c) If(c.RowState = DataRowState.Deleted,
-            CInt(c("L000_設計書No", DataRowVersion.Original)) = 設計書No AndAlso CInt(c("L002_階層ID", DataRowVersion.Original)) = 10 _
-            AndAlso CInt(c("I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価", DataRowVersion.Original)) = 7,
-            c.L000_設計書No = 設計書No AndAlso c.L002_階層ID = 10 _
-            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7)).FirstOrDefault Is Nothing Then
-                If _dm_Sekkeisyo.T041_FillBy_L000_L002_I000(_dsSekkeisyo, 設計書No, 10, 7, False) = False Then Return "Fillエラー"
+            CInt(c("L000_設計書No", DataRowVersion.Original)) = 設計書No AndAlso CInt(c("L002_階層ID", DataRowVersion.Original)) = FenleTra.eDataKbn.指定行区分_10 _
+            AndAlso CInt(c("I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価", DataRowVersion.Original)) = FenleTra.eU041_データ区分.EL_7_コード置き換え,
+            c.L000_設計書No = 設計書No AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)).FirstOrDefault Is Nothing Then
+                If _dm_Sekkeisyo.T041_FillBy_L000_L002_I000(_dsSekkeisyo, 設計書No, FenleTra.eDataKbn.指定行区分_10, FenleTra.eU041_データ区分.EL_7_コード置き換え, False) = False Then Return "Fillエラー"
             End If
 
-            Dim dts = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 10 _
-            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7)
+            Dim dts = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+            AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え)
 
             If dts.Count < 1 Then Return "T041無し"
 
@@ -75,8 +75,8 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
             ' Rows already marked Deleted are skipped, because reading their fields would
             ' throw. ToList fixes the set first, so deleting rows does not change the sequence
             ' being walked.
-            Dim rows = _dsSekkeisyo.T041.Where(Function(a) a.RowState <> DataRowState.Deleted AndAlso a.L000_設計書No = 設計書No AndAlso a.L001_積算No = 積算ID AndAlso a.L002_階層ID = 10 _
-                                        AndAlso a.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7).ToList()
+            Dim rows = _dsSekkeisyo.T041.Where(Function(a) a.RowState <> DataRowState.Deleted AndAlso a.L000_設計書No = 設計書No AndAlso a.L001_積算No = 積算ID AndAlso a.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                                        AndAlso a.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え).ToList()
 
             If rows.Count > 0 Then
                 For i = 0 To rows.Count - 1
@@ -102,15 +102,15 @@ Partial Public Class ViewModel_T031_設計書_積算_SekkeisyoDS
         Try
             Dim stringData As New FenleTra.Common.ObraNex.DalviLin
 
-            Dim row = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = 10 _
-                AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7 AndAlso c.L004_区分行 = 連番).FirstOrDefault
+            Dim row = _dsSekkeisyo.T041.Where(Function(c) c.RowState <> DataRowState.Deleted AndAlso c.L000_設計書No = 設計書No AndAlso c.L001_積算No = 積算ID AndAlso c.L002_階層ID = FenleTra.eDataKbn.指定行区分_10 _
+                AndAlso c.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え AndAlso c.L004_区分行 = 連番).FirstOrDefault
 
             If row Is Nothing Then
                 Dim rowT041 = CType(_dsSekkeisyo.T041.NewRow, DataSet_Sekkeisyo.T041Row)
                 rowT041.L000_設計書No = 設計書No
                 rowT041.L001_積算No = 積算ID
-                rowT041.L002_階層ID = 10
-                rowT041.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = 7
+                rowT041.L002_階層ID = FenleTra.eDataKbn.指定行区分_10
+                rowT041.I000_区分_Minus1_明細_5_共通基礎単価_6_共通損料単価 = FenleTra.eU041_データ区分.EL_7_コード置き換え
                 rowT041.L004_区分行 = 連番
                 rowT041.A001_Key1 = 置き換え元
                 rowT041.A011_データ1 = 置き換え先
