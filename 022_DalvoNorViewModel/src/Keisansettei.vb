@@ -580,8 +580,7 @@ Public Class Keisansettei
         Try
             ' sxt ends as "" whatever rank is passed. Row 91 copies the same column directly.
             Dim strRank As String = RowU031_Item
-            Dim dsKouyou As String = ""
-            sxt = dsKouyou
+            sxt = ""
             Return True
         Catch ex As Exception
             Return False

@@ -490,8 +490,7 @@ Public Class Kihon_ViewModel_単価詳細設定
   ''' </summary>
   Private Function Rule_TankaSyuruiNo_To_LinQ(qlstTankaName As List(Of Row_TankaName), ByVal TankaSyuruiNo As String) As List(Of Row_TankaName)
     Try
-      Dim lstDr建労 = (From c In qlstTankaName Where c.TankaSyuruiNo = TankaSyuruiNo And c.TankaName <> "設定しない").ToList
-      Return lstDr建労
+      Return (From c In qlstTankaName Where c.TankaSyuruiNo = TankaSyuruiNo And c.TankaName <> "設定しない").ToList
     Catch ex As Exception
       myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning)
       myFilelog.Append(ex.Message, EventLogEntryType.Warning)

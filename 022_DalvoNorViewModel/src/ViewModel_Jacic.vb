@@ -522,8 +522,7 @@ Public Class ViewModel_Jacic
                 Next
             End If
 
-            Dim rtn = Split(strChiki_csv, vbCrLf)
-            Return rtn
+            Return Split(strChiki_csv, vbCrLf)
 
         Catch ex As Exception
             Return Nothing

@@ -833,8 +833,7 @@ Public Class ViewModel_T030_設計書_SagyoDS
         ' there makes the return value False.
         Dim blTemplate = T041Update自動読込設計書ファイルData()
 
-        Dim blHeader = _dm_Sagyo.U030_Update(_dsSagyo)
-        Return blHeader AndAlso blTemplate
+        Return _dm_Sagyo.U030_Update(_dsSagyo) AndAlso blTemplate
 
     End Function
 

@@ -157,8 +157,7 @@ Public Class ViewModel_Tanka
         intDataSet_No = 0
         Dim index = GetIndex_TankaName(strTanka)
         If index < 0 Then Return True
-        Dim row = lstTankaName(index)
-        intDataSet_No = Find_DataSet(row.TableName)
+        intDataSet_No = Find_DataSet(lstTankaName(index).TableName)
         blnData = intDataSet_No > 0
         Return True
     End Function
