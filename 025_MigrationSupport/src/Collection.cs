@@ -33,8 +33,7 @@ namespace MigrationSupport
         {
             get
             {
-                var res = keyData.Keys;
-                return res;
+                return keyData.Keys;
             }
         }
 

@@ -61,8 +61,7 @@ namespace MigrationSupport
         [TargetedPatchingOptOut("Performance critical to inline this type of method across NGen image boundaries")]
 		public static float Rnd()
 		{
-			float ret = Rnd(1f);
-			return ret;
+			return Rnd(1f);
 		}
 
         /// <summary>

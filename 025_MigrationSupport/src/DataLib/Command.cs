@@ -37,14 +37,12 @@ namespace MigrationSupport.DataLib
 
         protected virtual DbParameter CreateDbParameter()
         {
-            var param = _command.CreateParameter();
-            return param;
+            return _command.CreateParameter();
         }
 
         public virtual DbParameter CreateParameter()
         {
-            var param = _command.CreateParameter();
-            return param;
+            return _command.CreateParameter();
         }
 
         protected virtual DbDataReader ExecuteDbDataReader(CommandBehavior behavior)
@@ -57,8 +55,7 @@ namespace MigrationSupport.DataLib
 
         public virtual int ExecuteNonQuery()
         {
-            int result = _command.ExecuteNonQuery();
-            return result;
+            return _command.ExecuteNonQuery();
         }
 
         /// <summary>
@@ -109,8 +106,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                DbDataReader ret = _reader;
-                return ret;
+                return _reader;
             }
         }
 
@@ -118,8 +114,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                DbCommand ret = _command;
-                return ret;
+                return _command;
             }
             set
             {
@@ -144,8 +139,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                ConnectionType result = _connection;
-                return result;
+                return _connection;
             }
             // Keeps the wrapped command attached to the wrapper's DbConnection, and assigning null
             // detaches it. object.Equals is used because ConnectionType is a generic parameter
@@ -229,8 +223,7 @@ namespace MigrationSupport.DataLib
         {
             get
             {
-                bool result = false;
-                return result;
+                return false;
             }
             set
             {
@@ -276,8 +269,7 @@ namespace MigrationSupport.DataLib
         /// </summary>
         public static implicit operator DbCommand(Command<ConnectionType> comm)
         {
-            DbCommand ret = comm.InternalCommand;
-            return ret;
+            return comm.InternalCommand;
         }
     }
 }

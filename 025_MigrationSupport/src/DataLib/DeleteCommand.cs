@@ -38,9 +38,7 @@ namespace MigrationSupport.DataLib
 
         public override string ToString()
         {
-            String str = GetFullQuery();
-            String ret = str;
-            return ret;
+            return GetFullQuery();
         }        
     }
 }

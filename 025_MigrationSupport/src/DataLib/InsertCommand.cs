@@ -92,8 +92,7 @@ namespace MigrationSupport.DataLib
 
         public override string ToString()
         {
-            string fullQuery = GetFullQuery();
-            return fullQuery;
+            return GetFullQuery();
         }
     }
 }

@@ -1511,8 +1511,7 @@ namespace MigrationSupport.DataLib
 
 		protected virtual DataTable GetSchemaTable()
 		{
-			DataTable schemaTable = null;
-			return schemaTable;
+			return null;
 		}
 
 		private static void CreateDataTableColumns(DbDataReader dataReader, DataTable dataTable)
@@ -1617,8 +1616,7 @@ namespace MigrationSupport.DataLib
 
 		private DbDataAdapter CreateDbDataAdapter()
 		{
-			DbDataAdapter adapter = CreateProviderDataAdapter();
-			return adapter;
+			return CreateProviderDataAdapter();
 		}
 
 		private void ExecuteRecordsetCommands(IEnumerable<IRecordsetCommand> recordsetCommands)

@@ -38,14 +38,12 @@ namespace MigrationSupport.DataLib
         {
             // The batch count tells the command how many result sets to expect, one per captured
             // statement.
-            IRecordsetCommand recordsetCommand = new SelectCommand(recordset, affectedRows, dbCommand, statementBuilderList.Count, ColumnIndexMap);
-            return recordsetCommand;
+            return new SelectCommand(recordset, affectedRows, dbCommand, statementBuilderList.Count, ColumnIndexMap);
         }
 
         protected override IStatementBuilder CreateStatementBuilder(TableInfo tableInfo, DataRow row)
         {
-            IStatementBuilder statementBuilder = new SelectStatementBuilder(tableInfo, row);
-            return statementBuilder;
+            return new SelectStatementBuilder(tableInfo, row);
         }
     }
 }

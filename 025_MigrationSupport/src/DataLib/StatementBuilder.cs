@@ -48,8 +48,7 @@ namespace MigrationSupport.DataLib
             {
                 // Callers get a read-only wrapper over the live list, so new parameters show
                 // through but can only be added via AddParameterInfo.
-                var infos = new ReadOnlyCollection<IParameterInfo>(_parameterInfos);
-                return infos;
+                return new ReadOnlyCollection<IParameterInfo>(_parameterInfos);
             }
         }
 

@@ -35,8 +35,7 @@ namespace System
             string name = "null";
             if (_obj != null) name = this._obj.GetType().Name;
             // ToStr is an extension method; it is called even when the inner object is null.
-            string result = "Dyn (" + name + ") - " + _obj.ToStr();
-            return result;
+            return "Dyn (" + name + ") - " + _obj.ToStr();
         }
 
         public static object Get(dynamic dynobj, Func<object, object> dyn)
@@ -54,14 +53,12 @@ namespace System
 
         public override IEnumerable<string> GetDynamicMemberNames()
         {
-            var names = base.GetDynamicMemberNames();
-            return names;
+            return base.GetDynamicMemberNames();
         }
 
         public override DynamicMetaObject GetMetaObject(Expression parameter)
         {
-            var res = base.GetMetaObject(parameter);
-            return res;
+            return base.GetMetaObject(parameter);
         }
 
         public override bool TryBinaryOperation(BinaryOperationBinder binder, object arg, out object result)
@@ -98,14 +95,12 @@ namespace System
 
         public override bool TryDeleteIndex(DeleteIndexBinder binder, object[] indexes)
         {
-            var res = base.TryDeleteIndex(binder, indexes);
-            return res;
+            return base.TryDeleteIndex(binder, indexes);
         }
 
         public override bool TryDeleteMember(DeleteMemberBinder binder)
         {
-            var res = base.TryDeleteMember(binder);
-            return res;
+            return base.TryDeleteMember(binder);
         }
 
         public override bool TryGetIndex(GetIndexBinder binder, object[] indexes, out object result)
@@ -127,8 +122,7 @@ namespace System
                 if (list.Count == 1)
                 {
                     var first = list.First();
-                    var res = GetMemberValue(first, out result);
-                    return res;
+                    return GetMemberValue(first, out result);
                 }
             }
 
@@ -155,8 +149,7 @@ namespace System
 
         private object Inject(object obj)
         {
-            object res = Get(obj);
-            return res;
+            return Get(obj);
         }
 
         public override bool TrySetIndex(SetIndexBinder binder, object[] indexes, object value)
@@ -216,14 +209,12 @@ namespace System
 
         private static IEnumerable<MethodInfo> GetExtensionMethods(System.Reflection.Assembly assembly, Type[] extendedTypes, string Name)
         {
-            var found = GetExtensionMethods(assembly, extendedTypes).Where(m => m.Name.ToLower() == Name.ToLower());
-            return found;
+            return GetExtensionMethods(assembly, extendedTypes).Where(m => m.Name.ToLower() == Name.ToLower());
         }
 
         private static IEnumerable<MethodInfo> GetExtensionMethods(System.Reflection.Assembly assembly, Type[] extendedTypes, string Name, int argCount)
         {
-            var found = GetExtensionMethods(assembly, extendedTypes, Name).Where(m => m.GetParameters().Length == argCount);
-            return found;
+            return GetExtensionMethods(assembly, extendedTypes, Name).Where(m => m.GetParameters().Length == argCount);
         }
 
         private bool TryRunMethod(string MethodName, object[] args, out object result, params Type[] types)
@@ -240,8 +231,7 @@ namespace System
             if (membersList.Count == 1)
             {
                 var method = membersList.First();
-                var res = RunMethod(method, types, args, _obj, out result);
-                return res;
+                return RunMethod(method, types, args, _obj, out result);
             }
             else
             {
@@ -262,8 +252,7 @@ namespace System
                     params_args.Add(_obj);
                     params_args.AddRange(args);
                     object[] a = params_args.ToArray();
-                    bool res = RunMethod(method, types, a, null, out result);
-                    return res;
+                    return RunMethod(method, types, a, null, out result);
                 }
 
                 return false;

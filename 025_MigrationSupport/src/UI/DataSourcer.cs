@@ -57,8 +57,7 @@ namespace MigrationSupport.UI
 
 		public bool CanExtend(Object extendee)
         {
-            bool ret = ((extendee is IBindableComponent) && (extendee is Control)) && !(extendee is DataSourcer);
-			return ret;
+            return ((extendee is IBindableComponent) && (extendee is Control)) && !(extendee is DataSourcer);
         }
 
         public String GetDataField(Control control)

@@ -88,8 +88,7 @@ namespace MigrationSupport.UI
 		{
 			get
 			{
-				string ret = _pattern;
-				return ret;
+				return _pattern;
 			}
 			set
 			{
@@ -106,8 +105,7 @@ namespace MigrationSupport.UI
 		{
 			get
 			{
-				string ret = _path;
-				return ret;
+				return _path;
 			}
 			set
 			{
@@ -121,8 +119,7 @@ namespace MigrationSupport.UI
 		{
 			get
 			{
-				bool ret = _list.IntegralHeight;
-				return ret;
+				return _list.IntegralHeight;
 			}
 			set
 			{
@@ -148,23 +145,20 @@ namespace MigrationSupport.UI
 		{
 			get
 			{
-				int ret = _list.SelectedIndex;
-				return ret;
+				return _list.SelectedIndex;
 			}
 		}
 
 		private string GetStartPath()
 		{
-			string ret = this.DesignMode ? System.Environment.CurrentDirectory : System.Windows.Forms.Application.StartupPath;
-			return ret;
+			return this.DesignMode ? System.Environment.CurrentDirectory : System.Windows.Forms.Application.StartupPath;
 		}
 
         public SelectionMode MultiSelect
 		{
 			get
 			{
-				SelectionMode ret = _list.SelectionMode;
-				return ret;
+				return _list.SelectionMode;
 			}
 			set
 			{
@@ -177,8 +171,7 @@ namespace MigrationSupport.UI
 		{
 			get
 			{
-				string ret = _list.Text;
-				return ret;
+				return _list.Text;
 			}
 		}
 	}

@@ -482,8 +482,7 @@ namespace MigrationSupport.UI
         {
             get
             {
-                bool returnValue = isDefInstance;
-                return returnValue;
+                return isDefInstance;
             }
             set
             {
@@ -505,8 +504,7 @@ namespace MigrationSupport.UI
         {
             get
             {
-                bool returnValue = isMainInstance;
-                return returnValue;
+                return isMainInstance;
             }
             private set
             {
@@ -575,8 +573,7 @@ namespace MigrationSupport.UI
         {
             get
             {
-                bool returnValue = _closeBox;
-                return returnValue;
+                return _closeBox;
             }
              // Only stores the value. CreateParams reads it when the handle is created, so a
              // change takes effect only when the window is created again.
@@ -775,8 +772,7 @@ namespace MigrationSupport.UI
         private EventHandlerList GetStaticEventHandlerList(Type t, object obj)
         {
             MethodInfo mi = t.GetMethod("get_Events", AllBindings);
-            EventHandlerList list = (EventHandlerList)mi.Invoke(obj, new object[] { });
-            return list;
+            return (EventHandlerList)mi.Invoke(obj, new object[] { });
         }
         private void RemoveAllEventHandlers(object obj)
         {
@@ -1287,8 +1283,7 @@ namespace MigrationSupport.UI
             isModal = false;
             AddTouchedHandlers();
             
-            DialogResult returnValue1 = returnValue;
-            return returnValue1;
+            return returnValue;
         }
 
         public override DialogResult ShowDialog(IWin32Window owner)
@@ -1299,8 +1294,7 @@ namespace MigrationSupport.UI
             isModal = false;
             AddTouchedHandlers();
 
-            DialogResult returnValue1 = returnValue;
-            return returnValue1;
+            return returnValue;
         }
 
         /// <summary>
@@ -1377,8 +1371,7 @@ namespace MigrationSupport.UI
         {
             get
             {
-                bool returnValue = _UserClose;
-                return returnValue;
+                return _UserClose;
             }
         }
 

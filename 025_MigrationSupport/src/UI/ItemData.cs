@@ -18,8 +18,7 @@ public class ItemData
 	{
 		get
 		{
-			int result = data;
-			return result;
+			return data;
 		}
 		set
 		{
@@ -34,8 +33,7 @@ public class ItemData
 	{
 		get
 		{
-			string result = text;
-			return result;
+			return text;
 		}
 		set
 		{
@@ -66,7 +64,6 @@ public class ItemData
     public override string ToString()
 	{
 		// List and combo boxes show an item's ToString, so users see Text while Data stays hidden.
-		string result = Text;
-		return result;
+		return Text;
 	}
 }

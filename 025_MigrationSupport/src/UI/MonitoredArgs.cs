@@ -19,8 +19,7 @@ public class MonitoredArgs : EventArgs
 	{
 		get
 		{
-			string result = memberName;
-			return result;
+			return memberName;
 		}
 		// Setters are internal, so code outside this assembly can only read these values.
 		internal set
@@ -36,8 +35,7 @@ public class MonitoredArgs : EventArgs
 	{
 		get
 		{
-			bool result = isProperty;
-			return result;
+			return isProperty;
 		}
 		internal set
 		{
@@ -52,8 +50,7 @@ public class MonitoredArgs : EventArgs
 	{
 		get
 		{
-			bool result = isMethod;
-			return result;
+			return isMethod;
 		}
 		internal set
 		{
@@ -68,8 +65,7 @@ public class MonitoredArgs : EventArgs
 	{
 		get
 		{
-			string result = extra;
-			return result;
+			return extra;
 		}
 		internal set
 		{
@@ -115,8 +111,7 @@ public class MonitoredArgs : EventArgs
 		arg.IsMethod = true;
 		arg.MemberName = member;
 		arg.Extra = extra;
-		MonitoredArgs result = arg;
-		return result;
+		return arg;
 	}
 
     /// <summary>
@@ -128,7 +123,6 @@ public class MonitoredArgs : EventArgs
 		arg.IsProperty = true;
 		arg.MemberName = member;
 		arg.Extra = extra;
-		MonitoredArgs result = arg;
-		return result;
+		return arg;
 	}
 }

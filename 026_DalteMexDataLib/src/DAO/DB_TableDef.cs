@@ -14,8 +14,7 @@ namespace DalteMex.DataLib.DAO {
         /// <param name="collectionName"></param>
         /// <returns></returns>
         public static System.Data.DataTable TableDefs(OleDbConnection Database, string collectionName) {
-            System.Data.DataTable table = Database.GetSchema(collectionName);
-            return table;
+            return Database.GetSchema(collectionName);
         }
 
         /// <summary>

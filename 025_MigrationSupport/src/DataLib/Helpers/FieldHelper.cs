@@ -22,8 +22,7 @@ namespace MigrationSupport.DataLib.Helpers
         {
             get
             {
-                string ret = _reader.GetName(_ordinal);
-                return ret;
+                return _reader.GetName(_ordinal);
             }
         }
 

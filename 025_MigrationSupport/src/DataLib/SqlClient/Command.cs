@@ -27,8 +27,7 @@ namespace MigrationSupport.DataLib.SqlClient
         {
             get
             {
-                Connection ret = base.Connection;
-                return ret;
+                return base.Connection;
             }
             set
             {
@@ -57,16 +56,14 @@ namespace MigrationSupport.DataLib.SqlClient
 			parameter.Size = size;
 			parameter.Value = value;
 
-			SqlParameter ret = parameter;
-			return ret;
+			return parameter;
 		}
 
 		public ParameterCollection Parameters
 		{
 			get
 			{
-				ParameterCollection ret = _parameterCol;
-				return ret;
+				return _parameterCol;
 			}
 		}
 
@@ -74,8 +71,7 @@ namespace MigrationSupport.DataLib.SqlClient
 		{
 			get
 			{
-				ParameterCollection ret = _parameterCol;
-				return ret;
+				return _parameterCol;
 			}
 		}
 
@@ -84,42 +80,33 @@ namespace MigrationSupport.DataLib.SqlClient
 			int RecordsAffected = 0;
 			// Passes itself through the implicit DbCommand conversion. The cast throws
 			// InvalidCastException if the connection returns another IRecordset type.
-			var recordset = (Recordset)Execute(this, ref RecordsAffected, ExecuteOptionEnum.adOptionUnspecified);
-			Recordset ret = recordset;
-			return ret;
+			return (Recordset)Execute(this, ref RecordsAffected, ExecuteOptionEnum.adOptionUnspecified);
 		}
 
 		public Recordset Execute(string commandText)
 		{
 			int recordsAffected = 0;
 			this.CommandText = commandText;
-			var recordset = (Recordset)Execute(this, ref recordsAffected, ExecuteOptionEnum.adOptionUnspecified);
-			Recordset ret = recordset;
-			return ret;
+			return (Recordset)Execute(this, ref recordsAffected, ExecuteOptionEnum.adOptionUnspecified);
 		}
 
 		public Recordset Execute(string commandText, ref int recordsAffected)
 		{
 			this.CommandText = commandText;
-			var recordset = (Recordset)Execute(this, ref recordsAffected, ExecuteOptionEnum.adOptionUnspecified);
-			Recordset ret = recordset;
-			return ret;
+			return (Recordset)Execute(this, ref recordsAffected, ExecuteOptionEnum.adOptionUnspecified);
 		}
 
 		public Recordset Execute(string commandText, ref int recordsAffected, ExecuteOptionEnum options)
 		{
 			this.CommandText = commandText;
-			var recordset = _connection.Execute(this, ref recordsAffected, options);
-			Recordset ret = (Recordset)recordset;
-			return ret;
+			return (Recordset)_connection.Execute(this, ref recordsAffected, options);
 		}
 
 		public override string CommandText
 		{
 			get
 			{
-				string ret = base.CommandText;
-				return ret;
+				return base.CommandText;
 			}
 			set
 			{
@@ -189,8 +176,7 @@ namespace MigrationSupport.DataLib.SqlClient
 		{
 			get
 			{
-				CommandType ret = base.CommandType;
-				return ret;
+				return base.CommandType;
 			}
 			set
 			{
@@ -211,8 +197,7 @@ namespace MigrationSupport.DataLib.SqlClient
 		{
 			get 
 			{ 
-				bool ret = _prepared;
-				return ret;
+				return _prepared;
 			}
 			set 
 			{

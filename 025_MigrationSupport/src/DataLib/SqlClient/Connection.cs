@@ -62,8 +62,7 @@ namespace MigrationSupport.DataLib.SqlClient
 
 		public static explicit operator SqlConnection(Connection conn)
 		{
-			var dbconn = conn.DbConnection;
-			return dbconn;
+			return conn.DbConnection;
 		}
 
 		/// <summary>
@@ -89,8 +88,7 @@ namespace MigrationSupport.DataLib.SqlClient
 				if (null != availInternalTrans)
 				{
 					
-					var SqlTran = (SqlTransaction)availInternalTrans.GetType().GetProperty("Parent", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(availInternalTrans, null);
-					return SqlTran;
+					return (SqlTransaction)availInternalTrans.GetType().GetProperty("Parent", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(availInternalTrans, null);
 				}
 				else
 					return null;

@@ -418,8 +418,7 @@ namespace MigrationSupport.DataLib.SqlClient
         /// </summary>
         public static explicit operator Recordset(DataSet data)
         {
-            Recordset result = new Recordset(data);
-            return result;
+            return new Recordset(data);
         }
     }
 }

@@ -245,8 +245,7 @@ namespace MigrationSupport.ILInjection.Classes.Emit
 
         public override string ToString()
         {
-            string s = GetCode();
-            return s;
+            return GetCode();
         }
 
         public string Line
