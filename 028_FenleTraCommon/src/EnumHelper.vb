@@ -6,8 +6,7 @@ Public Module EnumExtensions
         ' Needs a value that names one declared member; a combined flags value or undefined number
         ' has no such field.
         Dim memInfo = type.GetField(value.ToString())
-        Dim description As Object = AttributeHelper.GetDescription(memInfo)
-        Return description
+        Return AttributeHelper.GetDescription(memInfo)
     End Function
 End Module
 Public Class AttributeHelper

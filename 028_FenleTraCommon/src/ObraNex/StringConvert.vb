@@ -32,8 +32,7 @@ Public Class StringConvert
     ''' <remarks></remarks>
     Public Function Hankaku(ByVal TargetMoji As String) As String
         If TargetMoji Is Nothing Then Return ""
-        Dim moji As String = StrConv(TargetMoji, VbStrConv.Narrow)
-        Return moji
+        Return StrConv(TargetMoji, VbStrConv.Narrow)
     End Function
     Public Function Hankaku(ByVal regmatch As Match) As String
         Dim moji As String = regmatch.ToString()
@@ -49,8 +48,7 @@ Public Class StringConvert
         If TargetMoji Is Nothing Then Return ""
         ' Only full-width hyphen, full stop, digits and Latin letters are narrowed, so "ＡＢ－１２カナ"
         ' becomes "AB-12カナ".
-        Dim moji As String = Regex.Replace(TargetMoji, "[－．０-９ａ-ｚＡ-Ｚ]+", New MatchEvaluator(AddressOf Hankaku))
-        Return moji
+        Return Regex.Replace(TargetMoji, "[－．０-９ａ-ｚＡ-Ｚ]+", New MatchEvaluator(AddressOf Hankaku))
     End Function
     ''' <summary>
     ''' 英数字を全角変換
@@ -62,8 +60,7 @@ Public Class StringConvert
         If TargetMoji Is Nothing Then Return ""
         ' This is the mirror of EisuHankakuHenkan, so "ab-1" becomes "ａｂ－１". Other characters stay
         ' as they are.
-        Dim moji As String = Regex.Replace(TargetMoji, "[-.0-9a-zA-Z]+", New MatchEvaluator(AddressOf Zenkaku))
-        Return moji
+        Return Regex.Replace(TargetMoji, "[-.0-9a-zA-Z]+", New MatchEvaluator(AddressOf Zenkaku))
     End Function
     ''' <summary>
     ''' カナを全角に変換
@@ -74,8 +71,7 @@ Public Class StringConvert
     Public Function KanaZenkakuHenkan(ByVal TargetMoji As String) As String
         If TargetMoji Is Nothing Then Return ""
         ' The range includes the half-width sound marks, so "ｶﾞ" reaches StrConv as one run.
-        Dim moji As String = Regex.Replace(TargetMoji, "[ｦ-ﾟ]+", New MatchEvaluator(AddressOf Zenkaku))
-        Return moji
+        Return Regex.Replace(TargetMoji, "[ｦ-ﾟ]+", New MatchEvaluator(AddressOf Zenkaku))
     End Function
     ''' <summary>
     ''' カナを半角に変換
@@ -86,8 +82,7 @@ Public Class StringConvert
     Public Function KanaHankakuHenkan(ByVal TargetMoji As String) As String
         If TargetMoji Is Nothing Then Return ""
         ' ヵ, ヶ, ヷ to ヺ and ・ are outside this range and stay full-width.
-        Dim moji As String = Regex.Replace(TargetMoji, "[ァ-ヴー]+", New MatchEvaluator(AddressOf Hankaku))
-        Return moji
+        Return Regex.Replace(TargetMoji, "[ァ-ヴー]+", New MatchEvaluator(AddressOf Hankaku))
     End Function
     ''' <summary>
     ''' カナ以外を半角に変換
@@ -98,8 +93,7 @@ Public Class StringConvert
     Public Function KanaIgaiHankakuHenkan(ByVal TargetMoji As String) As String
         If TargetMoji Is Nothing Then Return ""
         ' Every run outside the katakana class, hiragana and kanji included, goes through Narrow.
-        Dim moji As String = Regex.Replace(TargetMoji, "[^ァ-ヴー]+", New MatchEvaluator(AddressOf Hankaku))
-        Return moji
+        Return Regex.Replace(TargetMoji, "[^ァ-ヴー]+", New MatchEvaluator(AddressOf Hankaku))
     End Function
 
 End Class
