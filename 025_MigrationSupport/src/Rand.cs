@@ -83,7 +83,7 @@ namespace MigrationSupport
 					// + binds tighter than &, so the whole sum is masked to 24 bits.
 					numSeed = (int)(num + (num >> 0x18) & 0xffffffL);
 				}
-				numSeed = (int)((long)((long)numSeed * 0x43fd43fdL) + 0xc39ec3L & 0xffffffL);
+				numSeed = (int)((long)numSeed * 0x43fd43fdL + 0xc39ec3L & 0xffffffL);
 			}
 			_projectData.m_rndSeed = numSeed;
 			float rnd = (numSeed) / 1.677722E+07f;

@@ -94,7 +94,7 @@ namespace DalteMex.UI.Controls
         }
         public int ColWidth(int col)
         {
-           return (int) this.Columns[col].Width;
+           return this.Columns[col].Width;
         }
         public int DefColWidth
         {
