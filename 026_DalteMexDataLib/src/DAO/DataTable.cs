@@ -48,10 +48,10 @@ namespace DalteMex.DataLib.DAO
         }
 
         // Match Flag
-        private bool matchrResult;
+        private bool noMatch;
         public bool NoMatch
         {
-            get { return matchrResult; }
+            get { return noMatch; }
         }
 
         //
@@ -178,8 +178,8 @@ namespace DalteMex.DataLib.DAO
             // The filter is Index + operator + value, for example Index "ID", "=" and "5" give
             // "ID=5". If no row matches, NoMatch is set and the cursor is left as it was.
             DataRow[] rows = this.Select(searchKey + optValue + searchString);
-            matchrResult = (rows.Length == 0);
-            if (!matchrResult)
+            noMatch = (rows.Length == 0);
+            if (!noMatch)
                 rowID = this.Rows.IndexOf(rows[0]);
         }
 

@@ -5,7 +5,7 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
         public int rowID;
         private bool eofTable = false;
         private string searchKey;
-        private bool matchrResult = false;
+        private bool noMatch = false;
         #region 属性声明
 
         public string Name
@@ -32,7 +32,7 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
 
         public bool NoMatch
         {
-            get { return this.matchrResult; }
+            get { return this.noMatch; }
         }
 
         public string Index
@@ -111,8 +111,8 @@ namespace DalteMex.DataLib.SQLClinet.DAO {
         {
             DataRow[] foundRows;
             foundRows = this.Select(this.searchKey + optValue + searchString);
-            this.matchrResult = foundRows.Length == 0;
-            if (this.matchrResult) return;
+            this.noMatch = foundRows.Length == 0;
+            if (this.noMatch) return;
             this.rowID = this.Rows.IndexOf(foundRows[0]);
         }
 
