@@ -4,8 +4,8 @@ using System.Runtime.InteropServices;
 namespace ADOX
 {
 	// The ADOX interfaces that DB's link-table helpers call and adox.cs lacks, in the same
-	// embedded form: only the members called here. ADOX is a Windows COM library, so none of
-	// these run on this machine.
+	// embedded form: only the members called here. ADOX is a Windows COM library, so these
+	// work only on Windows.
 
 	[ComImport, Guid("00000512-0000-0010-8000-00AA006D2EA4"), TypeIdentifier]
 	public interface _Collection

@@ -5,7 +5,7 @@ namespace DAO
 {
 	// The DAO interfaces that the embedded copies in dao.cs name as bases or that DBDAO calls,
 	// in the same embedded form: only the members called here. DAO is a Windows COM library, so
-	// none of these run on this machine.
+	// these work only on Windows.
 
 	[ComImport, Guid("0000000A-0000-0010-8000-00AA006D2EA4"), TypeIdentifier]
 	public interface _DAO

@@ -4,7 +4,7 @@ using System.Runtime.InteropServices;
 namespace JRO
 {
 	// The Jet replication engine that MdbCompactDatabase calls: only CompactDatabase. JRO is a
-	// Windows COM library, so it does not run on this machine.
+	// Windows COM library, so it works only on Windows.
 
 	[ComImport, Guid("9F63D980-FF25-11D1-BB6F-00C04FAE22DA"), CoClass(typeof(JetEngineClass))]
 	public interface JetEngine
