@@ -142,9 +142,7 @@ namespace System
             // Generic arguments such as the T in x.Foo<T>() are passed on so generic methods can
             // be closed before they are invoked.
             Type[] types = GetTypeArguments(binder).ToArray<Type>();
-            bool res;
-            res = TryRunMethod(binder.Name, args, out result, types);
-            return res;
+            return TryRunMethod(binder.Name, args, out result, types);
         }
 
         private object Inject(object obj)
