@@ -36,7 +36,7 @@ namespace MigrationSupport.DataLib.Helpers
                 object ret;
                 if (b)
                 {
-                    ret = (object)null;
+                    ret = null;
                 }
                 else
                 {
