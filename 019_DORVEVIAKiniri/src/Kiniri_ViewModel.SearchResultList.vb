@@ -355,8 +355,8 @@ Partial Public Class Kiniri_ViewModel
         Catch ex As Exception
             MessageBox.Show("Make_検索結果List の作成に失敗しました　" & ex.Message)
 
-            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, CInt(1))
-            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, CInt(1))
+            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
+            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             Make_検索結果List = False
         End Try
     End Function
@@ -423,8 +423,8 @@ Partial Public Class Kiniri_ViewModel
             Return True
         Catch ex As Exception
             MessageBox.Show("err3" & ex.Message)
-            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, CInt(1))
-            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, CInt(1))
+            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
+            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             Return False
         End Try
     End Function
@@ -464,8 +464,8 @@ Partial Public Class Kiniri_ViewModel
             ' when an exception occurs.
             Return True
         Catch ex As Exception
-            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, CInt(1))
-            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, CInt(1))
+            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
+            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             Return False
         End Try
     End Function
@@ -517,8 +517,8 @@ Partial Public Class Kiniri_ViewModel
             End If
             Return True
         Catch ex As Exception
-            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, CInt(1))
-            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, CInt(1))
+            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
+            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             Return False
         End Try
     End Function
@@ -540,8 +540,8 @@ Partial Public Class Kiniri_ViewModel
             Next
             Return True
         Catch ex As Exception
-            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, CInt(1))
-            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, CInt(1))
+            Me.myEventlog.WriteEntry(ex.Message, EventLogEntryType.Warning, 1)
+            Me.myFilelog.Append(ex.Message, EventLogEntryType.Warning, 1)
             Return False
         End Try
     End Function

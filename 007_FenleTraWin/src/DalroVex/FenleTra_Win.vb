@@ -18,7 +18,7 @@ Public Class skListview
         ListView1.Sorting = SortOrder.Ascending
         ListView1.View = View.Details
         For Each key In dicPrm.Keys
-            Dim strTitle As String = CStr(skST.PrmGet(dicPrm(key.ToString), "title"))
+            Dim strTitle As String = skST.PrmGet(dicPrm(key.ToString), "title")
             Dim intWidth As Integer = CInt(skST.PrmGet(dicPrm(key.ToString), "width"))
             Dim intAlign As Integer = CInt(skST.PrmGet(dicPrm(key.ToString), "HorizontalAlignment"))
             ListView1.Columns.Add(strTitle, intWidth, CType(intAlign, HorizontalAlignment))
