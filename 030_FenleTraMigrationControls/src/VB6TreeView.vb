@@ -526,8 +526,7 @@ Public Class VB6TreeView
             Case Else
                 ee = e.Button
         End Select
-        Dim newc As MouseEventArgs = New MouseEventArgs(CType(ee, Windows.Forms.MouseButtons), e.Clicks, e.X, e.Y, e.Delta)
-        Return newc
+        Return New MouseEventArgs(CType(ee, Windows.Forms.MouseButtons), e.Clicks, e.X, e.Y, e.Delta)
     End Function
     ''' <summary>
     ''' ドラッグエンター対応

@@ -163,8 +163,7 @@ Public Class ControlConfigManager
         'ない
         Return Nothing
       Case 1
-        Dim mver = linq(0).GetValue(value)
-        Return mver
+        Return linq(0).GetValue(value)
       Case Else
         Return Nothing
     End Select

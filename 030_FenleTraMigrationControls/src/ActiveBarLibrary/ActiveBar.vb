@@ -163,8 +163,7 @@ Public Class ActiveBar
     End Function
 
     Public Function OnKeyUp(KeyCode As Short, Shift As Short) As Boolean
-        Dim rtn As Boolean = False
-        Return rtn
+        Return False
     End Function
     'http://msdn.microsoft.com/ja-jp/library/7w2sh08f(v=vs.110).aspx
     Public Event ClickEvent As IActiveBarEvents_ClickEventHandler
@@ -352,17 +351,14 @@ Public Class Tools
     End Function
 
     Public Function Item(ByRef Index As Object) As ToolStripItem
-        Dim rtn As ToolStripItem = Nothing
-        Return rtn
+        Return Nothing
     End Function
     Public Function Count() As Short
-        Dim rtn As Short = 0
-        Return rtn
+        Return 0
     End Function
 
     Public Function Add(ByVal ToolID As Integer, ByVal Name As String) As ToolStripItem
-        Dim rtn As ToolStripItem = Nothing
-        Return rtn
+        Return Nothing
     End Function
 
     Public Sub Remove(ByRef Index As Object)

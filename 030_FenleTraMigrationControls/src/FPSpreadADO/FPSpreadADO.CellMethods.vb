@@ -356,8 +356,7 @@ Partial Public Class fpSpread
     End Function
 
     Public Function IsVisible(ByVal Col As Integer, ByVal Row As Integer, ByVal Partial1 As Boolean) As Boolean
-        Dim lReturn As Boolean = False
-        Return lReturn
+        Return False
     End Function
 
     Public Sub SetColItemData(ByVal Col As Integer, ByVal Value As Integer)
