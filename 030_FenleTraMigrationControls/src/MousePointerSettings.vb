@@ -1,6 +1,6 @@
 ''' <summary>
-''' The mouse pointer over the VideoSoft controls, as 031 holds it for its own (031 builds on this
-''' library, so it cannot lend its copy).
+''' The mouse pointer over the VideoSoft controls, as FenleTraVsOcxLib holds it for its own
+''' (FenleTraVsOcxLib builds on this library, so it cannot lend its copy).
 ''' </summary>
 Public Enum MousePointerSettings
     mpDefault = 0

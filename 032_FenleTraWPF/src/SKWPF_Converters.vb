@@ -1,6 +1,6 @@
 Imports System.Globalization
 
-' The two value converters 021's View_単価資料変換 declares as resources (prefix FenleTra).
+' The two value converters DalvoNorView's View_単価資料変換 declares as resources (prefix FenleTra).
 
 ''' <summary>True (selected) gives the highlight brush, anything else a transparent one.</summary>
 Public Class SKWPF_IsSelected2Color
