@@ -17,7 +17,7 @@ Imports FenleTra.WPF.Windows.Controls
 ''' Code-behind of the estimating window. Handlers catch exceptions and report each one to the event
 ''' log, file log and message log together.
 ''' </summary>
-Public Class b
+Public Class Cyokkou_View
 
     'Global_Variable
     Private _myEventlog As SKEventLog = TryCast(Application.Current.Properties("eventlog"), SKEventLog)
