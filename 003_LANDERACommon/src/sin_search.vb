@@ -284,14 +284,14 @@ Public Class sin_search
                                     If newRow.ファイル名.StartsWith("金抜_") Then
                                         existRow.url = newRow.url
 
-                                        If existRow.ページ番号 Is Nothing OrElse Not ("," & CType(existRow.ページ番号, String)).Contains("," & intページnum & ",") Then
+                                        If existRow.ページ番号 Is Nothing OrElse Not ("," & existRow.ページ番号).Contains("," & intページnum & ",") Then
                                             existRow.ページ番号 &= intページnum & ","
 
                                         End If
                                     Else
                                         existRow.url_金入 = newRow.url_金入
 
-                                        If existRow.ページ番号_金入 Is Nothing OrElse Not ("," & CType(existRow.ページ番号_金入, String)).Contains("," & intページnum & ",") Then
+                                        If existRow.ページ番号_金入 Is Nothing OrElse Not ("," & existRow.ページ番号_金入).Contains("," & intページnum & ",") Then
                                             existRow.ページ番号_金入 &= intページnum & ","
 
                                         End If

@@ -159,7 +159,7 @@ Inherits ViewModel_Cyokkou
                 ' and the method return False.
                 i = 0
                 For Each dr10 As Model.DataSet_Sekkeisyo.T010Row In Me._dsSekkeisyo.T010
-                    strIndex = CType(dr10.A000_基礎単価カウントID, String)
+                    strIndex = dr10.A000_基礎単価カウントID
                     Me._dicIndex_T010_A000.Add(strIndex, i)
                     i += 1
                 Next
@@ -178,7 +178,7 @@ Inherits ViewModel_Cyokkou
 
                 i = 0
                 For Each dr14 As Model.DataSet_Sekkeisyo.T014Row In Me._dsSekkeisyo.T014
-                    strIndex = CType(dr14.A000_基礎単価カウントID, String)
+                    strIndex = dr14.A000_基礎単価カウントID
                     Me._dicIndex_T014_A000.Add(strIndex, i)
                     i += 1
                 Next
@@ -195,7 +195,7 @@ Inherits ViewModel_Cyokkou
 
                 i = 0
                 For Each dr20 As Model.DataSet_Sekkeisyo.T020Row In Me._dsSekkeisyo.T020
-                    strIndex = CType(dr20.A000_損料単価カウントID, String)
+                    strIndex = dr20.A000_損料単価カウントID
                     Me._dicIndex_T020_A000.Add(strIndex, i)
                     i += 1
                 Next
@@ -212,7 +212,7 @@ Inherits ViewModel_Cyokkou
 
                 i = 0
                 For Each dr24 As Model.DataSet_Sekkeisyo.T024Row In Me._dsSekkeisyo.T024
-                    strIndex = CType(dr24.A000_損料単価カウントID, String)
+                    strIndex = dr24.A000_損料単価カウントID
                     Me._dicIndex_T024_A000.Add(strIndex, i)
                     i += 1
                 Next
@@ -544,23 +544,23 @@ Inherits ViewModel_Cyokkou
                 End If
 
                 If Not drT040.IsA004_ユーザーIDNull Then
-                    mRow_T000_T040.T040_A004_ユーザーID = CType(drT040.A004_ユーザーID, String)
+                    mRow_T000_T040.T040_A004_ユーザーID = drT040.A004_ユーザーID
                 End If
 
                 If Not drT040.IsA006_区分Null Then
-                    mRow_T000_T040.T040_A006_区分 = CType(drT040.A006_区分, String)
+                    mRow_T000_T040.T040_A006_区分 = drT040.A006_区分
                 End If
 
                 If Not drT040.IsA007_標準ユーザーNull Then
-                    mRow_T000_T040.T040_A007_標準ユーザー = CType(drT040.A007_標準ユーザー, String)
+                    mRow_T000_T040.T040_A007_標準ユーザー = drT040.A007_標準ユーザー
                 End If
 
                 If Not drT040.IsA008_TypeNull Then
-                    mRow_T000_T040.T040_A008_Type = CType(drT040.A008_Type, String)
+                    mRow_T000_T040.T040_A008_Type = drT040.A008_Type
                 End If
 
                 If Not drT040.IsA010_カナ名Null Then
-                    mRow_T000_T040.T040_A010_カナ名 = CType(drT040.A010_カナ名, String)
+                    mRow_T000_T040.T040_A010_カナ名 = drT040.A010_カナ名
                 End If
 
                 If Not drT040.IsM032_M_予備1Null Then
@@ -580,27 +580,27 @@ Inherits ViewModel_Cyokkou
 
 
                 If Not drT040.IsA013_備考Null Then
-                    mRow_T000_T040.T040_A013_備考 = CType(drT040.A013_備考, String)
+                    mRow_T000_T040.T040_A013_備考 = drT040.A013_備考
                 End If
 
                 If Not drT040.IsA014_単位Null Then
-                    mRow_T000_T040.T040_A014_単位 = CType(drT040.A014_単位, String)
+                    mRow_T000_T040.T040_A014_単位 = drT040.A014_単位
                 End If
 
                 If Not drT040.IsA015_キーワード_経費明細_最低制限価格_調整変数Null Then
-                    mRow_T000_T040.T040_A015_キーワード_経費明細_最低制限価格_調整変数 = CType(drT040.A015_キーワード_経費明細_最低制限価格_調整変数, String)
+                    mRow_T000_T040.T040_A015_キーワード_経費明細_最低制限価格_調整変数 = drT040.A015_キーワード_経費明細_最低制限価格_調整変数
                 End If
 
                 If Not drT040.IsA016_明細備考Null Then
-                    mRow_T000_T040.T040_A016_明細備考 = CType(drT040.A016_明細備考, String)
+                    mRow_T000_T040.T040_A016_明細備考 = drT040.A016_明細備考
                 End If
 
                 If Not drT040.IsA018_施工箇所_メモNull Then
-                    mRow_T000_T040.T040_A018_施工箇所_メモ = CType(drT040.A018_施工箇所_メモ, String)
+                    mRow_T000_T040.T040_A018_施工箇所_メモ = drT040.A018_施工箇所_メモ
                 End If
 
                 If Not drT040.IsA019_施工方法等Null Then
-                    mRow_T000_T040.T040_A019_施工方法等 = CType(drT040.A019_施工方法等, String)
+                    mRow_T000_T040.T040_A019_施工方法等 = drT040.A019_施工方法等
                 End If
 
 
@@ -626,7 +626,7 @@ Inherits ViewModel_Cyokkou
                 End If
 
                 If Not drT040.IsA040_明細ユーザー集計区分Null Then
-                    mRow_T000_T040.T040_A040_明細ユーザー集計区分 = CType(drT040.A040_明細ユーザー集計区分, String)
+                    mRow_T000_T040.T040_A040_明細ユーザー集計区分 = drT040.A040_明細ユーザー集計区分
                 End If
 
                 If Not drT040.IsM900_M_予備2Null Then
@@ -1236,11 +1236,11 @@ Inherits ViewModel_Cyokkou
                 If e.PropertyName.StartsWith("T040") Then
                     ' FindBy returns Nothing when no T040 row has this key. In that case the edit
                     ' stays only in the list row.
-                    Dim dr040 As Model.DataSet_Sekkeisyo.T040Row = Me._dsSekkeisyo.T040.FindByL000_設計書NoL001_積算NoL002_階層ID(CType(drT000_T040.T040_L000_設計書No.Value, Integer), CType(drT000_T040.T040_L001_積算No.Value, Integer), CType(drT000_T040.T040_L002_階層ID.Value, Integer))
+                    Dim dr040 As Model.DataSet_Sekkeisyo.T040Row = Me._dsSekkeisyo.T040.FindByL000_設計書NoL001_積算NoL002_階層ID(drT000_T040.T040_L000_設計書No.Value, drT000_T040.T040_L001_積算No.Value, drT000_T040.T040_L002_階層ID.Value)
                     If dr040 IsNot Nothing Then
                         Select Case e.PropertyName
                             Case "T040_A014_単位"
-                                dr040.A014_単位 = CType(drT000_T040.T040_A014_単位, String)
+                                dr040.A014_単位 = drT000_T040.T040_A014_単位
                             Case "T040_C010_数量"
                                 ' .Value throws when the grid cleared the number to Nothing. The
                                 ' exception is caught and logged, and the T040 row keeps its old
