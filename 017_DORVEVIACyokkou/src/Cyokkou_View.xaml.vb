@@ -361,8 +361,8 @@ Public Class Cyokkou_View
 
         '内訳 削除
         Dim lngL000_設計書No = _Cyokkou_ViewModel._L000_設計No
-        Dim lngL001_積算No = CInt(0)
-        Dim lngL003_内訳No = CInt(10482)
+        Dim lngL001_積算No = 0
+        Dim lngL003_内訳No = 10482
 
 
 
