@@ -14,9 +14,9 @@ Partial Module ModuB
             ByRef lngUID As Integer, ByRef lngMID As Integer, ByRef Con_Set As Control_Setting, ByRef DataValue As Object) As Boolean
         ' Every control built here sends its events to this one objFrm, which is given frm before
         ' any handler is attached.
-        Dim objFrm As New c
+        Dim objFrm As New ControlEventSink
         Dim RecordSets As New ADODB_Processing.Recordset
-        objFrm.br = frm
+        objFrm.frm = frm
         Dim Par_Set As Control_Parameter
         Dim Rss(3) As ADODB.Recordset
         Dim CalJP As New System.Globalization.JapaneseCalendar
@@ -78,7 +78,7 @@ Partial Module ModuB
                         objCmd = New System.Windows.Forms.Button
                         .Controls.Add(objCmd)
                         With objCmd
-                            AddHandler .Click, AddressOf objFrm.bs
+                            AddHandler .Click, AddressOf objFrm.Command_Click
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .Font = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -128,8 +128,8 @@ Partial Module ModuB
                             chkSub = New System.Windows.Forms.CheckBox()
                             .Controls.Add(chkSub)
                             With chkSub
-                                AddHandler .GotFocus, AddressOf objFrm.bt
-                                AddHandler .CheckedChanged, AddressOf objFrm.bu
+                                AddHandler .GotFocus, AddressOf objFrm.CheckBox_GotFocus
+                                AddHandler .CheckedChanged, AddressOf objFrm.CheckBox_CheckedChanged
                                 .Parent = frm.TabControl2.TabPages(intTab)
                                 .Name = Con_Set.strCon & ocxIdx
                                 .AutoSize = True
@@ -175,8 +175,8 @@ Partial Module ModuB
                         objCom = New System.Windows.Forms.ComboBox()
                         .Controls.Add(objCom)
                         With objCom
-                            AddHandler .GotFocus, AddressOf objFrm.bv
-                            AddHandler .SelectedIndexChanged, AddressOf objFrm.bw
+                            AddHandler .GotFocus, AddressOf objFrm.Combo_GotFocus
+                            AddHandler .SelectedIndexChanged, AddressOf objFrm.Combo_SelectedIndexChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .DropDownStyle = ComboBoxStyle.DropDownList
@@ -222,9 +222,9 @@ Partial Module ModuB
                         cmbCom = New System.Windows.Forms.ComboBox()
                         .Controls.Add(cmbCom)
                         With cmbCom
-                            AddHandler .GotFocus, AddressOf objFrm.bx
-                            AddHandler .TextChanged, AddressOf objFrm.bz
-                            AddHandler .SelectedValueChanged, AddressOf objFrm.ca
+                            AddHandler .GotFocus, AddressOf objFrm.ComboEdit_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ComboEdit_TextChanged
+                            AddHandler .SelectedValueChanged, AddressOf objFrm.ComboEdit_SelectedValueChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .DropDownStyle = ComboBoxStyle.DropDown
@@ -294,9 +294,9 @@ Partial Module ModuB
                         cmbCom = New System.Windows.Forms.ComboBox()
                         .Controls.Add(cmbCom)
                         With cmbCom
-                            AddHandler .GotFocus, AddressOf objFrm.cb
-                            AddHandler .TextChanged, AddressOf objFrm.cc
-                            AddHandler .SelectedValueChanged, AddressOf objFrm.cd
+                            AddHandler .GotFocus, AddressOf objFrm.DataCombo_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.DataCombo_TextChanged
+                            AddHandler .SelectedValueChanged, AddressOf objFrm.DataCombo_SelectedValueChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .DropDownStyle = ComboBoxStyle.DropDown
@@ -340,8 +340,8 @@ Partial Module ModuB
                         objDat = New System.Windows.Forms.DateTimePicker()
                         .Controls.Add(objDat)
                         With objDat
-                            AddHandler .GotFocus, AddressOf objFrm.ce
-                            AddHandler .TextChanged, AddressOf objFrm.cf
+                            AddHandler .GotFocus, AddressOf objFrm.ImDate_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImDate_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .CalendarFont = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -410,8 +410,8 @@ Partial Module ModuB
                         objDat = New System.Windows.Forms.DateTimePicker()
                         .Controls.Add(objDat)
                         With objDat
-                            AddHandler .GotFocus, AddressOf objFrm.cg
-                            AddHandler .TextChanged, AddressOf objFrm.ch
+                            AddHandler .GotFocus, AddressOf objFrm.ImDateImTimeDate_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImDateImTimeDate_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             ' Named "imdate" and "imtime" with the same index, unlike other kinds,
                             ' whose name is strCon & intInd.
@@ -471,8 +471,8 @@ Partial Module ModuB
                         objTim = New System.Windows.Forms.DateTimePicker()
                         .Controls.Add(objTim)
                         With objTim
-                            AddHandler .GotFocus, AddressOf objFrm.ci
-                            AddHandler .TextChanged, AddressOf objFrm.cj
+                            AddHandler .GotFocus, AddressOf objFrm.ImDateImTimeTime_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImDateImTimeTime_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = "imtime" & intInd
                             .Left = strCtl
@@ -505,8 +505,8 @@ Partial Module ModuB
                         objMsk = New System.Windows.Forms.MaskedTextBox()
                         .Controls.Add(objMsk)
                         With objMsk
-                            AddHandler .GotFocus, AddressOf objFrm.ck
-                            AddHandler .TextChanged, AddressOf objFrm.cl
+                            AddHandler .GotFocus, AddressOf objFrm.ImMask_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImMask_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             strCtl = PropertyGet(Con_Set.strPro, "format")
@@ -542,11 +542,11 @@ Partial Module ModuB
                         objNmb = New System.Windows.Forms.NumericUpDown()
                         .Controls.Add(objNmb)
                         With objNmb
-                            AddHandler .DoubleClick, AddressOf objFrm.cm
-                            AddHandler .GotFocus, AddressOf objFrm.cn
-                            AddHandler .KeyUp, AddressOf objFrm.co
-                            AddHandler .MouseUp, AddressOf objFrm.cp
-                            AddHandler .ValueChanged, AddressOf objFrm.cq
+                            AddHandler .DoubleClick, AddressOf objFrm.ImNumber_DoubleClick
+                            AddHandler .GotFocus, AddressOf objFrm.ImNumber_GotFocus
+                            AddHandler .KeyUp, AddressOf objFrm.ImNumber_KeyUp
+                            AddHandler .MouseUp, AddressOf objFrm.ImNumber_MouseUp
+                            AddHandler .ValueChanged, AddressOf objFrm.ImNumber_ValueChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             strCtl = PropertyGet(Con_Set.strPro, "displayformat")
@@ -591,8 +591,8 @@ Partial Module ModuB
                         chkSub = New System.Windows.Forms.CheckBox()
                         .Controls.Add(chkSub)
                         With chkSub
-                            AddHandler .GotFocus, AddressOf objFrm.cr
-                            AddHandler .CheckedChanged, AddressOf objFrm.cs
+                            AddHandler .GotFocus, AddressOf objFrm.ImNumberCheckBox_GotFocus
+                            AddHandler .CheckedChanged, AddressOf objFrm.ImNumberCheckBox_CheckedChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = "checkbox" & intInd
                             .AutoSize = True
@@ -621,8 +621,8 @@ Partial Module ModuB
                         objTxt = New System.Windows.Forms.TextBox()
                         .Controls.Add(objTxt)
                         With objTxt
-                            AddHandler .GotFocus, AddressOf objFrm.ct
-                            AddHandler .TextChanged, AddressOf objFrm.cu
+                            AddHandler .GotFocus, AddressOf objFrm.ImText_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImText_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .Font = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -653,8 +653,8 @@ Partial Module ModuB
                         objTxt = New System.Windows.Forms.TextBox()
                         .Controls.Add(objTxt)
                         With objTxt
-                            AddHandler .GotFocus, AddressOf objFrm.cv
-                            AddHandler .TextChanged, AddressOf objFrm.cw
+                            AddHandler .GotFocus, AddressOf objFrm.ImTextCommand_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImTextCommand_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .Font = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -692,7 +692,7 @@ Partial Module ModuB
                         objCmd = New System.Windows.Forms.Button
                         .Controls.Add(objCmd)
                         With objCmd
-                            AddHandler .Click, AddressOf objFrm.cx
+                            AddHandler .Click, AddressOf objFrm.ImTextCommand_Click
                             .Parent = frm.TabControl2.TabPages(intTab)
                             ' Named "command" & intInd, and it gets no TabIndex.
                             .Name = "command" & intInd
@@ -710,8 +710,8 @@ Partial Module ModuB
                         objTxt = New System.Windows.Forms.TextBox()
                         .Controls.Add(objTxt)
                         With objTxt
-                            AddHandler .GotFocus, AddressOf objFrm.cy
-                            AddHandler .TextChanged, AddressOf objFrm.cz
+                            AddHandler .GotFocus, AddressOf objFrm.ImTextMulti_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImTextMulti_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .Font = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -743,8 +743,8 @@ Partial Module ModuB
                         objTxt = New System.Windows.Forms.TextBox()
                         .Controls.Add(objTxt)
                         With objTxt
-                            AddHandler .GotFocus, AddressOf objFrm.da
-                            AddHandler .TextChanged, AddressOf objFrm.db
+                            AddHandler .GotFocus, AddressOf objFrm.ImTextMultiCommand_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImTextMultiCommand_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             .Font = New System.Drawing.Font(Con_Set.strNam, Con_Set.intSiz, Con_Set.intBol Or Con_Set.intIta)
@@ -779,7 +779,7 @@ Partial Module ModuB
                         objCmd = New System.Windows.Forms.Button
                         .Controls.Add(objCmd)
                         With objCmd
-                            AddHandler .Click, AddressOf objFrm.dc
+                            AddHandler .Click, AddressOf objFrm.ImTextMultiCommand_Click
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = "command" & intInd
                             .Left = strCtl
@@ -796,8 +796,8 @@ Partial Module ModuB
                         objTim = New System.Windows.Forms.DateTimePicker()
                         .Controls.Add(objTim)
                         With objTim
-                            AddHandler .GotFocus, AddressOf objFrm.dd
-                            AddHandler .TextChanged, AddressOf objFrm.de
+                            AddHandler .GotFocus, AddressOf objFrm.ImTime_GotFocus
+                            AddHandler .TextChanged, AddressOf objFrm.ImTime_TextChanged
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = Con_Set.strCon & intInd
                             strCtl = PropertyGet(Con_Set.strPro, "displayformat")
@@ -864,9 +864,9 @@ Partial Module ModuB
                         lblPto = New System.Windows.Forms.Label()
                         .Controls.Add(lblPto)
                         With lblPto
-                            AddHandler .Click, AddressOf objFrm.df
-                            AddHandler .DoubleClick, AddressOf objFrm.dg
-                            AddHandler .MouseDown, AddressOf objFrm.dh
+                            AddHandler .Click, AddressOf objFrm.OleCommandLabel_Click
+                            AddHandler .DoubleClick, AddressOf objFrm.OleCommandLabel_DoubleClick
+                            AddHandler .MouseDown, AddressOf objFrm.OleCommandLabel_MouseDown
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = "ole_label" & intInd
                             .ContextMenuStrip = My.Forms.N100F.p09
@@ -918,7 +918,7 @@ Partial Module ModuB
                         objCmd = New System.Windows.Forms.Button
                         .Controls.Add(objCmd)
                         With objCmd
-                            AddHandler .Click, AddressOf objFrm.di
+                            AddHandler .Click, AddressOf objFrm.OleCommandButton_Click
                             .Parent = frm.TabControl2.TabPages(intTab)
                             .Name = "command" & intInd
                             .Left = strCtl
