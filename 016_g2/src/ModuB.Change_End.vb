@@ -163,8 +163,7 @@ Partial Module ModuB
         ''' is carried alongside it.
         ''' </summary>
         Public Overrides Function ToString() As String
-            Dim strRes As String = Text
-            Return strRes
+            Return Text
         End Function
 
         Public Sub New(ByVal vText As String, ByVal vNumber As Integer)
