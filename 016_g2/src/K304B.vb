@@ -408,9 +408,9 @@ Module K304B
 						' "ima" columns are left unset.
 						Select Case Left(sCollect.Name, 3)
 							Case "tin", "mon", "sin", "int", "rea"
-								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = CInt(0)
+								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = 0
 							Case "dat"
-								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = CDate(Today)
+								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = Today
 							Case "ima"
 							Case "vch", "tex"
 								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = ""
@@ -418,9 +418,9 @@ Module K304B
 					Next
 
 					Dim_ADODB_Recordset_Array(3).Fields("tin000").Value = intTool + 20
-					Dim_ADODB_Recordset_Array(3).Fields("int000").Value = CInt(lngUID)
-					Dim_ADODB_Recordset_Array(3).Fields("tin001").Value = CByte(bytKub)
-					Dim_ADODB_Recordset_Array(3).Fields("int001").Value = CInt(lngRec)
+					Dim_ADODB_Recordset_Array(3).Fields("int000").Value = lngUID
+					Dim_ADODB_Recordset_Array(3).Fields("tin001").Value = bytKub
+					Dim_ADODB_Recordset_Array(3).Fields("int001").Value = lngRec
 
 					' Only tables 40 and 50 get a sequence number; any other table keeps
 					' int002 = 0 from the defaults.
@@ -698,9 +698,9 @@ Module K304B
 
 						Select Case Left(sCollect.Name, 3)
 							Case "tin", "mon", "sin", "int", "rea"
-								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = CInt(0)
+								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = 0
 							Case "dat"
-								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = CDate(Today)
+								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = Today
 							Case "ima"
 							Case "vch", "tex"
 								Dim_ADODB_Recordset_Array(3).Fields(sCollect.Name).Value = ""
@@ -708,9 +708,9 @@ Module K304B
 					Next
 
 					Dim_ADODB_Recordset_Array(3).Fields("tin000").Value = intTool + 20
-					Dim_ADODB_Recordset_Array(3).Fields("int000").Value = CInt(lngUID)
-					Dim_ADODB_Recordset_Array(3).Fields("tin001").Value = CByte(bytKub)
-					Dim_ADODB_Recordset_Array(3).Fields("int001").Value = CInt(lngRec)
+					Dim_ADODB_Recordset_Array(3).Fields("int000").Value = lngUID
+					Dim_ADODB_Recordset_Array(3).Fields("tin001").Value = bytKub
+					Dim_ADODB_Recordset_Array(3).Fields("int001").Value = lngRec
 
 					Select Case lngTbl
 						Case 40

@@ -890,7 +890,7 @@ Module L100B
 													lngKai = lngKai - 1
 												Next
 											Else
-												intKai = CInt(lng004)
+												intKai = lng004
 												If L100_GIUpdSub(frm, intKai) = True Then
 												Else
 													L100_GIUpd = False
@@ -898,7 +898,7 @@ Module L100B
 												End If
 											End If
 										Else
-											intKai = CInt(lng004)
+											intKai = lng004
 											If L100_GIUpdSub(frm, intKai) = True Then
 											Else
 												L100_GIUpd = False

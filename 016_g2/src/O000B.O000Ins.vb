@@ -195,7 +195,7 @@ Partial Module O000B
                                         'CMSへ登録
                                         If recData.AddNew(ado(0)) Then
 
-                                            ado(0).Fields("vchlock").Value = CType("", String)
+                                            ado(0).Fields("vchlock").Value = ""
                                             ado(0).Fields("tin000").Value = CType(shtSDE1, Short)
                                             ' intRet is bumped before Update, so each file in this
                                             ' call gets the next number after the highest existing
@@ -207,15 +207,15 @@ Partial Module O000B
                                             ' This is always "xls", because .xlsx files reach the
                                             ' database only after conversion when Excel is 12.0 or
                                             ' later.
-                                            ado(0).Fields("vch000").Value = CType("xls", String)
+                                            ado(0).Fields("vch000").Value = "xls"
                                             ado(0).Fields("sin001").Value = CType(-2, Short)
-                                            ado(0).Fields("int010").Value = CType(0, Integer)
+                                            ado(0).Fields("int010").Value = 0
                                             ado(0).Fields("sin010").Value = CType(0, Short)
-                                            ado(0).Fields("vch010").Value = CType(strFilePath, String)
-                                            ado(0).Fields("vch011").Value = CType("ユーザーファイル", String)
-                                            ado(0).Fields("vch012").Value = CType("", String)
-                                            ado(0).Fields("tex010").Value = CType("", String)
-                                            ado(0).Fields("tex011").Value = CType("", String)
+                                            ado(0).Fields("vch010").Value = strFilePath
+                                            ado(0).Fields("vch011").Value = "ユーザーファイル"
+                                            ado(0).Fields("vch012").Value = ""
+                                            ado(0).Fields("tex010").Value = ""
+                                            ado(0).Fields("tex011").Value = ""
                                             ado(0).Fields("dat010").Value = CType(Today, Date)
 
                                             If recData.Update(ado(0)) Then

@@ -147,15 +147,15 @@ Partial Module O000B
             frame.Open(System.IO.Path.GetTempPath() + GlobB.Manufacturer + "\" & My.Application.Info.ProductName + "\" & frm.strFile, True, "Excel.Sheet", "", "")
             frame.Titlebar = False
             frame.Toolbars = False
-            frame.BorderStyle = CType(DSOFramer.dsoBorderStyle.dsoBorderNone, DSOFramer.dsoBorderStyle)
+            frame.BorderStyle = DSOFramer.dsoBorderStyle.dsoBorderNone
             ' The frame is 20 px larger than the panel on each side, so the panel clips its outer
             ' edge.
             frame.Width = CInt(dblHeight + 20)
             frame.Height = CInt(dblWidth + 20)
             frame = Nothing
 
-            panel.Width = CInt(dblHeight)
-            panel.Height = CInt(dblWidth)
+            panel.Width = dblHeight
+            panel.Height = dblWidth
             panel.SendToBack()
             panel = Nothing
 
