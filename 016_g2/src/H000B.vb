@@ -1746,7 +1746,7 @@ Module H000B
         If Rs.Open(My.Settings.ADODB_ConnectionClass, rstTEMPL(0), strSQL, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) = True Then
             Try
                 If rstTEMPL(0).BOF = False And rstTEMPL(0).EOF = False Then
-                    rstTEMPL(0).Fields("sin002").Value = frm.TabControl1.TabPages(CInt(intInd)).Tag
+                    rstTEMPL(0).Fields("sin002").Value = frm.TabControl1.TabPages(intInd).Tag
                     If Rs.Update(rstTEMPL(0)) = True Then
                         frm.intChange = -1
                     Else

@@ -279,10 +279,10 @@ Module K304B
 												If curKin = 0 Then
 													dblValue = 0
 												Else
-													dblValue = dblRit * CDec(curSuu) / CDec(curKin)
+													dblValue = dblRit * curSuu / curKin
 												End If
 											Else
-												dblValue = dblRit * CDec(curSuu) * CDec(curKin)
+												dblValue = dblRit * curSuu * curKin
 											End If
 
 											If strEbnTan = "A" Or strEbnTan = "B" Or strEbnTan = "C" Or strEbnTan = "J" Then

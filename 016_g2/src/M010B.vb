@@ -834,7 +834,7 @@ Module M010B
                     .T_2010_TableAdapter.Update(.T_2010_DataSet.t_2010)
                     .T_2010_DataSet.t_2010.AcceptChanges()
                     ' CByte throws an OverflowException if bytKub + bytID exceeds 255.
-                    .T_2010_TableAdapter.FillBy(.T_2010_DataSet.t_2010, CByte(bytKub + bytID), CInt(lngRec), 0)
+                    .T_2010_TableAdapter.FillBy(.T_2010_DataSet.t_2010, CByte(bytKub + bytID), lngRec, 0)
 
                     If frm.intLoc = -1 Then
                         ' When intLoc is -1, a blank unbound row labelled '*' is appended at the
@@ -884,12 +884,12 @@ Module M010B
                             i = -1
                         End If
                         If i = -1 Then
-                            .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), CInt(lngRec), 0)
+                            .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), lngRec, 0)
                         Else
                             If ._TDBGrid_0.Sheets(0).Cells(i, lngNo).Value = Nothing Then
-                                .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), CInt(lngRec), 0)
+                                .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), lngRec, 0)
                             Else
-                                .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), CInt(lngRec), ._TDBGrid_0.Sheets(0).Cells(i, lngNo).Value)
+                                .T_2011_TableAdapter.FillBy(.T_2011_DataSet.t_2011, CByte(bytKub + bytID), lngRec, ._TDBGrid_0.Sheets(0).Cells(i, lngNo).Value)
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_1.Sheets(0).AddUnboundRows(._TDBGrid_1.Sheets(0).RowCount, 1)
@@ -932,12 +932,12 @@ Module M010B
                             i = -1
                         End If
                         If i = -1 Then
-                            .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), CInt(lngRec), 0)
+                            .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), lngRec, 0)
                         Else
                             If ._TDBGrid_1.Sheets(0).Cells(i, lngNo).Value = Nothing Then
-                                .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), CInt(lngRec), 0)
+                                .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), lngRec, 0)
                             Else
-                                .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), CInt(lngRec), ._TDBGrid_1.Sheets(0).Cells(i, lngNo).Value)
+                                .T_2012_TableAdapter.FillBy(.T_2012_DataSet.t_2012, CByte(bytKub + bytID), lngRec, ._TDBGrid_1.Sheets(0).Cells(i, lngNo).Value)
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_2.Sheets(0).AddUnboundRows(._TDBGrid_2.Sheets(0).RowCount, 1)
@@ -980,12 +980,12 @@ Module M010B
                             i = -1
                         End If
                         If i = -1 Then
-                            .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), CInt(lngRec), 0)
+                            .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), lngRec, 0)
                         Else
                             If ._TDBGrid_2.Sheets(0).Cells(i, lngNo).Value = Nothing Then
-                                .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), CInt(lngRec), 0)
+                                .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), lngRec, 0)
                             Else
-                                .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), CInt(lngRec), ._TDBGrid_2.Sheets(0).Cells(i, lngNo).Value)
+                                .T_2013_TableAdapter.FillBy(.T_2013_DataSet.t_2013, CByte(bytKub + bytID), lngRec, ._TDBGrid_2.Sheets(0).Cells(i, lngNo).Value)
 
                                 If frm.intLoc = -1 Then
                                     ._TDBGrid_3.Sheets(0).AddUnboundRows(._TDBGrid_3.Sheets(0).RowCount, 1)

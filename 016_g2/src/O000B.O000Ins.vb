@@ -196,13 +196,13 @@ Partial Module O000B
                                         If recData.AddNew(ado(0)) Then
 
                                             ado(0).Fields("vchlock").Value = ""
-                                            ado(0).Fields("tin000").Value = CType(shtSDE1, Short)
+                                            ado(0).Fields("tin000").Value = shtSDE1
                                             ' intRet is bumped before Update, so each file in this
                                             ' call gets the next number after the highest existing
                                             ' one.
                                             intRet += 1
-                                            ado(0).Fields("int000").Value = CType(intRet, Integer)
-                                            ado(0).Fields("int001").Value = CType(intFOL000, Integer)
+                                            ado(0).Fields("int000").Value = intRet
+                                            ado(0).Fields("int001").Value = intFOL000
                                             ado(0).Fields("sin000").Value = CType(0, Short)
                                             ' This is always "xls", because .xlsx files reach the
                                             ' database only after conversion when Excel is 12.0 or
@@ -278,8 +278,8 @@ Partial Module O000B
 
                                                     If recData.AddNew(ado(1)) Then
 
-                                                        ado(1).Fields("tin000").Value = CType(shtSDE1, Short)
-                                                        ado(1).Fields("int000").Value = CType(intRet, Integer)
+                                                        ado(1).Fields("tin000").Value = shtSDE1
+                                                        ado(1).Fields("int000").Value = intRet
                                                         ado(1).Fields("sin010").Value = CType(0, Short)
 
                                                         Dim objStream As New ADODB.Stream

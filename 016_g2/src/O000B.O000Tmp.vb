@@ -162,7 +162,7 @@ Partial Module O000B
             With frm.TabControl2.TabPages(intTabPg)
                 .AutoScroll = True
                 .AutoScrollPosition = New System.Drawing.Point(0, 0)
-                .AutoScrollMinSize = New System.Drawing.Size(CInt(dblHeight), CInt(dblWidth))
+                .AutoScrollMinSize = New System.Drawing.Size(dblHeight, dblWidth)
             End With
             O000Tmp = True
 
