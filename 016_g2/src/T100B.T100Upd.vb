@@ -417,12 +417,12 @@ Partial Module T100B
                                                     ' intCT = 1 the field is "int002" (t_0012), and with
                                                     ' intCT = 0 it is "int001" (t_1012). These match the
                                                     ' ORDER BY columns above.
-                                                    .Text(CStr(rss(0).Fields("int" & CStr(VB6.Format(intCT + 1, "000"))).Value))
+                                                    .Text(CStr(rss(0).Fields("int" & VB6.Format(intCT + 1, "000")).Value))
                                                     .Visible = False
                                                 End With
                                                 ' int005 receives the same key as the comment, which
                                                 ' marks the row as placed.
-                                                rss(0).Fields("int005").Value = rss(0).Fields("int" & CStr(VB6.Format(intCT + 1, "000"))).Value
+                                                rss(0).Fields("int005").Value = rss(0).Fields("int" & VB6.Format(intCT + 1, "000")).Value
 
 
                                                 ' Font and geometry are recorded only when tin020 is
