@@ -85,8 +85,7 @@ Partial Module M060B
                                         Loop
                                     End If
                                 Catch ex As Exception
-                                    Dim objErr As System.Exception = ex
-                                    GlobB.Log(3, objErr.Message, EventLogEntryType.Error)
+                                    GlobB.Log(3, ex.Message, EventLogEntryType.Error)
                                     Return False
                                 Finally
                                     rs.Close(rsM(1))
@@ -120,8 +119,7 @@ Partial Module M060B
                                                 End If
                                             End If
                                         Catch ex As Exception
-                                            Dim objErr As System.Exception = ex
-                                            GlobB.Log(6, objErr.Message, EventLogEntryType.Error)
+                                            GlobB.Log(6, ex.Message, EventLogEntryType.Error)
                                             Return False
                                         Finally
                                             rs.Close(rsM(1))
@@ -153,8 +151,7 @@ Partial Module M060B
                     Loop
                 End If
             Catch ex As Exception
-                Dim objErr As System.Exception = ex
-                GlobB.Log(9, objErr.Message, EventLogEntryType.Error)
+                GlobB.Log(9, ex.Message, EventLogEntryType.Error)
                 Return False
             Finally
                 rs.Close(rsM(0))
@@ -268,8 +265,7 @@ Partial Module M060B
                                     If intCou > frm.t_2065_int001_Count Then frm.t_2065_int001_Count = intCou
                             End Select
                         Catch ex As Exception
-                            Dim objErr As System.Exception = ex
-                            GlobB.Log(3, objErr.Message, EventLogEntryType.Error)
+                            GlobB.Log(3, ex.Message, EventLogEntryType.Error)
                             Return False
                         Finally
                             rs.Close(rsM(1))
@@ -279,8 +275,7 @@ Partial Module M060B
                         Return False
                     End If
                 Catch ex As Exception
-                    Dim objErr As System.Exception = ex
-                    GlobB.Log(5, objErr.Message, EventLogEntryType.Error)
+                    GlobB.Log(5, ex.Message, EventLogEntryType.Error)
                     Return False
                 Finally
                     rs.Close(rsM(0))
@@ -332,8 +327,7 @@ Partial Module M060B
                             If intCou > frm.t_2065_int001_Count Then frm.t_2065_int001_Count = intCou
                     End Select
                 Catch ex As Exception
-                    Dim objErr As System.Exception = ex
-                    GlobB.Log(3, objErr.Message, EventLogEntryType.Error)
+                    GlobB.Log(3, ex.Message, EventLogEntryType.Error)
                     Return False
                 Finally
                     rs.Close(rsM(1))
