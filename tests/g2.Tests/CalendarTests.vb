@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 21, 設定>休日・天候設定: the holidays that the calendar keeps in s_date (Data1 of the shared rows, UserID '')
+''' 設定>休日・天候設定: the holidays that the calendar keeps in s_date (Data1 of the shared rows, UserID '')
 ''' are left out of the process chart's working days (F100DayCou) when F100Day works out the critical path.
 ''' The screen itself loads and saves s_date through its OleDb TableAdapter, which can't run here.
 ''' </summary>

@@ -1,4 +1,4 @@
-''' <summary>Job 10: F100F 工程表 (chart item, bar, monthly quantities and their output; links F102F, F103F, F104F, F110F); job 15: T100F item select.</summary>
+''' <summary>F100F 工程表 (chart item, bar, monthly quantities and their output; links F102F, F103F, F104F, F110F); T100F item select.</summary>
 Public Class ChartTests
     Inherits G2Session
 

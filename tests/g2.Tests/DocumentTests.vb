@@ -1,4 +1,4 @@
-''' <summary>Jobs 3, 4 and 18: T000F open/save of documents, E000F's document jobs, T200F export/import.</summary>
+''' <summary>T000F open/save of documents, E000F's document jobs, T200F export/import.</summary>
 Public Class DocumentTests
     Inherits G2Session
 

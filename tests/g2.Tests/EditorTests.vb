@@ -1,4 +1,4 @@
-''' <summary>Jobs 5 to 13: the editors (E100F to E500F, F100F) with E900F's preview, E060F and P000F to P200F, on a document made here.</summary>
+''' <summary>The editors (E100F to E500F, F100F) with E900F's preview, E060F and P000F to P200F, on a document made here.</summary>
 Public Class EditorTests
     Inherits G2Session
 

@@ -1,4 +1,4 @@
-''' <summary>Job 25, C000F: waits while Excel has the workbook and closes when Excel closes it, saving an edit.</summary>
+''' <summary>C000F: waits while Excel has the workbook and closes when Excel closes it, saving an edit.</summary>
 Public Class ExcelWaitTests
     Inherits G2Session
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 23, the import from GI through FX: FX reads GI's Access data (OleDb, Windows only); what runs here is the XML
+''' The import from GI through FX: FX reads GI's Access data (OleDb, Windows only); what runs here is the XML
 ''' that FX's XmlConverter writes for K000_GI (temp.xml), read back and put into the document by K200_GI and K000_GIUpd.
 ''' </summary>
 Public Class ImportTests

@@ -1,8 +1,8 @@
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' Job 17, the masters beyond M000F: M060F (sheet masters t_2060/t_2065) opened from the 保守>ﾏｽﾀｰ menu with its M900F palette, edited
-''' and saved through ADODB. Job 23, L100B: the detail import from GI's XML (as FX writes it) into the process chart.
+''' The masters beyond M000F: M060F (sheet masters t_2060/t_2065) opened from the 保守>ﾏｽﾀｰ menu with its M900F palette, edited
+''' and saved through ADODB. L100B: the detail import from GI's XML (as FX writes it) into the process chart.
 ''' </summary>
 Public Class MasterScreenTests
     Inherits G2Session

@@ -1,4 +1,4 @@
-''' <summary>Job 17: the masters (保守>ﾏｽﾀｰ menus from t_2000…t_2060, M000F's edit mode copying a master into the work area).</summary>
+''' <summary>The masters (保守>ﾏｽﾀｰ menus from t_2000…t_2060, M000F's edit mode copying a master into the work area).</summary>
 Public Class MasterTests
     Inherits G2Session
 

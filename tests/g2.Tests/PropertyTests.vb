@@ -1,4 +1,4 @@
-''' <summary>Jobs 15 and 16: the item property screens behind R000F (R001F to R107F), R010F's bulk setting and V010F.</summary>
+''' <summary>The item property screens behind R000F (R001F to R107F), R010F's bulk setting and V010F.</summary>
 Public Class PropertyTests
     Inherits G2Session
 

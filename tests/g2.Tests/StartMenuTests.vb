@@ -1,4 +1,4 @@
-''' <summary>Job 2, the start menu B000F: 新規 goes on to File>New, the 開く保存 screen T000F (書類を開く).</summary>
+''' <summary>The start menu B000F: 新規 goes on to File>New, the 開く保存 screen T000F (書類を開く).</summary>
 Public Class StartMenuTests
     Inherits G2Session
 

@@ -1,4 +1,4 @@
-''' <summary>Job 1, the start: the licence check refuses here; behind it the database opens.</summary>
+''' <summary>The start: the licence check refuses here; behind it the database opens.</summary>
 Public Class StartTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>Job 19, S000F system settings: backup, restore, compact, master export/import; the stored choice.</summary>
+''' <summary>S000F system settings: backup, restore, compact, master export/import; the stored choice.</summary>
 Public Class SystemTests
     Inherits G2Session
 

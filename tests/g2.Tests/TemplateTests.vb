@@ -1,4 +1,4 @@
-''' <summary>Jobs 14 to 16: patterns (H000F, V000F) and narrowing (H100F), template maintenance (O000F with U000F and T100Upd) and item properties (R000F).</summary>
+''' <summary>Patterns (H000F, V000F) and narrowing (H100F), template maintenance (O000F with U000F and T100Upd) and item properties (R000F).</summary>
 Public Class TemplateTests
     Inherits G2Session
 

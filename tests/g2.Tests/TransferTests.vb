@@ -1,4 +1,4 @@
-''' <summary>Jobs 13, 18 and 24: P100F's page/title numbering update, T200F's document import, Q010F's cancel window.</summary>
+''' <summary>P100F's page/title numbering update, T200F's document import, Q010F's cancel window.</summary>
 Public Class TransferTests
     Inherits G2Session
 
