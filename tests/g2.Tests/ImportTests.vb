@@ -20,13 +20,7 @@ Public Class ImportTests
         Dim ds As New DataSet
         ds.ReadXml(temp)
 
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = "INSERT INTO t_0020 (tin000, int000) VALUES (10, 1)"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000) VALUES (10, 1)")
         Dim frm As New E100F With {.intTool = 0, .lngUID = 1}
         frm.ControlArray_ReDim(0)
         Assert.True(K200_GI(frm, ds))

@@ -2,20 +2,10 @@
 Public Class MasterTests
     Inherits G2Session
 
-    Private Shared Sub Execute(ByVal sql As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = sql
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     <Fact>
     Public Sub N100AbaMas_BuildsMasterMenusFromHeaderRows()
-        Execute("INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001顧客');" &
-                "INSERT INTO t_2060 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0102Pｸﾞﾙｰﾌﾟ')")
+        EditorTests.Exec(Nothing, "INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001顧客');" &
+                                 "INSERT INTO t_2060 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0102Pｸﾞﾙｰﾌﾟ')")
         Dim n100 = Global.g2.My.MyProject.Forms.N100F
         Assert.True(N100AbaMas(n100))
         Dim masters As ToolStripMenuItem = CType(n100.menuStrip.Items("m03"), ToolStripMenuItem).DropDownItems("m03m0301")
@@ -26,8 +16,8 @@ Public Class MasterTests
 
     <Fact>
     Public Sub M000_EditMode_LocksMasterAndCopiesItToWorkArea()
-        Execute("INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001顧客');" &
-                "INSERT INTO t_2000 (tin000, int000, int001, vch010, vch011) VALUES (0, 1, 1, '山田建設', 'ﾔﾏﾀﾞ'), (0, 1, 2, '鈴木工務店', 'ｽｽﾞｷ')")
+        EditorTests.Exec(Nothing, "INSERT INTO t_2000 (tin000, int000, int001, vch010) VALUES (0, 0, 1, '0001顧客');" &
+                                 "INSERT INTO t_2000 (tin000, int000, int001, vch010, vch011) VALUES (0, 1, 1, '山田建設', 'ﾔﾏﾀﾞ'), (0, 1, 2, '鈴木工務店', 'ｽｽﾞｷ')")
         Dim frm As New M000F With {.bytKub = 0, .lngTbl = 2000, .lngRec = 1, .intMode = 1}
         frm.Option_Renamed(1).Checked = True
         Assert.Equal(-1, frm.intLoc)

@@ -4,13 +4,7 @@ Public Class TemplateTests
 
     ''' <summary>A template (t_1010) as the maintenance screens list it.</summary>
     Private Shared Sub AddTemplate(ByVal intKub As Short, ByVal lngMID As Integer, ByVal strName As String)
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = "INSERT INTO t_1010 (tin000, int000, vch000, sin001, dat010, vch010, vch011, vch012) VALUES (" & intKub & ", " & lngMID & ", 'ﾃﾝﾌﾟﾚｰﾄ', 0, '2024-04-01 00:00:00', '" & strName & "', '', '')"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        EditorTests.Exec(Nothing, "INSERT INTO t_1010 (tin000, int000, vch000, sin001, dat010, vch010, vch011, vch012) VALUES (" & intKub & ", " & lngMID & ", 'ﾃﾝﾌﾟﾚｰﾄ', 0, '2024-04-01 00:00:00', '" & strName & "', '', '')")
     End Sub
 
     ''' <summary>
@@ -59,16 +53,10 @@ Public Class TemplateTests
     <Fact>
     Public Sub R000_ItemProperty_StoresKindAndItem()
         Dim frm = WorkTemplate()
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, int003, vch010, vch020) VALUES (0, 1, 0, 1, 1, 0, '工事名', 'imtext');" &
+        EditorTests.Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, int003, vch010, vch020) VALUES (0, 1, 0, 1, 1, 0, '工事名', 'imtext');" &
                     "INSERT INTO t_1012 (tin000, int000, sin000, int001, int002, int005, tin010, tin020, sin010, sin011, sin020, sin021, sin023, int010, int011, int012, int013, int020, int021, int022, int023, vch010, vch022) " &
                     "VALUES (30, " & frm.lngUID & ", 0, 1, 0, 0, 0, 1, 1, 0, 0, 0, 11, 1, 1, 1, 1, 10, 10, 100, 20, '工事名', 'MS Gothic');" &
-                    "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 45) INSERT INTO t_1013 (tin000, int000, int001, int002, int003, int010) SELECT 30, " & frm.lngUID & ", 1, i, 0, 0 FROM n"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+                    "WITH RECURSIVE n(i) AS (SELECT 0 UNION ALL SELECT i + 1 FROM n WHERE i < 45) INSERT INTO t_1013 (tin000, int000, int001, int002, int003, int010) SELECT 30, " & frm.lngUID & ", 1, i, 0, 0 FROM n")
         O000Set(frm, 30)
         frm.ListView(0).Items(0).Selected = True
         Dim r000 As New R000F With {.frm = frm}
@@ -122,18 +110,12 @@ Public Class TemplateTests
     ''' <summary>H100F's narrowing of a new document: entries with a condition (tex011) that does not match the document's values go.</summary>
     <Fact>
     Public Sub H100Upd_DropsEntriesWhoseConditionDoesNotMatch()
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & G2Fixture.Database)
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                ' Item 6010 (vch010) of records 1 and 2 in t_0036 holds the document's 工事名 and 路線名; entry 1 asks for 橋梁, entry 2 for トンネル,
-                ' entry 4 for 橋梁 and 県道, entry 5 for 橋梁 and 国道1号.
-                cmd.CommandText = "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (10, 1, 0, 1, '橋梁'), (10, 1, 0, 2, '国道1号');" &
+        ' Item 6010 (vch010) of records 1 and 2 in t_0036 holds the document's 工事名 and 路線名; entry 1 asks for 橋梁, entry 2 for トンネル,
+        ' entry 4 for 橋梁 and 県道, entry 5 for 橋梁 and 国道1号.
+        EditorTests.Exec(Nothing, "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (10, 1, 0, 1, '橋梁'), (10, 1, 0, 2, '国道1号');" &
                     "INSERT INTO t_0010 (tin000, int000, int001, sin002, sin020, vch021) VALUES (10, 1, 0, -1, 0, 'タブ');" &
                     "INSERT INTO t_0010 (tin000, int000, int001, sin002, tex011) VALUES (10, 1, 1, 0, '0.36.1.6010.橋梁:'), (10, 1, 2, 0, '0.36.1.6010.トンネル:'), (10, 1, 3, 0, NULL)," &
-                    " (10, 1, 4, 0, '0.36.1.6010.橋梁:0.36.2.6010.県道:'), (10, 1, 5, 0, '0.36.1.6010.橋梁:0.36.2.6010.国道1号:')"
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+                    " (10, 1, 4, 0, '0.36.1.6010.橋梁:0.36.2.6010.県道:'), (10, 1, 5, 0, '0.36.1.6010.橋梁:0.36.2.6010.国道1号:')")
         Assert.True(H100Upd(New H100F With {.intTool = 0, .lngUID = 1}))
         Dim rows = G2Fixture.Rows("SELECT int001 FROM t_0010 WHERE tin000 = 10 AND int000 = 1 AND sin002 = 0 ORDER BY int001")
         Assert.Equal({1, 3, 5}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
