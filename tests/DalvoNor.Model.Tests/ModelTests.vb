@@ -29,7 +29,7 @@ Public Class PDFConvTests
         Dim 全帳票定義 As New H2_全帳票定義Class
         Call New set帳票定義().Get全帳票種類(全帳票定義)
 
-        ' 神奈川県横浜市土木_登録単価一覧表_2 read 単価 from the cell of 単価年月
+        ' such as 単価 and 単価年月 of 神奈川県横浜市土木_登録単価一覧表_2, each in a cell of its own
         For Each d In 全帳票定義.lst帳票定義.Where(Function(x) x.lst表 IsNot Nothing)
             For Each t In d.lst表.Where(Function(x) x.lst列 IsNot Nothing)
                 Dim cells = t.lst列.Select(Function(c) c.row & "," & c.col).ToList
