@@ -44,7 +44,7 @@ Public Class ViewModelTests
 
     ' --- Estimate view models (T031): sub-documents and code replacements, on in-memory datasets ---
 
-    Private Shared Sub SetEstimateMember(target As Object, name As String, value As Object)
+    Private Shared Sub SetMember(target As Object, name As String, value As Object)
         Dim t = target.GetType
         Do While t IsNot Nothing
             Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly
@@ -57,7 +57,7 @@ Public Class ViewModelTests
         Throw New MissingMemberException(name)
     End Sub
 
-    Private Shared Function CallEstimateMember(target As Object, name As String, ParamArray args() As Object) As Object
+    Private Shared Function CallMember(target As Object, name As String, ParamArray args() As Object) As Object
         Dim m = target.GetType.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Try
             Return m.Invoke(target, args)
@@ -93,11 +93,11 @@ Public Class ViewModelTests
         AddEstimateRow(ds.Tables(u & "042"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 30, "A001_Key_変数名_一覧名_規格順序_選択順", "k")
         AddEstimateRow(ds.Tables(u & "043"), "L000_設計書No", 1, "L001_積算No", 0, "L002_階層ID", 30)
         ds.AcceptChanges()
-        SetEstimateMember(vm, dsField, ds)
+        SetMember(vm, dsField, ds)
         vm.設計書No = "1"
-        SetEstimateMember(vm, "積算ID", 0)
+        SetMember(vm, "積算ID", 0)
         For Each name In {"lstT031_複数設計書_表題", "lstT031_複数設計書_明細"}
-            SetEstimateMember(vm, name, Activator.CreateInstance(GetType(ViewModel_T031_設計書_積算).GetProperty(name).PropertyType))
+            SetMember(vm, name, Activator.CreateInstance(GetType(ViewModel_T031_設計書_積算).GetProperty(name).PropertyType))
         Next
         Return ds
     End Function
@@ -173,16 +173,16 @@ Public Class ViewModelTests
     ''' stored rules deleted and new ones inserted, then cleared.
     ''' </summary>
     Private Shared Sub ReplaceAndClearCodeReplacementRules(vm As ViewModel_T031_設計書_積算, rules As DataTable)
-        Assert.Equal("全て_計算設定_ID有り", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        Assert.Equal("全て_計算設定_ID有り", CallMember(vm, "T041_コード置き換え_Check"))
         ' The rules are entered again: the old ones go and the new ones come in their place.
-        CallEstimateMember(vm, "T041_コード置き換え_Delete")
-        CallEstimateMember(vm, "T041_コード置き換え_Insert", 0, "A", "B", "K2", Nothing)
-        Assert.Equal("全て_計算設定_ID有り", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        CallMember(vm, "T041_コード置き換え_Delete")
+        CallMember(vm, "T041_コード置き換え_Insert", 0, "A", "B", "K2", Nothing)
+        Assert.Equal("全て_計算設定_ID有り", CallMember(vm, "T041_コード置き換え_Check"))
         Dim live = rules.Select("", "", DataViewRowState.CurrentRows)
         Assert.Equal("B", live.Single()("A011_データ1"))
         ' The list is emptied: the rules are only deleted, and none are left to check.
-        CallEstimateMember(vm, "T041_コード置き換え_Delete")
-        Assert.Equal("T041無し", CallEstimateMember(vm, "T041_コード置き換え_Check"))
+        CallMember(vm, "T041_コード置き換え_Delete")
+        Assert.Equal("T041無し", CallMember(vm, "T041_コード置き換え_Check"))
         Assert.Empty(rules.Select("", "", DataViewRowState.CurrentRows))
     End Sub
 
@@ -287,9 +287,9 @@ Public Class ViewModelTests
     ''' <summary>A search view model with the text helpers and Global_Variable its fields hold, made without the WPF services.</summary>
     Private Shared Function CreateKensaku() As ViewModel_Kensaku
         Dim vm = Create(Of ViewModel_Kensaku)()
-        SetEstimateMember(vm, "skData", New FenleTra.Common.ObraNex.DalviLin)
-        SetEstimateMember(vm, "skDic", New FenleTra.Common.Dictionary)
-        SetEstimateMember(vm, "Global_Variable", Create(Of Global_Variable)())
+        SetMember(vm, "skData", New FenleTra.Common.ObraNex.DalviLin)
+        SetMember(vm, "skDic", New FenleTra.Common.Dictionary)
+        SetMember(vm, "Global_Variable", Create(Of Global_Variable)())
         Return vm
     End Function
 
@@ -320,7 +320,7 @@ Public Class ViewModelTests
     Public Sub ListDefinitionCodeExclusionIgnoresDoubleSpaces()
         Dim vm = CreateKensaku()
         Dim hits = {"B100", "D100"}.Select(Function(c) New KensakuTaisyoMeisai_Model With {.A010 = c, .M900 = ""}).ToList
-        Dim kept = DirectCast(CallEstimateMember(vm, "検索結果に対する除外", "除外コード=D1  D2", hits), List(Of KensakuTaisyoMeisai_Model))
+        Dim kept = DirectCast(CallMember(vm, "検索結果に対する除外", "除外コード=D1  D2", hits), List(Of KensakuTaisyoMeisai_Model))
         Assert.Equal({"B100"}, kept.Select(Function(m) m.A010))
     End Sub
 
