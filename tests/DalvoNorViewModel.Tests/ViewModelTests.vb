@@ -33,13 +33,12 @@ Public Class ViewModelTests
     Public Sub KeywordSearchNarrowsHitsToTheNumericRange()
         Dim vm = Create(Of ViewModel_Kensaku)()
         Dim hits = {"管 φ100", "管 φ150", "管 φ250", "継手", "異径管 φ150×100"}.Select(Function(n) New KensakuTaisyoMeisai_Model With {.名称 = n}).ToList
-        Dim 数値範囲検索 = GetType(ViewModel_Kensaku).GetMethod("数値範囲検索", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-        Dim kept = DirectCast(数値範囲検索.Invoke(vm, New Object() {hits, "100～200"}), List(Of KensakuTaisyoMeisai_Model))
+        Dim kept = DirectCast(CallMember(vm, "数値範囲検索", hits, "100～200"), List(Of KensakuTaisyoMeisai_Model))
         ' A name holding two numbers in the range is kept once.
         Assert.Equal({"管 φ100", "管 φ150", "異径管 φ150×100"}, kept.Select(Function(m) m.名称))
         ' "-" and "^" separate the bounds as well; no range keeps every hit.
-        Assert.Single(DirectCast(数値範囲検索.Invoke(vm, New Object() {hits, "200-300"}), List(Of KensakuTaisyoMeisai_Model)))
-        Assert.Same(hits, 数値範囲検索.Invoke(vm, New Object() {hits, ""}))
+        Assert.Single(DirectCast(CallMember(vm, "数値範囲検索", hits, "200-300"), List(Of KensakuTaisyoMeisai_Model)))
+        Assert.Same(hits, CallMember(vm, "数値範囲検索", hits, ""))
     End Sub
 
     ' --- Estimate view models (T031): sub-documents and code replacements, on in-memory datasets ---
@@ -178,8 +177,7 @@ Public Class ViewModelTests
         CallMember(vm, "T041_コード置き換え_Delete")
         CallMember(vm, "T041_コード置き換え_Insert", 0, "A", "B", "K2", Nothing)
         Assert.Equal("全て_計算設定_ID有り", CallMember(vm, "T041_コード置き換え_Check"))
-        Dim live = rules.Select("", "", DataViewRowState.CurrentRows)
-        Assert.Equal("B", live.Single()("A011_データ1"))
+        Assert.Equal("B", rules.Select("", "", DataViewRowState.CurrentRows).Single()("A011_データ1"))
         ' The list is emptied: the rules are only deleted, and none are left to check.
         CallMember(vm, "T041_コード置き換え_Delete")
         Assert.Equal("T041無し", CallMember(vm, "T041_コード置き換え_Check"))
