@@ -267,8 +267,7 @@ Public Class Pictures
             w = img.Width * 0.75F
             h = img.Height * 0.75F
         End Using
-        Dim s = _ws.Shapes.Add(13, "Picture", 0, 0, w, h)
-        Return s
+        Return _ws.Shapes.Add(13, "Picture", 0, 0, w, h)
     End Function
 End Class
 
