@@ -35,14 +35,14 @@ Public Class Shapes
 
     ''' <summary>A line from (BeginX, BeginY) to (EndX, EndY); a line drawn leftwards or upwards is recorded as flipped.</summary>
     Public Function AddLine(BeginX As Single, BeginY As Single, EndX As Single, EndY As Single) As Shape
-        Dim s = Add(9, "Line", Math.Min(BeginX, EndX), Math.Min(BeginY, EndY), Math.Abs(EndX - BeginX), Math.Abs(EndY - BeginY))
+        Dim s = Add(Microsoft.Office.Core.MsoShapeType.msoLine, "Line", Math.Min(BeginX, EndX), Math.Min(BeginY, EndY), Math.Abs(EndX - BeginX), Math.Abs(EndY - BeginY))
         s.HorizontalFlip = EndX < BeginX
         s.VerticalFlip = EndY < BeginY
         Return s
     End Function
 
     Public Function AddShape(Type As Integer, Left As Single, Top As Single, Width As Single, Height As Single) As Shape
-        Dim s = Add(1, "AutoShape", Left, Top, Width, Height)
+        Dim s = Add(Microsoft.Office.Core.MsoShapeType.msoAutoShape, "AutoShape", Left, Top, Width, Height)
         s.AutoShapeType = Type
         Return s
     End Function
