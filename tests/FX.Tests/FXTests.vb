@@ -96,4 +96,27 @@ Public Class FXTests
         Dim drs As DataRow() = back.Tables("写真データ").Select("Kubun = 1", "Line")
         Assert.Equal(New String() {"C:\p\a.jpg", "C:\p\b.jpg"}, drs.Select(Function(d) d("パス") & "\" & d("ファイル名")).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub SkTreeviewClaClass_CheckingAListedPhotoTicksItsThumbnail()
+        Dim cls As New FX.skTreeviewClaClass With {.m_intYosoMax = 100}
+        Dim frm As New Form
+        Dim flp As New FlowLayoutPanel
+        frm.Controls.Add(flp)
+        cls.CtlMakeAll(frm, flp, 0)
+        cls.allControl = cls.GetAllControls(frm)
+        cls.m_dicImage.Add("nofile", Nothing)
+        Dim tv As New TreeView
+        Dim root As TreeNode = tv.Nodes.Add("写真", "写真")
+        Dim photo As TreeNode = root.Nodes.Add("柱000042", "柱")
+        photo.Tag = "ID=42;FilePath=a/b.jpg;check=0"
+        Dim snw As New FX.skTreeviewClaClass.SNwind With {.intYoko = 4, .intTate = 3}
+        Dim vs As New VScrollBar With {.Minimum = 1, .Value = 1}
+        cls.TreeView1AfterSelect(tv, root, New Dictionary(Of String, String), flp, cls.m_strYoso, cls.m_dicYosoKey, snw, vs, "")
+
+        photo.Checked = True
+        cls.TreeView1AfterCheck(vs, 4, 3, photo, "", New Dictionary(Of String, String) From {{"全写真にチェック", "true"}, {"代表写真にチェック", "false"}, {"提出頻度写真にチェック", "false"}})
+
+        Assert.True(cls.CtlHairetu("PCheck2", 0).Checked)
+    End Sub
 End Class
