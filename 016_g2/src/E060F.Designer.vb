@@ -168,7 +168,7 @@ Partial Class E060F
         Me.RadioButton2.Size = New System.Drawing.Size(96, 25)
         Me.RadioButton2.TabIndex = 24
         Me.RadioButton2.TabStop = True
-        Me.RadioButton2.Text = "打合せ簿"
+        Me.RadioButton2.Text = "施工中"
         Me.RadioButton2.UseVisualStyleBackColor = True
         '
         'RadioButton1

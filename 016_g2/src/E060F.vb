@@ -142,9 +142,9 @@ Public Class E060F
         End If
 
         ' Set even when the lookup failed, e.g. today's long date in the current culture followed
-        ' by 打合せ簿.
+        ' by 施工中.
         ComboBox1.Text = Today.ToLongDateString() & StrD
-        ' The form type, kind, author, recipient and issue date fields apply only to 打合せ簿.
+        ' The form type, kind, author, recipient and issue date fields apply only to 施工中.
         Label4.Visible = RadioButton2.Checked
         Label5.Visible = RadioButton2.Checked
         Label6.Visible = RadioButton2.Checked

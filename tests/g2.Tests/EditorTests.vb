@@ -343,4 +343,21 @@ Public Class EditorTests
         Assert.Equal(lngHor, lngMerHor)
     End Sub
 
+    ''' <summary>
+    ''' The 提出管理 view holds a 施工中 frame with the group 第1回: 提出準備 opened from the 施工中 tab takes that
+    ''' category and lists the frame's group.
+    ''' </summary>
+    <Fact>
+    Public Sub E060_SubmissionPreparation_ListsGroupsOfTheInProgressFrame()
+        Exec(Nothing, "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, sin003, sin010, sin020, tin010, int010, int011, vch010, vch021) VALUES (11, 1, 20, 1, 0, -1, 0, 0, 3, 0, 0, 0, 'タブ', '施工中')",
+             "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, sin003, sin010, sin020, tin010, int010, int011, vch010, vch021) VALUES (11, 1, 21, 1, 0, 3, -1, 0, 1, 0, 0, 0, '第1回', '')")
+        Dim doc = DocumentWith("見積書", 0)
+        doc.TabControl1.TabPages(0).Text = "施工中"
+        Dim frm As New E060F
+        AddHandler frm.Shown, Sub() frm.Button1.PerformClick()
+        E060Sho(frm, doc, "提出準備")
+        Assert.Equal("施工中", frm.strTab)
+        Assert.Contains("第1回", frm.ComboBox1.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
+    End Sub
+
 End Class
