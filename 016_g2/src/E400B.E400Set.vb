@@ -447,16 +447,16 @@ Partial Module E400B
                                       E400Ole(frmT41,
                                               intGrid - 2,
                                               20,
-                                              Grid.bytKub,
+                                              ctlNew.bytKub,
                                               50,
-                                              Grid.lngRec,
+                                              ctlNew.lngRec,
                                               frmT41.FpSpread1.Sheets.Item(0).ActiveRowIndex)
                                       E400Ole(frmT41,
                                               intGrid - 1,
                                               20,
-                                              Grid.bytKub,
+                                              ctlNew.bytKub,
                                               51,
-                                              Grid.lngRec,
+                                              ctlNew.lngRec,
                                               frmT41.FpSpread2.Sheets.Item(0).ActiveRowIndex)
                                       frmT41._Label_5.Text = OLE_Msg()
                                     Else
@@ -563,16 +563,16 @@ Partial Module E400B
                               E400Ole(frmT41,
                                       intGrid - 2,
                                       20,
-                                      Grid.bytKub,
+                                      ctlNew.bytKub,
                                       50,
-                                      Grid.lngRec,
+                                      ctlNew.lngRec,
                                       frmT41.FpSpread1.Sheets.Item(0).ActiveRowIndex)
                               E400Ole(frmT41,
                                       intGrid - 1,
                                       20,
-                                      Grid.bytKub,
+                                      ctlNew.bytKub,
                                       51,
-                                      Grid.lngRec,
+                                      ctlNew.lngRec,
                                       frmT41.FpSpread2.Sheets.Item(0).ActiveRowIndex)
                               frmT41._Label_5.Text = OLE_Msg()
                             Else
