@@ -315,7 +315,7 @@ Partial Module F100B
                                                                                             '終了が印刷上限より大きい
                                                                                             lngMonPadNum = Day(DateSerial(Year(datBeg), Month(datBeg) + 1, 0))
                                                                                             lngBarStaGap = ((Year(datBeg) - Year(datTopMon)) * 12 + (Month(datBeg) - Month(datTopMon))) * PropertyArray(intBarCol + 2).lngDat
-                                                                                            lngBarX1 = wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.width / lngMonPadNum * Day(datBeg.Date)
+                                                                                            lngBarX1 = wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap).MergeArea.width / lngMonPadNum * (Day(datBeg) - 1)
                                                                                             lngMonPadNum = Day(DateSerial(Year(datEnd), Month(datEnd) + 1, 0))
                                                                                             lngBarEndGap = ((Year(datBotMon) - Year(datBeg)) * 12 + (Month(datBotMon) - Month(datBeg))) * PropertyArray(intBarCol + 2).lngDat
                                                                                             lngBarX2 = wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap + lngBarEndGap).MergeArea.Left + wSheetExcel.Cells(lngRow, lngCol + lngBarStaGap + lngBarEndGap).MergeArea.width

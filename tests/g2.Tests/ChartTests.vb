@@ -283,4 +283,28 @@ Public Class ChartTests
         Assert.NotEqual(0.0, CDbl(sheet.Columns(32).ColumnWidth))
     End Sub
 
+    ''' <summary>
+    ''' The bar item (F100OutBar) in month columns drawn by the day, one column a month from C2, April and May shown:
+    ''' 掘削工's bar from 1 May to 10 June runs past the window, and starts at the left edge of May's column and fills it.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_BarFromFirstOfMonthPastWindow_StartsAtItsMonthsLeftEdge()
+        Dim frm = Chart()
+        EditorTests.Exec(Nothing, "UPDATE t_0102 SET dat010 = '2024-05-01 00:00:00', dat011 = '2024-06-10 00:00:00' WHERE tin000 = 21 AND int000 = 1 AND int002 = 10001")
+        Dim sheet As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Worksheets(1)
+        ReDim PropertyArray(120)
+        For i = 0 To 120
+            PropertyArray(i).lngDat = 0
+        Next
+        PropertyArray(7).lngDat = 1     ' no stop record
+        PropertyArray(9).lngDat = 1     ' months 1 to 2 shown
+        PropertyArray(10).lngDat = 2
+        PropertyArray(11).lngDat = 1    ' one column a month
+        Dim strEx As String = ""
+        Assert.True(F100OutBar(Nothing, frm, sheet, Nothing, 0, 0, 102, 0, 0, #4/1/2024#, #6/30/2024#, 2, 2, 0, 0, 0, 0, 1, strEx), strEx)
+        Dim bar = sheet.Shapes(1)
+        Assert.Equal(CSng(sheet.Cells(2, 3).Left), CSng(bar.Left))
+        Assert.Equal(CSng(sheet.Cells(2, 3).Width), CSng(bar.Width))
+    End Sub
+
 End Class
