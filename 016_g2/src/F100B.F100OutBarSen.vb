@@ -251,7 +251,7 @@ Partial Module F100B
                                                 ' result.
                                                 lngShpIdx = GetShapesIndex(9, wSheetExcel)
 
-                                                wSheetExcel.Shapes(lngShpIdx).Line.ForeColor.RGB = PropertyArray(14)
+                                                wSheetExcel.Shapes(lngShpIdx).Line.ForeColor.RGB = PropertyArray(14).lngDat
 
                                                 '線の種類
                                                 Select Case PropertyArray(15).lngDat
@@ -306,8 +306,8 @@ Partial Module F100B
                                                 wSheetExcel.Shapes(lngShpIdx).Line.Visible = MsoTriState.msoFalse
                                                 wSheetExcel.Shapes(lngShpIdx).height = 13
                                                 wSheetExcel.Shapes(lngShpIdx).width = 500
-                                                wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Color = PropertyArray(20)
-                                                wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Size = PropertyArray(21)
+                                                wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Color = PropertyArray(20).lngDat
+                                                wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Size = PropertyArray(21).lngDat
                                                 ' Left reads the width set just above, so the two
                                                 ' must stay in this order. With width 500, the box
                                                 ' starts 250 points left of the marker X and is
@@ -366,7 +366,7 @@ Partial Module F100B
                                             wSheetExcel.Shapes.AddLine(sngStaPosX, sngStaPosY, sngEndPosX, sngEndPosY).Select()
                                             lngShpIdx = GetShapesIndex(9, wSheetExcel)
 
-                                            wSheetExcel.Shapes(lngShpIdx).Line.ForeColor.RGB = PropertyArray(14)
+                                            wSheetExcel.Shapes(lngShpIdx).Line.ForeColor.RGB = PropertyArray(14).lngDat
 
                                             '線の種類
                                             Select Case PropertyArray(15).lngDat
@@ -416,8 +416,8 @@ Partial Module F100B
                                             wSheetExcel.Shapes(lngShpIdx).Line.Visible = MsoTriState.msoFalse
                                             wSheetExcel.Shapes(lngShpIdx).height = 13
                                             wSheetExcel.Shapes(lngShpIdx).width = 500
-                                            wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Color = PropertyArray(20)
-                                            wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Size = PropertyArray(21)
+                                            wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Color = PropertyArray(20).lngDat
+                                            wSheetExcel.Shapes(lngShpIdx).TextFrame.Characters.Font.Size = PropertyArray(21).lngDat
                                             wSheetExcel.Shapes(lngShpIdx).Left = sngStaPosX - wSheetExcel.Shapes(lngShpIdx).width / 2
                                             wSheetExcel.Shapes(lngShpIdx).Top = sngStaPosY
                                     End Select

@@ -307,4 +307,31 @@ Public Class ChartTests
         Assert.Equal(CSng(sheet.Cells(2, 3).Width), CSng(bar.Width))
     End Sub
 
+    ''' <summary>
+    ''' A date marker (F100OutBarSen) drawn as a line (PropertyArray(18) 0), a column per day (PropertyArray(6) 1) from
+    ''' B2, for the period's start date (key 200022010: t_0032, record 2, dat010, 1 April 2024): the line stands at
+    ''' B's left edge in the colour PropertyArray(14) holds.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_DateMarkerLine_TakesItsColour()
+        Dim frm = Chart()
+        Dim sheet As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Worksheets(1)
+        ReDim PropertyArray(21)
+        PropertyArray(2).lngDat = 1
+        PropertyArray(3).lngDat = 1
+        PropertyArray(4).lngDat = 1
+        PropertyArray(6).lngDat = 1         ' a column per day
+        PropertyArray(10).lngDat = 200022010
+        PropertyArray(11).lngDat = 1
+        PropertyArray(12).lngDat = 3
+        PropertyArray(14).lngDat = 255      ' red
+        PropertyArray(17).lngDat = 1
+        PropertyArray(18).lngDat = 0        ' a line
+        Dim strEx As String = ""
+        Assert.True(F100OutBarSen(Nothing, frm, sheet, Nothing, 0, 0, 0, 0, 0, #4/1/2024#, #6/30/2024#, 2, 2, 0, 0, 0, strEx), strEx)
+        Dim line = sheet.Shapes(1)
+        Assert.Equal(CSng(sheet.Cells(2, 2).Left), CSng(line.Left))
+        Assert.Equal(255, CInt(line.Line.ForeColor.RGB))
+    End Sub
+
 End Class
