@@ -109,7 +109,7 @@ Partial Module F100B
 
                         Select Case mn1
 
-                            Case 1  '行コピー
+                            Case 1  '行カット
 
                                 With frm.FpSpread1
 
@@ -205,7 +205,7 @@ Partial Module F100B
                                 End With
 
                             ' This branch only copies; no row is removed here.
-                            Case 2  '行カット
+                            Case 2  '行コピー
 
                                 With frm.FpSpread1
 
