@@ -181,7 +181,7 @@ Partial Module E300B
                                                        intMode, shtWSheet, shtMax, shtAfterSheet, _
                                                        intRtn, intSeq, shtClearRow, intBreakLine, _
                                                        strIID, intColCou, intRowCou, intAfterTitle, _
-                                                       shtEndSheet, shtUpdtTitle, _
+                                                       shtEndSheet, shtUpdtTitle, intBreakRow, _
                                                        strException) = False Then
                                         E300Out = False
                                         Exit Function
@@ -193,7 +193,7 @@ Partial Module E300B
                                                    intMode, shtWSheet, shtMax, shtAfterSheet, _
                                                    intRtn, intSeq, shtClearRow, intBreakLine, _
                                                    strIID, intColCou, intRowCou, intAfterTitle, _
-                                                   shtEndSheet, shtUpdtTitle, _
+                                                   shtEndSheet, shtUpdtTitle, intBreakRow, _
                                                    strException) = False Then
                                     E300Out = False
                                     Exit Function
@@ -214,7 +214,7 @@ Partial Module E300B
                                                intMode, shtWSheet, shtMax, shtAfterSheet, _
                                                intRtn, intSeq, shtClearRow, intBreakLine, _
                                                strIID, intColCou, intRowCou, intAfterTitle, _
-                                               shtEndSheet, shtUpdtTitle, _
+                                               shtEndSheet, shtUpdtTitle, intBreakRow, _
                                                strException) = False Then
                                 E300Out = False
                                 Exit Function

@@ -28,6 +28,7 @@ Partial Module E300B
             ByRef lngOutCou As Integer, _
             ByRef intOutPou As Short, _
             ByRef intOutInd As Short, _
+            ByRef intEnd As Integer, _
             ByRef strException As String) As Boolean
 
         Dim arNo As Byte
@@ -38,7 +39,6 @@ Partial Module E300B
         ' The seven slots match the AutoTable key and the six of avnAry0 match the TempTable key.
         Dim avnAry(6) As Object
         Dim blnRep As Boolean
-        Dim intEnd As Integer
         Dim intInx As Integer
         Dim intCol As Integer
         Dim intRow As Integer
@@ -653,8 +653,8 @@ Line_Aine:
 
                             ' This rewrites the start row in PropertyArray(2) and the end row in
                             ' PropertyArray(3) of the repeating area. Any other intPpr leaves them
-                            ' unchanged, and intEnd keeps the value from an earlier field of this
-                            ' cell, or 0.
+                            ' unchanged, and intEnd keeps the value it came in with until
+                            ' E300OutHyo resets it.
                             Select Case intPpr  'Potitioning Mode
                                 Case 1
 

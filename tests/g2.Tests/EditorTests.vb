@@ -360,4 +360,43 @@ Public Class EditorTests
         Assert.Contains("第1回", frm.ComboBox1.Items.Cast(Of Object)().Select(Function(o) CStr(o)))
     End Sub
 
+    ''' <summary>
+    ''' A table of nine rows (kub 1, table 40, record 1000, vch010) on a template whose data sheet 明細 holds three rows
+    ''' a page from B2 and whose closing sheet +明細 holds two: E300Out keeps the third data page, whose three rows do
+    ''' not fit the closing sheet, so it holds 行7 to 行9.
+    ''' </summary>
+    <Fact>
+    Public Sub E300_Table_KeepsLastDataPageThatOverflowsTheClosingSheet()
+        ' item 1 on 明細 shows rows 1 to 3 a page, item 2 on +明細 rows 1 to 2, a row apart (slots 2, 3 and 4; the rest 0)
+        For lngIID = 1 To 2
+            For slot = 1 To 9
+                Dim dat = If(slot = 2 Or slot = 4, 1, If(slot = 3, 4 - lngIID, 0))
+                Exec(Nothing, "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (21, 1, 5, " & lngIID & ", " & slot & ", " & dat & ")")
+            Next
+        Next
+        For i = 1 To 9
+            Exec(Nothing, "INSERT INTO t_0040 (tin000, int000, tin001, int001, int002, vch010) VALUES (21, 1, 1, 1000, " & i & ", '行" & i & "')")
+        Next
+        ReDim ItemArray(0)
+        Dim intTool As Short = 1, bytTo As Byte = 20, lngUID = 1, lngMID = 5
+        For lngIID = 1 To 2
+            Pro_Put(intTool, bytTo, lngUID, lngMID, lngIID, New ModuB.Control_Setting With {.bytKub = 1, .lngTbl = 40, .lngRec = 1000, .lngFie = 6010})
+        Next
+        Dim frm As New E300F With {.intTool = 1, .lngUID = 1, .lngMID = 5}
+        frm.GridArray_Dim(0, 0)
+        frm.GridArray_Set(0, 0, New ModuB.GridColumn_Parameter With {.bytKub = 1, .lngTbl = 40, .lngRec = 1000, .lngFie = 6010})
+        Dim app As New Microsoft.Office.Interop.Excel.Application
+        Dim tpl As Object = app.Workbooks.Add()
+        tpl.Worksheets(1).Name = "明細"
+        tpl.Worksheets.Add(After:=tpl.Worksheets(1)).Name = "+明細"
+        tpl.Worksheets(1).Range("B2").AddComment("1")
+        tpl.Worksheets(2).Range("B2").AddComment("2")
+        Dim book As Object = app.Workbooks.Add()
+        Dim strEx As String = ""
+        Assert.True(E300Out(New Q000F, frm, tpl, book, 0, 0, strEx), strEx)
+        Dim page As Object = book.Worksheets(3)
+        Assert.StartsWith("明細", CStr(page.Name))
+        Assert.Equal("行9", CStr(page.Range("B4").Value))
+    End Sub
+
 End Class
