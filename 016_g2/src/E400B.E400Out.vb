@@ -188,12 +188,12 @@ Partial Module E400B
 						For Each wCell In wSheetTmp.Range("A1").SpecialCells(-4144)
 							If (wCell.MergeCells = True) Then
 								If (Left(wCell.MergeArea.Address(), Len(wCell.Address())) = wCell.Address()) Then
-									If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+									If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 										Return False
 									End If
 								End If
 							Else
-								If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+								If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 									Return False
 								End If
 							End If
@@ -212,7 +212,7 @@ Partial Module E400B
 							lngCol = CInt(rsw.Row("lngCol"))
 							lngRow = CInt(rsw.Row("lngRow"))
 							wCell = wSheetTmp.Cells(lngRow, lngCol)
-							If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+							If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 								Return False
 							End If
 							If My.Settings.Q000F_CyuShi Then
@@ -309,12 +309,12 @@ Partial Module E400B
 								For Each wCell In wSheetTmp.Range("A1").SpecialCells(-4144)
 									If (wCell.MergeCells = True) Then
 										If (Left(wCell.MergeArea.Address(), Len(wCell.Address())) = wCell.Address()) Then
-											If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+											If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 												Return False
 											End If
 										End If
 									Else
-										If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+										If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 											Return False
 										End If
 									End If
@@ -331,7 +331,7 @@ Partial Module E400B
 									lngCol = CInt(rsw.Row("lngCol"))
 									lngRow = CInt(rsw.Row("lngRow"))
 									wCell = wSheetTmp.Cells(lngRow, lngCol)
-									If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, strException) = False) Then
+									If (E400OutSub(Q000F, frm, wSheetTmp, wCell, dttAfter, dttAuto, dttTemp, intMode, intBCnt, intBCntA, intStart, intPCntA, intEndCode, intEndCodeB, intCntA, intCntB, intCCntA, intMCnt, strIID, intNCntA, intNCntB, intMsg, intGCntA, intGCntB, intPCnt, strException) = False) Then
 										Return False
 									End If
 									If My.Settings.Q000F_CyuShi Then

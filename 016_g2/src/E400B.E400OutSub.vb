@@ -36,6 +36,7 @@ Partial Module E400B
                                ByRef lngOutCou As Integer, _
                                ByRef intOutPou As Short, _
                                ByRef intOutInd As Short, _
+                               ByRef X As Integer, _
                                ByRef strException As String) As Boolean
         ' One Recordset wrapper and a one-slot record array are reused by every branch. Each open
         ' is closed in its own Finally before the next id is read.
@@ -458,7 +459,6 @@ Partial Module E400B
                             strCOM = Choose(fld \ 1000 + 1, "tin", "mon", "dat", "sin", "int", "ima", "vch", "tex", "rea") & VB6.Format(fld Mod 1000, "000")
                             Dim intCol As Integer = wRangeExcel.Column
                             Dim intRow As Integer = wRangeExcel.Row
-                            Dim X As Integer
                             Dim R_Aut As DataRow
                             Dim R_Tmp As DataRow
 
@@ -601,8 +601,8 @@ Partial Module E400B
                             End If
 
                             ' intPpr picks how the bounds in PropertyArray(2) and (3) move for
-                            ' this page. Any value other than 1, 2 or 3 leaves the bounds and X at
-                            ' 0 untouched.
+                            ' this page. Any value other than 1, 2 or 3 leaves the bounds and X as
+                            ' they came.
                             Select Case intPpr
                                 Case 1
                                     Select Case intInd
@@ -838,7 +838,6 @@ Partial Module E400B
                             strCOM = Choose(fld \ 1000 + 1, "tin", "mon", "dat", "sin", "int", "ima", "vch", "tex", "rea") & VB6.Format(fld Mod 1000, "000")
                             Dim intCol As Integer = wRangeExcel.Column
                             Dim intRow As Integer = wRangeExcel.Row
-                            Dim X As Integer
                             Dim R_Aut As DataRow
                             Dim R_Tmp As DataRow
 
