@@ -238,7 +238,7 @@ Partial Module E400B
 								Else
 									intPCntA = intPCntA + 1
 									If (intBCnt >= intBCntB) Then
-										intGCntA = intStart
+										intGCntA = intStart + 1
 									End If
 									
 									' PrintPage grows only in print mode 2, and only for pages
