@@ -361,12 +361,10 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' A table of nine rows (kub 1, table 40, record 1000, vch010) on a template whose data sheet 明細 holds three rows
-    ''' a page from B2 and whose closing sheet +明細 holds two: E300Out keeps the third data page, whose three rows do
-    ''' not fit the closing sheet, so it holds 行7 to 行9.
+    ''' A table of nine rows (kub 1, table 40, record 1000, vch010) shown by frm, on a template whose data sheet 明細
+    ''' holds three rows a page from B2 and whose closing sheet +明細 holds two; the output goes to book.
     ''' </summary>
-    <Fact>
-    Public Sub E300_Table_KeepsLastDataPageThatOverflowsTheClosingSheet()
+    Private Function NineRowTemplate(frm As Object, ByRef book As Object) As Object
         ' item 1 on 明細 shows rows 1 to 3 a page, item 2 on +明細 rows 1 to 2, a row apart (slots 2, 3 and 4; the rest 0)
         For lngIID = 1 To 2
             For slot = 1 To 9
@@ -382,7 +380,9 @@ Public Class EditorTests
         For lngIID = 1 To 2
             Pro_Put(intTool, bytTo, lngUID, lngMID, lngIID, New ModuB.Control_Setting With {.bytKub = 1, .lngTbl = 40, .lngRec = 1000, .lngFie = 6010})
         Next
-        Dim frm As New E300F With {.intTool = 1, .lngUID = 1, .lngMID = 5}
+        frm.intTool = intTool
+        frm.lngUID = lngUID
+        frm.lngMID = lngMID
         frm.GridArray_Dim(0, 0)
         frm.GridArray_Set(0, 0, New ModuB.GridColumn_Parameter With {.bytKub = 1, .lngTbl = 40, .lngRec = 1000, .lngFie = 6010})
         Dim app As New Microsoft.Office.Interop.Excel.Application
@@ -391,12 +391,36 @@ Public Class EditorTests
         tpl.Worksheets.Add(After:=tpl.Worksheets(1)).Name = "+明細"
         tpl.Worksheets(1).Range("B2").AddComment("1")
         tpl.Worksheets(2).Range("B2").AddComment("2")
-        Dim book As Object = app.Workbooks.Add()
+        book = app.Workbooks.Add()
+        Return tpl
+    End Function
+
+    ''' <summary>
+    ''' Nine rows on three-row pages before a two-row closing sheet (NineRowTemplate): E300Out keeps the third data
+    ''' page, whose three rows do not fit the closing sheet, so it holds 行7 to 行9.
+    ''' </summary>
+    <Fact>
+    Public Sub E300_Table_KeepsLastDataPageThatOverflowsTheClosingSheet()
+        Dim frm As New E300F, book As Object = Nothing
+        Dim tpl = NineRowTemplate(frm, book)
         Dim strEx As String = ""
         Assert.True(E300Out(New Q000F, frm, tpl, book, 0, 0, strEx), strEx)
         Dim page As Object = book.Worksheets(3)
         Assert.StartsWith("明細", CStr(page.Name))
         Assert.Equal("行9", CStr(page.Range("B4").Value))
+    End Sub
+
+    ''' <summary>The same for E400Out: the third data page holds 行7 to 行9, and the closing sheet starts after them.</summary>
+    <Fact>
+    Public Sub E400_Table_KeepsLastDataPageThatOverflowsTheClosingSheet()
+        Dim frm As New E400F, book As Object = Nothing
+        Dim tpl = NineRowTemplate(frm, book)
+        Dim strEx As String = ""
+        Assert.True(E400Out(New Q000F, frm, tpl, book, 0, 0, strEx), strEx)
+        Dim page As Object = book.Worksheets(3)
+        Assert.StartsWith("明細", CStr(page.Name))
+        Assert.Equal("行9", CStr(page.Range("B4").Value))
+        Assert.Null(book.Worksheets(4).Range("B2").Value)
     End Sub
 
 End Class
