@@ -21,7 +21,7 @@ Partial Module F100B
 
         Dim dlndatS As Date '帳票用開始日
         Dim dlndatE As Date '帳票用終了日
-        Dim dbl As Single '横幅
+        Dim dbl As Single '横幅（行方向は高さ）
         Dim lngMaru As Integer '開始～終了までの日数
         Dim intLin As Int32
         Dim intTool As Integer = frm.intTool
@@ -48,12 +48,19 @@ Partial Module F100B
                     lngMaru = CInt(datEnd.ToOADate() - datSta.ToOADate() + 1) '開始～終了までの日数
 
                     With wSheetExcel
-                        ' dbl runs from the left edge of the first period column to the right edge
-                        ' of the last, measured on merged areas. It is computed once and reused
-                        ' for every box.
-                        dbl = .Cells(lngRow, lngCol + PropertyArray(2).lngDat - 1).MergeArea.Left
-                        dbl = .Cells(lngRow, lngCol + PropertyArray(3).lngDat - 1).MergeArea.Left _
-                            + .Cells(lngRow, lngCol + PropertyArray(3).lngDat - 1).MergeArea.width - dbl 'セルの横幅を算出
+                        ' dbl runs from the top of the first period row to the bottom of the last
+                        ' (direction 0), or from the left edge of the first period column to the
+                        ' right edge of the last, measured on merged areas. It is computed once
+                        ' and reused for every box.
+                        If PropertyArray(1).lngDat = 0 Then
+                            dbl = .Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top
+                            dbl = .Cells(lngRow + PropertyArray(3).lngDat - 1, lngCol).MergeArea.Top _
+                                + .Cells(lngRow + PropertyArray(3).lngDat - 1, lngCol).MergeArea.height - dbl
+                        Else
+                            dbl = .Cells(lngRow, lngCol + PropertyArray(2).lngDat - 1).MergeArea.Left
+                            dbl = .Cells(lngRow, lngCol + PropertyArray(3).lngDat - 1).MergeArea.Left _
+                                + .Cells(lngRow, lngCol + PropertyArray(3).lngDat - 1).MergeArea.width - dbl 'セルの横幅を算出
+                        End If
                     End With
                     datDay1 = datSta
             End Select
@@ -113,7 +120,7 @@ Partial Module F100B
                                                 End Select
                                             Next
                                     End Select
-                                    '月末以降の列幅を0にする
+                                    '月末以降の行高・列幅を0にする
                                     For intKur = VB.DateAndTime.Day(DateSerial(VB.DateAndTime.Year(datDay1), VB.DateAndTime.Month(datDay1) + 1, 0)) + 1 To 31
                                         ' Hides the day slots past month end. For example, in a
                                         ' 30-day month only the 31st slot is set to size 0: its
@@ -183,8 +190,8 @@ Partial Module F100B
 
                                     Select Case PropertyArray(1).lngDat
                                         Case 0
-                                            ' The start date is pinned to the first column's edge
-                                            ' and the end date to the last column's far edge.
+                                            ' The start date is pinned to the first row's edge
+                                            ' and the end date to the last row's far edge.
                                             ' Other dates are placed proportionally between them.
                                             If datDay1.Date = dlndatS.Date Then
                                                 lngTop = .Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top
@@ -194,8 +201,8 @@ Partial Module F100B
                                             Else
                                                 ' Offset is proportional to days elapsed. For
                                                 ' example, with lngMaru = 31 and 15 days after the
-                                                ' start, the box sits dbl * 15 / 31 past the first
-                                                ' column.
+                                                ' start, the box sits dbl * 15 / 31 below the first
+                                                ' row.
                                                 lngAdd = CInt(datDay1.ToOADate() - dlndatS.ToOADate())
                                                 lngTop = .Cells(lngRow + PropertyArray(2).lngDat - 1, lngCol).MergeArea.Top _
                                                        + dbl * (lngAdd / lngMaru)
