@@ -284,6 +284,31 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' The year item (F100OutNen) as period dates (PropertyArray(6) 2) down the rows (PropertyArray(1) 0), rows 1 to 10
+    ''' of the merged B2:B11 (rows of 15 points), 1 to 30 April 2024 in 10-day steps: the box of 11 April sits a third
+    ''' of B2:B11's height (50) below its top, and that of 21 April two thirds.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_PeriodDatesDownRows_SitAtTheirShareOfTheHeight()
+        Dim frm = Chart()
+        Dim sheet As Object = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Worksheets(1)
+        sheet.Rows("1:11").RowHeight = 15
+        sheet.Range("B2:B11").Merge()
+        ReDim PropertyArray(13)
+        PropertyArray(1).lngDat = 0     ' down the rows
+        PropertyArray(2).lngDat = 1
+        PropertyArray(3).lngDat = 10
+        PropertyArray(6).lngDat = 2     ' period dates
+        PropertyArray(8).lngDat = 9
+        PropertyArray(13).lngDat = 1    ' every 10 days
+        Dim strEx As String = ""
+        Assert.True(F100OutNen(Nothing, frm, sheet, Nothing, 0, 0, 0, 0, 0, #4/1/2024#, #4/30/2024#, 2, 2, 0, 0, strEx), strEx)
+        Dim area = sheet.Range("B2:B11")
+        Assert.Equal(CSng(area.Top + area.Height / 3), CSng(sheet.Shapes(2).Top))
+        Assert.Equal(CSng(area.Top + area.Height * 2 / 3), CSng(sheet.Shapes(3).Top))
+    End Sub
+
+    ''' <summary>
     ''' The bar item (F100OutBar) in month columns drawn by the day, one column a month from C2, April and May shown:
     ''' 掘削工's bar from 1 May to 10 June runs past the window, and starts at the left edge of May's column and fills it.
     ''' </summary>
