@@ -237,8 +237,8 @@ Partial Class F100F
                             GridArray_Get(5, i, GCP)
                             If GCP.lngFie = ControlArray(intCtrlIndex).lngFie Then
                                 Dim intRow As Integer
-                                intRow = FpSpread1.Sheets(0).ActiveRowIndex
-                                FpSpread1.Sheets(0).SetActiveCell(intRow, i)
+                                intRow = FpSpread5.Sheets(0).ActiveRowIndex
+                                FpSpread5.Sheets(0).SetActiveCell(intRow, i)
                                 Exit For
                             End If
                         Next

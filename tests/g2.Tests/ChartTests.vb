@@ -186,6 +186,24 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' A command button of table 105 (備考へ, field 6010) on the input tab: pressing it shows the third tab and puts the
+    ''' cursor of its grid (grid 5, FpSpread5) on the 備考 column; the work-item grid (FpSpread1) keeps its cursor.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_Table105Button_MovesTheCursorOfGrid5()
+        EditorTests.Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, sin000, int001, int002, vch010, vch020, tex010) VALUES " &
+                "(0, 105, 0, 0, 4001, '', 'imnumber', ':col=0:width=0:'), (0, 105, 0, 0, 6010, '備考', 'imtext', ':col=1:width=100:'), (0, 105, 0, 1, 6010, '備考へ', 'command', NULL)",
+            "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES " &
+                "(11, 1, 5, 3, 3, 0, 105, 1, 6010, 1, 0, 0, 0, '備考へ', 'MS UI Gothic', 9, 10, 70, 100, 20)")
+        Dim frm = Chart()
+        Dim btn = frm.TabControl2.TabPages.Cast(Of TabPage).SelectMany(Function(p) p.Controls.OfType(Of Button)()).Single(Function(b) b.Text = "備考へ")
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {EventArgs.Empty})
+        Assert.Equal(2, frm.TabControl1.SelectedIndex)
+        Assert.Equal(1, frm.FpSpread5.Sheets(0).ActiveColumnIndex)
+        Assert.Equal(0, frm.FpSpread1.Sheets(0).ActiveColumnIndex)
+    End Sub
+
+    ''' <summary>
     ''' Bar 2 (床掘工) starts on 28 March, before the chart's first day (1 April), and ends on 8 April: redrawn (tree
     ''' node T10, F100Mei), it starts at the chart's left edge and spans the eight visible days.
     ''' </summary>
