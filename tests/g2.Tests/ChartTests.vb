@@ -238,6 +238,23 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' Bar 2 (1 to 8 April) moved onto 掘削工's row, before bar 1 (from 11 April): redrawing bar 2's links (F100BarLin, as
+    ''' after the bar is moved) runs its link along the row from the end of 8 April to the start of 11 April, with no drop.
+    ''' </summary>
+    <Fact>
+    Public Sub F100_LinkOnOneRow_RedrawnFromItsPredecessor_EndsAtSuccessorStart()
+        Dim frm = Chart()
+        EditorTests.Exec(Nothing, "UPDATE t_0102 SET int002 = 10001 WHERE tin000 = 21 AND int000 = 1 AND int001 = 2")
+        Assert.True(F100Mei(frm, 0, "T10"))
+        Assert.True(F100BarLin(frm, 2))
+        Dim w = frm.FpSpread4.Sheets(0).GetColumnWidth(1)
+        Dim line = frm.FpSpread4.Sheets(0).GetShape("EventX1")
+        Assert.Equal(8 * w, line.Left)
+        Assert.Equal(10 * w, line.Left + line.Width)
+        Assert.InRange(frm.FpSpread4.Sheets(0).GetShape("EventY1").Height, -1, 1)
+    End Sub
+
+    ''' <summary>
     ''' The bar list (FpSpread2, grid 102's columns from s_0001) of 掘削工 with two more bars: its first two rows,
     ''' selected as one range, are deleted (F100ProDel, as the list's 削除): both go from the list and from t_0102.
     ''' </summary>
