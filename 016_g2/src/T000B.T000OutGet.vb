@@ -243,14 +243,14 @@ S2:
                                 ' Only the top-left cell of a merged area is handled: "$B$2:$D$3"
                                 ' starts with "$B$2", so no cell of that area is sent twice.
                                 If Left(rngIDs.MergeArea.Address, Len(rngIDs.Address)) = rngIDs.Address Then
-                                    If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtComL, strLingID, strException) Then
+                                    If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtSourceP, shtComL, strLingID, strException) Then
                                         '続行
                                     Else
                                         Return False
                                     End If
                                 End If
                             Else
-                                If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtComL, strLingID, strException) Then
+                                If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtSourceP, shtComL, strLingID, strException) Then
                                     '続行
                                 Else
                                     Return False
@@ -276,7 +276,7 @@ S2:
                             Dim lngCol As Integer = dwv.Row("lngCol")
                             Dim lngRow As Integer = dwv.Row("lngRow")
                             rngIDs = dllSht2.Cells(lngRow, lngCol)
-                            If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtComM, strLingID, strException) Then
+                            If T000OutSub(Q000F, frm, dllSht2, rngIDs, sc, dc, dt, shtExcelP, shtExcel, shn, shtSourceP, shtComM, strLingID, strException) Then
                                 '続行
                             Else
                                 Return False

@@ -8,7 +8,7 @@ Partial Module T000B
     Public Function T000OutSub(ByRef Q000F As Q000F,
               ByRef frm As T000F, ByRef wSheetExcel As Object, ByRef wRangeExcel As Object,
               ByRef AfterTable As DataTable, ByRef AutoTable As DataTable, ByRef TempTable As DataTable,
-              ByRef intPou As Short, ByRef intPch As Short, ByRef intPpr As Short,
+              ByRef intPou As Short, ByRef intPch As Short, ByRef intPpr As Short, ByRef intDml As Short,
                ByRef intOutMode As Short, ByRef strAvn As String, ByRef strException As String) As Boolean
 
         Dim tempArray(6) As Object
@@ -18,7 +18,6 @@ Partial Module T000B
         Dim Tbl As Integer, Rec As Integer, Fie As Integer, Row As Integer, Col As Integer
         Dim ItemHeight As Single, ItemSize As Single, OldSize As Integer, NewSize As Integer
         Dim drAfter As DataRow, drAutoSize As DataRow, drTempSize As DataRow, T01156Str As String
-        Dim intDml As Short
 
         ' Indexes up to 9 are read below. Unless the array is enlarged after this reset, those
         ' reads throw and the function returns False.

@@ -58,6 +58,46 @@ Public Class DocumentTests
         Assert.Equal("見積書", CStr(saved.Rows.Cast(Of DataRow)().Single()("vch010")))
     End Sub
 
+    ''' <summary>
+    ''' The list output of T000F (Q000F's T000 job) for documents 1 to 3 of tool 1, selected in folder T11, on a list
+    ''' template whose B2 takes item 1 (t_0036.vch010) for documents 1 to 3 (slots 2 and 3) with 2 added a page
+    ''' (slot 5): the first page lists the three from B2 down.
+    ''' </summary>
+    <Fact>
+    Public Sub T000_ListOutput_FirstPageListsTheDocumentsFromTheFirst()
+        EditorTests.Exec(EditorTests.Workbook("一覧"),
+            "INSERT INTO t_0010 (tin000, int000, int001, sin000, sin001, sin002, tin010, int010, vch010) VALUES (1, 0, 0, 0, 0, 0, 0, 0, '一覧')",
+            "INSERT INTO t_0011 (tin000, int000, int001, sin010, ima010) VALUES (1, 0, 0, 0, @ima)",
+            "INSERT INTO t_0012 (tin000, int000, int001, int002, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, sin023, int020, int021, int022, int023, vch010, vch022) VALUES (1, 0, 0, 1, 1, 36, 1, 6010, 1, 0, 0, 0, 9, 0, 0, 0, 0, '工事名', 'MS UI Gothic')")
+        For slot = 1 To 9
+            EditorTests.Exec(Nothing, "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (1, 0, 0, 1, " & slot & ", " & {0, 1, 3, 1, 2, 0, 0, 0, 0}(slot - 1) & ")")
+        Next
+        For i = 1 To 3
+            EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000, sin000, int001, sin001, vch010) VALUES (1, " & i & ", 0, 1, 0, '書類" & i & "')",
+                             "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (1, " & i & ", 1, 1, '工事" & i & "')")
+        Next
+        Dim main = Global.g2.My.MyProject.Forms.N100F
+        Dim shown As Boolean = main.Visible
+        main.intMode = 2
+        Dim q As New Q000F, strEx As String = ""
+        Dim listed = G2Fixture.OnForm("書類を開く",
+            Sub(f)
+                Dim frm = CType(f, T000F)
+                frm.TreeView(0).SelectedNode = frm.TreeView(0).Nodes.Find("T11", True).Single()
+                For Each it As ListViewItem In frm.ListView(0).Items : it.Selected = True : Next
+                T000Out(q, frm, strEx)
+                frm.Command_Renamed(1).PerformClick()
+            End Sub)
+        T000Sho(New T000F, 0, 0, 1, 0)
+        main.Visible = shown
+        Assert.NotNull(listed.Result)
+        Assert.Equal(DialogResult.OK, q.DialogResult)
+        Using fs = File.OpenRead(Path.Combine(Path.GetTempPath(), "CalvaNor", "g2", "temp.xls"))
+            Dim sh = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            Assert.Equal({"工事1", "工事2", "工事3"}, {1, 2, 3}.Select(Function(r) sh.GetRow(r)?.GetCell(1)?.StringCellValue).ToArray())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub T200_ExportDocument_WritesItsRowsToTheChosenFile()
         ' document 1 saved in folder 1 (工事書類ﾃﾞｰﾀ of the shipped schema) with template 5
