@@ -27,8 +27,8 @@ Partial Module O000B
         conClass = My.Settings.ADODB_ConnectionClass_Other
     End Select
 
-    ' J000F clears t_0011 to t_0013 for the user and master, while O000F and T000F clear t_1011 to
-    ' t_1013 (11 + 1000 gives t_1011) for the user only. The loop stops at the first failed delete
+    ' J000F clears t_0011 to t_0013 for the user and master, while O000F, T000F and T200F clear t_1011
+    ' to t_1013 (11 + 1000 gives t_1011) for the user only. The loop stops at the first failed delete
     ' and returns False.
     For bytCnt As Short = 11 To 13
       cmd.CommandType = CommandTypeEnum.adCmdText
@@ -39,7 +39,7 @@ Partial Module O000B
               " WHERE tin000 = " & frm.intTool + bytToID & _
               " AND int000 = " & frm.lngUID & _
               " AND int001 = " & frm.lngMID
-        Case "O000F", "T000F"
+        Case "O000F", "T000F", "T200F"
           cmd.CommandText = _
               "DELETE FROM t_" & VB6.Format(bytCnt + 1000, "0000") & _
               " WHERE tin000 = " & frm.intTool + bytToID & _

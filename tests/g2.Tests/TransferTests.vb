@@ -100,6 +100,23 @@ Public Class TransferTests
         Assert.Equal(1, CInt(G2Fixture.Rows("SELECT COUNT(*) FROM t_0020 WHERE tin000 = 1 AND int000 = 7").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' A template deleted in the list of the other database (T200F, intData 1): T000MeiDelSub removes its parts
+    ''' (t_1011 to t_1013, through O000Del) and then its key row.
+    ''' </summary>
+    <Fact>
+    Public Sub T200_DeleteTemplate_RemovesItsPartsAndItsKey()
+        EditorTests.Exec(Nothing, "INSERT INTO t_1010 (tin000, int000, vch010) VALUES (0, 5, '見積書')",
+                         "INSERT INTO t_1011 (tin000, int000, int001) VALUES (0, 5, 1)",
+                         "INSERT INTO t_1012 (tin000, int000, int001) VALUES (0, 5, 1)",
+                         "INSERT INTO t_1013 (tin000, int000, int001, int002) VALUES (0, 5, 1, 0)")
+        Global.g2.My.Settings.ADODB_ConnectionClass_Other = Global.g2.My.Settings.ADODB_ConnectionClass
+        Using frm As New T200F With {.lngUID = 5}
+            Assert.True(T000MeiDelSub(frm, 0S, 1S))
+        End Using
+        Assert.Equal({0, 0, 0, 0}, {"t_1010", "t_1011", "t_1012", "t_1013"}.Select(Function(t) CInt(G2Fixture.Rows("SELECT COUNT(*) FROM " & t).Rows(0)(0))))
+    End Sub
+
     <Fact>
     Public Sub Q010_CancelWhileCounting_StopsTheUpdateAndKeepsTheNumbers()
         ' templates 5 and 6 checked; the user presses ｷｬﾝｾﾙ while the first is counted
