@@ -190,6 +190,7 @@ Friend Class R010F
             Select Case SimplArrays.intKind
                 Case -1 To 3
                     If SimplArrays.intKind = ComboSimplArray.intKind Then Boo_Cnt = True
+                    Boo_Rec = Boo_Cnt And SimplArrays.intKind = 2 '階層表
                 Case 10 To 19
                     If SimplArrays.intKind = ComboSimplArray.intKind Then Boo_Cnt = True
                 Case 100 To 105
@@ -244,8 +245,8 @@ Friend Class R010F
 
             If Boo_Rec Then
                 Select Case Index
-                    Case 20, 21
-                        AllProArray(intSim).AllPro(Index).lngDat = Combo(Index).SelectedIndex
+                    Case 10, 11
+                        AllProArray(intSim).AllPro(Index + 10).lngDat = Combo(Index).SelectedIndex
                 End Select
             End If
 
@@ -513,6 +514,7 @@ Friend Class R010F
                 Select Case SimplArrays.intKind
                     Case -1 To 3
                         If SimplArrays.intKind = ComboSimplArray.intKind Then Boo_Cnt = True
+                        Boo_Rec = Boo_Cnt And SimplArrays.intKind = 2 '階層表
                     Case 10 To 19
                         If SimplArrays.intKind = ComboSimplArray.intKind Then Boo_Cnt = True
                     Case 100 To 105

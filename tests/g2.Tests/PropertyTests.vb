@@ -154,6 +154,22 @@ Public Class PropertyTests
         Assert.Equal({1, 1}, {Stored(1, 7)(0), Stored(2, 7)(0)})
     End Sub
 
+    ''' <summary>R010F on two hierarchy tables (kind 2): the range form (combo 10) and the first record (input 12) go to both.</summary>
+    <Fact>
+    Public Sub R010_Bulk_SetsHierarchyRangeOfEveryTable()
+        Dim frm = Template(-1, 2, 2)
+        Dim dialog = G2Fixture.OnForm("ﾌﾟﾛﾊﾟﾃｨ",
+            Sub(f)
+                Dim r010 = CType(f, R010F)
+                Choose(r010.Combo(10), 1)
+                r010._ImNumber_12.Value = 3
+                r010.Command_Renamed(0).PerformClick()
+            End Sub)
+        R010Sho(New R010F, frm)
+        Assert.NotNull(dialog.Result)
+        Assert.Equal({1, 3, 1, 3}, Stored(1, 20, 22).Concat(Stored(2, 20, 22)))
+    End Sub
+
     ''' <summary>V010F from E000F's menu (表示 > ﾌﾟﾛﾊﾟﾃｨ) on a group of the document's list: shows it, stores title and kind.</summary>
     <Fact>
     Public Sub V010_GroupProperties_ShowsAndStoresTheGroup()
