@@ -536,6 +536,8 @@ Friend Class R010F
                                 Boo_Cnt = True
                                 Select Case ComboSimplArray.lngFie
                                     Case -2 * R010Fun_frm.Cst_MstAll
+                                        Boo_Fal = True
+                                    Case -1
                                         Boo_Fil = True
                                     Case Else
                                         Boo_Rad = True

@@ -170,6 +170,22 @@ Public Class PropertyTests
         Assert.Equal({1, 3, 1, 3}, Stored(1, 20, 22).Concat(Stored(2, 20, 22)))
     End Sub
 
+    ''' <summary>R010F on a scale (kind 102) set as a list (field -1) or from another page (-2): the first month (input 32) goes to property 9 or 11, where the 月 page reads it.</summary>
+    <Theory>
+    <InlineData(-1, 4, 0)>
+    <InlineData(-2, 0, 4)>
+    Public Sub R010_Bulk_SetsTheFirstMonthOfAScale(ByVal lngFie As Integer, ByVal int9 As Integer, ByVal int11 As Integer)
+        Dim frm = Template(lngFie, 102)
+        Dim dialog = G2Fixture.OnForm("ﾌﾟﾛﾊﾟﾃｨ",
+            Sub(f)
+                CType(f, R010F)._ImNumber_32.Value = 4
+                CType(f, R010F).Command_Renamed(0).PerformClick()
+            End Sub)
+        R010Sho(New R010F, frm)
+        Assert.NotNull(dialog.Result)
+        Assert.Equal({int9, int11}, Stored(1, 9, 11))
+    End Sub
+
     ''' <summary>V010F from E000F's menu (表示 > ﾌﾟﾛﾊﾟﾃｨ) on a group of the document's list: shows it, stores title and kind.</summary>
     <Fact>
     Public Sub V010_GroupProperties_ShowsAndStoresTheGroup()
