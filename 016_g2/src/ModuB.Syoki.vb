@@ -99,7 +99,7 @@ Partial Module ModuB
                         ' The group is addressed by its base record: the record number is cut down
                         ' to a whole thousand, e.g. 12345 → 12000, so every entry in the same
                         ' thousand shares one key.
-                        lngRec = lngRec \ 1000 * 1000
+                        lngRec = (lngRec \ 1000) * 1000
                         '束データ消去　（インデックス行）
                         strSQL = "DELETE FROM t_" & VB6.Format(lngTable, "0000") & _
                                 " WHERE tin000 = " & CStr(frm.intTool) & _

@@ -296,6 +296,33 @@ Public Class EditorTests
     ''' </summary>
     <Fact>
     Public Sub E100_GroupedTableItem_SeedsTheStoredRowInPlace()
+        GroupedTableItem()
+        Dim row2 = G2Fixture.Rows("SELECT rea010, vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 1 AND int001 = 1000 AND int002 = 2")
+        Assert.Equal(1, row2.Rows.Count)
+        Assert.Equal(2.5, CDbl(row2.Rows(0)(0)))
+        Assert.Equal("既存", CStr(row2.Rows(0)(1)))
+    End Sub
+
+    ''' <summary>
+    ''' The same item set as a default (Syoki, as E900F calls it), answering Yes to both questions: the group's
+    ''' working rows (record 1000, rows 1 and 2) become tool 1's default rows, and the closing box says so.
+    ''' </summary>
+    <Fact>
+    Public Sub E100_GroupedTableItem_DefaultTakesTheGroupsRows()
+        Dim frm = GroupedTableItem()
+        Got_Focus_VSViewPort(frm, frm.TabControl2.TabPages(0).Controls("imtext0"))
+        Dim boxes = Threading.Tasks.Task.Run(Function() {G2Fixture.Answer("確認", DialogResult.Yes).Result, G2Fixture.Answer("確認", DialogResult.Yes).Result, G2Fixture.Answer("確認").Result})
+        Assert.True(Syoki(frm))
+        Assert.DoesNotContain(Nothing, boxes.Result)
+        Dim rows = G2Fixture.Rows("SELECT int002 FROM t_0050 WHERE tin000 = 1 AND int000 = 0 AND tin001 = 1 AND int001 = 1000 ORDER BY int002")
+        Assert.Equal({1, 2}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' An item kept in row 1 of the grouped table t_0050 (record 1001), whose row the document does not hold yet,
+    ''' while its row 2 is stored, shown by E100F.
+    ''' </summary>
+    Private Shared Function GroupedTableItem() As E100F
         Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, vch020) VALUES (1, 50, 1001, 6010, 0, '名称', 'imtext')",
              "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, tex010) VALUES (1, 50, 1000, 8010000, 0, '2.5', ':row=2:')",
              "INSERT INTO t_0012 (tin000, int000, int001, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (1, 0, 1, 1, 1, 50, 1001, 6010, 1, 0, 0, 0, '名称', 'MS UI Gothic', 9, 10, 10, 200, 20)",
@@ -303,11 +330,8 @@ Public Class EditorTests
         Dim doc = Document()
         Dim frm As New E100F
         Assert.True(E100Sho(frm, doc, 1))
-        Dim row2 = G2Fixture.Rows("SELECT rea010, vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 1 AND int001 = 1000 AND int002 = 2")
-        Assert.Equal(1, row2.Rows.Count)
-        Assert.Equal(2.5, CDbl(row2.Rows(0)(0)))
-        Assert.Equal("既存", CStr(row2.Rows(0)(1)))
-    End Sub
+        Return frm
+    End Function
 
     ''' <summary>A combo item (choices A, B, C) on a field that holds no value yet: choosing B stores its number, 2.</summary>
     <Fact>
