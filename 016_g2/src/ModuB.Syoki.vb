@@ -325,7 +325,7 @@ Partial Module ModuB
                     ' = 4012, 4 * 3 + 1 = 13 takes the prefix starting at position 13, and 12
                     ' gives "012", so the column is "int012". A thousands part above 8 starts past
                     ' the end of the string, which leaves only the digits.
-                    strFIE = Mid("tinmondatsinintimavchtexrea", lngFIE \ 1000 * 3 + 1, 3) & VB6.Format(lngFIE Mod 1000, "000")
+                    strFIE = Mid("tinmondatsinintimavchtexrea", (lngFIE \ 1000) * 3 + 1, 3) & VB6.Format(lngFIE Mod 1000, "000")
                     Select Case My.Settings.Q000F_Action
                         Case vbYes                                                        '初期値設定
                             '初期値行

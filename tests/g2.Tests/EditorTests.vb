@@ -319,6 +319,23 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
+    ''' The text item (t_0036, field 6010, column vch010), whose default tool 1 already keeps, set as a default again
+    ''' (Syoki, Yes): the stored default row takes the item's value.
+    ''' </summary>
+    <Fact>
+    Public Sub E100_ItemWithStoredDefault_DefaultTakesItsValue()
+        AddTextItem("新工事")
+        Exec(Nothing, "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (1, 0, 1, 1, '既定')")
+        Dim frm As New E100F
+        Assert.True(E100Sho(frm, Document(), 1))
+        Got_Focus_VSViewPort(frm, frm.TabControl2.TabPages(0).Controls("imtext0"))
+        Dim boxes = Threading.Tasks.Task.Run(Function() {G2Fixture.Answer("確認", DialogResult.Yes).Result, G2Fixture.Answer("確認").Result})
+        Assert.True(Syoki(frm))
+        Assert.DoesNotContain(Nothing, boxes.Result)
+        Assert.Equal("新工事", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0036 WHERE tin000 = 1 AND int000 = 0").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
     ''' An item kept in row 1 of the grouped table t_0050 (record 1001), whose row the document does not hold yet,
     ''' while its row 2 is stored, shown by E100F.
     ''' </summary>
