@@ -75,7 +75,7 @@ Partial Module ModuB
                                         & " WHERE tin000 = " & CStr(intTool + 20) _
                                         & " AND int000 = " & CStr(lngUID) _
                                         & " AND tin001 = " & CStr(bytKub) _
-                                        & " AND int001 = " & CStr(lngRec \ 1000 * 1000) _
+                                        & " AND int001 = " & CStr((lngRec \ 1000) * 1000) _
                                         & " AND int002 = " & CStr(lngRec Mod 1000)
                 Case Else
                     strFromKey = "t_" & VB6.Format(lngTbl, "0000")

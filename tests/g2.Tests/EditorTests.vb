@@ -318,6 +318,14 @@ Public Class EditorTests
         Assert.Equal({1, 2}, rows.Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
+    ''' <summary>The same item edited on the page: its working row (record 1000, row 1) takes the new text.</summary>
+    <Fact>
+    Public Sub E100_GroupedTableItem_EditIsKeptInItsRow()
+        Dim frm = GroupedTableItem()
+        frm.TabControl2.TabPages(0).Controls("imtext0").Text = "新名称"
+        Assert.Equal("新名称", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 AND tin001 = 1 AND int001 = 1000 AND int002 = 1").Rows(0)(0)))
+    End Sub
+
     ''' <summary>
     ''' The text item (t_0036, field 6010, column vch010), whose default tool 1 already keeps, set as a default again
     ''' (Syoki, Yes): the stored default row takes the item's value.
