@@ -104,7 +104,7 @@ Partial Module E000B
                                     ' This truncates the record to its thousand block, so 123456
                                     ' becomes 123000. VB Mod keeps the dividend's sign, so a
                                     ' negative record is never truncated.
-                                    If lngRec Mod 1000 > 0 Then lngRec = lngRec \ 1000 * 1000
+                                    If lngRec Mod 1000 > 0 Then lngRec = (lngRec \ 1000) * 1000
                                     Dim U1 As ModuB.Load_Parameter
                                     U1.bytKub = bytKub
                                     ' Entries from t_0040 and t_0045 are recorded under table 40
@@ -236,7 +236,7 @@ Partial Module E000B
                                 ' Entries from 50, 51 and 55 share the table-50 key, and each
                                 ' block clears t_0050, t_0051 and t_0055.
                                 If lngRec Mod 100000 <> 0 Then
-                                    If lngRec Mod 1000 > 0 Then lngRec = lngRec \ 1000 * 1000
+                                    If lngRec Mod 1000 > 0 Then lngRec = (lngRec \ 1000) * 1000
                                     Dim U1 As ModuB.Load_Parameter
                                     U1.bytKub = bytKub
                                     U1.lngTbl = 50

@@ -134,7 +134,7 @@ Partial Module E000B
                                 ' 100500 becomes 100000. A negative number keeps its value,
                                 ' because its Mod is not greater than 0.
                                 If lngRec Mod 100000 <> 0 Then
-                                    If lngRec Mod 1000 > 0 Then lngRec = lngRec \ 1000 * 1000
+                                    If lngRec Mod 1000 > 0 Then lngRec = (lngRec \ 1000) * 1000
                                     p.bytKub = bytKub
                                     ' References from table 45 are keyed as table 40 with lngFie
                                     ' 0. A 40 reference and a 45 reference to the same item
@@ -228,7 +228,7 @@ Partial Module E000B
                                 If lngRec Mod 100000 <> 0 Then
                                     ' For example, 250999 becomes 250000 before it is keyed and
                                     ' copied.
-                                    If lngRec Mod 1000 > 0 Then lngRec = lngRec \ 1000 * 1000
+                                    If lngRec Mod 1000 > 0 Then lngRec = (lngRec \ 1000) * 1000
                                     p.bytKub = bytKub
                                     ' References from 51 and 55 are keyed as 50 with lngFie 0, so
                                     ' references from 50, 51 and 55 to the same item share one

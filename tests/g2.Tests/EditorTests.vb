@@ -327,6 +327,22 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
+    ''' The same item edited and saved (E100Fun): the document's rows of the group (record 1000) are replaced by the
+    ''' edited ones, and the work area is cleared.
+    ''' </summary>
+    <Fact>
+    Public Sub E100_GroupedTableItem_SaveReplacesTheGroupsRows()
+        Dim frm = GroupedTableItem()
+        frm.TabControl2.TabPages(0).Controls("imtext0").Text = "新名称"
+        frm.intChange = -1
+        frm.intCancel = 0
+        Assert.False(E100Fun(frm))
+        Dim rows = G2Fixture.Rows("SELECT vch010 FROM t_0050 WHERE tin000 = 11 AND int000 = 1 AND tin001 = 1 AND int001 = 1000 ORDER BY int002")
+        Assert.Equal({"新名称", "既存"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal(0, G2Fixture.Rows("SELECT * FROM t_0050 WHERE tin000 = 21").Rows.Count)
+    End Sub
+
+    ''' <summary>
     ''' The text item (t_0036, field 6010, column vch010), whose default tool 1 already keeps, set as a default again
     ''' (Syoki, Yes): the stored default row takes the item's value.
     ''' </summary>
