@@ -1169,7 +1169,7 @@ R0200:
                             " WHERE tin000 = " & (frm.intTool + 20) & _
                             " AND int000 = " & frm.lngUID & _
                             " AND tin001 = " & by & _
-                            " AND int001 = " & (shtPag \ 1000 * 1000) & _
+                            " AND int001 = " & ((shtPag \ 1000) * 1000) & _
                             " AND int002 = " & (shtPag Mod 1000)
                         If o.Open(My.Settings.ADODB_ConnectionClass, rs(0), strWHERE, 0, 1) Then
                             With rs(0)
@@ -1516,7 +1516,7 @@ R0200:
                             " WHERE tin000 = " & intTool & _
                             " AND int000 = " & lngCID & _
                             " AND tin001 = " & byt & _
-                            " AND int001 = " & (lngRec \ 1000 * 1000) & _
+                            " AND int001 = " & ((lngRec \ 1000) * 1000) & _
                             " AND int002 = " & (lngRec Mod 1000)
                         If o.Open(My.Settings.ADODB_ConnectionClass, rs(1), strWHERE, 0, 1) Then
                             Try
@@ -1525,7 +1525,7 @@ R0200:
                                         " WHERE tin000 = " & (intTool + 20) & _
                                         " AND int000 = " & lngCur & _
                                         " AND tin001 = " & byt & _
-                                        " AND int001 = " & (lngRec \ 1000 * 1000) & _
+                                        " AND int001 = " & ((lngRec \ 1000) * 1000) & _
                                         " AND int002 = " & (lngRec Mod 1000)
                                     If o.Open(My.Settings.ADODB_ConnectionClass, rs(0), strWHERE, 2, 3) Then
                                         Try

@@ -61,12 +61,24 @@ Public Class EditorTests
         Return doc
     End Function
 
-    ''' <summary>An item of kub 1, record 1 kept in t_0036.vch010 (field 6010), laid out as an imtext on the settings page.</summary>
-    Private Shared Sub AddTextItem(ByVal strValue As String)
-        Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, vch020) VALUES (1, 36, 1, 6010, 0, '工事名', 'imtext')",
-             "INSERT INTO t_0012 (tin000, int000, int001, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (1, 0, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
-             "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (11, 1, 1, 1, '" & strValue & "')")
+    ''' <summary>
+    ''' An item of kub 1, record 1 kept in t_0036.vch010 (field 6010), or record lngRec of table lngTbl, laid out as an
+    ''' imtext on the settings page; document 1 holds strValue.
+    ''' </summary>
+    Private Shared Sub AddTextItem(ByVal strValue As String, Optional ByVal lngTbl As Integer = 36, Optional ByVal lngRec As Integer = 1)
+        Exec(Nothing, "INSERT INTO s_0001 (tin000, int000, int001, int002, sin000, vch010, vch020) VALUES (1, " & lngTbl & ", " & lngRec & ", 6010, 0, '工事名', 'imtext')",
+             "INSERT INTO t_0012 (tin000, int000, int001, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (1, 0, 1, 1, 1, " & lngTbl & ", " & lngRec & ", 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+             ItemRow(11, 1, lngTbl, lngRec, strValue))
     End Sub
+
+    ''' <summary>
+    ''' The INSERT of an item's value into the rows of slot tin000, document int000: record lngRec of t_0036, or in a
+    ''' grouped table (t_0040, t_0050) row lngRec Mod 1000 of its thousand, so 1001 is row 1 of 1000.
+    ''' </summary>
+    Private Shared Function ItemRow(ByVal tin000 As Integer, ByVal int000 As Integer, ByVal lngTbl As Integer, ByVal lngRec As Integer, ByVal strValue As String) As String
+        If lngTbl = 36 Then Return "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (" & tin000 & ", " & int000 & ", 1, " & lngRec & ", '" & strValue & "')"
+        Return "INSERT INTO t_00" & lngTbl & " (tin000, int000, tin001, int001, int002, vch010) VALUES (" & tin000 & ", " & int000 & ", 1, " & lngRec - lngRec Mod 1000 & ", " & lngRec Mod 1000 & ", '" & strValue & "')"
+    End Function
 
     <Fact>
     Public Sub E100_BasicSettings_SavesEditedItem()
@@ -86,12 +98,13 @@ Public Class EditorTests
     ''' <summary>
     ''' Template 5 of kind intKind showing item 1 (the text item) on its page, opened in its editor (sho), the item
     ''' edited there; E900F's preview then has Q000F (mode strMode) run E000Out, which writes the template with the
-    ''' values into temp.xls: B2, the cell whose comment names item 1, holds the new value.
+    ''' values into temp.xls: B2, the cell whose comment names item 1, holds the new value. The item is record 1 of t_0036,
+    ''' or record lngRec of table lngTbl.
     ''' </summary>
-    Private Shared Sub EditAndOutput(Of T As Form)(ByVal intKind As Short, ByVal strMode As String, ByVal frm As T, ByVal sho As Func(Of E000F, T, Boolean))
-        AddTextItem("旧工事")
+    Private Shared Sub EditAndOutput(Of T As Form)(ByVal intKind As Short, ByVal strMode As String, ByVal frm As T, ByVal sho As Func(Of E000F, T, Boolean), Optional ByVal lngTbl As Integer = 36, Optional ByVal lngRec As Integer = 1)
+        AddTextItem("旧工事", lngTbl, lngRec)
         ' property 9 (0: not a table row) lets the item print as it is
-        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, " & lngTbl & ", " & lngRec & ", 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
              "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)")
         Dim doc = DocumentWith("見積書", intKind)
         Assert.True(sho(doc, frm))
@@ -106,9 +119,11 @@ Public Class EditorTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub E200_Card_WritesEditedItemIntoTemplateWorkbook()
-        EditAndOutput(0, "E200", New E200F, Function(doc, f) E200Sho(f, doc, 1, 0))
+    <Theory>
+    <InlineData(36, 1)>
+    <InlineData(50, 1001)>
+    Public Sub E200_Card_WritesEditedItemIntoTemplateWorkbook(ByVal lngTbl As Integer, ByVal lngRec As Integer)
+        EditAndOutput(0, "E200", New E200F, Function(doc, f) E200Sho(f, doc, 1, 0), lngTbl, lngRec)
     End Sub
 
     <Fact>
@@ -205,13 +220,18 @@ Public Class EditorTests
         Assert.Equal(-1, frm.intCancel)
     End Sub
 
-    ''' <summary>E900F's 更新 on the card: the saved document's item (document 7) is copied in, and E200Upd says it succeeded.</summary>
-    <Fact>
-    Public Sub E200_UpdateFromSavedDocument_CopiesItemAndSucceeds()
-        AddTextItem("旧工事")
-        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+    ''' <summary>
+    ''' E900F's 更新 on the card: the saved document's item (document 7; record 1 of t_0036, or row 1 of the grouped
+    ''' t_0050's record 1000) is copied in, and E200Upd says it succeeded.
+    ''' </summary>
+    <Theory>
+    <InlineData(36, 1)>
+    <InlineData(50, 1001)>
+    Public Sub E200_UpdateFromSavedDocument_CopiesItemAndSucceeds(ByVal lngTbl As Integer, ByVal lngRec As Integer)
+        AddTextItem("旧工事", lngTbl, lngRec)
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, " & lngTbl & ", " & lngRec & ", 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
              "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)",
-             "INSERT INTO t_0036 (tin000, int000, tin001, int001, vch010) VALUES (1, 7, 1, 1, '保存工事')")
+             ItemRow(1, 7, lngTbl, lngRec, "保存工事"))
         Dim doc = DocumentWith("見積書", 0)
         Dim frm As New E200F
         Assert.True(E200Sho(frm, doc, 1, 0))
