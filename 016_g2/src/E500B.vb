@@ -1349,7 +1349,7 @@ Module E500B
                         End If
                         ' lngRec holds two keys. int001 gets the thousands part and int002 the
                         ' remainder, so 2003 gives int001 = 2000 and int002 = 3.
-                        strSQL = strSQL & " WHERE tin000 = " & CStr(frm.intTool + 20) & " AND int000 = " & CStr(frm.lngUID) & " AND tin001 = " & CStr(bytKub) & " AND int001 = " & CStr(lngRec \ 1000 * 1000) & " AND int002 = " & CStr(lngRec Mod 1000)
+                        strSQL = strSQL & " WHERE tin000 = " & CStr(frm.intTool + 20) & " AND int000 = " & CStr(frm.lngUID) & " AND tin001 = " & CStr(bytKub) & " AND int001 = " & CStr((lngRec \ 1000) * 1000) & " AND int002 = " & CStr(lngRec Mod 1000)
                         If lng.Open(My.Settings.ADODB_ConnectionClass, rst(0), strSQL, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly, -1) = True Then
                             Try
                                 If rst(0).BOF = False And rst(0).EOF = False Then

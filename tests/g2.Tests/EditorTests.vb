@@ -175,6 +175,12 @@ Public Class EditorTests
         Assert.Equal("新工事", CStr(G2Fixture.Rows("SELECT vch010 FROM t_0036 WHERE tin000 = 11 AND int000 = 1").Rows(0)(0)))
     End Sub
 
+    ''' <summary>E500's output of an item kept in row 1 of the grouped table t_0050 (record 1001): B2 holds the edit.</summary>
+    <Fact>
+    Public Sub E500_GroupedTableItem_WritesEditedItemIntoTemplateWorkbook()
+        EditAndOutput(3, "E500", New E500F, Function(doc, f) E500Sho(f, doc, 1), 50, 1001)
+    End Sub
+
     <Fact>
     Public Sub E060_SubmissionPreparation_TakesKindAndGroupFromTab()
         Dim doc = DocumentWith("見積書", 0)
