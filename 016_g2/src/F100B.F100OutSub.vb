@@ -441,7 +441,7 @@ Partial Module F100B
                                 strSQL = SQL_SELECT_FROM("t_" & VB6.Format(intVAL, "0000"))
                         End Select
 
-                        strSQL = strSQL & " WHERE tin000 = " & CStr(frm.intTool + 20) & " AND int000 = " & CStr(frm.lngUID) & " AND tin001 = " & lngCsr2 & " AND int001 = " & lngCsr \ 1000 * 1000 & " AND int002 = " & lngCsr Mod 1000
+                        strSQL = strSQL & " WHERE tin000 = " & CStr(frm.intTool + 20) & " AND int000 = " & CStr(frm.lngUID) & " AND tin001 = " & lngCsr2 & " AND int001 = " & (lngCsr \ 1000) * 1000 & " AND int002 = " & lngCsr Mod 1000
 
                         If Record_Set.Open(My.Settings.ADODB_ConnectionClass, rets(0), strSQL) Then
                             Try

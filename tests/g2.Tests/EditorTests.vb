@@ -299,11 +299,14 @@ Public Class EditorTests
         Assert.Equal(Format(frm.datSta.Day, "00"), sheet.ColumnHeader.Cells(1, 0).Text)
     End Sub
 
-    <Fact>
-    Public Sub F100_ProcessChart_WritesItemIntoOutputWorkbook()
-        AddTextItem("工事A")
+    ''' <summary>The item (record 1 of t_0036, or row 1 of the grouped t_0050's record 1000) written into the output.</summary>
+    <Theory>
+    <InlineData(36, 1)>
+    <InlineData(50, 1001)>
+    Public Sub F100_ProcessChart_WritesItemIntoOutputWorkbook(ByVal lngTbl As Integer, ByVal lngRec As Integer)
+        AddTextItem("工事A", lngTbl, lngRec)
         ' property 9 (0: not a table row) lets the item print as it is
-        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, 36, 1, 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
+        Exec(Nothing, "INSERT INTO t_0012 (tin000, int000, int001, int002, int013, tin010, int010, int011, int012, sin010, sin011, sin020, sin021, vch010, vch022, sin023, int020, int021, int022, int023) VALUES (11, 1, 5, 1, 1, 1, " & lngTbl & ", " & lngRec & ", 6010, 1, 0, 0, 0, '工事名', 'MS UI Gothic', 9, 10, 10, 200, 20)",
              "INSERT INTO t_0013 (tin000, int000, int001, int002, int003, int010) VALUES (11, 1, 5, 1, 9, 0)")
         Dim doc = DocumentWith("工程表", 100)
         Dim frm As New F100F
