@@ -424,7 +424,7 @@ Partial Module ModuB
                                                     ' so the position is 4000 + 12 = 4012. "tin" gives
                                                     ' 0, "rea" gives 8000, and an unlisted prefix also
                                                     ' gives 0.
-                                                    lngPos(i) = InStr("tin,mon,dat,sin,int,ima,vch,tex,rea", Left(strSQL, 3)) \ 4 * 1000
+                                                    lngPos(i) = (InStr("tin,mon,dat,sin,int,ima,vch,tex,rea", Left(strSQL, 3)) \ 4) * 1000
                                                     lngPos(i) = lngPos(i) + CInt(Mid(strSQL, 4))
                                                 Else
                                                     ' When the active column has no DataField, this
