@@ -526,6 +526,11 @@ Module G000B
                                                                       "sin010", "int010", "ima010", _
                                                                       "vch010", "tex010", "rea010")
                                         txt0 = idx & " >= #" & VB6.Format(frm._ImDate_200.Value, "yyyy/mm/dd") & "#"
+                                        If frm.Check(201).Checked = True And _
+                                           frm._ImDate_201.Checked = True Then
+                                            txt0 = txt0 & " AND " & _
+                                                idx & " <= #" & VB6.Format(frm._ImDate_201.Value, "yyyy/mm/dd") & "#"
+                                        End If
 
                                         If G000LstSQLSub(frm, lngTbl, txt, txt0, col.ToString()) Then
                                         End If
@@ -550,9 +555,7 @@ Module G000B
                                     End If
                                 Next intCol
                             End If
-                        End If
-
-                        If frm.Check(201).Checked = True And _
+                        ElseIf frm.Check(201).Checked = True And _
                            frm._ImDate_201.Checked = True Then
                             If frm.Combo(200).SelectedIndex >= 0 Then
                                 If frm.Combo(200).SelectedIndex = 0 Then
