@@ -60,6 +60,10 @@ Module K304B
 		Dim intRec As Integer
 		Dim intGyo As Integer
 		Dim intLevel_Car As Integer
+		' The form whose rows are being replaced in an open transaction, and its int002
+		' count before the delete.
+		Dim TrnForm As Object = Nothing
+		Dim intCount As Integer
 
 		Call ModuB.PBar(-1, 4, "設計書 読込中")
 		Call ModuB.PBar(4, 0, "")
@@ -151,27 +155,32 @@ Module K304B
 								Dim_ADODB_Command.CommandType = ADODB.CommandTypeEnum.adCmdText
 
 								' Uses the same key as the existence check. Rows with int002
-								' of 0 or less are kept. This delete is executed before any
-								' insert, so a later failure leaves only the rows inserted up
-								' to that point.
+								' of 0 or less are kept. The delete and the inserts run in one
+								' transaction, committed once every row is written, so a later
+								' failure keeps the existing rows.
 								Dim_ADODB_Command.CommandText = "DELETE FROM t_" & VB6.Format(intTbl, "0000") & " WHERE tin000 = " & CStr(intTool + 20) _
 									& " AND int000 = " & CStr(lngUID) _
 									& " AND tin001 = " & CStr(bytKub) _
 									& " AND int001 = " & CStr(intRec) _
 									& " AND int002 > 0"
 
+								My.Settings.ADODB_ConnectionClass.BeginTrans()
 								If Dim_ADODB_Command.Execute(My.Settings.ADODB_ConnectionClass, Nothing, 0, Nothing, -1) = True Then
 									' Resetting the form's counter makes the next inserted row
 									' get int002 = 1. The numbering runs on across
 									' K304_GIPutSet and K304_GIUpdSet in insertion order.
 									Select Case intTbl
 										Case 40
+											intCount = WrkForm.t_0040_int002_Count
 											WrkForm.t_0040_int002_Count = 0
 										Case 50
+											intCount = WrkForm.t_0050_int002_Count
 											WrkForm.t_0050_int002_Count = 0
 									End Select
+									TrnForm = WrkForm
 								Else
 									Call GlobB.Log(3, Dim_ADODB_Command.Exception, EventLogEntryType.Warning)
+									My.Settings.ADODB_ConnectionClass.RollbackTrans()
 
 									K304_GIPut = False
 									Exit Function
@@ -309,6 +318,8 @@ Module K304B
 									End If
 								Next
 
+								My.Settings.ADODB_ConnectionClass.CommitTrans()
+								TrnForm = Nothing
 								Select Case intTbl
 									Case 40
 										If M000B.M000Upd(WrkForm) Then
@@ -351,7 +362,17 @@ Module K304B
 			Exit Function
 		Finally
 			' Runs on every exit, including the Exit Function calls inside the Try, so the
-			' progress bar is always reset.
+			' progress bar is always reset, and a load that failed after the delete is
+			' rolled back with the form's count.
+			If TrnForm IsNot Nothing Then
+				My.Settings.ADODB_ConnectionClass.RollbackTrans()
+				Select Case intTbl
+					Case 40
+						TrnForm.t_0040_int002_Count = intCount
+					Case 50
+						TrnForm.t_0050_int002_Count = intCount
+				End Select
+			End If
 			Call ModuB.PBar(4, 0, "")
 			Call ModuB.PBar(1, 0, "")
 		End Try

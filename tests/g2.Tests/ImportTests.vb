@@ -1,9 +1,22 @@
 ''' <summary>
 ''' The import from GI through FX: FX reads GI's Access data (OleDb, Windows only); what runs here is the XML
-''' that FX's XmlConverter writes for K000_GI (temp.xml), read back and put into the document by K200_GI and K000_GIUpd.
+''' that FX's XmlConverter writes for K000_GI (temp.xml), read back and put into the document by K200_GI, K304_GIPut and K000_GIUpd.
 ''' </summary>
 Public Class ImportTests
     Inherits G2Session
+
+    ''' <summary>GI's data as K000_GI gets it: converted to XML of type strXmlType by FX's XmlConverter, saved as temp.xml and read back.</summary>
+    Private Shared Function ReadBack(ByVal gi As FX.DataSet_GI, ByVal strXmlType As String) As DataSet
+        ' XmlConverter is FX's own (Friend) class; DataOperator_GI.DataGet hands it the GI data this way.
+        Dim converter = Activator.CreateInstance(GetType(FX.DataOperator_GI).Assembly.GetType("FX.XmlConverter"), "GI")
+        Dim xd As XDocument = Nothing
+        Assert.True(converter.DataToXML(xd, gi, New Dictionary(Of String, Object) From {{"XMLタイプ", strXmlType}}))
+        Dim temp As String = Path.Combine(G2Fixture.Folder, "temp.xml")
+        xd.Save(temp)
+        Dim ds As New DataSet
+        ds.ReadXml(temp)
+        Return ds
+    End Function
 
     <Fact>
     Public Sub K200_GI_PutsBasicInfoFromFXXmlIntoWorkArea()
@@ -11,14 +24,7 @@ Public Class ImportTests
         Dim row = gi.Table_KaisouKihon.NewRow()
         row("T030_L000") = 1 : row("T030_A021A022") = "橋梁補修工事" : row("T030_A023") = "国道1号" : row("T030_A025") = "静岡県"
         gi.Table_KaisouKihon.Rows.Add(row)
-        ' XmlConverter is FX's own (Friend) class; DataOperator_GI.DataGet hands it the GI data this way.
-        Dim converter = Activator.CreateInstance(GetType(FX.DataOperator_GI).Assembly.GetType("FX.XmlConverter"), "GI")
-        Dim xd As XDocument = Nothing
-        Assert.True(converter.DataToXML(xd, gi, New Dictionary(Of String, Object) From {{"XMLタイプ", "FX_kihon"}}))
-        Dim temp As String = Path.Combine(G2Fixture.Folder, "temp.xml")
-        xd.Save(temp)
-        Dim ds As New DataSet
-        ds.ReadXml(temp)
+        Dim ds = ReadBack(gi, "FX_kihon")
 
         EditorTests.Exec(Nothing, "INSERT INTO t_0020 (tin000, int000) VALUES (10, 1)")
         Dim frm As New E100F With {.intTool = 0, .lngUID = 1}
@@ -33,6 +39,40 @@ Public Class ImportTests
         Dim doc = G2Fixture.Rows("SELECT tex010, int010 FROM t_0020 WHERE tin000 = 10 AND int000 = 1")
         Assert.Equal("C:\GI\data.accdb", doc.Rows(0)("tex010"))
         Assert.Equal(7, CInt(doc.Rows(0)("int010")))
+    End Sub
+
+    ''' <summary>
+    ''' 標準頁 (code 13) of GI's detail rows into the levels of a hierarchy table (E410F, t_0050 kub 1, record 1000)
+    ''' that holds two rows: the user lets the load overwrite them, and the second design row, which has no quantity,
+    ''' fails it. The load says so, the table keeps its two rows and the form's count stays at 2.
+    ''' </summary>
+    <Fact>
+    Public Sub K304_GIPut_FailedLoadOverExistingRows_KeepsThem()
+        Dim gi As New FX.DataSet_GI
+        For Each line In {1, 2}
+            Dim row = gi.Table_kaisoumeisai.NewRow()
+            row("ID1") = line : row("ParentID") = 0 : row("Line") = line : row("Kubun") = 0
+            row("T040_A011") = If(line = 1, "土工", "舗装工")
+            If line = 1 Then row("T040_O010") = 10 : row("C011") = 5000
+            gi.Table_kaisoumeisai.Rows.Add(row)
+        Next
+        Dim ds = ReadBack(gi, "G2_meisai")
+        ' the 備考 column that K304_GIPut reads comes with g2's schema (GItoG2_meisai.xsd), which K000_GI reads when g2 embeds it
+        ds.Tables("明細情報").Columns.Add("備考")
+        EditorTests.Exec(Nothing, "INSERT INTO t_0050 (tin000, int000, tin001, int001, int002, vch010) VALUES (21, 1, 1, 1000, 1, '既存1'), (21, 1, 1, 1000, 2, '既存2')")
+        Dim doc = EditorTests.Document()
+        Dim frm As New E400F With {.intTool = doc.intTool, .lngUID = doc.lngUID}
+        frm.GridArray_Dim(0, 0)
+        frm.GridArray_Set(0, 0, New ModuB.GridColumn_Parameter With {.bytKub = 1, .lngTbl = 50, .lngRec = 1000})
+        Dim grid As New E410F With {.frm = frm, .intTab = frm.TabControl1.SelectedIndex, .t_0050_int002_Count = 2}
+        grid.FpSpread1.Tag = "0"
+        grid.Show()
+        Dim box = G2Fixture.Answer("確認", DialogResult.Yes)
+        Assert.False(K304_GIPut(frm, ds, "13", 0, 0))
+        Assert.NotNull(box.Result)
+        Dim rows = G2Fixture.Rows("SELECT vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 ORDER BY int002")
+        Assert.Equal({"既存1", "既存2"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal(2, grid.t_0050_int002_Count)
     End Sub
 
 End Class
