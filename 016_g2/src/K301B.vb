@@ -47,6 +47,10 @@ Module K301B
         Dim ex3 As Exception
         Dim ex4 As Exception
         Dim sts2 As Short
+        ' The form whose lines are being replaced in an open transaction, and its int002 count
+        ' before the delete.
+        Dim TrnForm As Object = Nothing
+        Dim intCount As Integer
 
         sts2 = -1
         PBar(sts2, 4, "設計書 読込中")
@@ -159,11 +163,11 @@ Module K301B
 
                                 '明細のクリア
                                 cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-                                ' The old detail lines are deleted before any new line is written.
-                                ' A failure after this point returns False with the old lines
-                                ' already gone. The WHERE clause must stay identical to the
-                                ' existence check, the reload and the renumbering, so that all
-                                ' four act on the same set of rows.
+                                ' The old detail lines are deleted before any new line is written,
+                                ' in one transaction committed once the lines are written and
+                                ' renumbered, so a failure keeps the old lines. The WHERE clause
+                                ' must stay identical to the existence check, the reload and the
+                                ' renumbering, so that all four act on the same set of rows.
                                 cmd.CommandText = _
                                     "DELETE FROM t_" & VB6.Format(lngTbl, "0000") & _
                                     " WHERE tin000 = " & CStr(shtTool + 20) & _
@@ -172,18 +176,23 @@ Module K301B
                                     " AND int001 = " & CStr(lngRec) & _
                                     " AND int002 > 0"
 
+                                My.Settings.ADODB_ConnectionClass.BeginTrans()
                                 If cmd.Execute(My.Settings.ADODB_ConnectionClass, Nothing, 0, Nothing, -1) = True Then
                                     'レコードセットのクリア
                                     Select Case lngTbl
                                         ' Only tables 40 and 50 keep a line counter. Resetting it
                                         ' to 0 makes new lines number from 1.
                                         Case 40
+                                            intCount = Value1.t_0040_int002_Count
                                             Value1.t_0040_int002_Count = 0
                                         Case 50
+                                            intCount = Value1.t_0050_int002_Count
                                             Value1.t_0050_int002_Count = 0
                                     End Select
+                                    TrnForm = Value1
                                 Else
                                     Log(3, cmd.Exception, EventLogEntryType.Warning)
+                                    My.Settings.ADODB_ConnectionClass.RollbackTrans()
                                     K301_GIPut = False
                                     Exit Function
                                 End If
@@ -619,6 +628,8 @@ Module K301B
                                     Case 15
                                 End Select
 
+                                My.Settings.ADODB_ConnectionClass.CommitTrans()
+                                TrnForm = Nothing
                                 ' The views are refreshed only when M000Upd succeeds. The Tag of
                                 ' each spread picks the grid passed to the refresh calls.
                                 Select Case lngTbl
@@ -666,7 +677,17 @@ Module K301B
         Finally
 
             ' This also runs on every Exit Function inside the Try, so the progress display is
-            ' reset on failure too.
+            ' reset on failure too, and a load that failed after the delete is rolled back with
+            ' the form's count.
+            If TrnForm IsNot Nothing Then
+                My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                Select Case lngTbl
+                    Case 40
+                        TrnForm.t_0040_int002_Count = intCount
+                    Case 50
+                        TrnForm.t_0050_int002_Count = intCount
+                End Select
+            End If
             sts2 = 4
             PBar(sts2, 0, "")
 

@@ -36,6 +36,10 @@ Module K302B
         Dim intStart As Integer
         Dim strSql As String
         Dim rsD(3) As ADODB.Recordset
+        ' The form whose rows are being replaced in an open transaction, and its int002 count
+        ' before the delete.
+        Dim TrnForm As Object = Nothing
+        Dim intCount As Integer
 
         intTool = frm.intTool
         lngUID = frm.lngUID
@@ -137,9 +141,9 @@ Module K302B
 
                                 '旧データを削除する。
                                 cmd.CommandType = ADODB.CommandTypeEnum.adCmdText
-                                ' This delete is not rolled back if a later step fails. A failure
-                                ' after this point leaves the old detail rows removed and any rows
-                                ' already inserted in place.
+                                ' The delete and the inserts run in one transaction, committed once
+                                ' every row is written, so a failure after this point keeps the old
+                                ' detail rows.
                                 cmd.CommandText =
                                    "DELETE FROM t_" & Microsoft.VisualBasic.Compatibility.VB6.Format(lngTbl, "0000") &
                                         " WHERE tin000 = " & CStr(intTool + 20) &
@@ -148,6 +152,7 @@ Module K302B
                                         " AND int001 = " & CStr(lngRec) &
                                         " AND int002 > 0"          '###
 
+                                My.Settings.ADODB_ConnectionClass.BeginTrans()
                                 If cmd.Execute(My.Settings.ADODB_ConnectionClass, ,, , ) = True Then
                                     '事前に摘要数が設定されている場合は重複数を戻す。
                                     Select Case lngTbl
@@ -155,12 +160,16 @@ Module K302B
                                         ' Resetting them after the delete makes the new rows start
                                         ' again at 1.
                                         Case 40
+                                            intCount = wForm.t_0040_int002_Count
                                             wForm.t_0040_int002_Count = 0
                                         Case 50
+                                            intCount = wForm.t_0050_int002_Count
                                             wForm.t_0050_int002_Count = 0
                                     End Select
+                                    TrnForm = wForm
                                 Else
                                     Log(3, cmd.Exception, EventLogEntryType.Warning) '###173
+                                    My.Settings.ADODB_ConnectionClass.RollbackTrans()
                                     K302_GIPut = False
                                     Exit Function
                                 End If
@@ -283,6 +292,8 @@ Module K302B
                                         End If
                                 End Select
 
+                                My.Settings.ADODB_ConnectionClass.CommitTrans()
+                                TrnForm = Nothing
                                 ' Sheets are refreshed only for tables 40 and 50, and only when
                                 ' M000Upd returns True. Otherwise the rows stay written and the
                                 ' function still returns True.
@@ -328,7 +339,17 @@ Module K302B
             Exit Function
         Finally
             ' Runs on every exit, including the Exit Function returns inside the loop, so the
-            ' progress bar is always closed.
+            ' progress bar is always closed, and a load that failed after the delete is rolled
+            ' back with the form's count.
+            If TrnForm IsNot Nothing Then
+                My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                Select Case lngTbl
+                    Case 40
+                        TrnForm.t_0040_int002_Count = intCount
+                    Case 50
+                        TrnForm.t_0050_int002_Count = intCount
+                End Select
+            End If
             PBar(4, 0, "") '### 20060120
             PBar(1, 0, "") '### 20060120
         End Try

@@ -39,6 +39,10 @@ Module K303B
         Dim strDname As String
         Dim strBiko As String
         Dim tmpB01 As String = ""
+        ' The form whose rows are being replaced in an open transaction, and its int002 count
+        ' before the delete.
+        Dim TrnForm As Object = Nothing
+        Dim intCount As Integer
 
         Tol = frm.intTool
         UID = frm.lngUID
@@ -119,18 +123,25 @@ Module K303B
                                 ADOcmd.CommandType = ADODB.CommandTypeEnum.adCmdText
                                 ADOcmd.CommandText = "DELETE FROM t_" & VB6.Format(Tbl, "0000") & " WHERE tin000 = " & Tol + 20 & " AND int000 = " & UID & " AND tin001 = " & Kub & " AND int001 = " & Rec & " AND int002 > 0"
 
+                                ' The delete and the inserts run in one transaction, committed once every row is
+                                ' written, so a failure keeps the existing rows.
+                                My.Settings.ADODB_ConnectionClass.BeginTrans()
                                 If ADOcmd.Execute(My.Settings.ADODB_ConnectionClass, Nothing, 0) <> True Then
                                     Call Log(3, ADOcmd.Exception, EventLogEntryType.Warning)
+                                    My.Settings.ADODB_ConnectionClass.RollbackTrans()
                                     Return False
                                 Else
                                     ' Restarts the form's int002 counter, so the inserts below
                                     ' number new rows from 1.
                                     Select Case Tbl
                                         Case 40
+                                            intCount = wForm.t_0040_int002_Count
                                             wForm.t_0040_int002_Count = 0
                                         Case 50
+                                            intCount = wForm.t_0050_int002_Count
                                             wForm.t_0050_int002_Count = 0
                                     End Select
+                                    TrnForm = wForm
                                 End If
 
                                 Call PBar(4, 0, "")
@@ -143,8 +154,8 @@ Module K303B
                                         Dim int004 As Integer
                                         int004 = 0
                                         ' ds must not be Nothing past this point. Otherwise the
-                                        ' failure is caught inside this Try after the old rows are
-                                        ' already deleted, and the function returns False.
+                                        ' failure is caught inside this Try, the delete is rolled
+                                        ' back, and the function returns False.
                                         For Each tbl2 As DataTable In ds.Tables
                                             If tbl2.TableName = "明細情報" Then
                                                 ' The filter string is built once, with int004 = 0,
@@ -370,6 +381,8 @@ Module K303B
                                     Return False
                                 End If
 
+                                My.Settings.ADODB_ConnectionClass.CommitTrans()
+                                TrnForm = Nothing
                                 ' Only tables 40 and 50 are refreshed, and only when M000Upd
                                 ' returns True. Ctm is reread from a spread's Tag before each
                                 ' refresh.
@@ -407,7 +420,17 @@ Module K303B
             Call Log(8, ex.Message, EventLogEntryType.Error)
             Return False
         Finally
-            ' Runs on every exit, including the early returns inside the loop.
+            ' Runs on every exit, including the early returns inside the loop. A load that failed
+            ' after the delete is rolled back with the form's count.
+            If TrnForm IsNot Nothing Then
+                My.Settings.ADODB_ConnectionClass.RollbackTrans()
+                Select Case Tbl
+                    Case 40
+                        TrnForm.t_0040_int002_Count = intCount
+                    Case 50
+                        TrnForm.t_0050_int002_Count = intCount
+                End Select
+            End If
             Call PBar(4, 0, "")
             Call PBar(1, 0, "")
         End Try

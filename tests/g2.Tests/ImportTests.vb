@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The import from GI through FX: FX reads GI's Access data (OleDb, Windows only); what runs here is the XML
-''' that FX's XmlConverter writes for K000_GI (temp.xml), read back and put into the document by K200_GI, K304_GIPut and K000_GIUpd.
+''' that FX's XmlConverter writes for K000_GI (temp.xml), read back and put into the document by K200_GI, K301_GIPut to K304_GIPut and K000_GIUpd.
 ''' </summary>
 Public Class ImportTests
     Inherits G2Session
@@ -42,12 +42,18 @@ Public Class ImportTests
     End Sub
 
     ''' <summary>
-    ''' 標準頁 (code 13) of GI's detail rows into the levels of a hierarchy table (E410F, t_0050 kub 1, record 1000)
-    ''' that holds two rows: the user lets the load overwrite them, and the second design row, which has no quantity,
-    ''' fails it. The load says so, the table keeps its two rows and the form's count stays at 2.
+    ''' A load of GI's detail rows as K000_GI hands it on by code (1 新規 to K301_GIPut, 2 明細書貼付け to K302_GIPut,
+    ''' 3 全面変更 to K303_GIPut, 13 明細書貼付け(頁を変更) to K304_GIPut) into the levels of a hierarchy table
+    ''' (E410F, t_0050 kub 1, record 1000) that holds two rows: the user lets the load overwrite them, and the load
+    ''' fails (the second design row has no quantity; 明細書貼付け's inserts fail already on the read-only recordset
+    ''' that K302_GIPutSet opens). It says so, the table keeps its two rows and the form's count stays at 2.
     ''' </summary>
-    <Fact>
-    Public Sub K304_GIPut_FailedLoadOverExistingRows_KeepsThem()
+    <Theory>
+    <InlineData("1")>
+    <InlineData("2")>
+    <InlineData("3")>
+    <InlineData("13")>
+    Public Sub K30x_GIPut_FailedLoadOverExistingRows_KeepsThem(ByVal strNo As String)
         Dim gi As New FX.DataSet_GI
         For Each line In {1, 2}
             Dim row = gi.Table_kaisoumeisai.NewRow()
@@ -57,7 +63,7 @@ Public Class ImportTests
             gi.Table_kaisoumeisai.Rows.Add(row)
         Next
         Dim ds = ReadBack(gi, "G2_meisai")
-        ' the 備考 column that K304_GIPut reads comes with g2's schema (GItoG2_meisai.xsd), which K000_GI reads when g2 embeds it
+        ' the 備考 column that K303_GIPut and K304_GIPut read comes with g2's schema (GItoG2_meisai.xsd), which K000_GI reads when g2 embeds it
         ds.Tables("明細情報").Columns.Add("備考")
         EditorTests.Exec(Nothing, "INSERT INTO t_0050 (tin000, int000, tin001, int001, int002, vch010) VALUES (21, 1, 1, 1000, 1, '既存1'), (21, 1, 1, 1000, 2, '既存2')")
         Dim doc = EditorTests.Document()
@@ -68,7 +74,12 @@ Public Class ImportTests
         grid.FpSpread1.Tag = "0"
         grid.Show()
         Dim box = G2Fixture.Answer("確認", DialogResult.Yes)
-        Assert.False(K304_GIPut(frm, ds, "13", 0, 0))
+        Select Case CShort(strNo)
+            Case 1 : Assert.False(K301_GIPut(frm, ds, strNo, "", 0))
+            Case 2 : Assert.False(K302_GIPut(frm, ds, strNo, 4, False, 0))
+            Case 3 : Assert.False(K303_GIPut(frm, ds, strNo, 0))
+            Case 13 : Assert.False(K304_GIPut(frm, ds, strNo, 0, 0))
+        End Select
         Assert.NotNull(box.Result)
         Dim rows = G2Fixture.Rows("SELECT vch010 FROM t_0050 WHERE tin000 = 21 AND int000 = 1 ORDER BY int002")
         Assert.Equal({"既存1", "既存2"}, rows.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
