@@ -505,7 +505,7 @@ Module K302B
         Dim test As String
 
         strSql = SQL_SELECT_FROM("t_" & Microsoft.VisualBasic.Compatibility.VB6.Format(lngTbl, "0000"))
-        If rsI.Open(My.Settings.ADODB_ConnectionClass, rsD(3), strSql) = True Then
+        If rsI.Open(My.Settings.ADODB_ConnectionClass, rsD(3), strSql, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) = True Then
             Try
                 If rsI.AddNew(rsD(3)) = True Then
                     ' Every column first gets a neutral value by its three-letter prefix: numeric
@@ -1011,7 +1011,7 @@ Module K302B
         Dim test As String
 
         strSql = SQL_SELECT_FROM("t_" & Microsoft.VisualBasic.Compatibility.VB6.Format(lngTbl, "0000"))
-        If rsI.Open(My.Settings.ADODB_ConnectionClass, rsD(3), strSql) = True Then
+        If rsI.Open(My.Settings.ADODB_ConnectionClass, rsD(3), strSql, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic, -1) = True Then
             Try
                 If rsI.AddNew(rsD(3)) = True Then
                     ' Same prefix defaults as in K302_GIPutSet. This loop must stay ahead of the

@@ -45,8 +45,8 @@ Public Class ImportTests
     ''' A load of GI's detail rows as K000_GI hands it on by code (1 新規 to K301_GIPut, 2 明細書貼付け to K302_GIPut,
     ''' 3 全面変更 to K303_GIPut, 13 明細書貼付け(頁を変更) to K304_GIPut) into the levels of a hierarchy table
     ''' (E410F, t_0050 kub 1, record 1000) that holds two rows: the user lets the load overwrite them, and the load
-    ''' fails (the second design row has no quantity; 明細書貼付け's inserts fail already on the read-only recordset
-    ''' that K302_GIPutSet opens). It says so, the table keeps its two rows and the form's count stays at 2.
+    ''' fails (the second design row has no quantity). It says so, the table keeps its two rows and the form's count
+    ''' stays at 2.
     ''' </summary>
     <Theory>
     <InlineData("1")>
