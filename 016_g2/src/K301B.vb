@@ -679,15 +679,7 @@ Module K301B
             ' This also runs on every Exit Function inside the Try, so the progress display is
             ' reset on failure too, and a load that failed after the delete is rolled back with
             ' the form's count.
-            If TrnForm IsNot Nothing Then
-                My.Settings.ADODB_ConnectionClass.RollbackTrans()
-                Select Case lngTbl
-                    Case 40
-                        TrnForm.t_0040_int002_Count = intCount
-                    Case 50
-                        TrnForm.t_0050_int002_Count = intCount
-                End Select
-            End If
+            If TrnForm IsNot Nothing Then GIPutRollback(TrnForm, lngTbl, intCount)
             sts2 = 4
             PBar(sts2, 0, "")
 

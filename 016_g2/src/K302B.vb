@@ -341,15 +341,7 @@ Module K302B
             ' Runs on every exit, including the Exit Function returns inside the loop, so the
             ' progress bar is always closed, and a load that failed after the delete is rolled
             ' back with the form's count.
-            If TrnForm IsNot Nothing Then
-                My.Settings.ADODB_ConnectionClass.RollbackTrans()
-                Select Case lngTbl
-                    Case 40
-                        TrnForm.t_0040_int002_Count = intCount
-                    Case 50
-                        TrnForm.t_0050_int002_Count = intCount
-                End Select
-            End If
+            If TrnForm IsNot Nothing Then GIPutRollback(TrnForm, lngTbl, intCount)
             PBar(4, 0, "") '### 20060120
             PBar(1, 0, "") '### 20060120
         End Try

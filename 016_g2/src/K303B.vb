@@ -422,15 +422,7 @@ Module K303B
         Finally
             ' Runs on every exit, including the early returns inside the loop. A load that failed
             ' after the delete is rolled back with the form's count.
-            If TrnForm IsNot Nothing Then
-                My.Settings.ADODB_ConnectionClass.RollbackTrans()
-                Select Case Tbl
-                    Case 40
-                        TrnForm.t_0040_int002_Count = intCount
-                    Case 50
-                        TrnForm.t_0050_int002_Count = intCount
-                End Select
-            End If
+            If TrnForm IsNot Nothing Then GIPutRollback(TrnForm, Tbl, intCount)
             Call PBar(4, 0, "")
             Call PBar(1, 0, "")
         End Try

@@ -364,15 +364,7 @@ Module K304B
 			' Runs on every exit, including the Exit Function calls inside the Try, so the
 			' progress bar is always reset, and a load that failed after the delete is
 			' rolled back with the form's count.
-			If TrnForm IsNot Nothing Then
-				My.Settings.ADODB_ConnectionClass.RollbackTrans()
-				Select Case intTbl
-					Case 40
-						TrnForm.t_0040_int002_Count = intCount
-					Case 50
-						TrnForm.t_0050_int002_Count = intCount
-				End Select
-			End If
+			If TrnForm IsNot Nothing Then GIPutRollback(TrnForm, intTbl, intCount)
 			Call ModuB.PBar(4, 0, "")
 			Call ModuB.PBar(1, 0, "")
 		End Try
@@ -831,4 +823,16 @@ Module K304B
 		End If
 		K304_GIUpdSet = True
 	End Function
+
+	' Rolls back the open transaction of a design-document load that failed after its delete, and puts the
+	' form's int002 count back (K301_GIPut to K304_GIPut).
+	Public Sub GIPutRollback(ByVal TrnForm As Object, ByVal intTbl As Integer, ByVal intCount As Integer)
+		My.Settings.ADODB_ConnectionClass.RollbackTrans()
+		Select Case intTbl
+			Case 40
+				TrnForm.t_0040_int002_Count = intCount
+			Case 50
+				TrnForm.t_0050_int002_Count = intCount
+		End Select
+	End Sub
 End Module
