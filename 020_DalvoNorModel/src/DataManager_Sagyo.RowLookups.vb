@@ -18,7 +18,7 @@ Partial Public Class DataManager_Sagyo
             ' removes it from the table, which would break a live query over the same table
             ' mid-loop.
             Dim lstU043 As List(Of DataSet_Sagyo.U043Row) = (From row In ds_Sagyo.U043
-                                                             Where row.L000_設計書No = L000 AndAlso
+                                                             Where row.RowState <> DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso
                                                                 row.L001_積算No = L001
                                                              Select row).ToList
             If lstU043.Count > 0 Then
@@ -81,7 +81,7 @@ Partial Public Class DataManager_Sagyo
             End If
 
             Dim lstU031 = (From row In ds_Sagyo.U031
-                          Where row.L000_設計書No = L000 AndAlso
+                          Where row.RowState <> DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso
                               row.L001_積算No = L001).ToList
             If lstU031.Count > 0 Then
                 For i As Integer = 0 To lstU031.Count - 1
@@ -157,7 +157,7 @@ Partial Public Class DataManager_Sagyo
             End If
 
             Dim lstU031 = From row In ds_Sagyo.U031
-                          Where row.L000_設計書No = L000 AndAlso
+                          Where row.RowState <> DataRowState.Deleted AndAlso row.L000_設計書No = L000 AndAlso
                               row.L001_積算No = L001
             If lstU031.Count > 0 Then
                 dr_U031 = lstU031.FirstOrDefault

@@ -611,7 +611,7 @@ Partial Public Class DataManager_Sagyo
             If ds_Sagyo.U031 Is Nothing Then Return False
 
             Dim lst = From _row In ds_Sagyo.U031 Where
-                            _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001
+                            _row.RowState <> DataRowState.Deleted AndAlso _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001
                                 Select _row
             ' False means the L000 and L001 pair already exists, and no row is added.
             If lst.Count > 0 Then '同じデーターがある
@@ -652,7 +652,7 @@ Partial Public Class DataManager_Sagyo
             ' ToList takes a snapshot, so deleting rows in the loop does not change the list being
             ' walked.
             Dim lst As List(Of DataSet_Sagyo.U000Row) = (From _row In ds_Sagyo.U000 Where
-                        _row.L000_設計書No = L000 AndAlso _row.L001_設計書階層積算No = L001).ToList
+                        _row.RowState <> DataRowState.Deleted AndAlso _row.L000_設計書No = L000 AndAlso _row.L001_設計書階層積算No = L001).ToList
 
             '取得されたテーブル行をすべてdeleteする。
             If lst.Count > 0 Then '削除すべきデーターがある
@@ -689,7 +689,7 @@ Partial Public Class DataManager_Sagyo
 
             ' ToList takes a snapshot before any row is deleted.
             Dim lst As List(Of DataSet_Sagyo.U040Row) = (From _row In ds_Sagyo.U040 Where
-                        _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
+                        _row.RowState <> DataRowState.Deleted AndAlso _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
 
             '取得されたテーブル行をすべてdeleteする。
             If lst.Count > 0 Then '削除すべきデーターがある
@@ -722,7 +722,7 @@ Partial Public Class DataManager_Sagyo
 
             ' ToList takes a snapshot before any row is deleted.
             Dim lst As List(Of DataSet_Sagyo.U041Row) = (From _row In ds_Sagyo.U041 Where
-                        _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
+                        _row.RowState <> DataRowState.Deleted AndAlso _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
 
             '取得されたテーブル行をすべてdeleteする。
             If lst.Count > 0 Then '削除すべきデーターがある
@@ -755,7 +755,7 @@ Partial Public Class DataManager_Sagyo
 
             ' ToList takes a snapshot before any row is deleted.
             Dim lst As List(Of DataSet_Sagyo.U042Row) = (From _row In ds_Sagyo.U042 Where
-                        _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
+                        _row.RowState <> DataRowState.Deleted AndAlso _row.L000_設計書No = L000 AndAlso _row.L001_積算No = L001).ToList
 
             '取得されたテーブル行をすべてdeleteする。
             If lst.Count > 0 Then '削除すべきデーターがある

@@ -312,4 +312,37 @@ Public Class DataManagerTests
         Assert.True(dm.Delete_T330_L000_A000_I000_A001(ds, 2, "INI", -1, "TEL"))
     End Sub
 
+    <Fact>
+    Public Sub Sagyo_SectionsRemovedBeforeSavingLetOthersBeRemovedAndAdded()
+        Dim ds As New DataSet_Sagyo
+        Dim tables As DataTable() = {ds.U031, ds.U000, ds.U040, ds.U041, ds.U042, ds.U043}
+        For Each t In tables
+            For Each l001 In {1, 2}
+                Dim r = t.NewRow
+                For Each c As DataColumn In t.Columns
+                    If Not c.AllowDBNull Then r(c) = 0
+                Next
+                r("L000_設計書No") = 1
+                r(If(t Is ds.U000, "L001_設計書階層積算No", "L001_積算No")) = l001
+                t.Rows.Add(r)
+            Next
+        Next
+        ds.AcceptChanges()
+        Dim dm As New DataManager_Sagyo("")
+
+        For Each l001 In {1, 2}
+            Assert.True(dm.Delete_U031_L000_L001(ds, 1, l001))
+            Assert.True(dm.Delete_U000_L000_L001(ds, 1, l001))
+            Assert.True(dm.Delete_U040_L000_L001(ds, 1, l001))
+            Assert.True(dm.Delete_U041_L000_L001(ds, 1, l001))
+            Assert.True(dm.Delete_U042_L000_L001(ds, 1, l001))
+            Assert.True(dm.Delete_U043_L000_L001(ds, 1, l001))
+        Next
+        Assert.True(dm.AddNew_U031_L000_L001(ds, 1, 1))
+        Dim found As DataSet_Sagyo.U031Row = Nothing
+        Assert.True(dm.GetRow_U031_L000_L001(ds, found, 1, 1))
+        Assert.Equal(DataRowState.Added, found.RowState)
+        Assert.Equal({1, 0, 0, 0, 0, 0}, tables.Select(Function(t) t.Select().Length).ToArray)
+    End Sub
+
 End Class
