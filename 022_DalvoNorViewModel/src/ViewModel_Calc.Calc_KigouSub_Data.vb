@@ -268,11 +268,11 @@ Partial Public Class ViewModel_Calc
                             End If
                         ElseIf A030 = "T120" Then
                             '損料単価表（単価）
-                            If _dicCalc_Data.ContainsKey("Sonryoutanka_Meisyou_Senyou_Hyoujyun_User") Then
-                                ' The kind for T120 rows is read from the "Sonryoutanka_Meisyou_"
-                                ' kind key, the same one T124 uses. The dataset number and index
-                                ' come from the "Sonryoutanka_Tanka_" keys.
-                                Dim syubetu = _dicCalc_Data.Item("Sonryoutanka_Meisyou_Senyou_Hyoujyun_User")
+                            If _dicCalc_Data.ContainsKey("Sonryoutanka_Tanka_Senyou_Hyoujyun_User") Then
+                                ' The kind, the dataset number and the index of T120 rows all
+                                ' come from the "Sonryoutanka_Tanka_" keys, which are stored
+                                ' together for the price row found.
+                                Dim syubetu = _dicCalc_Data.Item("Sonryoutanka_Tanka_Senyou_Hyoujyun_User")
                                 Select Case syubetu
                                     Case DataSet_SonryouTanka.eSyubetu.Sekkeisyo '積算書
                                         If _dicCalc_Data.ContainsKey("Sonryoutanka_Tanka_Dataset_No") Then
