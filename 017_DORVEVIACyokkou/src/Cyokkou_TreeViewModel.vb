@@ -179,12 +179,12 @@ Public Class Cyokkou_TreeViewModel
         Select Case e.Action
             Case Specialized.NotifyCollectionChangedAction.Add
                 ' The cast requires every item to be a Cyokkou_TreeViewModel; any other
-                ' TreeView_Model throws here. This node listens to each added child's record and
-                ' becomes its parent.
+                ' TreeView_Model throws here. Each added child listens to its own record once, and
+                ' this node becomes its parent.
                 For Each item As Cyokkou_TreeViewModel In e.NewItems.Cast(Of Cyokkou_TreeViewModel)
 
-                    RemoveHandler item._rowT000T040_Source.PropertyChanged, AddressOf _rowT000T040_Source_PropertyChanged
-                    AddHandler item._rowT000T040_Source.PropertyChanged, AddressOf _rowT000T040_Source_PropertyChanged
+                    RemoveHandler item._rowT000T040_Source.PropertyChanged, AddressOf item._rowT000T040_Source_PropertyChanged
+                    AddHandler item._rowT000T040_Source.PropertyChanged, AddressOf item._rowT000T040_Source_PropertyChanged
 
                     item.ParentTreeViewModel = Me
 
@@ -192,7 +192,7 @@ Public Class Cyokkou_TreeViewModel
             Case Specialized.NotifyCollectionChangedAction.Remove
                 For Each item As Cyokkou_TreeViewModel In e.OldItems.Cast(Of Cyokkou_TreeViewModel)
 
-                    RemoveHandler item._rowT000T040_Source.PropertyChanged, AddressOf _rowT000T040_Source_PropertyChanged
+                    RemoveHandler item._rowT000T040_Source.PropertyChanged, AddressOf item._rowT000T040_Source_PropertyChanged
 
                     item.ParentTreeViewModel = Nothing
 
