@@ -115,9 +115,9 @@ Public Class Cyokkou_ViewModel_SonryouTanka
                 dtmEnd = dr.D001_有効終了年月
                 If _dmUser.GetRow_T228_L000_D000_D001_A000_L003_L004(_dsUser, dr,
                         0, dtmStart, dtmEnd, strSQL, intK003, intK004) Then
-                    ' A row with a null A010 still counts as found but leaves strM010 and strA010
+                    ' A row with a null M010 still counts as found but leaves strM010 and strA010
                     ' as the caller passed them.
-                    If dr.IsA010_変数名_分類Null = True Then
+                    If dr.IsM010_計算式Null = True Then
                     Else
                         strM010 = dr.M010_計算式
                         strA010 = ""
@@ -134,7 +134,7 @@ Public Class Cyokkou_ViewModel_SonryouTanka
                         dtmEnd = dr.D001_有効終了年月
                         If _dmUser.GetRow_T228_L000_D000_D001_A000_L003_L004(_dsUser, dr,
                         0, dtmStart, dtmEnd, strSQL, intK003, intK004) Then
-                            If dr.IsA010_変数名_分類Null = True Then
+                            If dr.IsM010_計算式Null = True Then
                             Else
                                 strM010 = dr.M010_計算式
                                 strA010 = ""
@@ -157,7 +157,7 @@ Public Class Cyokkou_ViewModel_SonryouTanka
                     dtmEnd = dr2.D001_有効終了年月
                     If _dmHyoujyun.GetRow_T128_L000_D000_D001_A000_L003_L004(_dsHyoujyun, dr2,
                         0, dtmStart, dtmEnd, strSQL, intK003, intK004) Then
-                        If dr2.IsA010_変数名_分類Null = True Then
+                        If dr2.IsM010_計算式Null = True Then
                         Else
                             strM010 = dr2.M010_計算式
                             strA010 = ""
@@ -172,7 +172,7 @@ Public Class Cyokkou_ViewModel_SonryouTanka
                             dtmEnd = dr2.D001_有効終了年月
                             If _dmHyoujyun.GetRow_T128_L000_D000_D001_A000_L003_L004(_dsHyoujyun, dr2,
                         0, dtmStart, dtmEnd, strSQL, intK003, intK004) Then
-                                If dr2.IsA010_変数名_分類Null = True Then
+                                If dr2.IsM010_計算式Null = True Then
                                 Else
                                     strM010 = dr2.M010_計算式
                                     strA010 = ""

@@ -20,4 +20,18 @@ Public Class CyokkouTests
         Assert.Equal("本工事", root.Children.Single._Text)
     End Sub
 
+    <Fact>
+    Public Sub RentalFormulaIsReturnedWhenTheClassificationIsNull()
+        Dim vm = DirectCast(FormatterServices.GetUninitializedObject(GetType(Cyokkou_ViewModel_SonryouTanka)), Cyokkou_ViewModel_SonryouTanka)
+        vm._dsUser = New DataSet_User
+        vm._dmUser = New DataManager_User("")
+        Dim nendo As New Date(2024, 4, 1)
+        ' Type "K" with no row given: key S0K and K000 3, row 1, branch from shtI017.
+        vm._dsUser.T228.AddT228Row(0, 0, nendo, nendo, "S0K0000000003", 1, 5, Nothing, "", "[A]*2", 0, "")
+        Dim strA010 = "", strM010 = "", blnData = False
+        Assert.True(vm.Get_SonryouTanka_KeisanShiki(0, "K", 0, 0, 0, 5, nendo, strA010, strM010, blnData))
+        Assert.True(blnData)
+        Assert.Equal("[A]*2", strM010)
+    End Sub
+
 End Class
