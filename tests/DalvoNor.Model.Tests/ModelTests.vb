@@ -62,6 +62,17 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub Get全帳票種類_YokohamaNextPageKeepsItsElevenTextFields()
+        Dim 全帳票定義 As New H2_全帳票定義Class
+        Call New set帳票定義().Get全帳票種類(全帳票定義)
+
+        Dim 次頁 = 全帳票定義.lst帳票定義.First(Function(d) d.帳票名 = "神奈川県横浜市_表紙次頁")
+        Assert.NotNull(次頁.lst文字)
+        Assert.Equal(11, 次頁.lst文字.Count)
+        Assert.Equal("主たる工種", 次頁.lst文字(0).名称)
+    End Sub
+
+    <Fact>
     Public Sub GenerateScaled帳票定義s_ScalesACloneAndKeepsTheSource()
         Dim 帳票 As New H2_帳票定義Class With {.帳票名 = "A", .lst帳票判定 = New List(Of H2_帳票判定Class), .lst表 = New List(Of H2_表Class) From {New H2_表Class}}
         Dim setter As New set帳票定義

@@ -395,6 +395,8 @@ Namespace 画像PDFConv
                 文字.認識文字種 = 認識文字種
                 lst文字.Add(文字)
 
+                帳票定義.lst文字 = lst文字
+
 
                 ' This table's タイトル列キーワード is 積算諸条件調書, the form's own keyword. The other basic-info
                 ' definitions in this file use 設計金額.
