@@ -62,6 +62,18 @@ Public Class PDFConvTests
     End Sub
 
     <Fact>
+    Public Sub Get全帳票種類_EachDefinitionKeepsTheTableRegionSetForIt()
+        Dim 全帳票定義 As New H2_全帳票定義Class
+        Call New set帳票定義().Get全帳票種類(全帳票定義)
+
+        Dim x = Function(name As String) 全帳票定義.lst帳票定義.First(Function(d) d.帳票名 = name).lst表(0).領域座標.x
+        Assert.Equal({172, 173, 181, 195}, {x("広島県_総括情報表_縮尺1"), x("広島県_工種別内訳_縮尺1"), x("広島県_施工パッケージ__縮尺1"), x("施工単価表_縮尺1")})
+        ' no region is shared, so building a later definition leaves the earlier ones as they were
+        Dim regions = 全帳票定義.lst帳票定義.Where(Function(d) d.lst表 IsNot Nothing AndAlso d.lst表(0).領域座標 IsNot Nothing).Select(Function(d) d.lst表(0).領域座標).ToList
+        Assert.Equal(regions.Count, regions.Distinct.Count)
+    End Sub
+
+    <Fact>
     Public Sub Get全帳票種類_YokohamaNextPageKeepsItsElevenTextFields()
         Dim 全帳票定義 As New H2_全帳票定義Class
         Call New set帳票定義().Get全帳票種類(全帳票定義)

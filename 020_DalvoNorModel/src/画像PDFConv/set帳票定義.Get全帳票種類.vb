@@ -569,6 +569,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
 
 
                 全帳票定義.lst帳票定義.Add(帳票定義)
@@ -604,6 +605,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
 
                 全帳票定義.lst帳票定義.Add(帳票定義)
 
@@ -636,6 +638,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
 
 
                 全帳票定義.lst帳票定義.Add(帳票定義)
@@ -1329,6 +1332,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
                 全帳票定義.lst帳票定義.Add(帳票定義)
                 帳票定義 = New H2_帳票定義Class
 
@@ -1357,6 +1361,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
                 全帳票定義.lst帳票定義.Add(帳票定義)
 
                 帳票定義 = New H2_帳票定義Class
@@ -1388,6 +1393,7 @@ Namespace 画像PDFConv
                     tmp座標3.Y += 位置縮尺
                     tmp座標3.Y1 += 位置縮尺
                 End With
+                帳票定義.lst表(0).領域座標 = tmp座標3
                 全帳票定義.lst帳票定義.Add(帳票定義)
                 帳票定義 = New H2_帳票定義Class
 

@@ -25,11 +25,11 @@ Partial Public Class set帳票定義
     End Function
 
     ''' <summary>
-    ''' 座標先 is ByRef so that a Nothing target can be replaced by a new object the caller sees. 座標元
-    ''' must not be Nothing.
+    ''' 座標先 is ByRef so that the caller sees the new object it is given each time, and a definition
+    ''' that took an earlier copy keeps it. 座標元 must not be Nothing.
     ''' </summary>
     Private Sub 座標複写(ByRef 座標先 As H2_座標Class, 座標元 As H2_座標Class)
-        If IsNothing(座標先) Then 座標先 = New H2_座標Class
+        座標先 = New H2_座標Class
         座標先.x = 座標元.x
         座標先.x1 = 座標元.x1
         座標先.y = 座標元.y
