@@ -319,7 +319,7 @@ Public Class View_エクセル変換実行
                                 誤認識1.項目名 = _skData.PrmGet(strText, "領域属性字種")
                                 誤認識1.定義区分 = _skData.PrmGet(strText, "定義区分")
                                 誤認識1.区分 = ""
-                                誤認識1.PageNo = CInt(str識別子)
+                                誤認識1.PageNo = If(IsNumeric(str識別子), CInt(str識別子), 0)
                                 誤認識1.領域属性 = _skData.PrmGet(strText, "領域属性")
                                 誤認識1.Excel_row = intRangeRow
                                 誤認識1.Excel_col = intRangeCol
@@ -334,7 +334,7 @@ Public Class View_エクセル変換実行
                                 lstH2_誤認識リスト.Add(誤認識1)
                             End If
 
-                            For Each 誤認識2 In lstH2_誤認識リスト.Where(Function(acc) acc.PageNo = CInt(str識別子) And acc.テキストデータ行番号 = _intText行番号)
+                            For Each 誤認識2 In lstH2_誤認識リスト.Where(Function(acc) IsNumeric(str識別子) AndAlso acc.PageNo = CInt(str識別子) And acc.テキストデータ行番号 = _intText行番号)
                                 If IsNumeric(str識別子) Then
                                     If 誤認識2.PageNo = CInt(str識別子) AndAlso 誤認識2.テキストデータ行番号 = _intText行番号 Then
                                         誤認識2.Excel_row = intRangeRow

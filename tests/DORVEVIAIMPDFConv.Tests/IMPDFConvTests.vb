@@ -69,6 +69,21 @@ Public Class IMPDFConvTests
         Assert.True(File.Exists(Path.Combine(_folder, "終了.inf")))
     End Sub
 
+    <Fact>
+    Public Sub エクセル書出実行_writes_a_page_whose_name_ends_in_no_number()
+        File.WriteAllLines(Path.Combine(_folder, "est_pageA.txt"), {
+            "帳票名=広島県_工種別内訳;定義区分=工種別内訳;領域属性=文字;領域属性字種=帳票タイトル;row=0;col=0;x=750;x1=2600;y=245;y1=348;コード識別キーワード=;text=工種別内訳書;"},
+            Text.Encoding.GetEncoding("shift_jis"))
+        Dim lst As New List(Of H2_誤認識リスト)
+
+        Assert.True(New View_エクセル変換実行().エクセル書出実行(_folder, _folder, "広島県", "est", "", lst, Path.Combine(_folder, "est.pdf")))
+
+        Using fs = File.OpenRead(Path.Combine(_folder, "estIM変換.xlsx"))
+            Assert.Equal("帳票タイトル=工種別内訳書", New NPOI.XSSF.UserModel.XSSFWorkbook(fs).GetSheetAt(0).GetRow(0).GetCell(0).StringCellValue)
+        End Using
+        Assert.Equal({0}, lst.Select(Function(r) r.PageNo))
+    End Sub
+
     ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面, not shown so its Load does not run), and a page image est_page1.jpg.</summary>
     Private Function 誤認識Grid(ByRef image As String) As Windows.Forms.DataGridView
         image = Path.Combine(_folder, "est_page1.jpg")
