@@ -82,7 +82,7 @@ Public Class View_エクセル変換実行
                                             Return strPDF_FileName = "" OrElse If(intPagePos > 0, key.Substring(0, intPagePos - 1), key) = strPDF_FileName
                                         End Function).ToArray
             For i = 0 To filenames.Length - 1
-                Dim str As String = filenames(i).Substring(filenames(i).LastIndexOf("_")).Replace("_page", "").Replace(".txt", "")
+                Dim str As String = filenames(i).Substring(Math.Max(filenames(i).LastIndexOf("_"), 0)).Replace("_page", "").Replace(".txt", "")
                 If filenames(i).LastIndexOf("_") > -1 AndAlso IsNumeric(str) Then
                     filenames(i) = CInt(str).ToString("d4") & "_" & filenames(i)
                 Else

@@ -2,7 +2,7 @@ Imports DalvoNor.Model.画像PDFConv
 
 Public Class IMPDFConvTests
     Implements IDisposable
-    Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "IMPDFConvTests_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "IMPDFConvTests" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(_folder)
@@ -82,6 +82,19 @@ Public Class IMPDFConvTests
             Assert.Equal("帳票タイトル=工種別内訳書", New NPOI.XSSF.UserModel.XSSFWorkbook(fs).GetSheetAt(0).GetRow(0).GetCell(0).StringCellValue)
         End Using
         Assert.Equal({0}, lst.Select(Function(r) r.PageNo))
+    End Sub
+
+    <Fact>
+    Public Sub エクセル書出実行_writes_a_text_named_as_the_PDF_in_a_folder_without_underscores()
+        File.WriteAllLines(Path.Combine(_folder, "est.txt"), {
+            "帳票名=広島県_工種別内訳;定義区分=工種別内訳;領域属性=文字;領域属性字種=帳票タイトル;row=0;col=0;x=750;x1=2600;y=245;y1=348;コード識別キーワード=;text=工種別内訳書;"},
+            Text.Encoding.GetEncoding("shift_jis"))
+
+        Assert.True(New View_エクセル変換実行().エクセル書出実行(_folder, _folder, "広島県", "est", "", New List(Of H2_誤認識リスト), Path.Combine(_folder, "est.pdf")))
+
+        Using fs = File.OpenRead(Path.Combine(_folder, "estIM変換.xlsx"))
+            Assert.Equal("帳票タイトル=工種別内訳書", New NPOI.XSSF.UserModel.XSSFWorkbook(fs).GetSheet("0001").GetRow(0).GetCell(0).StringCellValue)
+        End Using
     End Sub
 
     ''' <summary>The grid of the misrecognition screen (View_誤認識確認画面, not shown so its Load does not run), and a page image est_page1.jpg.</summary>
