@@ -38,11 +38,10 @@ Partial Public Class Kiniri_ViewModel
                     コード_先頭3バイト付加 = strCode.Substring(0, 1) & "0 " & strCode
                 End If
             Else
-                ' This needs at least four characters, so a three-character code that matches
-                ' a prefix throws here, and this function has no catch. When the first and
-                ' fourth characters differ, the first two characters and a space go in front
-                ' of the whole code.
-                If strCode.Substring(0, 1) <> strCode.Substring(3, 1) Then
+                ' When the first and fourth characters differ, the first two characters and a
+                ' space go in front of the whole code. A three-character code has no fourth
+                ' character, so "KZK" becomes "KZ KZK".
+                If strCode.Substring(0, 1) <> Mid(strCode, 4, 1) Then
                     コード_先頭3バイト付加 = strCode.Substring(0, 2) & " " & strCode
                 End If
 

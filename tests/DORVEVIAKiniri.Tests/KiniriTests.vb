@@ -1,0 +1,19 @@
+Imports System.Runtime.Serialization
+
+''' <summary>
+''' The view model reads its services from the WPF application object in its constructor, which
+''' Mono lacks; these jobs are reached on an instance made without them (the methods under test
+''' touch none of those services).
+''' </summary>
+Public Class KiniriTests
+
+    Private Shared Function Create(Of T)() As T
+        Return DirectCast(FormatterServices.GetUninitializedObject(GetType(T)), T)
+    End Function
+
+    <Fact>
+    Public Sub CodePrefixOfAThreeCharacterCodeThatLooksLikeAPrefix()
+        Dim vm = Create(Of Kiniri_ViewModel)()
+        Assert.Equal("KZ KZK", vm.コード_先頭3バイト付加("K", "KZK"))
+    End Sub
+End Class
