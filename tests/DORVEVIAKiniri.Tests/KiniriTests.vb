@@ -7,13 +7,9 @@ Imports System.Runtime.Serialization
 ''' </summary>
 Public Class KiniriTests
 
-    Private Shared Function Create(Of T)() As T
-        Return DirectCast(FormatterServices.GetUninitializedObject(GetType(T)), T)
-    End Function
-
     <Fact>
     Public Sub CodePrefixOfAThreeCharacterCodeThatLooksLikeAPrefix()
-        Dim vm = Create(Of Kiniri_ViewModel)()
+        Dim vm = DirectCast(FormatterServices.GetUninitializedObject(GetType(Kiniri_ViewModel)), Kiniri_ViewModel)
         Assert.Equal("KZ KZK", vm.コード_先頭3バイト付加("K", "KZK"))
     End Sub
 End Class
